@@ -1,0 +1,105 @@
+Imports System.Net
+Imports System.Net.Http
+Imports Newtonsoft.Json
+
+Namespace BOL
+
+Partial Public Class StoreObjectProperties
+    ''' <summary>
+    ''' Fetches one customer by Id; DebuggerStepThrough makes the debugger step over this method
+    ''' rather than into it.
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThrough()>
+    Public Shared Async Function SyncGetCustomer(ByVal Id As String) As Task(Of CustomerProperties)
+        Try
+            If SiteProtocol = "HTTPS" Then
+                ' These ServicePointManager settings apply to the whole process and stay in force
+                ' after this call, so later requests use TLS 1.2 even when SiteProtocol is not
+                ' HTTPS.
+                ServicePointManager.Expect100Continue = True
+                ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
+                ServicePointManager.DefaultConnectionLimit = 9999
+            End If
+            Using client As New HttpClient()
+                Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/customers/" & Id & "/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass)
+                    ' A non-success status falls through, and the function ends returning Nothing,
+                    ' so callers see the same result for a missing record and a failed call.
+                    If Response.IsSuccessStatusCode Then
+                        Dim responseContent = Await Response.Content.ReadAsStringAsync()
+                        Return JsonConvert.DeserializeObject(Of CustomerProperties)(responseContent)
+                    End If
+                End Using
+            End Using
+        Catch ex As Exception
+            ' Network errors, timeouts and JSON that cannot be parsed all return Nothing instead
+            ' of throwing, so callers must check for Nothing.
+            Return Nothing
+        End Try
+    End Function
+    <System.Diagnostics.DebuggerStepThrough()>
+    Public Shared Async Function SyncGetAllCustomer() As Task(Of List(Of CustomerProperties))
+        Try
+            If SiteProtocol = "HTTPS" Then
+                ServicePointManager.Expect100Continue = True
+                ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
+                ServicePointManager.DefaultConnectionLimit = 9999
+            End If
+            Using client As New HttpClient()
+                ' No paging parameters are sent, so the list holds only the single page the API
+                ' returns by default.
+                Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/customers/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass)
+                    If Response.IsSuccessStatusCode Then
+                        Dim responseContent = Await Response.Content.ReadAsStringAsync()
+                        Return JsonConvert.DeserializeObject(Of List(Of CustomerProperties))(responseContent)
+                    End If
+                End Using
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+    ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''Product
+    <System.Diagnostics.DebuggerStepThrough()>
+    Public Shared Async Function SyncGetProduct(ByVal Id As String) As Task(Of Product)
+        Try
+            If SiteProtocol = "HTTPS" Then
+                ServicePointManager.Expect100Continue = True
+                ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
+                ServicePointManager.DefaultConnectionLimit = 9999
+            End If
+            Using client As New HttpClient()
+                Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/products/" & Id & "/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass)
+                    If Response.IsSuccessStatusCode Then
+                        Dim responseContent = Await Response.Content.ReadAsStringAsync()
+                        Return JsonConvert.DeserializeObject(Of Product)(responseContent)
+                    End If
+                End Using
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+    <System.Diagnostics.DebuggerStepThrough()>
+    Public Shared Async Function SyncGetProductVariations(ByVal _Pr As String) As Task(Of List(Of ProductVariationPropertiesUpdate))
+        Try
+            If SiteProtocol = "HTTPS" Then
+                ServicePointManager.Expect100Continue = True
+                ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
+                ServicePointManager.DefaultConnectionLimit = 9999
+            End If
+            Using client As New HttpClient()
+                Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/products/" & _Pr & "/variations/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass)
+                    If Response.IsSuccessStatusCode Then
+                        Dim responseContent = Await Response.Content.ReadAsStringAsync()
+                        Return JsonConvert.DeserializeObject(Of List(Of ProductVariationPropertiesUpdate))(responseContent)
+                    End If
+                End Using
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+    '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''Product
+End Class
+
+End Namespace

@@ -1,0 +1,53 @@
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.CrystalReports.Engine
+Imports System.ComponentModel
+
+''' <summary>
+''' Cache provider for CRP_Resid_Amval. The getters return fixed values, and the empty setters
+''' ignore any assignment.
+''' </summary>
+<System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedCRP_Resid_Amval
+  Inherits Component 
+  Implements ICachedReport
+  Public Overridable Property IsCacheable As Boolean Implements ICachedReport.IsCacheable
+    Get
+      Return True
+    End Get
+    Set
+    End Set
+  End Property
+
+  Public Overridable Property ShareDBLogonInfo As Boolean Implements ICachedReport.ShareDBLogonInfo
+    Get
+      Return False
+    End Get
+    Set
+    End Set
+  End Property
+
+  Public Overridable Property CacheTimeOut As TimeSpan Implements ICachedReport.CacheTimeOut
+    Get
+      Return CachedReportConstants.DEFAULT_TIMEOUT
+    End Get
+    Set
+    End Set
+  End Property
+
+  Public Overridable Function CreateReport() As ReportDocument Implements ICachedReport.CreateReport
+    Dim rpt As New CRP_Resid_Amval
+
+	  ' Passes on this component's site, which stays Nothing when the component is not sited.
+	  rpt.Site = Site
+    Return rpt
+  End Function
+
+  Public Overridable Function GetCustomizedCacheKey(
+    ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
+    ' Always Nothing, so no request-specific cache key is supplied.
+    Dim key As String = Nothing
+    Return key
+  End Function
+
+End Class

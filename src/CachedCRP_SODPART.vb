@@ -1,0 +1,48 @@
+''' <summary>
+''' Supplies CRP_SODPART to the viewer as a cacheable report. Every setting below is fixed, and its
+''' setter discards the value.
+''' </summary>
+<System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedCRP_SODPART
+    Inherits System.ComponentModel.Component
+    Implements CrystalDecisions.ReportSource.ICachedReport
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim report As New CRP_SODPART
+        ' Ties the new report to the same designer site as this wrapper.
+        report.Site = Me.Site
+        Return report
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        ' Returns Nothing for every request, so no request-specific cache key is supplied.
+        Dim key As String = Nothing
+        Return key
+    End Function
+
+    Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Database logon details are not shared between cached report instances.
+    ''' </summary>
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal Value As TimeSpan)
+        End Set
+    End Property
+End Class

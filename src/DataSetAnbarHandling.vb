@@ -1,0 +1,2 @@
+Partial Class DataSetAnbarHandling
+End Class

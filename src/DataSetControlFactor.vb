@@ -1,0 +1,2 @@
+Partial Class DataSetControlFactor
+End Class

@@ -1,0 +1,7 @@
+Partial Class DataSetDaftarKol
+
+    Partial Class DataTable1DataTable
+
+    End Class
+
+End Class

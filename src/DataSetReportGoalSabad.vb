@@ -1,0 +1,2 @@
+Partial Class DataSetReportGoalSabad
+End Class

@@ -1,0 +1,2 @@
+Partial Class DataSetRookeshSanad
+End Class

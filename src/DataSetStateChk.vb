@@ -1,0 +1,2 @@
+Partial Class DataSetStateChk
+End Class

@@ -1,0 +1,5 @@
+Partial Class DatasetSalaryChart
+    Partial Class SalaryMonthChartDataTable
+
+    End Class
+End Class

@@ -1,0 +1,29 @@
+Partial Class FrmManageFollowing_CRM
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Dim GetDVpre As New DataView
+    Dim GetDVpreDetail As New DataView
+    Dim GetDVToday As New DataView
+    Dim GetDVTodayDetail As New DataView
+    Dim GetDVNext As New DataView
+    Dim GetDVNextDetail As New DataView
+End Class

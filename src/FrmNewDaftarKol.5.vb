@@ -1,0 +1,133 @@
+Partial Public Class FrmNewDaftarKol
+    Inherits System.Windows.Forms.Form
+
+    Private Sub ChkDate_CheckedChanged(ByVal sender As System.Object, _
+                                       ByVal e As System.EventArgs) Handles ChkDate.CheckedChanged
+        If ChkDate.Checked Then
+            CmboListMon.Enabled = True
+            ChkAzDate.Enabled = True
+            ChkTaDate.Enabled = True
+        Else
+            CmboListMon.Enabled = False
+            FarsiDateta.Enabled = False
+            FarsiDateaz.Enabled = False
+            ' Unticking runs ChkAzDate and ChkTaDate's own handlers, so no date box stays ticked
+            ' while the date filter is off.
+            ChkAzDate.Checked = False
+            ChkTaDate.Checked = False
+            ChkAzDate.Enabled = False
+            ChkTaDate.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkTaDate_CheckedChanged(ByVal sender As System.Object, _
+                                         ByVal e As System.EventArgs) Handles ChkTaDate.CheckedChanged
+        If ChkTaDate.Checked Then
+            FarsiDateta.Enabled = True
+        Else
+            FarsiDateta.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkAzDate_CheckedChanged(ByVal sender As System.Object, _
+                                         ByVal e As System.EventArgs) Handles ChkAzDate.CheckedChanged
+        If ChkAzDate.Checked Then
+            FarsiDateaz.Enabled = True
+        Else
+            FarsiDateaz.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkMahdodiatsanad_CheckedChanged(ByVal sender As System.Object, _
+                                                 ByVal e As System.EventArgs) Handles ChkMahdodiatsanad.CheckedChanged
+        If ChkMahdodiatsanad.Checked Then
+            ChkAzSanad.Enabled = True
+            ChkTaSanad.Enabled = True
+        Else
+            ' Voucher text boxes are disabled here directly, because ChkAzSanad and ChkTaSanad are
+            ' only disabled, not unticked.
+            ChkAzSanad.Enabled = False
+            ChkTaSanad.Enabled = False
+            TxtAzSanad.Enabled = False
+            TxtTaSanad.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkAzSanad_CheckedChanged(ByVal sender As System.Object, _
+                                          ByVal e As System.EventArgs) Handles ChkAzSanad.CheckedChanged
+        If ChkAzSanad.Checked Then
+            TxtAzSanad.Enabled = True
+        Else
+            TxtAzSanad.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkTaSanad_CheckedChanged(ByVal sender As System.Object, _
+                                          ByVal e As System.EventArgs) Handles ChkTaSanad.CheckedChanged
+        If ChkTaSanad.Checked Then
+            TxtTaSanad.Enabled = True
+            GetMaXIdSanad()
+        Else
+            TxtTaSanad.Enabled = False
+        End If
+    End Sub
+
+    Private Sub RBtTaraz6_CheckedChanged(ByVal sender As System.Object, _
+                                         ByVal e As System.EventArgs) Handles RBtTaraz6.CheckedChanged
+
+    End Sub
+
+    Private Sub CmboListMon_SelectedIndexChanged(ByVal sender As System.Object, _
+                                                 ByVal e As System.EventArgs) Handles CmboListMon.SelectedIndexChanged
+        ' Ticking both date boxes also runs their handlers, so a chosen month always turns into a
+        ' from-to range. Any failure is swallowed and leaves the dates as they were.
+        Try
+            ChkAzDate.Checked = True
+            ChkTaDate.Checked = True
+            FarsiDateaz.Enabled = True
+            FarsiDateta.Enabled = True
+            ' Start and end dates come from the month's position in CmboListMon, so its item order
+            ' must match what PublicFunction expects.
+            FarsiDateaz.ThisText = PublicFunction.GetStartDateMonth(CmboListMon.SelectedIndex)
+            FarsiDateta.ThisText = PublicFunction.GetEndDateMonth(CmboListMon.SelectedIndex)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub CmbTafsil_SelectedValueChanged(ByVal sender As System.Object, _
+                                               ByVal e As System.EventArgs) Handles CmbTafsil.SelectedValueChanged
+        Try
+            ' TxtTafsilId is only filled while CmbMoein holds a numeric value, even though the
+            ' value copied comes from CmbTafsil.
+            If IsNumeric(CmbMoein.SelectedValue) Then
+                TxtTafsilId.Text = CmbTafsil.SelectedValue
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Ticking this filter needs both ChkGroupCoding and ChkKolCoding ticked. Otherwise the box is
+    ''' unticked at once, which raises this event again and runs the Else branch below.
+    ''' </summary>
+    Private Sub ChkTafsil_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkTafsil.CheckedChanged
+        If ChkTafsil.Checked Then
+            If Not ChkGroupCoding.Checked Then
+                ' Leaves TxtTafsilId and CmbTafsil disabled through the re-raised event.
+                ChkTafsil.Checked = False
+            ElseIf Not ChkKolCoding.Checked Then
+                ChkTafsil.Checked = False
+            Else
+                TxtTafsilId.Enabled = True
+                CmbTafsil.Enabled = True
+            End If
+        Else
+            TxtTafsilId.Enabled = False
+            CmbTafsil.Enabled = False
+        End If
+    End Sub
+End Class

@@ -1,0 +1,172 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmShowKalaRelation
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmShowKalaRelation))
+        Me.GrBox = New System.Windows.Forms.GroupBox()
+        Me.DGV = New System.Windows.Forms.DataGridView()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ClnFormName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ClnTableName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ClnCountRecord = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GrBox.SuspendLayout()
+        CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GrBox
+        '
+        Me.GrBox.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GrBox.CausesValidation = False
+        Me.GrBox.Controls.Add(Me.DGV)
+        Me.GrBox.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.GrBox.ForeColor = System.Drawing.Color.Black
+        Me.GrBox.Location = New System.Drawing.Point(0, 0)
+        Me.GrBox.Name = "GrBox"
+        Me.GrBox.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.GrBox.Size = New System.Drawing.Size(734, 449)
+        Me.GrBox.TabIndex = 41
+        Me.GrBox.TabStop = False
+        Me.GrBox.Text = "روابط تعریف شده برای کالای : "
+        '
+        'DGV
+        '
+        Me.DGV.AllowDrop = True
+        Me.DGV.AllowUserToAddRows = False
+        Me.DGV.AllowUserToDeleteRows = False
+        Me.DGV.AllowUserToResizeColumns = False
+        Me.DGV.AllowUserToResizeRows = False
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.White
+        Me.DGV.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.DGV.BackgroundColor = System.Drawing.Color.White
+        Me.DGV.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.DGV.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle2.BackColor = System.Drawing.Color.White
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DGV.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ClnFormName, Me.ClnTableName, Me.ClnCountRecord})
+        Me.DGV.Cursor = System.Windows.Forms.Cursors.Default
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle3.BackColor = System.Drawing.Color.White
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DGV.DefaultCellStyle = DataGridViewCellStyle3
+        Me.DGV.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DGV.GridColor = System.Drawing.SystemColors.ButtonFace
+        Me.DGV.Location = New System.Drawing.Point(3, 25)
+        Me.DGV.MultiSelect = False
+        Me.DGV.Name = "DGV"
+        Me.DGV.ReadOnly = True
+        Me.DGV.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.DGV.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle4.BackColor = System.Drawing.Color.White
+        DataGridViewCellStyle4.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        DataGridViewCellStyle4.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DGV.RowHeadersDefaultCellStyle = DataGridViewCellStyle4
+        Me.DGV.RowTemplate.Height = 28
+        Me.DGV.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DGV.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.DGV.Size = New System.Drawing.Size(728, 421)
+        Me.DGV.TabIndex = 18
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(401, 452)
+        Me.Label1.Name = "Label1"
+        Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.Label1.Size = New System.Drawing.Size(327, 21)
+        Me.Label1.TabIndex = 42
+        Me.Label1.Text = "قبل از حذف کالا باید روابط آن از بخش های ذکر شده حذف گردد."
+        '
+        'ClnFormName
+        '
+        Me.ClnFormName.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.ClnFormName.FillWeight = 14.92537!
+        Me.ClnFormName.HeaderText = "نام بخش"
+        Me.ClnFormName.Name = "ClnFormName"
+        Me.ClnFormName.ReadOnly = True
+        '
+        'ClnTableName
+        '
+        Me.ClnTableName.HeaderText = "نام جدول"
+        Me.ClnTableName.Name = "ClnTableName"
+        Me.ClnTableName.ReadOnly = True
+        Me.ClnTableName.Width = 250
+        '
+        'ClnCountRecord
+        '
+        Me.ClnCountRecord.FillWeight = 185.0746!
+        Me.ClnCountRecord.HeaderText = "تعداد رکورد"
+        Me.ClnCountRecord.Name = "ClnCountRecord"
+        Me.ClnCountRecord.ReadOnly = True
+        '
+        'FrmShowKalaRelation
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 21.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(734, 478)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.GrBox)
+        Me.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.Name = "FrmShowKalaRelation"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "نمایش روابط کالا "
+        Me.GrBox.ResumeLayout(False)
+        CType(Me.DGV, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents GrBox As System.Windows.Forms.GroupBox
+    Public WithEvents DGV As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ClnFormName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ClnTableName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ClnCountRecord As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,65 @@
+Imports Janus.Windows.GridEX
+Partial Class FrmWebSetting
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents ChkSMSInSavaFactor As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents TxtVahed2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtVahed1 As System.Windows.Forms.TextBox
+    Friend WithEvents ChkVahed2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkVahed1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnSplash As System.Windows.Forms.Button
+    Friend WithEvents CachedCrp_Accounting_SodKhales1 As CYVOVO.CachedCrp_Accounting_SodKhales
+    Friend WithEvents ChkActiveSplash As System.Windows.Forms.CheckBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents TxtTellWhatsapp As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents RdoKolBase As System.Windows.Forms.RadioButton
+    Friend WithEvents RdoJozBase As System.Windows.Forms.RadioButton
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents BtnDiscountGetPaySanad As System.Windows.Forms.Button
+    Friend WithEvents ChkShowOnlineCount As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkShowDiffJozCount As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents GroupBox24 As System.Windows.Forms.GroupBox
+    Friend WithEvents ChkComLanguage As Janus.Windows.GridEX.EditControls.CheckedComboBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents ChkControlCount As System.Windows.Forms.CheckBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TxtkalaCountPerPage As System.Windows.Forms.TextBox
+    Friend WithEvents ChkcheckCustomerCredit As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkSelectGroupInregistration As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkRelationCustomerWithAnbar As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkQuickFactorSubmit As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkShowTextCost As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtShowTextCost As System.Windows.Forms.TextBox
+    Friend WithEvents TxtAllowedDeactiveDays As System.Windows.Forms.TextBox
+    Friend WithEvents ChkAllowedDeactiveDays As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox25 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtForceUpdateVersion As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents BtnSave1 As System.Windows.Forms.Button
+    Friend WithEvents BtnDel1 As System.Windows.Forms.Button
+    Friend WithEvents BtnCancel1 As System.Windows.Forms.Button
+    Friend WithEvents BtnAdd1 As System.Windows.Forms.Button
+    Friend WithEvents btnEdit1 As System.Windows.Forms.Button
+    Friend WithEvents Btndefault1 As System.Windows.Forms.Button
+    Friend WithEvents DGV1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Cln_Active As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Cln_OrderIndex As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_ContentId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_ContentType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_RowType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_NameStructure As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BtnUp1 As System.Windows.Forms.Button
+    Friend WithEvents BtnDown1 As System.Windows.Forms.Button
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+End Class
