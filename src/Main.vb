@@ -7,6 +7,10 @@ Imports System.Data.DataTable
 
 Module Main
 
+    Public Sub Main()
+        ll()
+    End Sub
+
     Public Sub ll()
         Application.EnableVisualStyles()
         ' This must run before any window is created or it throws, so it stays ahead of the login
@@ -22,7 +26,7 @@ Module Main
         ' Add the event handler for handling non-UI thread exceptions to the event. 
         AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf MyUnhandledExceptionEventHandler
 
-        Application.Run(New TLoginForm)
+        Application.Run(New LoginForm)
 
     End Sub
 
