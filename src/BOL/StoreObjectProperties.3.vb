@@ -23,6 +23,10 @@ Partial Public Class StoreObjectProperties
         Public Property description As String = ""
         Public Property short_description As String = ""
         Public Property sku As String = ""
+        ''' <summary>
+        ''' Prices are kept as strings, so number format and decimal separator are left to whoever
+        ''' fills them.
+        ''' </summary>
         Public Property price As String = "0"
         Public Property regular_price As String = "0"
         Public Property sale_price As String = ""
@@ -38,6 +42,9 @@ Partial Public Class StoreObjectProperties
         Public Property purchasable As Boolean = True
         Public Property total_sales As Integer = 0
         Public Property [virtual] As Boolean = False
+        ''' <summary>
+        ''' The only nullable flag here; Nothing serializes as null rather than false.
+        ''' </summary>
         Public Property downloadable As Boolean?
         Public Property downloads As List(Of Downloads)
         Public Property download_limit As Integer = -1
@@ -103,6 +110,10 @@ Partial Public Class StoreObjectProperties
         Public Property slug As String
         Public Property permalink As String
         Public Property date_created As Date?
+        ''' <summary>
+        ''' Nullable members such as this date can stay Nothing, so a field left unset carries no
+        ''' value, unlike a plain Date, which would hold its default.
+        ''' </summary>
         Public Property date_created_gmt As Date?
         Public Property date_modified As Date?
         Public Property date_modified_gmt As Date?
@@ -170,6 +181,7 @@ Partial Public Class StoreObjectProperties
         ''' <summary>
         ''' Starts as an empty ErrorDetails rather than Nothing, so the shop's error details can be
         ''' read without a null check unless something assigns Nothing.
+        ''' The brackets are required because Error is a Visual Basic keyword.
         ''' </summary>
         Public Property [error] As New ErrorDetails
     End Class

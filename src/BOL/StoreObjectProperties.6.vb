@@ -5,7 +5,6 @@ Namespace BOL
 Partial Public Class StoreObjectProperties
 
     Partial Public Class ProductBatchUpdateName
-        Public Property type As String
         Public Property tags As List(Of Tags)
         Public Property meta_data As List(Of Metadata)
     End Class
