@@ -1546,4 +1546,49 @@ Partial Class FrmDefineSalaryParameter
 
     End Sub
 
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
+    Friend WithEvents BtnEdit As System.Windows.Forms.Button
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents BtnRoolBack As System.Windows.Forms.Button
+    Friend WithEvents DGVParameter As System.Windows.Forms.DataGridView
+    Friend WithEvents BtnTransfer As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents RdBtnEzafat As System.Windows.Forms.RadioButton
+    Friend WithEvents RdBtnKosorat As System.Windows.Forms.RadioButton
+    Friend WithEvents LblSubSystem As System.Windows.Forms.Label
+    Friend WithEvents TxtSubSystem As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdSubSystem As System.Windows.Forms.TextBox
+    Friend WithEvents TxtPameter As System.Windows.Forms.TextBox
+    Friend WithEvents LblParameter As System.Windows.Forms.Label
+    Friend WithEvents TxtIdParameter As System.Windows.Forms.TextBox
+    Friend WithEvents LblRefrence As System.Windows.Forms.Label
+    Friend WithEvents TxtRefrence As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnCancelGroup As System.Windows.Forms.Button
+    Friend WithEvents BtnNewGroup As System.Windows.Forms.Button
+    Friend WithEvents BtnEditGroup As System.Windows.Forms.Button
+    Friend WithEvents BtnDeleteGroup As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents BtnSaveGroup As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnNewGroupRParameter As System.Windows.Forms.Button
+    Friend WithEvents BtnEditGroupRParameter As System.Windows.Forms.Button
+    Friend WithEvents DGVParameterRGroup As System.Windows.Forms.DataGridView
+    Friend WithEvents BtnDeleteGroupRParameter As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnDeleteGRP As System.Windows.Forms.Button
+    Friend WithEvents BtnEditGRP As System.Windows.Forms.Button
+    Friend WithEvents BtnNewGRP As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents LblPeople As System.Windows.Forms.Label
 End Class

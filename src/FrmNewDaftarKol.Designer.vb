@@ -1395,4 +1395,37 @@ Partial Class FrmNewDaftarKol
         Me.PerformLayout
 
 End Sub
+
+    Friend WithEvents TxtIdTafsil As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtUser As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdUser As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtIdmoein As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdkol As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdGroupDouble As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ChkTime As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TxtOstan As System.Windows.Forms.TextBox
+    Friend WithEvents RdoCode As System.Windows.Forms.RadioButton
+    Friend WithEvents Rdopay As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Rdoname As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtMon2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMon1 As System.Windows.Forms.TextBox
+    Friend WithEvents ChkTaMon As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkAzMon As System.Windows.Forms.CheckBox
+    Friend WithEvents ChKMon As System.Windows.Forms.CheckBox
+    Friend WithEvents Chkbed As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkBes As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Chkbe As System.Windows.Forms.CheckBox
 End Class
