@@ -33,8 +33,8 @@ Namespace ConvertWindowsPersianToDos
         ' Letters that join to the following letter (the others join only to the preceding one).
         Private Const DualJoining As String = "بپتثجچحخسشصضطظعغفقکگلمنهیئـ"
         ' Arabic letter variants written with the Persian letter of the code page.
-        Private Const FromVariants As String = "يىكأإؤة"
-        Private Const ToVariants As String = "ییکااوه"
+        Private Const FromVariants As String = "يىكأإؤةۀ"
+        Private Const ToVariants As String = "ییکااوهه"
         Private Const ZeroWidthNonJoiner As Char = ChrW(&H200C)
 
         ''' <summary>
@@ -47,7 +47,7 @@ Namespace ConvertWindowsPersianToDos
                 Dim v As Integer = FromVariants.IndexOf(c)
                 If v >= 0 Then c = ToVariants(v)
                 ' Harakat and superscript alef carry no glyph of their own in the code page.
-                If (c >= ChrW(&H64B) AndAlso c <= ChrW(&H652)) OrElse c = ChrW(&H670) Then Continue For
+                If (c >= ChrW(&H64B) AndAlso c <= ChrW(&H655)) OrElse c = ChrW(&H670) Then Continue For
                 chars.Add(c)
             Next
 

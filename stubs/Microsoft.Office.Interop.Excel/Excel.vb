@@ -226,8 +226,8 @@ Namespace Microsoft.Office.Interop.Excel
             If ColumnIndex Is Nothing OrElse TypeOf ColumnIndex Is System.Reflection.Missing Then
                 Dim width As Integer = _col2 - _col1 + 1
                 Dim n As Integer = CInt(RowIndex) - 1
-                row = _row1 + Math.Floor(n / width)
-                col = _col1 + (n - Math.Floor(n / width) * width)
+                row = _row1 + n \ width
+                col = _col1 + n Mod width
             Else
                 row = _row1 + CInt(RowIndex) - 1
                 col = _col1 + CInt(ColumnIndex) - 1
