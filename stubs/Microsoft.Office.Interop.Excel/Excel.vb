@@ -77,7 +77,9 @@ Namespace Microsoft.Office.Interop.Excel
                     If found Is Nothing Then Throw New ArgumentException("No sheet named " & CStr(Index) & ".")
                     Return found
                 End If
-                Return List.Find(Function(s) s.Xl.Position = CInt(Index))
+                Dim atPosition As Worksheet = List.Find(Function(s) s.Xl.Position = CInt(Index))
+                If atPosition Is Nothing Then Throw New ArgumentException("No sheet at position " & CInt(Index) & ".")
+                Return atPosition
             End Get
         End Property
 
