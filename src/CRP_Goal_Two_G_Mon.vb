@@ -1,0 +1,35 @@
+' Report class generated from the layout CRP_Goal_Two_G_Mon.rpt (the layout is not in the files).
+Public Class CRP_Goal_Two_G_Mon
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "CRP_Goal_Two_G_Mon.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing. The ResourceName for this report is derived from the class name.
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+            ' Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "CYVOVO.CRP_Goal_Two_G_Mon.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing. The ResourceName for this report is derived from the class name.
+        End Set
+    End Property
+End Class
