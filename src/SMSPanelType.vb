@@ -1,0 +1,7 @@
+''' <summary>
+''' SMS panel kinds; the number is stored in DefineSMSPanel.PanelType.
+''' </summary>
+Public Enum SMSPanelType
+    Kavenegar
+    Melipayamak
+End Enum
