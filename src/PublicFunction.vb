@@ -4,7 +4,7 @@ Imports System.Globalization
 ''' The program's shared state: the connections LoginForm sets up, the logged-in user, account and
 ''' period, and the helpers every form calls (GetError, GetDate, TraceUser, ...).
 ''' </summary>
-Public Module PublicFunction
+Partial Public Module PublicFunction
 #Region "Connections"
     ''' <summary>Connection string of the period database chosen at login (LoginForm.SetDataSource).</summary>
     Public DataSource As String = ""
