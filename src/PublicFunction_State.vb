@@ -156,7 +156,7 @@ Partial Public Module PublicFunction
     End Structure
 
     ''' <summary>A weekday picked in Day_List.</summary>
-    Public Structure WeekDay
+    Public Structure WeekDayItem
         Public Id As String
         Public name As String
     End Structure
@@ -181,7 +181,7 @@ Partial Public Module PublicFunction
     Public ListKala() As VisitKala = {}
     Public ListDarsad() As VisitDarsad = {}
     Public ListODarsad() As VisitDarsad = {}
-    Public WeekDaySelect() As WeekDay = {}
+    Public WeekDaySelect() As WeekDayItem = {}
     Public FeatureList As New List(Of Feature)
     ''' <summary>Ids of the mobile documents picked in FrmGetPayMobile for FrmAlmasExitSanad.</summary>
     Public CNamKala As New List(Of String)
