@@ -133,5 +133,34 @@ Partial Public Module PublicFunction
             Return ""
         End Try
     End Function
+
+    ''' <summary>Number of document articles that use the floating code Code (ItemSanadDouble).</summary>
+    Public Function CheckUsedThisFloatingCoding(ByVal Code As Long) As Long
+        Try
+            Return CLng(Scalar("SELECT COUNT(*) FROM ItemSanadDouble WHERE FloatTafsilRef=@Code OR FloatMoeinRef=@Code", "@Code", Code))
+        Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "PublicFunction", "CheckUsedThisFloatingCoding")
+            Return -1
+        End Try
+    End Function
+
+    ''' <summary>Saves the user's custom-report choices in SettingProgram.</summary>
+    Public Sub UpdateCustomReportParams(ByVal UseCustom As Boolean, ByVal ShowSelector As Boolean)
+        Try
+            Using cn As New SqlConnection(DataSource)
+                Using cmd As New SqlCommand("UPDATE SettingProgram SET UseCustomReport=@UseCustomReport, ShowCustomReportSelector=@ShowCustomReportSelector WHERE IdUser=@IdUser", cn)
+                    cmd.Parameters.AddWithValue("@UseCustomReport", UseCustom)
+                    cmd.Parameters.AddWithValue("@ShowCustomReportSelector", ShowSelector)
+                    cmd.Parameters.AddWithValue("@IdUser", Id_User)
+                    cn.Open()
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            UseCustomReport = UseCustom
+            ShowCustomReportSelector = ShowSelector
+        Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "PublicFunction", "UpdateCustomReportParams")
+        End Try
+    End Sub
 #End Region
 End Module
