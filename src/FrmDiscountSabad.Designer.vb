@@ -95,7 +95,7 @@ Partial Class FrmDiscountSabad
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.DGV)
-        Me.GroupBox2.Location = New System.Drawing.Point(6, 213)
+        Me.GroupBox2.Location = New System.Drawing.Point(6, 186)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(988, 260)
         Me.GroupBox2.TabIndex = 1
@@ -112,7 +112,7 @@ Partial Class FrmDiscountSabad
         'StatusStrip1
         '
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.ToolStripStatusLabel2, Me.ToolStripStatusLabel3, Me.ToolStripStatusLabel8, Me.ToolStripStatusLabel5})
-        Me.StatusStrip1.Location = New System.Drawing.Point(0, 479)
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 452)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.StatusStrip1.Size = New System.Drawing.Size(1000, 22)
@@ -162,7 +162,7 @@ Partial Class FrmDiscountSabad
         '
         'BtnService
         '
-        Me.BtnService.Location = New System.Drawing.Point(754, 47)
+        Me.BtnService.Location = New System.Drawing.Point(714, 47)
         Me.BtnService.Name = "BtnService"
         Me.BtnService.Size = New System.Drawing.Size(90, 27)
         Me.BtnService.TabIndex = 6
@@ -171,14 +171,14 @@ Partial Class FrmDiscountSabad
         '
         'TxtJoz
         '
-        Me.TxtJoz.Location = New System.Drawing.Point(396, 20)
+        Me.TxtJoz.Location = New System.Drawing.Point(355, 20)
         Me.TxtJoz.Name = "TxtJoz"
         Me.TxtJoz.Size = New System.Drawing.Size(120, 21)
         Me.TxtJoz.TabIndex = 7
         '
         'TxtKol
         '
-        Me.TxtKol.Location = New System.Drawing.Point(522, 20)
+        Me.TxtKol.Location = New System.Drawing.Point(481, 20)
         Me.TxtKol.Name = "TxtKol"
         Me.TxtKol.Size = New System.Drawing.Size(120, 21)
         Me.TxtKol.TabIndex = 8
@@ -191,7 +191,7 @@ Partial Class FrmDiscountSabad
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(658, 47)
+        Me.Button1.Location = New System.Drawing.Point(618, 47)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(90, 27)
         Me.Button1.TabIndex = 9
@@ -200,7 +200,7 @@ Partial Class FrmDiscountSabad
         '
         'TxtMiladiExp
         '
-        Me.TxtMiladiExp.Location = New System.Drawing.Point(324, 8)
+        Me.TxtMiladiExp.Location = New System.Drawing.Point(198, 8)
         Me.TxtMiladiExp.Name = "TxtMiladiExp"
         Me.TxtMiladiExp.Size = New System.Drawing.Size(120, 21)
         Me.TxtMiladiExp.TabIndex = 10
@@ -208,7 +208,7 @@ Partial Class FrmDiscountSabad
         '
         'TxtEditMiladiExp
         '
-        Me.TxtEditMiladiExp.Location = New System.Drawing.Point(450, 8)
+        Me.TxtEditMiladiExp.Location = New System.Drawing.Point(198, 8)
         Me.TxtEditMiladiExp.Name = "TxtEditMiladiExp"
         Me.TxtEditMiladiExp.Size = New System.Drawing.Size(120, 21)
         Me.TxtEditMiladiExp.TabIndex = 11
@@ -216,7 +216,7 @@ Partial Class FrmDiscountSabad
         '
         'TxtEditShamsiExp
         '
-        Me.TxtEditShamsiExp.Location = New System.Drawing.Point(576, 8)
+        Me.TxtEditShamsiExp.Location = New System.Drawing.Point(198, 8)
         Me.TxtEditShamsiExp.Name = "TxtEditShamsiExp"
         Me.TxtEditShamsiExp.Size = New System.Drawing.Size(120, 21)
         Me.TxtEditShamsiExp.TabIndex = 12
@@ -224,7 +224,7 @@ Partial Class FrmDiscountSabad
         '
         'TxtEditBatch
         '
-        Me.TxtEditBatch.Location = New System.Drawing.Point(702, 8)
+        Me.TxtEditBatch.Location = New System.Drawing.Point(198, 8)
         Me.TxtEditBatch.Name = "TxtEditBatch"
         Me.TxtEditBatch.Size = New System.Drawing.Size(120, 21)
         Me.TxtEditBatch.TabIndex = 13
@@ -232,7 +232,7 @@ Partial Class FrmDiscountSabad
         '
         'TxtEditIdGroup
         '
-        Me.TxtEditIdGroup.Location = New System.Drawing.Point(828, 8)
+        Me.TxtEditIdGroup.Location = New System.Drawing.Point(198, 8)
         Me.TxtEditIdGroup.Name = "TxtEditIdGroup"
         Me.TxtEditIdGroup.Size = New System.Drawing.Size(120, 21)
         Me.TxtEditIdGroup.TabIndex = 14
@@ -241,18 +241,18 @@ Partial Class FrmDiscountSabad
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(648, 20)
+        Me.Label5.Location = New System.Drawing.Point(607, 20)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(90, 20)
+        Me.Label5.Size = New System.Drawing.Size(171, 20)
         Me.Label5.TabIndex = 15
         Me.Label5.Text = "تخفیف کل / جزء / تعداد از / تا"
         '
         'ChkActive
         '
         Me.ChkActive.AutoSize = True
-        Me.ChkActive.Location = New System.Drawing.Point(850, 47)
+        Me.ChkActive.Location = New System.Drawing.Point(810, 47)
         Me.ChkActive.Name = "ChkActive"
-        Me.ChkActive.Size = New System.Drawing.Size(130, 20)
+        Me.ChkActive.Size = New System.Drawing.Size(44, 20)
         Me.ChkActive.TabIndex = 16
         Me.ChkActive.Text = "فعال"
         Me.ChkActive.UseVisualStyleBackColor = True
@@ -270,7 +270,7 @@ Partial Class FrmDiscountSabad
         Me.GroupBox1.Controls.Add(Me.ChkActive)
         Me.GroupBox1.Controls.Add(Me.BtnService)
         Me.GroupBox1.Controls.Add(Me.Button1)
-        Me.GroupBox1.Location = New System.Drawing.Point(6, 70)
+        Me.GroupBox1.Location = New System.Drawing.Point(6, 43)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(988, 82)
         Me.GroupBox1.TabIndex = 17
@@ -279,23 +279,23 @@ Partial Class FrmDiscountSabad
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(890, 20)
+        Me.Label10.Location = New System.Drawing.Point(930, 20)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(90, 20)
+        Me.Label10.Size = New System.Drawing.Size(50, 20)
         Me.Label10.TabIndex = 18
         Me.Label10.Text = "سبد کالا"
         '
         'CbSabad
         '
         Me.CbSabad.FormattingEnabled = True
-        Me.CbSabad.Location = New System.Drawing.Point(744, 20)
+        Me.CbSabad.Location = New System.Drawing.Point(784, 20)
         Me.CbSabad.Name = "CbSabad"
         Me.CbSabad.Size = New System.Drawing.Size(140, 21)
         Me.CbSabad.TabIndex = 19
         '
         'TxtVisitor
         '
-        Me.TxtVisitor.Location = New System.Drawing.Point(18, 20)
+        Me.TxtVisitor.Location = New System.Drawing.Point(860, 47)
         Me.TxtVisitor.Name = "TxtVisitor"
         Me.TxtVisitor.Size = New System.Drawing.Size(120, 21)
         Me.TxtVisitor.TabIndex = 20
@@ -303,9 +303,9 @@ Partial Class FrmDiscountSabad
         'EDIT
         '
         Me.EDIT.AutoSize = True
-        Me.EDIT.Location = New System.Drawing.Point(6, 41)
+        Me.EDIT.Location = New System.Drawing.Point(198, 8)
         Me.EDIT.Name = "EDIT"
-        Me.EDIT.Size = New System.Drawing.Size(90, 20)
+        Me.EDIT.Size = New System.Drawing.Size(30, 20)
         Me.EDIT.TabIndex = 21
         Me.EDIT.Text = "0"
         Me.EDIT.Visible = False
@@ -411,7 +411,7 @@ Partial Class FrmDiscountSabad
         Me.GrBoxGroup.Controls.Add(Me.ChkComGroup)
         Me.GrBoxGroup.Controls.Add(Me.TxtIdgroup)
         Me.GrBoxGroup.Enabled = False
-        Me.GrBoxGroup.Location = New System.Drawing.Point(6, 158)
+        Me.GrBoxGroup.Location = New System.Drawing.Point(6, 131)
         Me.GrBoxGroup.Name = "GrBoxGroup"
         Me.GrBoxGroup.Size = New System.Drawing.Size(988, 49)
         Me.GrBoxGroup.TabIndex = 22
@@ -420,15 +420,15 @@ Partial Class FrmDiscountSabad
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(890, 20)
+        Me.Label2.Location = New System.Drawing.Point(919, 20)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(90, 20)
+        Me.Label2.Size = New System.Drawing.Size(61, 20)
         Me.Label2.TabIndex = 23
         Me.Label2.Text = "گروه اشخاص"
         '
         'TxtIdgroup
         '
-        Me.TxtIdgroup.Location = New System.Drawing.Point(588, 20)
+        Me.TxtIdgroup.Location = New System.Drawing.Point(617, 20)
         Me.TxtIdgroup.Name = "TxtIdgroup"
         Me.TxtIdgroup.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdgroup.TabIndex = 24
@@ -437,7 +437,7 @@ Partial Class FrmDiscountSabad
         'ChkComGroup
         '
         Me.ChkComGroup.Enabled = False
-        Me.ChkComGroup.Location = New System.Drawing.Point(714, 20)
+        Me.ChkComGroup.Location = New System.Drawing.Point(743, 20)
         Me.ChkComGroup.Name = "ChkComGroup"
         Me.ChkComGroup.SaveSettings = False
         Me.ChkComGroup.Size = New System.Drawing.Size(170, 21)
@@ -446,7 +446,7 @@ Partial Class FrmDiscountSabad
         '
         'TxtIdkalaAward
         '
-        Me.TxtIdkalaAward.Location = New System.Drawing.Point(102, 41)
+        Me.TxtIdkalaAward.Location = New System.Drawing.Point(198, 8)
         Me.TxtIdkalaAward.Name = "TxtIdkalaAward"
         Me.TxtIdkalaAward.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdkalaAward.TabIndex = 26
@@ -454,21 +454,21 @@ Partial Class FrmDiscountSabad
         '
         'TxtCount2
         '
-        Me.TxtCount2.Location = New System.Drawing.Point(144, 20)
+        Me.TxtCount2.Location = New System.Drawing.Point(103, 20)
         Me.TxtCount2.Name = "TxtCount2"
         Me.TxtCount2.Size = New System.Drawing.Size(120, 21)
         Me.TxtCount2.TabIndex = 27
         '
         'TxtCount1
         '
-        Me.TxtCount1.Location = New System.Drawing.Point(270, 20)
+        Me.TxtCount1.Location = New System.Drawing.Point(229, 20)
         Me.TxtCount1.Name = "TxtCount1"
         Me.TxtCount1.Size = New System.Drawing.Size(120, 21)
         Me.TxtCount1.TabIndex = 28
         '
         'TxtIdServiceAward
         '
-        Me.TxtIdServiceAward.Location = New System.Drawing.Point(228, 41)
+        Me.TxtIdServiceAward.Location = New System.Drawing.Point(198, 8)
         Me.TxtIdServiceAward.Name = "TxtIdServiceAward"
         Me.TxtIdServiceAward.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdServiceAward.TabIndex = 29
@@ -479,7 +479,7 @@ Partial Class FrmDiscountSabad
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(1000, 501)
+        Me.ClientSize = New System.Drawing.Size(1000, 474)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)

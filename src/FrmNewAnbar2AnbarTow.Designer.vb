@@ -68,7 +68,7 @@ Partial Class FrmNewAnbar2AnbarTow
         '
         'TxtSanad
         '
-        Me.TxtSanad.Location = New System.Drawing.Point(102, 8)
+        Me.TxtSanad.Location = New System.Drawing.Point(67, 8)
         Me.TxtSanad.Name = "TxtSanad"
         Me.TxtSanad.Size = New System.Drawing.Size(120, 21)
         Me.TxtSanad.TabIndex = 0
@@ -76,7 +76,7 @@ Partial Class FrmNewAnbar2AnbarTow
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(440, 8)
+        Me.Label1.Location = New System.Drawing.Point(348, 8)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(90, 20)
         Me.Label1.TabIndex = 1
@@ -84,7 +84,7 @@ Partial Class FrmNewAnbar2AnbarTow
         '
         'TxtKalaDate
         '
-        Me.TxtKalaDate.Location = New System.Drawing.Point(324, 8)
+        Me.TxtKalaDate.Location = New System.Drawing.Point(232, 8)
         Me.TxtKalaDate.Name = "TxtKalaDate"
         Me.TxtKalaDate.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.TxtKalaDate.Size = New System.Drawing.Size(110, 24)
@@ -94,7 +94,7 @@ Partial Class FrmNewAnbar2AnbarTow
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(536, 8)
+        Me.Label3.Location = New System.Drawing.Point(444, 8)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(90, 20)
         Me.Label3.TabIndex = 3
@@ -138,7 +138,7 @@ Partial Class FrmNewAnbar2AnbarTow
         Me.LblSanad.AutoSize = True
         Me.LblSanad.Location = New System.Drawing.Point(6, 8)
         Me.LblSanad.Name = "LblSanad"
-        Me.LblSanad.Size = New System.Drawing.Size(90, 20)
+        Me.LblSanad.Size = New System.Drawing.Size(55, 20)
         Me.LblSanad.TabIndex = 5
         Me.LblSanad.Text = "شماره سند"
         '
@@ -153,15 +153,15 @@ Partial Class FrmNewAnbar2AnbarTow
         'LSanad
         '
         Me.LSanad.AutoSize = True
-        Me.LSanad.Location = New System.Drawing.Point(228, 8)
+        Me.LSanad.Location = New System.Drawing.Point(193, 8)
         Me.LSanad.Name = "LSanad"
-        Me.LSanad.Size = New System.Drawing.Size(90, 20)
+        Me.LSanad.Size = New System.Drawing.Size(33, 20)
         Me.LSanad.TabIndex = 7
         Me.LSanad.Text = "تاریخ"
         '
         'BtnCancel
         '
-        Me.BtnCancel.Location = New System.Drawing.Point(728, 8)
+        Me.BtnCancel.Location = New System.Drawing.Point(636, 8)
         Me.BtnCancel.Name = "BtnCancel"
         Me.BtnCancel.Size = New System.Drawing.Size(90, 27)
         Me.BtnCancel.TabIndex = 8
@@ -170,7 +170,7 @@ Partial Class FrmNewAnbar2AnbarTow
         '
         'Btnsave
         '
-        Me.Btnsave.Location = New System.Drawing.Point(632, 8)
+        Me.Btnsave.Location = New System.Drawing.Point(540, 8)
         Me.Btnsave.Name = "Btnsave"
         Me.Btnsave.Size = New System.Drawing.Size(90, 27)
         Me.Btnsave.TabIndex = 9
@@ -212,7 +212,7 @@ Partial Class FrmNewAnbar2AnbarTow
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(214, 47)
+        Me.Label7.Location = New System.Drawing.Point(698, 47)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(90, 20)
         Me.Label7.TabIndex = 12
@@ -221,7 +221,7 @@ Partial Class FrmNewAnbar2AnbarTow
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(310, 47)
+        Me.Label6.Location = New System.Drawing.Point(794, 47)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(90, 20)
         Me.Label6.TabIndex = 13
@@ -230,33 +230,33 @@ Partial Class FrmNewAnbar2AnbarTow
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(648, 20)
+        Me.Label5.Location = New System.Drawing.Point(728, 20)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(90, 20)
+        Me.Label5.Size = New System.Drawing.Size(50, 20)
         Me.Label5.TabIndex = 14
         Me.Label5.Text = "به انبار"
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(890, 20)
+        Me.Label4.Location = New System.Drawing.Point(930, 20)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(90, 20)
+        Me.Label4.Size = New System.Drawing.Size(50, 20)
         Me.Label4.TabIndex = 15
         Me.Label4.Text = "از انبار"
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(406, 20)
+        Me.Label2.Location = New System.Drawing.Point(532, 20)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(90, 20)
+        Me.Label2.Size = New System.Drawing.Size(44, 20)
         Me.Label2.TabIndex = 16
         Me.Label2.Text = "کد دستی"
         '
         'txtManualCode
         '
-        Me.txtManualCode.Location = New System.Drawing.Point(280, 20)
+        Me.txtManualCode.Location = New System.Drawing.Point(406, 20)
         Me.txtManualCode.Name = "txtManualCode"
         Me.txtManualCode.Size = New System.Drawing.Size(120, 21)
         Me.txtManualCode.TabIndex = 17
@@ -264,15 +264,15 @@ Partial Class FrmNewAnbar2AnbarTow
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(184, 20)
+        Me.Label8.Location = New System.Drawing.Point(356, 20)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(90, 20)
+        Me.Label8.Size = New System.Drawing.Size(44, 20)
         Me.Label8.TabIndex = 18
         Me.Label8.Text = "توضیحات"
         '
         'txtDisc
         '
-        Me.txtDisc.Location = New System.Drawing.Point(58, 20)
+        Me.txtDisc.Location = New System.Drawing.Point(230, 20)
         Me.txtDisc.Name = "txtDisc"
         Me.txtDisc.Size = New System.Drawing.Size(120, 21)
         Me.txtDisc.TabIndex = 19
@@ -280,7 +280,7 @@ Partial Class FrmNewAnbar2AnbarTow
         'cmbFromAnbar
         '
         Me.cmbFromAnbar.FormattingEnabled = True
-        Me.cmbFromAnbar.Location = New System.Drawing.Point(744, 20)
+        Me.cmbFromAnbar.Location = New System.Drawing.Point(784, 20)
         Me.cmbFromAnbar.Name = "cmbFromAnbar"
         Me.cmbFromAnbar.Size = New System.Drawing.Size(140, 21)
         Me.cmbFromAnbar.TabIndex = 20
@@ -288,7 +288,7 @@ Partial Class FrmNewAnbar2AnbarTow
         'cmbToAnbar
         '
         Me.cmbToAnbar.FormattingEnabled = True
-        Me.cmbToAnbar.Location = New System.Drawing.Point(502, 20)
+        Me.cmbToAnbar.Location = New System.Drawing.Point(582, 20)
         Me.cmbToAnbar.Name = "cmbToAnbar"
         Me.cmbToAnbar.Size = New System.Drawing.Size(140, 21)
         Me.cmbToAnbar.TabIndex = 21
@@ -297,9 +297,9 @@ Partial Class FrmNewAnbar2AnbarTow
         '
         Me.ChkSampleTranslate.AutoSize = True
         Me.ChkSampleTranslate.Enabled = False
-        Me.ChkSampleTranslate.Location = New System.Drawing.Point(850, 47)
+        Me.ChkSampleTranslate.Location = New System.Drawing.Point(136, 20)
         Me.ChkSampleTranslate.Name = "ChkSampleTranslate"
-        Me.ChkSampleTranslate.Size = New System.Drawing.Size(130, 20)
+        Me.ChkSampleTranslate.Size = New System.Drawing.Size(88, 20)
         Me.ChkSampleTranslate.TabIndex = 22
         Me.ChkSampleTranslate.Text = "انتقال نمونه"
         Me.ChkSampleTranslate.UseVisualStyleBackColor = True
@@ -307,7 +307,7 @@ Partial Class FrmNewAnbar2AnbarTow
         '
         'TxtSampleTranslate
         '
-        Me.TxtSampleTranslate.Location = New System.Drawing.Point(628, 47)
+        Me.TxtSampleTranslate.Location = New System.Drawing.Point(65, 20)
         Me.TxtSampleTranslate.Name = "TxtSampleTranslate"
         Me.TxtSampleTranslate.Size = New System.Drawing.Size(120, 21)
         Me.TxtSampleTranslate.TabIndex = 23
@@ -315,15 +315,15 @@ Partial Class FrmNewAnbar2AnbarTow
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(754, 47)
+        Me.Label9.Location = New System.Drawing.Point(191, 20)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(90, 20)
+        Me.Label9.Size = New System.Drawing.Size(33, 20)
         Me.Label9.TabIndex = 24
         Me.Label9.Text = "نمونه"
         '
         'TxtIdSample
         '
-        Me.TxtIdSample.Location = New System.Drawing.Point(502, 47)
+        Me.TxtIdSample.Location = New System.Drawing.Point(-61, 20)
         Me.TxtIdSample.Name = "TxtIdSample"
         Me.TxtIdSample.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdSample.TabIndex = 25
@@ -331,7 +331,7 @@ Partial Class FrmNewAnbar2AnbarTow
         '
         'BtnAdvSelect
         '
-        Me.BtnAdvSelect.Location = New System.Drawing.Point(406, 47)
+        Me.BtnAdvSelect.Location = New System.Drawing.Point(890, 47)
         Me.BtnAdvSelect.Name = "BtnAdvSelect"
         Me.BtnAdvSelect.Size = New System.Drawing.Size(90, 27)
         Me.BtnAdvSelect.TabIndex = 26

@@ -76,7 +76,7 @@ Partial Class FrmNewAnbarToAnbarShow
         Me.LSanad.AutoSize = True
         Me.LSanad.Location = New System.Drawing.Point(122, 8)
         Me.LSanad.Name = "LSanad"
-        Me.LSanad.Size = New System.Drawing.Size(90, 20)
+        Me.LSanad.Size = New System.Drawing.Size(33, 20)
         Me.LSanad.TabIndex = 1
         Me.LSanad.Text = "تاریخ"
         '
@@ -99,7 +99,7 @@ Partial Class FrmNewAnbarToAnbarShow
         '
         'TxtSanad
         '
-        Me.TxtSanad.Location = New System.Drawing.Point(218, 8)
+        Me.TxtSanad.Location = New System.Drawing.Point(161, 8)
         Me.TxtSanad.Name = "TxtSanad"
         Me.TxtSanad.Size = New System.Drawing.Size(120, 21)
         Me.TxtSanad.TabIndex = 4
@@ -107,9 +107,9 @@ Partial Class FrmNewAnbarToAnbarShow
         'LblSanad
         '
         Me.LblSanad.AutoSize = True
-        Me.LblSanad.Location = New System.Drawing.Point(344, 8)
+        Me.LblSanad.Location = New System.Drawing.Point(287, 8)
         Me.LblSanad.Name = "LblSanad"
-        Me.LblSanad.Size = New System.Drawing.Size(90, 20)
+        Me.LblSanad.Size = New System.Drawing.Size(55, 20)
         Me.LblSanad.TabIndex = 5
         Me.LblSanad.Text = "شماره سند"
         '
@@ -236,16 +236,16 @@ Partial Class FrmNewAnbarToAnbarShow
         'ChkShowFe
         '
         Me.ChkShowFe.AutoSize = True
-        Me.ChkShowFe.Location = New System.Drawing.Point(440, 8)
+        Me.ChkShowFe.Location = New System.Drawing.Point(348, 8)
         Me.ChkShowFe.Name = "ChkShowFe"
-        Me.ChkShowFe.Size = New System.Drawing.Size(130, 20)
+        Me.ChkShowFe.Size = New System.Drawing.Size(66, 20)
         Me.ChkShowFe.TabIndex = 6
         Me.ChkShowFe.Text = "نمایش فی"
         Me.ChkShowFe.UseVisualStyleBackColor = True
         '
         'txtSanadTawlid
         '
-        Me.txtSanadTawlid.Location = New System.Drawing.Point(576, 8)
+        Me.txtSanadTawlid.Location = New System.Drawing.Point(420, 8)
         Me.txtSanadTawlid.Name = "txtSanadTawlid"
         Me.txtSanadTawlid.Size = New System.Drawing.Size(120, 21)
         Me.txtSanadTawlid.TabIndex = 7
@@ -253,15 +253,15 @@ Partial Class FrmNewAnbarToAnbarShow
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(702, 8)
+        Me.Label1.Location = New System.Drawing.Point(546, 8)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(90, 20)
+        Me.Label1.Size = New System.Drawing.Size(55, 20)
         Me.Label1.TabIndex = 8
         Me.Label1.Text = "سند تولید"
         '
         'BtnCancel
         '
-        Me.BtnCancel.Location = New System.Drawing.Point(798, 8)
+        Me.BtnCancel.Location = New System.Drawing.Point(607, 8)
         Me.BtnCancel.Name = "BtnCancel"
         Me.BtnCancel.Size = New System.Drawing.Size(90, 27)
         Me.BtnCancel.TabIndex = 9
@@ -270,7 +270,7 @@ Partial Class FrmNewAnbarToAnbarShow
         '
         'Btnsave
         '
-        Me.Btnsave.Location = New System.Drawing.Point(894, 8)
+        Me.Btnsave.Location = New System.Drawing.Point(703, 8)
         Me.Btnsave.Name = "Btnsave"
         Me.Btnsave.Size = New System.Drawing.Size(90, 27)
         Me.Btnsave.TabIndex = 10

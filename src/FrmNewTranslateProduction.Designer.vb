@@ -108,7 +108,7 @@ Partial Class FrmNewTranslateProduction
         'cmbToAnbar
         '
         Me.cmbToAnbar.FormattingEnabled = True
-        Me.cmbToAnbar.Location = New System.Drawing.Point(58, 20)
+        Me.cmbToAnbar.Location = New System.Drawing.Point(170, 20)
         Me.cmbToAnbar.Name = "cmbToAnbar"
         Me.cmbToAnbar.Size = New System.Drawing.Size(140, 21)
         Me.cmbToAnbar.TabIndex = 0
@@ -116,7 +116,7 @@ Partial Class FrmNewTranslateProduction
         'cmbFromAnbar
         '
         Me.cmbFromAnbar.FormattingEnabled = True
-        Me.cmbFromAnbar.Location = New System.Drawing.Point(300, 20)
+        Me.cmbFromAnbar.Location = New System.Drawing.Point(405, 20)
         Me.cmbFromAnbar.Name = "cmbFromAnbar"
         Me.cmbFromAnbar.Size = New System.Drawing.Size(140, 21)
         Me.cmbFromAnbar.TabIndex = 1
@@ -124,14 +124,14 @@ Partial Class FrmNewTranslateProduction
         'CmbToProAnbar
         '
         Me.CmbToProAnbar.FormattingEnabled = True
-        Me.CmbToProAnbar.Location = New System.Drawing.Point(502, 47)
+        Me.CmbToProAnbar.Location = New System.Drawing.Point(605, 47)
         Me.CmbToProAnbar.Name = "CmbToProAnbar"
         Me.CmbToProAnbar.Size = New System.Drawing.Size(140, 21)
         Me.CmbToProAnbar.TabIndex = 2
         '
         'TxtSanad
         '
-        Me.TxtSanad.Location = New System.Drawing.Point(102, 8)
+        Me.TxtSanad.Location = New System.Drawing.Point(67, 8)
         Me.TxtSanad.Name = "TxtSanad"
         Me.TxtSanad.Size = New System.Drawing.Size(120, 21)
         Me.TxtSanad.TabIndex = 3
@@ -139,7 +139,7 @@ Partial Class FrmNewTranslateProduction
         'CmbFromProAnbar
         '
         Me.CmbFromProAnbar.FormattingEnabled = True
-        Me.CmbFromProAnbar.Location = New System.Drawing.Point(744, 47)
+        Me.CmbFromProAnbar.Location = New System.Drawing.Point(840, 47)
         Me.CmbFromProAnbar.Name = "CmbFromProAnbar"
         Me.CmbFromProAnbar.Size = New System.Drawing.Size(140, 21)
         Me.CmbFromProAnbar.TabIndex = 4
@@ -158,7 +158,7 @@ Partial Class FrmNewTranslateProduction
         Me.GroupBox1.Controls.Add(Me.CmbFromProAnbar)
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.CmbToProAnbar)
-        Me.GroupBox1.Location = New System.Drawing.Point(6, 106)
+        Me.GroupBox1.Location = New System.Drawing.Point(6, 99)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(988, 76)
         Me.GroupBox1.TabIndex = 5
@@ -167,15 +167,15 @@ Partial Class FrmNewTranslateProduction
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(668, 20)
+        Me.Label8.Location = New System.Drawing.Point(760, 20)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(90, 20)
+        Me.Label8.Size = New System.Drawing.Size(44, 20)
         Me.Label8.TabIndex = 6
         Me.Label8.Text = "توضیحات"
         '
         'txtDisc
         '
-        Me.txtDisc.Location = New System.Drawing.Point(542, 20)
+        Me.txtDisc.Location = New System.Drawing.Point(634, 20)
         Me.txtDisc.Name = "txtDisc"
         Me.txtDisc.Size = New System.Drawing.Size(120, 21)
         Me.txtDisc.TabIndex = 7
@@ -183,51 +183,51 @@ Partial Class FrmNewTranslateProduction
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(648, 47)
+        Me.Label7.Location = New System.Drawing.Point(751, 47)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(90, 20)
+        Me.Label7.Size = New System.Drawing.Size(83, 20)
         Me.Label7.TabIndex = 8
         Me.Label7.Text = "به انبار محصول"
         '
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(890, 47)
+        Me.Label6.Location = New System.Drawing.Point(81, 20)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(90, 20)
+        Me.Label6.Size = New System.Drawing.Size(83, 20)
         Me.Label6.TabIndex = 9
         Me.Label6.Text = "از انبار تولید"
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(204, 20)
+        Me.Label5.Location = New System.Drawing.Point(316, 20)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(90, 20)
+        Me.Label5.Size = New System.Drawing.Size(83, 20)
         Me.Label5.TabIndex = 10
         Me.Label5.Text = "به انبار تولید"
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(446, 20)
+        Me.Label4.Location = New System.Drawing.Point(551, 20)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(90, 20)
+        Me.Label4.Size = New System.Drawing.Size(77, 20)
         Me.Label4.TabIndex = 11
         Me.Label4.Text = "از انبار مواد"
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(890, 20)
+        Me.Label2.Location = New System.Drawing.Point(936, 20)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(90, 20)
+        Me.Label2.Size = New System.Drawing.Size(44, 20)
         Me.Label2.TabIndex = 12
         Me.Label2.Text = "کد دستی"
         '
         'txtManualCode
         '
-        Me.txtManualCode.Location = New System.Drawing.Point(764, 20)
+        Me.txtManualCode.Location = New System.Drawing.Point(810, 20)
         Me.txtManualCode.Name = "txtManualCode"
         Me.txtManualCode.Size = New System.Drawing.Size(120, 21)
         Me.txtManualCode.TabIndex = 13
@@ -235,15 +235,15 @@ Partial Class FrmNewTranslateProduction
         'LSanad
         '
         Me.LSanad.AutoSize = True
-        Me.LSanad.Location = New System.Drawing.Point(228, 8)
+        Me.LSanad.Location = New System.Drawing.Point(193, 8)
         Me.LSanad.Name = "LSanad"
-        Me.LSanad.Size = New System.Drawing.Size(90, 20)
+        Me.LSanad.Size = New System.Drawing.Size(33, 20)
         Me.LSanad.TabIndex = 14
         Me.LSanad.Text = "تاریخ"
         '
         'BtnCancel
         '
-        Me.BtnCancel.Location = New System.Drawing.Point(102, 71)
+        Me.BtnCancel.Location = New System.Drawing.Point(528, 38)
         Me.BtnCancel.Name = "BtnCancel"
         Me.BtnCancel.Size = New System.Drawing.Size(90, 27)
         Me.BtnCancel.TabIndex = 15
@@ -252,7 +252,7 @@ Partial Class FrmNewTranslateProduction
         '
         'Btnsave
         '
-        Me.Btnsave.Location = New System.Drawing.Point(6, 71)
+        Me.Btnsave.Location = New System.Drawing.Point(432, 38)
         Me.Btnsave.Name = "Btnsave"
         Me.Btnsave.Size = New System.Drawing.Size(90, 27)
         Me.Btnsave.TabIndex = 16
@@ -262,7 +262,7 @@ Partial Class FrmNewTranslateProduction
         'StatusStrip1
         '
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.ToolStripStatusLabel2, Me.ToolStripStatusLabel3, Me.ToolStripStatusLabel8, Me.ToolStripStatusLabel4, Me.ToolStripStatusLabel5, Me.ToolStripStatusLabel6, Me.ToolStripStatusLabel7, Me.ToolStripStatusLabel9})
-        Me.StatusStrip1.Location = New System.Drawing.Point(0, 640)
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 633)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.StatusStrip1.Size = New System.Drawing.Size(1000, 22)
@@ -295,7 +295,7 @@ Partial Class FrmNewTranslateProduction
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.DGV1)
-        Me.GroupBox3.Location = New System.Drawing.Point(6, 188)
+        Me.GroupBox3.Location = New System.Drawing.Point(6, 181)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(988, 220)
         Me.GroupBox3.TabIndex = 18
@@ -306,7 +306,7 @@ Partial Class FrmNewTranslateProduction
         Me.LblSanad.AutoSize = True
         Me.LblSanad.Location = New System.Drawing.Point(6, 8)
         Me.LblSanad.Name = "LblSanad"
-        Me.LblSanad.Size = New System.Drawing.Size(90, 20)
+        Me.LblSanad.Size = New System.Drawing.Size(55, 20)
         Me.LblSanad.TabIndex = 19
         Me.LblSanad.Text = "شماره سند"
         '
@@ -320,7 +320,7 @@ Partial Class FrmNewTranslateProduction
         '
         'TxtKalaDate
         '
-        Me.TxtKalaDate.Location = New System.Drawing.Point(324, 8)
+        Me.TxtKalaDate.Location = New System.Drawing.Point(232, 8)
         Me.TxtKalaDate.Name = "TxtKalaDate"
         Me.TxtKalaDate.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.TxtKalaDate.Size = New System.Drawing.Size(110, 24)
@@ -330,7 +330,7 @@ Partial Class FrmNewTranslateProduction
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(198, 71)
+        Me.Label3.Location = New System.Drawing.Point(624, 38)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(90, 20)
         Me.Label3.TabIndex = 22
@@ -339,7 +339,7 @@ Partial Class FrmNewTranslateProduction
         'Label12
         '
         Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(294, 71)
+        Me.Label12.Location = New System.Drawing.Point(720, 38)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(90, 20)
         Me.Label12.TabIndex = 23
@@ -348,7 +348,7 @@ Partial Class FrmNewTranslateProduction
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(390, 71)
+        Me.Label11.Location = New System.Drawing.Point(816, 38)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(90, 20)
         Me.Label11.TabIndex = 24
@@ -357,7 +357,7 @@ Partial Class FrmNewTranslateProduction
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(486, 71)
+        Me.Label10.Location = New System.Drawing.Point(6, 71)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(90, 20)
         Me.Label10.TabIndex = 25
@@ -366,7 +366,7 @@ Partial Class FrmNewTranslateProduction
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(582, 71)
+        Me.Label9.Location = New System.Drawing.Point(102, 71)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(90, 20)
         Me.Label9.TabIndex = 26
@@ -383,7 +383,7 @@ Partial Class FrmNewTranslateProduction
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.DGV2)
-        Me.GroupBox2.Location = New System.Drawing.Point(6, 414)
+        Me.GroupBox2.Location = New System.Drawing.Point(6, 407)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(988, 220)
         Me.GroupBox2.TabIndex = 28
@@ -391,7 +391,7 @@ Partial Class FrmNewTranslateProduction
         '
         'TxtSumMon1
         '
-        Me.TxtSumMon1.Location = New System.Drawing.Point(6, 38)
+        Me.TxtSumMon1.Location = New System.Drawing.Point(629, 8)
         Me.TxtSumMon1.Name = "TxtSumMon1"
         Me.TxtSumMon1.ReadOnly = True
         Me.TxtSumMon1.Size = New System.Drawing.Size(120, 21)
@@ -399,7 +399,7 @@ Partial Class FrmNewTranslateProduction
         '
         'TxtSumMon2
         '
-        Me.TxtSumMon2.Location = New System.Drawing.Point(228, 38)
+        Me.TxtSumMon2.Location = New System.Drawing.Point(844, 8)
         Me.TxtSumMon2.Name = "TxtSumMon2"
         Me.TxtSumMon2.ReadOnly = True
         Me.TxtSumMon2.Size = New System.Drawing.Size(120, 21)
@@ -408,18 +408,18 @@ Partial Class FrmNewTranslateProduction
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(788, 8)
+        Me.Label1.Location = New System.Drawing.Point(546, 8)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(90, 20)
+        Me.Label1.Size = New System.Drawing.Size(77, 20)
         Me.Label1.TabIndex = 31
         Me.Label1.Text = "جمع مبلغ مواد"
         '
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(132, 38)
+        Me.Label13.Location = New System.Drawing.Point(755, 8)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(90, 20)
+        Me.Label13.Size = New System.Drawing.Size(83, 20)
         Me.Label13.TabIndex = 32
         Me.Label13.Text = "جمع مبلغ محصول"
         '
@@ -449,7 +449,7 @@ Partial Class FrmNewTranslateProduction
         '
         'txtIdFormul
         '
-        Me.txtIdFormul.Location = New System.Drawing.Point(536, 8)
+        Me.txtIdFormul.Location = New System.Drawing.Point(420, 8)
         Me.txtIdFormul.Name = "txtIdFormul"
         Me.txtIdFormul.Size = New System.Drawing.Size(120, 21)
         Me.txtIdFormul.TabIndex = 33
@@ -458,15 +458,15 @@ Partial Class FrmNewTranslateProduction
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(440, 8)
+        Me.Label14.Location = New System.Drawing.Point(348, 8)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(90, 20)
+        Me.Label14.Size = New System.Drawing.Size(66, 20)
         Me.Label14.TabIndex = 34
         Me.Label14.Text = "فرمول تولید"
         '
         'txtNameFormul
         '
-        Me.txtNameFormul.Location = New System.Drawing.Point(662, 8)
+        Me.txtNameFormul.Location = New System.Drawing.Point(420, 8)
         Me.txtNameFormul.Name = "txtNameFormul"
         Me.txtNameFormul.Size = New System.Drawing.Size(120, 21)
         Me.txtNameFormul.TabIndex = 35
@@ -479,7 +479,7 @@ Partial Class FrmNewTranslateProduction
         '
         'btnFetchEndCost
         '
-        Me.btnFetchEndCost.Location = New System.Drawing.Point(838, 38)
+        Me.btnFetchEndCost.Location = New System.Drawing.Point(336, 38)
         Me.btnFetchEndCost.Name = "btnFetchEndCost"
         Me.btnFetchEndCost.Size = New System.Drawing.Size(90, 27)
         Me.btnFetchEndCost.TabIndex = 36
@@ -489,9 +489,9 @@ Partial Class FrmNewTranslateProduction
         'ChkCalculationFe
         '
         Me.ChkCalculationFe.AutoSize = True
-        Me.ChkCalculationFe.Location = New System.Drawing.Point(702, 38)
+        Me.ChkCalculationFe.Location = New System.Drawing.Point(226, 38)
         Me.ChkCalculationFe.Name = "ChkCalculationFe"
-        Me.ChkCalculationFe.Size = New System.Drawing.Size(130, 20)
+        Me.ChkCalculationFe.Size = New System.Drawing.Size(104, 20)
         Me.ChkCalculationFe.TabIndex = 37
         Me.ChkCalculationFe.Text = "محاسبه فی محصول"
         Me.ChkCalculationFe.UseVisualStyleBackColor = True
@@ -710,7 +710,7 @@ Partial Class FrmNewTranslateProduction
         '
         'txtSumCost
         '
-        Me.txtSumCost.Location = New System.Drawing.Point(450, 38)
+        Me.txtSumCost.Location = New System.Drawing.Point(100, 38)
         Me.txtSumCost.Name = "txtSumCost"
         Me.txtSumCost.ReadOnly = True
         Me.txtSumCost.Size = New System.Drawing.Size(120, 21)
@@ -719,15 +719,15 @@ Partial Class FrmNewTranslateProduction
         'Label15
         '
         Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(354, 38)
+        Me.Label15.Location = New System.Drawing.Point(6, 38)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(90, 20)
+        Me.Label15.Size = New System.Drawing.Size(88, 20)
         Me.Label15.TabIndex = 39
         Me.Label15.Text = "هزینه های جانبی"
         '
         'txtIdCost
         '
-        Me.txtIdCost.Location = New System.Drawing.Point(576, 38)
+        Me.txtIdCost.Location = New System.Drawing.Point(226, 38)
         Me.txtIdCost.Name = "txtIdCost"
         Me.txtIdCost.Size = New System.Drawing.Size(120, 21)
         Me.txtIdCost.TabIndex = 40
@@ -738,7 +738,7 @@ Partial Class FrmNewTranslateProduction
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(1000, 662)
+        Me.ClientSize = New System.Drawing.Size(1000, 655)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox2)

@@ -198,7 +198,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtName
         '
-        Me.TxtName.Location = New System.Drawing.Point(864, 20)
+        Me.TxtName.Location = New System.Drawing.Point(904, 20)
         Me.TxtName.Name = "TxtName"
         Me.TxtName.ReadOnly = True
         Me.TxtName.Size = New System.Drawing.Size(120, 21)
@@ -207,18 +207,18 @@ Partial Class Kardex_Kala_Exp
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(990, 20)
+        Me.Label1.Location = New System.Drawing.Point(1030, 20)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(90, 20)
+        Me.Label1.Size = New System.Drawing.Size(50, 20)
         Me.Label1.TabIndex = 1
         Me.Label1.Text = "نام کالا"
         '
         'ChkTime
         '
         Me.ChkTime.AutoSize = True
-        Me.ChkTime.Location = New System.Drawing.Point(950, 20)
+        Me.ChkTime.Location = New System.Drawing.Point(992, 20)
         Me.ChkTime.Name = "ChkTime"
-        Me.ChkTime.Size = New System.Drawing.Size(130, 20)
+        Me.ChkTime.Size = New System.Drawing.Size(88, 20)
         Me.ChkTime.TabIndex = 2
         Me.ChkTime.Text = "محدوده زمانی"
         Me.ChkTime.UseVisualStyleBackColor = True
@@ -226,16 +226,16 @@ Partial Class Kardex_Kala_Exp
         'ChkTaDate
         '
         Me.ChkTaDate.AutoSize = True
-        Me.ChkTaDate.Location = New System.Drawing.Point(562, 20)
+        Me.ChkTaDate.Location = New System.Drawing.Point(732, 20)
         Me.ChkTaDate.Name = "ChkTaDate"
-        Me.ChkTaDate.Size = New System.Drawing.Size(130, 20)
+        Me.ChkTaDate.Size = New System.Drawing.Size(66, 20)
         Me.ChkTaDate.TabIndex = 3
         Me.ChkTaDate.Text = "تا تاریخ"
         Me.ChkTaDate.UseVisualStyleBackColor = True
         '
         'FarsiDate1
         '
-        Me.FarsiDate1.Location = New System.Drawing.Point(698, 20)
+        Me.FarsiDate1.Location = New System.Drawing.Point(804, 20)
         Me.FarsiDate1.Name = "FarsiDate1"
         Me.FarsiDate1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.FarsiDate1.Size = New System.Drawing.Size(110, 24)
@@ -244,7 +244,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtOutDiscount
         '
-        Me.TxtOutDiscount.Location = New System.Drawing.Point(42, 47)
+        Me.TxtOutDiscount.Location = New System.Drawing.Point(92, 47)
         Me.TxtOutDiscount.Name = "TxtOutDiscount"
         Me.TxtOutDiscount.ReadOnly = True
         Me.TxtOutDiscount.Size = New System.Drawing.Size(120, 21)
@@ -252,7 +252,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtKolMandeh
         '
-        Me.TxtKolMandeh.Location = New System.Drawing.Point(168, 20)
+        Me.TxtKolMandeh.Location = New System.Drawing.Point(189, 20)
         Me.TxtKolMandeh.Name = "TxtKolMandeh"
         Me.TxtKolMandeh.ReadOnly = True
         Me.TxtKolMandeh.Size = New System.Drawing.Size(120, 21)
@@ -260,7 +260,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtJozMandeh
         '
-        Me.TxtJozMandeh.Location = New System.Drawing.Point(42, 20)
+        Me.TxtJozMandeh.Location = New System.Drawing.Point(63, 20)
         Me.TxtJozMandeh.Name = "TxtJozMandeh"
         Me.TxtJozMandeh.ReadOnly = True
         Me.TxtJozMandeh.Size = New System.Drawing.Size(120, 21)
@@ -268,7 +268,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtOutKol
         '
-        Me.TxtOutKol.Location = New System.Drawing.Point(516, 20)
+        Me.TxtOutKol.Location = New System.Drawing.Point(530, 20)
         Me.TxtOutKol.Name = "TxtOutKol"
         Me.TxtOutKol.ReadOnly = True
         Me.TxtOutKol.Size = New System.Drawing.Size(120, 21)
@@ -276,7 +276,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtOutJoz
         '
-        Me.TxtOutJoz.Location = New System.Drawing.Point(390, 20)
+        Me.TxtOutJoz.Location = New System.Drawing.Point(404, 20)
         Me.TxtOutJoz.Name = "TxtOutJoz"
         Me.TxtOutJoz.ReadOnly = True
         Me.TxtOutJoz.Size = New System.Drawing.Size(120, 21)
@@ -285,15 +285,15 @@ Partial Class Kardex_Kala_Exp
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(642, 20)
+        Me.Label6.Location = New System.Drawing.Point(843, 20)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(90, 20)
+        Me.Label6.Size = New System.Drawing.Size(55, 20)
         Me.Label6.TabIndex = 10
         Me.Label6.Text = "گروه کالا"
         '
         'TxtInKol
         '
-        Me.TxtInKol.Location = New System.Drawing.Point(864, 20)
+        Me.TxtInKol.Location = New System.Drawing.Point(871, 20)
         Me.TxtInKol.Name = "TxtInKol"
         Me.TxtInKol.ReadOnly = True
         Me.TxtInKol.Size = New System.Drawing.Size(120, 21)
@@ -301,7 +301,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtInJoz
         '
-        Me.TxtInJoz.Location = New System.Drawing.Point(738, 20)
+        Me.TxtInJoz.Location = New System.Drawing.Point(745, 20)
         Me.TxtInJoz.Name = "TxtInJoz"
         Me.TxtInJoz.ReadOnly = True
         Me.TxtInJoz.Size = New System.Drawing.Size(120, 21)
@@ -322,16 +322,16 @@ Partial Class Kardex_Kala_Exp
         'ChkAzDate
         '
         Me.ChkAzDate.AutoSize = True
-        Me.ChkAzDate.Location = New System.Drawing.Point(814, 20)
+        Me.ChkAzDate.Location = New System.Drawing.Point(920, 20)
         Me.ChkAzDate.Name = "ChkAzDate"
-        Me.ChkAzDate.Size = New System.Drawing.Size(130, 20)
+        Me.ChkAzDate.Size = New System.Drawing.Size(66, 20)
         Me.ChkAzDate.TabIndex = 14
         Me.ChkAzDate.Text = "از تاریخ"
         Me.ChkAzDate.UseVisualStyleBackColor = True
         '
         'FarsiDate2
         '
-        Me.FarsiDate2.Location = New System.Drawing.Point(446, 20)
+        Me.FarsiDate2.Location = New System.Drawing.Point(616, 20)
         Me.FarsiDate2.Name = "FarsiDate2"
         Me.FarsiDate2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.FarsiDate2.Size = New System.Drawing.Size(110, 24)
@@ -357,7 +357,7 @@ Partial Class Kardex_Kala_Exp
         Me.GroupBox3.Controls.Add(Me.BtnMoein)
         Me.GroupBox3.Controls.Add(Me.BtnReport)
         Me.GroupBox3.Controls.Add(Me.BtnShowSanad)
-        Me.GroupBox3.Location = New System.Drawing.Point(6, 90)
+        Me.GroupBox3.Location = New System.Drawing.Point(6, 63)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(1088, 55)
         Me.GroupBox3.TabIndex = 17
@@ -366,9 +366,9 @@ Partial Class Kardex_Kala_Exp
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(168, 47)
+        Me.Label8.Location = New System.Drawing.Point(218, 47)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(90, 20)
+        Me.Label8.Size = New System.Drawing.Size(66, 20)
         Me.Label8.TabIndex = 18
         Me.Label8.Text = "تخفیف خروجی"
         '
@@ -389,9 +389,9 @@ Partial Class Kardex_Kala_Exp
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(990, 47)
+        Me.Label9.Location = New System.Drawing.Point(992, 47)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(90, 20)
+        Me.Label9.Size = New System.Drawing.Size(88, 20)
         Me.Label9.TabIndex = 21
         Me.Label9.Text = "جمع بچ کل / جزء"
         '
@@ -445,7 +445,7 @@ Partial Class Kardex_Kala_Exp
         Me.GroupBox1.Controls.Add(Me.ChBoxBaseOnTransfer)
         Me.GroupBox1.Location = New System.Drawing.Point(6, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(1088, 76)
+        Me.GroupBox1.Size = New System.Drawing.Size(1088, 49)
         Me.GroupBox1.TabIndex = 26
         Me.GroupBox1.Text = "کالا"
         '
@@ -521,7 +521,7 @@ Partial Class Kardex_Kala_Exp
         'StatusStrip1
         '
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel8, Me.ToolStripStatusLabel1, Me.ToolStripStatusLabel2, Me.ToolStripStatusLabel3, Me.ToolStripStatusLabel6, Me.ToolFish, Me.ToolStripStatusLabel9, Me.ToolStripStatusLabel7})
-        Me.StatusStrip1.Location = New System.Drawing.Point(0, 596)
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 569)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.StatusStrip1.Size = New System.Drawing.Size(1100, 22)
@@ -557,7 +557,7 @@ Partial Class Kardex_Kala_Exp
         Me.GroupBox5.Controls.Add(Me.Label12)
         Me.GroupBox5.Controls.Add(Me.TextBox14)
         Me.GroupBox5.Controls.Add(Me.Button2)
-        Me.GroupBox5.Location = New System.Drawing.Point(6, 151)
+        Me.GroupBox5.Location = New System.Drawing.Point(6, 124)
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(1088, 118)
         Me.GroupBox5.TabIndex = 29
@@ -566,7 +566,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtIdName
         '
-        Me.TxtIdName.Location = New System.Drawing.Point(738, 20)
+        Me.TxtIdName.Location = New System.Drawing.Point(778, 20)
         Me.TxtIdName.Name = "TxtIdName"
         Me.TxtIdName.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdName.TabIndex = 30
@@ -574,7 +574,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtGroup
         '
-        Me.TxtGroup.Location = New System.Drawing.Point(516, 20)
+        Me.TxtGroup.Location = New System.Drawing.Point(717, 20)
         Me.TxtGroup.Name = "TxtGroup"
         Me.TxtGroup.ReadOnly = True
         Me.TxtGroup.Size = New System.Drawing.Size(120, 21)
@@ -589,7 +589,7 @@ Partial Class Kardex_Kala_Exp
         '
         'BtnMoein
         '
-        Me.BtnMoein.Location = New System.Drawing.Point(350, 20)
+        Me.BtnMoein.Location = New System.Drawing.Point(520, 20)
         Me.BtnMoein.Name = "BtnMoein"
         Me.BtnMoein.Size = New System.Drawing.Size(90, 27)
         Me.BtnMoein.TabIndex = 33
@@ -599,7 +599,7 @@ Partial Class Kardex_Kala_Exp
         'GroupBox6
         '
         Me.GroupBox6.Controls.Add(Me.DataGridView1)
-        Me.GroupBox6.Location = New System.Drawing.Point(6, 487)
+        Me.GroupBox6.Location = New System.Drawing.Point(6, 460)
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(1088, 330)
         Me.GroupBox6.TabIndex = 34
@@ -672,7 +672,7 @@ Partial Class Kardex_Kala_Exp
         'GroupBox7
         '
         Me.GroupBox7.Controls.Add(Me.DataGridView2)
-        Me.GroupBox7.Location = New System.Drawing.Point(6, 487)
+        Me.GroupBox7.Location = New System.Drawing.Point(6, 460)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(1088, 330)
         Me.GroupBox7.TabIndex = 42
@@ -718,7 +718,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtSumJozBatch
         '
-        Me.TxtSumJozBatch.Location = New System.Drawing.Point(738, 47)
+        Me.TxtSumJozBatch.Location = New System.Drawing.Point(740, 47)
         Me.TxtSumJozBatch.Name = "TxtSumJozBatch"
         Me.TxtSumJozBatch.ReadOnly = True
         Me.TxtSumJozBatch.Size = New System.Drawing.Size(120, 21)
@@ -726,7 +726,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtSumKolBatch
         '
-        Me.TxtSumKolBatch.Location = New System.Drawing.Point(864, 47)
+        Me.TxtSumKolBatch.Location = New System.Drawing.Point(866, 47)
         Me.TxtSumKolBatch.Name = "TxtSumKolBatch"
         Me.TxtSumKolBatch.ReadOnly = True
         Me.TxtSumKolBatch.Size = New System.Drawing.Size(120, 21)
@@ -735,7 +735,7 @@ Partial Class Kardex_Kala_Exp
         'TxtBoxSecondaryBatch
         '
         Me.TxtBoxSecondaryBatch.Enabled = False
-        Me.TxtBoxSecondaryBatch.Location = New System.Drawing.Point(824, 47)
+        Me.TxtBoxSecondaryBatch.Location = New System.Drawing.Point(371, 20)
         Me.TxtBoxSecondaryBatch.Name = "TxtBoxSecondaryBatch"
         Me.TxtBoxSecondaryBatch.Size = New System.Drawing.Size(120, 21)
         Me.TxtBoxSecondaryBatch.TabIndex = 50
@@ -744,9 +744,9 @@ Partial Class Kardex_Kala_Exp
         '
         Me.ChksecondaryBatch.AutoSize = True
         Me.ChksecondaryBatch.Enabled = False
-        Me.ChksecondaryBatch.Location = New System.Drawing.Point(950, 47)
+        Me.ChksecondaryBatch.Location = New System.Drawing.Point(497, 20)
         Me.ChksecondaryBatch.Name = "ChksecondaryBatch"
-        Me.ChksecondaryBatch.Size = New System.Drawing.Size(130, 20)
+        Me.ChksecondaryBatch.Size = New System.Drawing.Size(49, 20)
         Me.ChksecondaryBatch.TabIndex = 51
         Me.ChksecondaryBatch.Text = "سریال"
         Me.ChksecondaryBatch.UseVisualStyleBackColor = True
@@ -754,7 +754,7 @@ Partial Class Kardex_Kala_Exp
         'TxtAnbarNam
         '
         Me.TxtAnbarNam.Enabled = False
-        Me.TxtAnbarNam.Location = New System.Drawing.Point(562, 47)
+        Me.TxtAnbarNam.Location = New System.Drawing.Point(190, 20)
         Me.TxtAnbarNam.Name = "TxtAnbarNam"
         Me.TxtAnbarNam.Size = New System.Drawing.Size(120, 21)
         Me.TxtAnbarNam.TabIndex = 52
@@ -762,16 +762,16 @@ Partial Class Kardex_Kala_Exp
         'ChkAnbar
         '
         Me.ChkAnbar.AutoSize = True
-        Me.ChkAnbar.Location = New System.Drawing.Point(688, 47)
+        Me.ChkAnbar.Location = New System.Drawing.Point(316, 20)
         Me.ChkAnbar.Name = "ChkAnbar"
-        Me.ChkAnbar.Size = New System.Drawing.Size(130, 20)
+        Me.ChkAnbar.Size = New System.Drawing.Size(49, 20)
         Me.ChkAnbar.TabIndex = 53
         Me.ChkAnbar.Text = "انبار"
         Me.ChkAnbar.UseVisualStyleBackColor = True
         '
         'TxtIdAnbar
         '
-        Me.TxtIdAnbar.Location = New System.Drawing.Point(436, 47)
+        Me.TxtIdAnbar.Location = New System.Drawing.Point(64, 20)
         Me.TxtIdAnbar.Name = "TxtIdAnbar"
         Me.TxtIdAnbar.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdAnbar.TabIndex = 54
@@ -779,7 +779,7 @@ Partial Class Kardex_Kala_Exp
         '
         'BtnShowSanad
         '
-        Me.BtnShowSanad.Location = New System.Drawing.Point(158, 20)
+        Me.BtnShowSanad.Location = New System.Drawing.Point(328, 20)
         Me.BtnShowSanad.Name = "BtnShowSanad"
         Me.BtnShowSanad.Size = New System.Drawing.Size(90, 27)
         Me.BtnShowSanad.TabIndex = 55
@@ -997,7 +997,7 @@ Partial Class Kardex_Kala_Exp
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.DGV)
-        Me.GroupBox2.Location = New System.Drawing.Point(6, 151)
+        Me.GroupBox2.Location = New System.Drawing.Point(6, 124)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(1088, 330)
         Me.GroupBox2.TabIndex = 65
@@ -1006,7 +1006,7 @@ Partial Class Kardex_Kala_Exp
         'TxtPart
         '
         Me.TxtPart.Enabled = False
-        Me.TxtPart.Location = New System.Drawing.Point(254, 20)
+        Me.TxtPart.Location = New System.Drawing.Point(552, 20)
         Me.TxtPart.Name = "TxtPart"
         Me.TxtPart.Size = New System.Drawing.Size(120, 21)
         Me.TxtPart.TabIndex = 66
@@ -1022,7 +1022,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtIdPart
         '
-        Me.TxtIdPart.Location = New System.Drawing.Point(128, 20)
+        Me.TxtIdPart.Location = New System.Drawing.Point(426, 20)
         Me.TxtIdPart.Name = "TxtIdPart"
         Me.TxtIdPart.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdPart.TabIndex = 68
@@ -1031,9 +1031,9 @@ Partial Class Kardex_Kala_Exp
         'ChkPart
         '
         Me.ChkPart.AutoSize = True
-        Me.ChkPart.Location = New System.Drawing.Point(380, 20)
+        Me.ChkPart.Location = New System.Drawing.Point(678, 20)
         Me.ChkPart.Name = "ChkPart"
-        Me.ChkPart.Size = New System.Drawing.Size(130, 20)
+        Me.ChkPart.Size = New System.Drawing.Size(33, 20)
         Me.ChkPart.TabIndex = 69
         Me.ChkPart.Text = "بچ"
         Me.ChkPart.UseVisualStyleBackColor = True
@@ -1069,7 +1069,7 @@ Partial Class Kardex_Kala_Exp
         Me.GroupBox9.Controls.Add(Me.TxtOutDiscount)
         Me.GroupBox9.Controls.Add(Me.TxtKolOutDiscount)
         Me.GroupBox9.Controls.Add(Me.TxtJozOutDiscount)
-        Me.GroupBox9.Location = New System.Drawing.Point(6, 487)
+        Me.GroupBox9.Location = New System.Drawing.Point(6, 460)
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(1088, 103)
         Me.GroupBox9.TabIndex = 71
@@ -1135,7 +1135,7 @@ Partial Class Kardex_Kala_Exp
         Me.GroupBox10.Controls.Add(Me.Label18)
         Me.GroupBox10.Controls.Add(Me.TextBox31)
         Me.GroupBox10.Controls.Add(Me.TextBox32)
-        Me.GroupBox10.Location = New System.Drawing.Point(6, 151)
+        Me.GroupBox10.Location = New System.Drawing.Point(6, 124)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(1088, 139)
         Me.GroupBox10.TabIndex = 76
@@ -1192,7 +1192,7 @@ Partial Class Kardex_Kala_Exp
         '
         'GroupBox11
         '
-        Me.GroupBox11.Location = New System.Drawing.Point(6, 151)
+        Me.GroupBox11.Location = New System.Drawing.Point(6, 124)
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(1088, 48)
         Me.GroupBox11.TabIndex = 82
@@ -1287,9 +1287,9 @@ Partial Class Kardex_Kala_Exp
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(294, 20)
+        Me.Label4.Location = New System.Drawing.Point(315, 20)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(90, 20)
+        Me.Label4.Size = New System.Drawing.Size(83, 20)
         Me.Label4.TabIndex = 93
         Me.Label4.Text = "مانده کل / جزء"
         '
@@ -1312,24 +1312,24 @@ Partial Class Kardex_Kala_Exp
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(642, 47)
+        Me.Label5.Location = New System.Drawing.Point(668, 47)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(90, 20)
+        Me.Label5.Size = New System.Drawing.Size(66, 20)
         Me.Label5.TabIndex = 96
         Me.Label5.Text = "تخفیف ورودی"
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(642, 20)
+        Me.Label3.Location = New System.Drawing.Point(656, 20)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(90, 20)
+        Me.Label3.Size = New System.Drawing.Size(83, 20)
         Me.Label3.TabIndex = 97
         Me.Label3.Text = "خروجی کل / جزء"
         '
         'TxtJozInDiscount
         '
-        Me.TxtJozInDiscount.Location = New System.Drawing.Point(264, 47)
+        Me.TxtJozInDiscount.Location = New System.Drawing.Point(290, 47)
         Me.TxtJozInDiscount.Name = "TxtJozInDiscount"
         Me.TxtJozInDiscount.ReadOnly = True
         Me.TxtJozInDiscount.Size = New System.Drawing.Size(120, 21)
@@ -1338,15 +1338,15 @@ Partial Class Kardex_Kala_Exp
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(990, 20)
+        Me.Label2.Location = New System.Drawing.Point(997, 20)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(90, 20)
+        Me.Label2.Size = New System.Drawing.Size(83, 20)
         Me.Label2.TabIndex = 99
         Me.Label2.Text = "ورودی کل / جزء"
         '
         'TxtKolInDiscount
         '
-        Me.TxtKolInDiscount.Location = New System.Drawing.Point(390, 47)
+        Me.TxtKolInDiscount.Location = New System.Drawing.Point(416, 47)
         Me.TxtKolInDiscount.Name = "TxtKolInDiscount"
         Me.TxtKolInDiscount.ReadOnly = True
         Me.TxtKolInDiscount.Size = New System.Drawing.Size(120, 21)
@@ -1354,7 +1354,7 @@ Partial Class Kardex_Kala_Exp
         '
         'BtnReport
         '
-        Me.BtnReport.Location = New System.Drawing.Point(254, 20)
+        Me.BtnReport.Location = New System.Drawing.Point(424, 20)
         Me.BtnReport.Name = "BtnReport"
         Me.BtnReport.Size = New System.Drawing.Size(90, 27)
         Me.BtnReport.TabIndex = 101
@@ -1363,7 +1363,7 @@ Partial Class Kardex_Kala_Exp
         '
         'TxtInDiscount
         '
-        Me.TxtInDiscount.Location = New System.Drawing.Point(516, 47)
+        Me.TxtInDiscount.Location = New System.Drawing.Point(542, 47)
         Me.TxtInDiscount.Name = "TxtInDiscount"
         Me.TxtInDiscount.ReadOnly = True
         Me.TxtInDiscount.Size = New System.Drawing.Size(120, 21)
@@ -1414,9 +1414,9 @@ Partial Class Kardex_Kala_Exp
         'ChBoxBaseOnTransfer
         '
         Me.ChBoxBaseOnTransfer.AutoSize = True
-        Me.ChBoxBaseOnTransfer.Location = New System.Drawing.Point(300, 47)
+        Me.ChBoxBaseOnTransfer.Location = New System.Drawing.Point(41, 20)
         Me.ChBoxBaseOnTransfer.Name = "ChBoxBaseOnTransfer"
-        Me.ChBoxBaseOnTransfer.Size = New System.Drawing.Size(130, 20)
+        Me.ChBoxBaseOnTransfer.Size = New System.Drawing.Size(143, 20)
         Me.ChBoxBaseOnTransfer.TabIndex = 103
         Me.ChBoxBaseOnTransfer.Text = "بر اساس انتقالات انبار"
         Me.ChBoxBaseOnTransfer.UseVisualStyleBackColor = True
@@ -1432,7 +1432,7 @@ Partial Class Kardex_Kala_Exp
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(1100, 618)
+        Me.ClientSize = New System.Drawing.Size(1100, 591)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox6)

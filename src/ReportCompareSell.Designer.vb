@@ -68,16 +68,16 @@ Partial Class ReportCompareSell
         'ChkShowSumFeInRow
         '
         Me.ChkShowSumFeInRow.AutoSize = True
-        Me.ChkShowSumFeInRow.Location = New System.Drawing.Point(6, 92)
+        Me.ChkShowSumFeInRow.Location = New System.Drawing.Point(594, 65)
         Me.ChkShowSumFeInRow.Name = "ChkShowSumFeInRow"
-        Me.ChkShowSumFeInRow.Size = New System.Drawing.Size(130, 20)
+        Me.ChkShowSumFeInRow.Size = New System.Drawing.Size(126, 20)
         Me.ChkShowSumFeInRow.TabIndex = 0
         Me.ChkShowSumFeInRow.Text = "نمایش جمع فی در سطر"
         Me.ChkShowSumFeInRow.UseVisualStyleBackColor = True
         '
         'TxtRoundNumber
         '
-        Me.TxtRoundNumber.Location = New System.Drawing.Point(169, 92)
+        Me.TxtRoundNumber.Location = New System.Drawing.Point(753, 65)
         Me.TxtRoundNumber.Name = "TxtRoundNumber"
         Me.TxtRoundNumber.Size = New System.Drawing.Size(30, 21)
         Me.TxtRoundNumber.TabIndex = 1
@@ -85,7 +85,7 @@ Partial Class ReportCompareSell
         '
         'TxtVisitor_Scientific
         '
-        Me.TxtVisitor_Scientific.Location = New System.Drawing.Point(656, 38)
+        Me.TxtVisitor_Scientific.Location = New System.Drawing.Point(226, 38)
         Me.TxtVisitor_Scientific.Name = "TxtVisitor_Scientific"
         Me.TxtVisitor_Scientific.Size = New System.Drawing.Size(120, 21)
         Me.TxtVisitor_Scientific.TabIndex = 2
@@ -93,16 +93,16 @@ Partial Class ReportCompareSell
         'ChkVisitor_Scientific
         '
         Me.ChkVisitor_Scientific.AutoSize = True
-        Me.ChkVisitor_Scientific.Location = New System.Drawing.Point(520, 38)
+        Me.ChkVisitor_Scientific.Location = New System.Drawing.Point(132, 38)
         Me.ChkVisitor_Scientific.Name = "ChkVisitor_Scientific"
-        Me.ChkVisitor_Scientific.Size = New System.Drawing.Size(130, 20)
+        Me.ChkVisitor_Scientific.Size = New System.Drawing.Size(88, 20)
         Me.ChkVisitor_Scientific.TabIndex = 3
         Me.ChkVisitor_Scientific.Text = "ویزیتور علمی"
         Me.ChkVisitor_Scientific.UseVisualStyleBackColor = True
         '
         'TxtIdVisitor_Scientific
         '
-        Me.TxtIdVisitor_Scientific.Location = New System.Drawing.Point(782, 38)
+        Me.TxtIdVisitor_Scientific.Location = New System.Drawing.Point(352, 38)
         Me.TxtIdVisitor_Scientific.Name = "TxtIdVisitor_Scientific"
         Me.TxtIdVisitor_Scientific.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdVisitor_Scientific.TabIndex = 4
@@ -110,9 +110,9 @@ Partial Class ReportCompareSell
         'ChkAllp
         '
         Me.ChkAllp.AutoSize = True
-        Me.ChkAllp.Location = New System.Drawing.Point(600, 92)
+        Me.ChkAllp.Location = New System.Drawing.Point(238, 92)
         Me.ChkAllp.Name = "ChkAllp"
-        Me.ChkAllp.Size = New System.Drawing.Size(130, 20)
+        Me.ChkAllp.Size = New System.Drawing.Size(110, 20)
         Me.ChkAllp.TabIndex = 5
         Me.ChkAllp.Text = "انتخاب همه اشخاص"
         Me.ChkAllp.UseVisualStyleBackColor = True
@@ -122,7 +122,7 @@ Partial Class ReportCompareSell
         Me.DGV2.AllowUserToAddRows = False
         Me.DGV2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGV2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_NamP, Me.Cln_IdP, Me.Cln_SelectP})
-        Me.DGV2.Location = New System.Drawing.Point(6, 160)
+        Me.DGV2.Location = New System.Drawing.Point(6, 127)
         Me.DGV2.Name = "DGV2"
         Me.DGV2.Size = New System.Drawing.Size(988, 260)
         Me.DGV2.TabIndex = 6
@@ -147,9 +147,9 @@ Partial Class ReportCompareSell
         'ChkAll
         '
         Me.ChkAll.AutoSize = True
-        Me.ChkAll.Location = New System.Drawing.Point(232, 92)
+        Me.ChkAll.Location = New System.Drawing.Point(816, 65)
         Me.ChkAll.Name = "ChkAll"
-        Me.ChkAll.Size = New System.Drawing.Size(130, 20)
+        Me.ChkAll.Size = New System.Drawing.Size(115, 20)
         Me.ChkAll.TabIndex = 7
         Me.ChkAll.Text = "انتخاب همه کالاها"
         Me.ChkAll.UseVisualStyleBackColor = True
@@ -159,14 +159,14 @@ Partial Class ReportCompareSell
         Me.DGV.AllowUserToAddRows = False
         Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_Nam, Me.Cln_Id, Me.Cln_Select})
-        Me.DGV.Location = New System.Drawing.Point(6, 426)
+        Me.DGV.Location = New System.Drawing.Point(6, 393)
         Me.DGV.Name = "DGV"
         Me.DGV.Size = New System.Drawing.Size(988, 260)
         Me.DGV.TabIndex = 8
         '
         'TxtUser
         '
-        Me.TxtUser.Location = New System.Drawing.Point(782, 8)
+        Me.TxtUser.Location = New System.Drawing.Point(531, 8)
         Me.TxtUser.Name = "TxtUser"
         Me.TxtUser.Size = New System.Drawing.Size(120, 21)
         Me.TxtUser.TabIndex = 9
@@ -174,23 +174,23 @@ Partial Class ReportCompareSell
         'ChkUser
         '
         Me.ChkUser.AutoSize = True
-        Me.ChkUser.Location = New System.Drawing.Point(646, 8)
+        Me.ChkUser.Location = New System.Drawing.Point(476, 8)
         Me.ChkUser.Name = "ChkUser"
-        Me.ChkUser.Size = New System.Drawing.Size(130, 20)
+        Me.ChkUser.Size = New System.Drawing.Size(49, 20)
         Me.ChkUser.TabIndex = 10
         Me.ChkUser.Text = "کاربر"
         Me.ChkUser.UseVisualStyleBackColor = True
         '
         'TxtIdUser
         '
-        Me.TxtIdUser.Location = New System.Drawing.Point(6, 38)
+        Me.TxtIdUser.Location = New System.Drawing.Point(657, 8)
         Me.TxtIdUser.Name = "TxtIdUser"
         Me.TxtIdUser.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdUser.TabIndex = 11
         '
         'TxtVisitor
         '
-        Me.TxtVisitor.Location = New System.Drawing.Point(268, 38)
+        Me.TxtVisitor.Location = New System.Drawing.Point(849, 8)
         Me.TxtVisitor.Name = "TxtVisitor"
         Me.TxtVisitor.Size = New System.Drawing.Size(120, 21)
         Me.TxtVisitor.TabIndex = 12
@@ -198,16 +198,16 @@ Partial Class ReportCompareSell
         'ChkVisitor
         '
         Me.ChkVisitor.AutoSize = True
-        Me.ChkVisitor.Location = New System.Drawing.Point(132, 38)
+        Me.ChkVisitor.Location = New System.Drawing.Point(783, 8)
         Me.ChkVisitor.Name = "ChkVisitor"
-        Me.ChkVisitor.Size = New System.Drawing.Size(130, 20)
+        Me.ChkVisitor.Size = New System.Drawing.Size(60, 20)
         Me.ChkVisitor.TabIndex = 13
         Me.ChkVisitor.Text = "ویزیتور"
         Me.ChkVisitor.UseVisualStyleBackColor = True
         '
         'TxtIdVisitor
         '
-        Me.TxtIdVisitor.Location = New System.Drawing.Point(394, 38)
+        Me.TxtIdVisitor.Location = New System.Drawing.Point(6, 38)
         Me.TxtIdVisitor.Name = "TxtIdVisitor"
         Me.TxtIdVisitor.Size = New System.Drawing.Size(120, 21)
         Me.TxtIdVisitor.TabIndex = 14
@@ -217,7 +217,7 @@ Partial Class ReportCompareSell
         Me.ChkTime.AutoSize = True
         Me.ChkTime.Location = New System.Drawing.Point(6, 8)
         Me.ChkTime.Name = "ChkTime"
-        Me.ChkTime.Size = New System.Drawing.Size(130, 20)
+        Me.ChkTime.Size = New System.Drawing.Size(88, 20)
         Me.ChkTime.TabIndex = 15
         Me.ChkTime.Text = "محدوده تاریخ"
         Me.ChkTime.UseVisualStyleBackColor = True
@@ -225,9 +225,9 @@ Partial Class ReportCompareSell
         'ChkTaDate
         '
         Me.ChkTaDate.AutoSize = True
-        Me.ChkTaDate.Location = New System.Drawing.Point(394, 8)
+        Me.ChkTaDate.Location = New System.Drawing.Point(288, 8)
         Me.ChkTaDate.Name = "ChkTaDate"
-        Me.ChkTaDate.Size = New System.Drawing.Size(130, 20)
+        Me.ChkTaDate.Size = New System.Drawing.Size(66, 20)
         Me.ChkTaDate.TabIndex = 16
         Me.ChkTaDate.Text = "تا تاریخ"
         Me.ChkTaDate.UseVisualStyleBackColor = True
@@ -235,16 +235,16 @@ Partial Class ReportCompareSell
         'ChkAzDate
         '
         Me.ChkAzDate.AutoSize = True
-        Me.ChkAzDate.Location = New System.Drawing.Point(142, 8)
+        Me.ChkAzDate.Location = New System.Drawing.Point(100, 8)
         Me.ChkAzDate.Name = "ChkAzDate"
-        Me.ChkAzDate.Size = New System.Drawing.Size(130, 20)
+        Me.ChkAzDate.Size = New System.Drawing.Size(66, 20)
         Me.ChkAzDate.TabIndex = 17
         Me.ChkAzDate.Text = "از تاریخ"
         Me.ChkAzDate.UseVisualStyleBackColor = True
         '
         'FarsiDate1
         '
-        Me.FarsiDate1.Location = New System.Drawing.Point(278, 8)
+        Me.FarsiDate1.Location = New System.Drawing.Point(172, 8)
         Me.FarsiDate1.Name = "FarsiDate1"
         Me.FarsiDate1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.FarsiDate1.Size = New System.Drawing.Size(110, 24)
@@ -253,7 +253,7 @@ Partial Class ReportCompareSell
         '
         'FarsiDate2
         '
-        Me.FarsiDate2.Location = New System.Drawing.Point(530, 8)
+        Me.FarsiDate2.Location = New System.Drawing.Point(360, 8)
         Me.FarsiDate2.Name = "FarsiDate2"
         Me.FarsiDate2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.FarsiDate2.Size = New System.Drawing.Size(110, 24)
@@ -262,7 +262,7 @@ Partial Class ReportCompareSell
         '
         'BtnPrint
         '
-        Me.BtnPrint.Location = New System.Drawing.Point(6, 125)
+        Me.BtnPrint.Location = New System.Drawing.Point(586, 92)
         Me.BtnPrint.Name = "BtnPrint"
         Me.BtnPrint.Size = New System.Drawing.Size(90, 27)
         Me.BtnPrint.TabIndex = 20
@@ -274,7 +274,7 @@ Partial Class ReportCompareSell
         Me.Combo2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo2.FormattingEnabled = True
         Me.Combo2.Items.AddRange(New Object() {"فی فروش", "فی خرید", "میانگین فی خرید", "بدون مبلغ"})
-        Me.Combo2.Location = New System.Drawing.Point(152, 65)
+        Me.Combo2.Location = New System.Drawing.Point(624, 38)
         Me.Combo2.Name = "Combo2"
         Me.Combo2.Size = New System.Drawing.Size(140, 21)
         Me.Combo2.TabIndex = 21
@@ -284,7 +284,7 @@ Partial Class ReportCompareSell
         Me.Combo1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo1.FormattingEnabled = True
         Me.Combo1.Items.AddRange(New Object() {"کالا", "گروه اصلی کالا", "گروه فرعی کالا", "سبد کالا", "مشتری", "ویزیتور"})
-        Me.Combo1.Location = New System.Drawing.Point(6, 65)
+        Me.Combo1.Location = New System.Drawing.Point(478, 38)
         Me.Combo1.Name = "Combo1"
         Me.Combo1.Size = New System.Drawing.Size(140, 21)
         Me.Combo1.TabIndex = 22
@@ -311,7 +311,7 @@ Partial Class ReportCompareSell
         Me.CmbBackType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbBackType.FormattingEnabled = True
         Me.CmbBackType.Items.AddRange(New Object() {"برگشت از فروش بر اساس تاریخ برگشت", "برگشت از فروش بر اساس تاریخ فاکتور فروش"})
-        Me.CmbBackType.Location = New System.Drawing.Point(298, 65)
+        Me.CmbBackType.Location = New System.Drawing.Point(6, 65)
         Me.CmbBackType.Name = "CmbBackType"
         Me.CmbBackType.Size = New System.Drawing.Size(250, 21)
         Me.CmbBackType.TabIndex = 23
@@ -321,7 +321,7 @@ Partial Class ReportCompareSell
         Me.CmbOrder.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbOrder.FormattingEnabled = True
         Me.CmbOrder.Items.AddRange(New Object() {"تعداد فروش", "تعداد فاکتور فروش", "درصد فروش", "درصد مبلغ فروش", "مبلغ فروش", "تعداد برگشت از فروش", "تعداد فاکتور برگشت از فروش", "درصد برگشت از فروش", "درصد مبلغ برگشت از فروش", "مبلغ برگشت از فروش", "نتیجه تعداد", "نتیجه مبلغ"})
-        Me.CmbOrder.Location = New System.Drawing.Point(554, 65)
+        Me.CmbOrder.Location = New System.Drawing.Point(262, 65)
         Me.CmbOrder.Name = "CmbOrder"
         Me.CmbOrder.Size = New System.Drawing.Size(180, 21)
         Me.CmbOrder.TabIndex = 24
@@ -331,14 +331,14 @@ Partial Class ReportCompareSell
         Me.CmbDecInc.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbDecInc.FormattingEnabled = True
         Me.CmbDecInc.Items.AddRange(New Object() {"صعودی", "نزولی"})
-        Me.CmbDecInc.Location = New System.Drawing.Point(740, 65)
+        Me.CmbDecInc.Location = New System.Drawing.Point(448, 65)
         Me.CmbDecInc.Name = "CmbDecInc"
         Me.CmbDecInc.Size = New System.Drawing.Size(140, 21)
         Me.CmbDecInc.TabIndex = 25
         '
         'BtnSearch
         '
-        Me.BtnSearch.Location = New System.Drawing.Point(368, 92)
+        Me.BtnSearch.Location = New System.Drawing.Point(6, 92)
         Me.BtnSearch.Name = "BtnSearch"
         Me.BtnSearch.Size = New System.Drawing.Size(110, 27)
         Me.BtnSearch.TabIndex = 26
@@ -347,7 +347,7 @@ Partial Class ReportCompareSell
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(736, 92)
+        Me.Button1.Location = New System.Drawing.Point(354, 92)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(110, 27)
         Me.Button1.TabIndex = 27
@@ -356,7 +356,7 @@ Partial Class ReportCompareSell
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(484, 92)
+        Me.Button2.Location = New System.Drawing.Point(122, 92)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(110, 27)
         Me.Button2.TabIndex = 28
@@ -365,7 +365,7 @@ Partial Class ReportCompareSell
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(852, 92)
+        Me.Button3.Location = New System.Drawing.Point(470, 92)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(110, 27)
         Me.Button3.TabIndex = 29
@@ -377,7 +377,7 @@ Partial Class ReportCompareSell
         Me.PicBPlusOne.BackColor = System.Drawing.Color.LightGreen
         Me.PicBPlusOne.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PicBPlusOne.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PicBPlusOne.Location = New System.Drawing.Point(205, 92)
+        Me.PicBPlusOne.Location = New System.Drawing.Point(789, 65)
         Me.PicBPlusOne.Name = "PicBPlusOne"
         Me.PicBPlusOne.Size = New System.Drawing.Size(21, 21)
         Me.PicBPlusOne.TabIndex = 30
@@ -387,7 +387,7 @@ Partial Class ReportCompareSell
         Me.PicBMinusOne.BackColor = System.Drawing.Color.LightCoral
         Me.PicBMinusOne.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PicBMinusOne.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PicBMinusOne.Location = New System.Drawing.Point(142, 92)
+        Me.PicBMinusOne.Location = New System.Drawing.Point(726, 65)
         Me.PicBMinusOne.Name = "PicBMinusOne"
         Me.PicBMinusOne.Size = New System.Drawing.Size(21, 21)
         Me.PicBMinusOne.TabIndex = 31
@@ -397,7 +397,7 @@ Partial Class ReportCompareSell
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(1000, 692)
+        Me.ClientSize = New System.Drawing.Size(1000, 659)
         Me.Controls.Add(Me.DGV2)
         Me.Controls.Add(Me.DGV)
         Me.Controls.Add(Me.ChkTime)

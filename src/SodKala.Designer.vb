@@ -58,7 +58,7 @@ Partial Class SodKala
         'LState
         '
         Me.LState.AutoSize = True
-        Me.LState.Location = New System.Drawing.Point(218, 8)
+        Me.LState.Location = New System.Drawing.Point(161, 8)
         Me.LState.Name = "LState"
         Me.LState.Size = New System.Drawing.Size(90, 20)
         Me.LState.TabIndex = 0
@@ -68,7 +68,7 @@ Partial Class SodKala
         'LFactor
         '
         Me.LFactor.AutoSize = True
-        Me.LFactor.Location = New System.Drawing.Point(314, 8)
+        Me.LFactor.Location = New System.Drawing.Point(161, 8)
         Me.LFactor.Name = "LFactor"
         Me.LFactor.Size = New System.Drawing.Size(90, 20)
         Me.LFactor.TabIndex = 1
@@ -80,14 +80,14 @@ Partial Class SodKala
         Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(6, 8)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(90, 20)
+        Me.Label1.Size = New System.Drawing.Size(33, 20)
         Me.Label1.TabIndex = 2
         Me.Label1.Text = "تاریخ"
         '
         'TxtDate
         '
         Me.TxtDate.Enabled = False
-        Me.TxtDate.Location = New System.Drawing.Point(102, 8)
+        Me.TxtDate.Location = New System.Drawing.Point(45, 8)
         Me.TxtDate.Name = "TxtDate"
         Me.TxtDate.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.TxtDate.Size = New System.Drawing.Size(110, 24)
