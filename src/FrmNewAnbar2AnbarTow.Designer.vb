@@ -103,26 +103,26 @@ Partial Class FrmNewAnbar2AnbarTow
         'ToolStripStatusLabel1
         '
         Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
-        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel1.Text = ""
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(84, 17)
+        Me.ToolStripStatusLabel1.Text = "F1: راهنما"
         '
         'ToolStripStatusLabel2
         '
         Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel2.Text = ""
+        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(76, 17)
+        Me.ToolStripStatusLabel2.Text = "F2: ذخیره"
         '
         'ToolStripStatusLabel3
         '
         Me.ToolStripStatusLabel3.Name = "ToolStripStatusLabel3"
-        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel3.Text = ""
+        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(84, 17)
+        Me.ToolStripStatusLabel3.Text = "F3: انصراف"
         '
         'ToolStripStatusLabel8
         '
         Me.ToolStripStatusLabel8.Name = "ToolStripStatusLabel8"
-        Me.ToolStripStatusLabel8.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel8.Text = ""
+        Me.ToolStripStatusLabel8.Size = New System.Drawing.Size(76, 17)
+        Me.ToolStripStatusLabel8.Text = "Esc: خروج"
         '
         'GroupBox3
         '
@@ -165,7 +165,7 @@ Partial Class FrmNewAnbar2AnbarTow
         Me.BtnCancel.Name = "BtnCancel"
         Me.BtnCancel.Size = New System.Drawing.Size(90, 27)
         Me.BtnCancel.TabIndex = 8
-        Me.BtnCancel.Text = "انصراف"
+        Me.BtnCancel.Text = "انصراف (F3)"
         Me.BtnCancel.UseVisualStyleBackColor = True
         '
         'Btnsave
@@ -174,7 +174,7 @@ Partial Class FrmNewAnbar2AnbarTow
         Me.Btnsave.Name = "Btnsave"
         Me.Btnsave.Size = New System.Drawing.Size(90, 27)
         Me.Btnsave.TabIndex = 9
-        Me.Btnsave.Text = "ذخیره"
+        Me.Btnsave.Text = "ذخیره (F2)"
         Me.Btnsave.UseVisualStyleBackColor = True
         '
         'StatusStrip1

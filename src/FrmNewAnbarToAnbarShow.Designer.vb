@@ -167,11 +167,13 @@ Partial Class FrmNewAnbarToAnbarShow
         '
         Me.Cln_CodeOneAnbar.HeaderText = "CodeOneAnbar"
         Me.Cln_CodeOneAnbar.Name = "Cln_CodeOneAnbar"
+        Me.Cln_CodeOneAnbar.Visible = False
         '
         'Cln_CodeTwoAnbar
         '
         Me.Cln_CodeTwoAnbar.HeaderText = "CodeTwoAnbar"
         Me.Cln_CodeTwoAnbar.Name = "Cln_CodeTwoAnbar"
+        Me.Cln_CodeTwoAnbar.Visible = False
         '
         'Cln_DK
         '
@@ -192,31 +194,37 @@ Partial Class FrmNewAnbarToAnbarShow
         '
         Me.Cln_OldKol.HeaderText = "OldKol"
         Me.Cln_OldKol.Name = "Cln_OldKol"
+        Me.Cln_OldKol.Visible = False
         '
         'Cln_OldJoz
         '
         Me.Cln_OldJoz.HeaderText = "OldJoz"
         Me.Cln_OldJoz.Name = "Cln_OldJoz"
+        Me.Cln_OldJoz.Visible = False
         '
         'Cln_OldOneAnbar
         '
         Me.Cln_OldOneAnbar.HeaderText = "OldOneAnbar"
         Me.Cln_OldOneAnbar.Name = "Cln_OldOneAnbar"
+        Me.Cln_OldOneAnbar.Visible = False
         '
         'Cln_OldTwoAnbar
         '
         Me.Cln_OldTwoAnbar.HeaderText = "OldTwoAnbar"
         Me.Cln_OldTwoAnbar.Name = "Cln_OldTwoAnbar"
+        Me.Cln_OldTwoAnbar.Visible = False
         '
         'Cln_FeOLD
         '
         Me.Cln_FeOLD.HeaderText = "FeOLD"
         Me.Cln_FeOLD.Name = "Cln_FeOLD"
+        Me.Cln_FeOLD.Visible = False
         '
         'Cln_Id
         '
         Me.Cln_Id.HeaderText = "Id"
         Me.Cln_Id.Name = "Cln_Id"
+        Me.Cln_Id.Visible = False
         '
         'Cln_Batch
         '

@@ -247,7 +247,7 @@ Partial Class FrmNewTranslateProduction
         Me.BtnCancel.Name = "BtnCancel"
         Me.BtnCancel.Size = New System.Drawing.Size(90, 27)
         Me.BtnCancel.TabIndex = 15
-        Me.BtnCancel.Text = "انصراف"
+        Me.BtnCancel.Text = "انصراف (F3)"
         Me.BtnCancel.UseVisualStyleBackColor = True
         '
         'Btnsave
@@ -256,7 +256,7 @@ Partial Class FrmNewTranslateProduction
         Me.Btnsave.Name = "Btnsave"
         Me.Btnsave.Size = New System.Drawing.Size(90, 27)
         Me.Btnsave.TabIndex = 16
-        Me.Btnsave.Text = "ذخیره"
+        Me.Btnsave.Text = "ذخیره (F2)"
         Me.Btnsave.UseVisualStyleBackColor = True
         '
         'StatusStrip1
@@ -271,20 +271,20 @@ Partial Class FrmNewTranslateProduction
         'ToolStripStatusLabel1
         '
         Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
-        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel1.Text = ""
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(84, 17)
+        Me.ToolStripStatusLabel1.Text = "F1: راهنما"
         '
         'ToolStripStatusLabel2
         '
         Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel2.Text = ""
+        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(76, 17)
+        Me.ToolStripStatusLabel2.Text = "F2: ذخیره"
         '
         'ToolStripStatusLabel3
         '
         Me.ToolStripStatusLabel3.Name = "ToolStripStatusLabel3"
-        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel3.Text = ""
+        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(84, 17)
+        Me.ToolStripStatusLabel3.Text = "F3: انصراف"
         '
         'ToolStripStatusLabel8
         '
@@ -426,14 +426,14 @@ Partial Class FrmNewTranslateProduction
         'ToolStripStatusLabel4
         '
         Me.ToolStripStatusLabel4.Name = "ToolStripStatusLabel4"
-        Me.ToolStripStatusLabel4.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel4.Text = ""
+        Me.ToolStripStatusLabel4.Size = New System.Drawing.Size(140, 17)
+        Me.ToolStripStatusLabel4.Text = "F9: بهای تمام شده"
         '
         'ToolStripStatusLabel5
         '
         Me.ToolStripStatusLabel5.Name = "ToolStripStatusLabel5"
-        Me.ToolStripStatusLabel5.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel5.Text = ""
+        Me.ToolStripStatusLabel5.Size = New System.Drawing.Size(76, 17)
+        Me.ToolStripStatusLabel5.Text = "Esc: خروج"
         '
         'ToolStripStatusLabel6
         '

@@ -1358,7 +1358,7 @@ Partial Class Kardex_Kala_Exp
         Me.BtnReport.Name = "BtnReport"
         Me.BtnReport.Size = New System.Drawing.Size(90, 27)
         Me.BtnReport.TabIndex = 101
-        Me.BtnReport.Text = "چاپ"
+        Me.BtnReport.Text = "چاپ (F3)"
         Me.BtnReport.UseVisualStyleBackColor = True
         '
         'TxtInDiscount
@@ -1372,26 +1372,26 @@ Partial Class Kardex_Kala_Exp
         'ToolStripStatusLabel1
         '
         Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
-        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel1.Text = ""
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(84, 17)
+        Me.ToolStripStatusLabel1.Text = "F1: راهنما"
         '
         'ToolStripStatusLabel2
         '
         Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel2.Text = ""
+        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(76, 17)
+        Me.ToolStripStatusLabel2.Text = "F2: نمایش"
         '
         'ToolStripStatusLabel3
         '
         Me.ToolStripStatusLabel3.Name = "ToolStripStatusLabel3"
-        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel3.Text = ""
+        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(60, 17)
+        Me.ToolStripStatusLabel3.Text = "F3: چاپ"
         '
         'ToolStripStatusLabel6
         '
         Me.ToolStripStatusLabel6.Name = "ToolStripStatusLabel6"
-        Me.ToolStripStatusLabel6.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel6.Text = ""
+        Me.ToolStripStatusLabel6.Size = New System.Drawing.Size(100, 17)
+        Me.ToolStripStatusLabel6.Text = "F5: بازخوانی"
         '
         'ToolFish
         '
@@ -1408,8 +1408,8 @@ Partial Class Kardex_Kala_Exp
         'ToolStripStatusLabel7
         '
         Me.ToolStripStatusLabel7.Name = "ToolStripStatusLabel7"
-        Me.ToolStripStatusLabel7.Size = New System.Drawing.Size(172, 17)
-        Me.ToolStripStatusLabel7.Text = ""
+        Me.ToolStripStatusLabel7.Size = New System.Drawing.Size(76, 17)
+        Me.ToolStripStatusLabel7.Text = "Esc: خروج"
         '
         'ChBoxBaseOnTransfer
         '
