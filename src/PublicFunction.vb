@@ -159,6 +159,11 @@ Partial Public Module PublicFunction
         End Try
     End Sub
 
+    ''' <summary>TraceUser for a caller that holds ConectionBank open inside its own transaction.</summary>
+    Public Sub TraceUserOpenConnection(ByVal IdUser As Long, ByVal RealDate As String, ByVal RealTime As String, ByVal Form As String, ByVal Act As String, ByVal Description As String, Optional ByVal NamSanad As String = "")
+        TraceUser(IdUser, RealDate, RealTime, Form, Act, Description, NamSanad)
+    End Sub
+
     ''' <summary>Adds SettingProgram.AllowEntryWithPreviousDate and LimitDaysForshowDocument when missing.</summary>
     Public Sub Alter_Table_SettingProgram_AllowEntryWithPreviousDate_Add_LimitDaysForshowDocument()
         Try

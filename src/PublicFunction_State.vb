@@ -31,9 +31,19 @@ Partial Public Module PublicFunction
         Public str1 As Object
     End Structure
 
-    ''' <summary>One row picked in the visit-path lists (PathVGroupP, Day_List).</summary>
+    ''' <summary>
+    ''' One row picked in the visit-path lists (PathVGroupP, Day_List). As a module member this name
+    ''' hides System.IO.Path in every file, so the two System.IO.Path calls the files make without
+    ''' qualification (Frm_MainTabs, FrmTTMSExport.3) are passed on from here.
+    ''' </summary>
     Public Structure path
         Public Id As Object
+        Public Shared Function Combine(ByVal ParamArray Paths() As String) As String
+            Return System.IO.Path.Combine(Paths)
+        End Function
+        Public Shared Function GetDirectoryName(ByVal FilePath As String) As String
+            Return System.IO.Path.GetDirectoryName(FilePath)
+        End Function
     End Structure
 
     ''' <summary>One article of an automatic document, filled by GetSanadInfo and saved by SaveManualsanad.</summary>
