@@ -162,5 +162,20 @@ Partial Public Module PublicFunction
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "PublicFunction", "UpdateCustomReportParams")
         End Try
     End Sub
+
+    ''' <summary>True when the period database is listed in Manage_Cyvovo.CyvovoOrderDbList (an order-app database).</summary>
+    Public Function GetCyvovoOrderForDb() As Boolean
+        Try
+            Using cn As New SqlConnection(ManageCyvovoConectionBank.ConnectionString)
+                Using cmd As New SqlCommand("IF OBJECT_ID(N'dbo.CyvovoOrderDbList', N'U') IS NULL SELECT 0 ELSE SELECT COUNT(*) FROM CyvovoOrderDbList WHERE DBName=@DBName", cn)
+                    cmd.Parameters.AddWithValue("@DBName", ConectionBank.Database.Trim)
+                    cn.Open()
+                    Return CInt(cmd.ExecuteScalar()) > 0
+                End Using
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 #End Region
 End Module
