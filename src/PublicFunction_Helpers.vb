@@ -4,13 +4,17 @@ Imports System.Data.SqlClient
 ''' </summary>
 Partial Public Module PublicFunction
 #Region "Numbers"
-    ''' <summary>True when Value is a number (a decimal point and a sign are allowed).</summary>
+    ''' <summary>
+    ''' True when Value is a number: a sign, thousands commas and a decimal separator are allowed,
+    ''' either "." or the current culture's (LoginForm sets fa-IR, where it is "/").
+    ''' </summary>
     Public Function CheckDigit(ByVal Value As Object) As Boolean
         If Value Is Nothing OrElse Value Is DBNull.Value Then Return False
         Dim s As String = CStr(Value).Trim.Replace(",", "")
         If s = "" Then Return False
         Dim d As Decimal
-        Return Decimal.TryParse(s, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d)
+        Return Decimal.TryParse(s, Globalization.NumberStyles.Number, Globalization.CultureInfo.CurrentCulture, d) OrElse
+               Decimal.TryParse(s, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d)
     End Function
 
     ''' <summary>True when Value is a whole number written with digits only.</summary>
