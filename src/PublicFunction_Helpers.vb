@@ -4,13 +4,17 @@ Imports System.Data.SqlClient
 ''' </summary>
 Partial Public Module PublicFunction
 #Region "Numbers"
-    ''' <summary>True when Value is a number (a decimal point and a sign are allowed).</summary>
+    ''' <summary>
+    ''' True when Value is a number: a sign, thousands commas and a decimal separator are allowed,
+    ''' either "." or the current culture's (LoginForm sets fa-IR, where it is "/").
+    ''' </summary>
     Public Function CheckDigit(ByVal Value As Object) As Boolean
         If Value Is Nothing OrElse Value Is DBNull.Value Then Return False
         Dim s As String = CStr(Value).Trim.Replace(",", "")
         If s = "" Then Return False
         Dim d As Decimal
-        Return Decimal.TryParse(s, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d)
+        Return Decimal.TryParse(s, Globalization.NumberStyles.Number, Globalization.CultureInfo.CurrentCulture, d) OrElse
+               Decimal.TryParse(s, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d)
     End Function
 
     ''' <summary>True when Value is a whole number written with digits only.</summary>
@@ -162,5 +166,20 @@ Partial Public Module PublicFunction
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "PublicFunction", "UpdateCustomReportParams")
         End Try
     End Sub
+
+    ''' <summary>True when the period database is listed in Manage_Cyvovo.CyvovoOrderDbList (an order-app database).</summary>
+    Public Function GetCyvovoOrderForDb() As Boolean
+        Try
+            Using cn As New SqlConnection(ManageCyvovoConectionBank.ConnectionString)
+                Using cmd As New SqlCommand("IF OBJECT_ID(N'dbo.CyvovoOrderDbList', N'U') IS NULL SELECT 0 ELSE SELECT COUNT(*) FROM CyvovoOrderDbList WHERE DBName=@DBName", cn)
+                    cmd.Parameters.AddWithValue("@DBName", ConectionBank.Database.Trim)
+                    cn.Open()
+                    Return CInt(cmd.ExecuteScalar()) > 0
+                End Using
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 #End Region
 End Module
