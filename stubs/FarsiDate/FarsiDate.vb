@@ -22,6 +22,7 @@ Namespace FarsiDate
             Box.Culture = CultureInfo.InvariantCulture
             Box.TextMaskFormat = MaskFormat.IncludeLiterals
             Box.TextAlign = HorizontalAlignment.Center
+            Box.InsertKeyMode = InsertKeyMode.Overwrite
             Box.Dock = DockStyle.Fill
             Controls.Add(Box)
         End Sub
@@ -45,6 +46,7 @@ Namespace FarsiDate
             End Get
             Set(ByVal value As String)
                 Box.Text = Normalize(value)
+                Box.Select(0, 0)
             End Set
         End Property
 
@@ -56,12 +58,17 @@ Namespace FarsiDate
 
         Public Overrides Sub ResetText()
             MyBase.ResetText()
-            Box.Text = ""
+            ThisText = ""
         End Sub
 
         Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
             MyBase.OnGotFocus(e)
             Box.Focus()
+        End Sub
+
+        ''' <summary>Entering the box selects the whole date, so typing writes a new one from the start.</summary>
+        Private Sub Box_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles Box.Enter
+            Box.SelectAll()
         End Sub
 
         Private Sub Box_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Box.KeyDown

@@ -58,12 +58,14 @@ Namespace Janus.Windows.GridEX.EditControls
         Private WithEvents Popup As New ToolStripDropDown
         Private WithEvents DropButton As New Button
         Private Filling As Boolean
+        Private ClickWatch As OutsideClick
 
         Public Sub New()
             MyBase.ReadOnly = True
             BackColor = SystemColors.Window
             List.CheckOnClick = True
             List.IntegralHeight = False
+            List.BackColor = SystemColors.Window
             List.BorderStyle = BorderStyle.None
             Dim host As New ToolStripControlHost(List)
             host.Margin = Padding.Empty
@@ -226,7 +228,10 @@ Namespace Janus.Windows.GridEX.EditControls
             Popup.Items(0).Size = New Size(Width, rowsShown * List.ItemHeight + 4)
             List.Size = Popup.Items(0).Size
             Popup.Show(Me, New Point(0, Height))
+            List.Location = Point.Empty
             List.Focus()
+            ClickWatch = New OutsideClick With {.Owner = Me}
+            Application.AddMessageFilter(ClickWatch)
         End Sub
 
         Private Sub List_ItemCheck(ByVal sender As Object, ByVal e As ItemCheckEventArgs) Handles List.ItemCheck
@@ -235,7 +240,12 @@ Namespace Janus.Windows.GridEX.EditControls
             ShowChecked(True)
         End Sub
 
+        Private Sub List_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles List.KeyDown
+            If e.KeyCode = Keys.Escape OrElse e.KeyCode = Keys.Enter Then Popup.Close()
+        End Sub
+
         Private Sub Popup_Closed(ByVal sender As Object, ByVal e As ToolStripDropDownClosedEventArgs) Handles Popup.Closed
+            If ClickWatch IsNot Nothing Then Application.RemoveMessageFilter(ClickWatch) : ClickWatch = Nothing
             RaiseEvent DropDownHide(Me, New ComboDropDownHideEventArgs())
         End Sub
 
@@ -263,6 +273,25 @@ Namespace Janus.Windows.GridEX.EditControls
             MyBase.OnRightToLeftChanged(e)
             DropButton.Dock = If(RightToLeft = RightToLeft.Yes, DockStyle.Left, DockStyle.Right)
         End Sub
+
+        ''' <summary>Closes the open list when a mouse button goes down anywhere outside it and this box.</summary>
+        Private Class OutsideClick
+            Implements IMessageFilter
+            Public Owner As CheckedComboBox
+
+            Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+                ' WM_LBUTTONDOWN, WM_RBUTTONDOWN, WM_NCLBUTTONDOWN, WM_NCRBUTTONDOWN
+                If m.Msg = &H201 OrElse m.Msg = &H204 OrElse m.Msg = &HA1 OrElse m.Msg = &HA4 Then
+                    Dim c As Control = Control.FromHandle(m.HWnd)
+                    While c IsNot Nothing
+                        If c Is Owner OrElse c Is Owner.Popup Then Return False
+                        c = c.Parent
+                    End While
+                    Owner.Popup.Close()
+                End If
+                Return False
+            End Function
+        End Class
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             If disposing Then Popup.Dispose()
