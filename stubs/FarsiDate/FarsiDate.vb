@@ -8,7 +8,7 @@ Namespace FarsiDate
     Public Class FarsiDate
         Inherits UserControl
 
-        ''' <summary>Raised on key down in the date box (the control's own KeyDown does not see those keys).</summary>
+        ''' <summary>Raised on key down in the date box.</summary>
         Public Event KeyDowned(ByVal sender As Object, ByVal e As KeyEventArgs)
         ''' <summary>Raised whenever the text in the box changes, by typing or from code, with the new text.</summary>
         Public Event TextChanging(ByVal sender As Object, ByVal e As String)
@@ -71,8 +71,12 @@ Namespace FarsiDate
             Box.SelectAll()
         End Sub
 
+        ''' <summary>
+        ''' Keys in the box go to KeyDowned; forms that handle only the ordinary KeyDown get them there instead
+        ''' (Kardex_Kala_Exp handles both with the same code, so they are not raised twice).
+        ''' </summary>
         Private Sub Box_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Box.KeyDown
-            RaiseEvent KeyDowned(Me, e)
+            If KeyDownedEvent Is Nothing Then OnKeyDown(e) Else RaiseEvent KeyDowned(Me, e)
         End Sub
 
         Private Sub Box_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Box.TextChanged
