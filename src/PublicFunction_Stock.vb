@@ -22,16 +22,25 @@ Partial Public Module PublicFunction
         New String() {"1", "Tranlate_Anbar", "Kol", "Joz", "IdTwoAnbar", ""}}
 
     ''' <summary>
+    ''' The movements of goods KalaExpr (a parameter or a column of the outer query) in the
+    ''' warehouses that satisfy AnbarCondition ("= @IdAnbar", "IN (@W0,@W1)"), as rows KolCount,
+    ''' JozCount to be summed; with Batch, only those of batch @Batch when it is not ''.
+    ''' </summary>
+    Friend Function StockMovesSql(ByVal KalaExpr As String, ByVal AnbarCondition As String, ByVal Batch As Boolean) As String
+        Dim Parts As New List(Of String)
+        For Each m As String() In StockMoves
+            Parts.Add("SELECT " & m(0) & " * ISNULL(SUM(" & m(2) & "), 0) AS KolCount, " & m(0) & " * ISNULL(SUM(" & m(3) & "), 0) AS JozCount FROM " & m(1) & m(5) &
+                      " WHERE " & m(1) & ".IdKala = " & KalaExpr & " AND " & m(1) & "." & m(4) & " " & AnbarCondition & If(Batch, " AND (@Batch = '' OR ISNULL(" & m(1) & ".Batch, '') = @Batch)", ""))
+        Next
+        Return String.Join(" UNION ALL ", Parts)
+    End Function
+
+    ''' <summary>
     ''' The stock (KOL count, JOZ count) of goods IdKala in warehouse IdAnbar, of batch Batch when
     ''' it is given, else of all batches.
     ''' </summary>
     Private Function GetStockKala(ByVal IdKala As Long, ByVal IdAnbar As Long, ByVal Batch As String) As Double()
-        Dim Parts As New List(Of String)
-        For Each m As String() In StockMoves
-            Parts.Add("SELECT " & m(0) & " * ISNULL(SUM(" & m(2) & "), 0) AS KolCount, " & m(0) & " * ISNULL(SUM(" & m(3) & "), 0) AS JozCount FROM " & m(1) & m(5) &
-                      " WHERE " & m(1) & ".IdKala = @IdKala AND " & m(1) & "." & m(4) & " = @IdAnbar AND (@Batch = '' OR ISNULL(" & m(1) & ".Batch, '') = @Batch)")
-        Next
-        Dim Sql As String = "SELECT ROUND(ISNULL(SUM(KolCount), 0), 2), ROUND(ISNULL(SUM(JozCount), 0), 2) FROM (" & String.Join(" UNION ALL ", Parts) & ") AS AllCount"
+        Dim Sql As String = "SELECT ROUND(ISNULL(SUM(KolCount), 0), 2), ROUND(ISNULL(SUM(JozCount), 0), 2) FROM (" & StockMovesSql("@IdKala", "= @IdAnbar", True) & ") AS AllCount"
         Dim r() As Double = {0, 0}
         Using cn As New SqlConnection(DataSource)
             Using cmd As New SqlCommand(Sql, cn)
