@@ -1,0 +1,36 @@
+Imports System.IO
+
+' The program's start: Main.ll runs LoginForm, whose Load reads the server address that the
+' last login saved in Provider.PTH next to the program.
+Public Class StartTests
+    <Fact>
+    Public Sub LoginForm_Load_ShowsTheSavedServerAddress()
+        Dim saved As String = My.Application.Info.DirectoryPath & "\Provider.PTH"
+        File.WriteAllText("PROVIDER.PTH", "")
+        File.WriteAllText(saved, "localhost;0;0;Admin" & vbCrLf)
+        Try
+            Using f As New CYVOVO.LoginForm
+                f.Show()
+                Assert.Equal("localhost", f.TxtAddress.Text)
+                Assert.Equal("1.0.0", f.LblVer.Text.Substring(2))
+                f.Hide()
+            End Using
+        Finally
+            File.Delete(saved) : File.Delete("PROVIDER.PTH")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LoginForm_UserName_RefusesTheCharactersTheLoginStrips()
+        Using f As New CYVOVO.LoginForm
+            For Each c As Char In "*?؟'|"
+                Dim e As New KeyPressEventArgs(c)
+                f.GetType().GetMethod("TxtUser_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.TxtUser, e})
+                Assert.True(e.Handled, c)
+            Next
+            Dim ok As New KeyPressEventArgs("a"c)
+            f.GetType().GetMethod("TxtUser_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.TxtUser, ok})
+            Assert.False(ok.Handled)
+        End Using
+    End Sub
+End Class
