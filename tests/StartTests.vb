@@ -5,7 +5,7 @@ Imports System.IO
 Public Class StartTests
     <Fact>
     Public Sub LoginForm_Load_ShowsTheSavedServerAddress()
-        Dim saved As String = My.Application.Info.DirectoryPath & "\Provider.PTH"
+        Dim saved As String = Path.GetDirectoryName(GetType(CYVOVO.LoginForm).Assembly.Location) & "\Provider.PTH"
         File.WriteAllText("PROVIDER.PTH", "")
         File.WriteAllText(saved, "localhost;0;0;Admin" & vbCrLf)
         Try
