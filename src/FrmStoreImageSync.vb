@@ -50,7 +50,7 @@ Partial Public Class FrmStoreImageSync
         End Try
     End Sub
 
-    Private Async Function GEtPr(ByVal Id) As Task(Of BatchProductCreate)
+    Private Async Function GEtPr(ByVal Id) As Task(Of BOL.StoreObjectProperties.ProductBatchCreate)
         Try
 
 
@@ -69,7 +69,7 @@ Partial Public Class FrmStoreImageSync
 
                         Dim strResult = Await response.Content.ReadAsStringAsync()
 
-                        Dim PList = JsonConvert.DeserializeObject(Of BatchProductCreate)(strResult)
+                        Dim PList = JsonConvert.DeserializeObject(Of BOL.StoreObjectProperties.ProductBatchCreate)(strResult)
 
 
                         Return PList

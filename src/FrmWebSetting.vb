@@ -62,5 +62,5 @@ Partial Public Class FrmWebSetting
     ''' For Each over it fails before that happens. Being Public, other code can replace the whole
     ''' array at any time.
     ''' </summary>
-    Public AllRow() As TmpRow
+    Public AllRow() As FrmAppBanner.TmpRow
 End Class

@@ -1,0 +1,168 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class GroupTwo_List
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.TxtSearch = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ChkAll = New System.Windows.Forms.CheckBox()
+        Me.DGV = New System.Windows.Forms.DataGridView()
+        Me.BtnOk = New System.Windows.Forms.Button()
+        Me.BtnExit = New System.Windows.Forms.Button()
+        Me.Cln_Select = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.Cln_Id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Cln_NamOne = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Cln_NamTwo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(460, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "جستجو :"
+        '
+        'TxtSearch
+        '
+        Me.TxtSearch.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TxtSearch.Location = New System.Drawing.Point(220, 12)
+        Me.TxtSearch.Name = "TxtSearch"
+        Me.TxtSearch.Size = New System.Drawing.Size(230, 21)
+        Me.TxtSearch.TabIndex = 0
+        '
+        'ChkAll
+        '
+        Me.ChkAll.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ChkAll.AutoSize = True
+        Me.ChkAll.Location = New System.Drawing.Point(120, 14)
+        Me.ChkAll.Name = "ChkAll"
+        Me.ChkAll.Text = "انتخاب همه"
+        Me.ChkAll.Visible = False
+        '
+        'DGV
+        '
+        Me.DGV.AllowUserToAddRows = False
+        Me.DGV.AllowUserToDeleteRows = False
+        Me.DGV.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGV.BackgroundColor = System.Drawing.Color.White
+        Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_Select, Me.Cln_Id, Me.Cln_NamOne, Me.Cln_NamTwo})
+        Me.DGV.Location = New System.Drawing.Point(12, 42)
+        Me.DGV.MultiSelect = False
+        Me.DGV.Name = "DGV"
+        Me.DGV.RowHeadersVisible = False
+        Me.DGV.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DGV.Size = New System.Drawing.Size(496, 288)
+        Me.DGV.TabIndex = 1
+        '
+        'Cln_Select
+        '
+        Me.Cln_Select.DataPropertyName = "Sel"
+        Me.Cln_Select.HeaderText = "انتخاب"
+        Me.Cln_Select.Name = "Cln_Select"
+        Me.Cln_Select.Width = 45
+        Me.Cln_Select.Visible = False
+        '
+        'Cln_Id
+        '
+        Me.Cln_Id.DataPropertyName = "Id"
+        Me.Cln_Id.HeaderText = "کد"
+        Me.Cln_Id.Name = "Cln_Id"
+        Me.Cln_Id.ReadOnly = True
+        Me.Cln_Id.Width = 70
+        '
+        'Cln_NamOne
+        '
+        Me.Cln_NamOne.DataPropertyName = "NamOne"
+        Me.Cln_NamOne.HeaderText = "گروه اصلی"
+        Me.Cln_NamOne.Name = "Cln_NamOne"
+        Me.Cln_NamOne.ReadOnly = True
+        Me.Cln_NamOne.Width = 160
+        '
+        'Cln_NamTwo
+        '
+        Me.Cln_NamTwo.DataPropertyName = "NamTwo"
+        Me.Cln_NamTwo.HeaderText = "گروه فرعی"
+        Me.Cln_NamTwo.Name = "Cln_NamTwo"
+        Me.Cln_NamTwo.ReadOnly = True
+        Me.Cln_NamTwo.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        '
+        'BtnOk
+        '
+        Me.BtnOk.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.BtnOk.Location = New System.Drawing.Point(406, 342)
+        Me.BtnOk.Name = "BtnOk"
+        Me.BtnOk.Size = New System.Drawing.Size(90, 28)
+        Me.BtnOk.TabIndex = 2
+        Me.BtnOk.Text = "تایید (F2)"
+        Me.BtnOk.UseVisualStyleBackColor = True
+        '
+        'BtnExit
+        '
+        Me.BtnExit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.BtnExit.Location = New System.Drawing.Point(12, 342)
+        Me.BtnExit.Name = "BtnExit"
+        Me.BtnExit.Size = New System.Drawing.Size(90, 28)
+        Me.BtnExit.TabIndex = 4
+        Me.BtnExit.Text = "انصراف (Esc)"
+        Me.BtnExit.UseVisualStyleBackColor = True
+        '
+        'GroupTwo_List
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.BtnExit
+        Me.ClientSize = New System.Drawing.Size(520, 380)
+        Me.Controls.Add(Me.DGV)
+        Me.Controls.Add(Me.TxtSearch)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.ChkAll)
+        Me.Controls.Add(Me.BtnOk)
+        Me.Controls.Add(Me.BtnExit)
+        Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "GroupTwo_List"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.RightToLeftLayout = True
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "لیست گروه های فرعی کالا"
+        CType(Me.DGV, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ChkAll As System.Windows.Forms.CheckBox
+    Friend WithEvents DGV As System.Windows.Forms.DataGridView
+    Friend WithEvents BtnOk As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents Cln_Select As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_NamOne As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_NamTwo As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
