@@ -1,0 +1,171 @@
+Imports System.Data.SqlClient
+''' <summary>
+''' Picker over Define_Daramad with its main group (Define_OneDaramad). The pick comes back in IdKala, Tmp_Namkala and
+''' Tmp_OneGroup (the group name), or in AllSelectKala when the caller shows ChkAll and Cln_select.
+''' </summary>
+Public Class Daramad_List
+    Dim Ds As New DataSet
+    Dim dv As New DataView
+    ''' <summary>The form that opened the list (the active form when it loads).</summary>
+    Dim CallerForm As Form
+
+    ''' <summary>
+    ''' ChkAll.Visible is the mode switch, set by the caller before ShowDialog: False returns one
+    ''' row through the shared IdKala and Tmp_Namkala, True returns the ticked rows in AllSelectKala.
+    ''' </summary>
+    Private Sub Daramad_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        CallerForm = Form.ActiveForm
+        IdKala = 0
+        Tmp_Namkala = ""
+        Tmp_OneGroup = ""
+        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
+        FillList()
+        SetFilter()
+        TxtSearch.Focus()
+        TxtSearch.SelectionStart = TxtSearch.TextLength
+    End Sub
+
+    Private Sub FillList()
+        Try
+            Ds.Clear()
+            Using Da As New SqlDataAdapter("SELECT Define_Daramad.Id ,Define_Daramad.Nam ,isnull(Define_Daramad.refrence,'') AS refrence ,isnull(Define_OneDaramad.NamOne,'') AS NamOne FROM Define_Daramad LEFT JOIN Define_OneDaramad ON Define_OneDaramad.Id = Define_Daramad.IdOne ORDER BY Define_Daramad.Nam", DataSource)
+                Da.Fill(Ds, "List")
+            End Using
+            ' Only the designer columns appear, bound through their DataPropertyName.
+            DGV.AutoGenerateColumns = False
+            dv = Ds.Tables("List").DefaultView
+            DGV.DataSource = dv
+        Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Daramad_List", "FillList")
+        End Try
+    End Sub
+
+    ''' <summary>Shows the rows whose Nam or Id or NamOne or refrence contain the search text.</summary>
+    Private Sub SetFilter()
+        Try
+            Dim S As String = TxtSearch.Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
+            dv.RowFilter = If(S = "", "", "Convert(Nam, 'System.String') LIKE '%" & S & "%'" & " OR " & "Convert(Id, 'System.String') LIKE '%" & S & "%'" & " OR " & "Convert(NamOne, 'System.String') LIKE '%" & S & "%'" & " OR " & "Convert(refrence, 'System.String') LIKE '%" & S & "%'")
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub TxtSearch_TextChanged(sender As Object, e As EventArgs) Handles TxtSearch.TextChanged
+        SetFilter()
+    End Sub
+
+    Private Sub TxtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtSearch.KeyDown
+        ' Up and Down move the current row while the focus stays in the search box.
+        If DGV.RowCount > 0 AndAlso (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up) Then
+            Dim I As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index)
+            I = If(e.KeyCode = Keys.Down, (I + 1) Mod DGV.RowCount, (I - 1 + DGV.RowCount) Mod DGV.RowCount)
+            DGV.CurrentCell = DGV("Cln_Nam", I)
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub Daramad_List_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Return Then
+            e.Handled = True
+            PickRow()
+        ElseIf e.KeyCode = Keys.Escape Then
+            BtnExit_Click(Nothing, Nothing)
+        ElseIf e.KeyCode = Keys.F2 Then
+            PickRow()
+        ElseIf e.KeyCode = Keys.F3 Then
+            If BtnNewP.Enabled Then BtnNewP_Click(Nothing, Nothing)
+        ElseIf e.KeyCode = Keys.F5 Then
+            FillList()
+            SetFilter()
+        End If
+    End Sub
+
+    Private Sub DGV_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellDoubleClick
+        If e.RowIndex >= 0 AndAlso DGV.Columns(e.ColumnIndex).Name <> "Cln_select" Then PickRow()
+    End Sub
+
+    Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
+        PickRow()
+    End Sub
+
+    ''' <summary>
+    ''' One row: the current row goes to the shared values. Several rows (ChkAll shown): the ticked
+    ''' rows go to AllSelectKala, or the current row alone when none is ticked.
+    ''' </summary>
+    Private Sub PickRow()
+        Try
+            If DGV.CurrentRow Is Nothing Then Exit Sub
+            DGV.EndEdit()
+            Dim R As Integer = DGV.CurrentRow.Index
+            If ChkAll.Visible = True Then
+                ReDim AllSelectKala(-1)
+                For I As Integer = 0 To DGV.RowCount - 1
+                    If DGV("Cln_select", I).Value IsNot Nothing AndAlso DGV("Cln_select", I).Value IsNot DBNull.Value AndAlso CBool(DGV("Cln_select", I).Value) Then AddSelected(I)
+                Next
+                If AllSelectKala.Length = 0 Then AddSelected(R)
+            End If
+            IdKala = CLng(DGV("Cln_Id", R).Value)
+            Tmp_Namkala = DGV("Cln_Nam", R).Value.ToString
+            Tmp_OneGroup = DGV("Cln_NamOne", R).Value.ToString
+            ' Opened from FrmFloatingCoding, the pick fills its section boxes, which its filter reads.
+            If CallerForm IsNot Nothing AndAlso CallerForm.Name = "FrmFloatingCoding" Then
+                Dim TxtId = CallerForm.Controls.Find("TxtIdSection", True)
+                Dim TxtName = CallerForm.Controls.Find("TxtNameSection", True)
+                If TxtId.Length > 0 Then TxtId(0).Text = IdKala.ToString
+                If TxtName.Length > 0 Then TxtName(0).Text = Tmp_Namkala
+            End If
+            Me.Close()
+        Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Daramad_List", "PickRow")
+        End Try
+    End Sub
+
+    Private Sub AddSelected(I As Integer)
+        ReDim Preserve AllSelectKala(AllSelectKala.Length)
+        AllSelectKala(AllSelectKala.Length - 1).IdKala = CLng(DGV("Cln_Id", I).Value)
+        AllSelectKala(AllSelectKala.Length - 1).Namekala = DGV("Cln_Nam", I).Value.ToString
+        AllSelectKala(AllSelectKala.Length - 1).OneGroup = DGV("Cln_NamOne", I).Value.ToString
+    End Sub
+
+    Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
+        IdKala = 0
+        Tmp_Namkala = ""
+        Tmp_OneGroup = ""
+        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
+        Me.Close()
+    End Sub
+
+    ''' <summary>Ticks or unticks the rows the current filter shows.</summary>
+    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
+        For I As Integer = 0 To DGV.RowCount - 1
+            DGV("Cln_select", I).Value = ChkAll.Checked
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Opens DefineDaramad in new mode (Fnew) and reloads the list, so the new row can be picked.
+    ''' The form is found by name, since it may be missing from the build.
+    ''' </summary>
+    Private Sub BtnNewP_Click(sender As Object, e As EventArgs) Handles BtnNewP.Click
+        Try
+            Dim T As Type = Me.GetType().Assembly.GetType("CYVOVO.DefineDaramad")
+            If T Is Nothing Then Exit Sub
+            Fnew = True
+            Using F As Form = CType(Activator.CreateInstance(T), Form)
+                F.ShowDialog()
+            End Using
+            Fnew = False
+            FillList()
+            SetFilter()
+            TxtSearch.Focus()
+        Catch ex As Exception
+            Fnew = False
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Daramad_List", "BtnNewP_Click")
+        End Try
+    End Sub
+
+    Private Sub DGV_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DGV.RowPostPaint
+        Using b As SolidBrush = New SolidBrush(DGV.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGV.DefaultCellStyle.Font, b, e.RowBounds.Location.X + DGV.Width - 40, e.RowBounds.Location.Y + 4)
+        End Using
+    End Sub
+End Class

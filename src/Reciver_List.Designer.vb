@@ -1,0 +1,180 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Reciver_List
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TxtSearch = New System.Windows.Forms.TextBox()
+        Me.ChkAll = New System.Windows.Forms.CheckBox()
+        Me.DGV = New System.Windows.Forms.DataGridView()
+        Me.Cln_select = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.Cln_Id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Cln_Nam = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Cln_Tell = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.BtnOk = New System.Windows.Forms.Button()
+        Me.BtnNewP = New System.Windows.Forms.Button()
+        Me.BtnExit = New System.Windows.Forms.Button()
+        CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "جستجو :"
+        '
+        'TxtSearch
+        '
+        Me.TxtSearch.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TxtSearch.Location = New System.Drawing.Point(70, 12)
+        Me.TxtSearch.Name = "TxtSearch"
+        Me.TxtSearch.Size = New System.Drawing.Size(330, 21)
+        Me.TxtSearch.TabIndex = 0
+        '
+        'ChkAll
+        '
+        Me.ChkAll.AutoSize = True
+        Me.ChkAll.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ChkAll.Location = New System.Drawing.Point(420, 14)
+        Me.ChkAll.Name = "ChkAll"
+        Me.ChkAll.Text = "انتخاب همه"
+        Me.ChkAll.Visible = False
+        '
+        'DGV
+        '
+        Me.DGV.AllowUserToAddRows = False
+        Me.DGV.AllowUserToDeleteRows = False
+        Me.DGV.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGV.BackgroundColor = System.Drawing.Color.White
+        Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_select, Me.Cln_Id, Me.Cln_Nam, Me.Cln_Tell})
+        Me.DGV.Location = New System.Drawing.Point(12, 42)
+        Me.DGV.MultiSelect = False
+        Me.DGV.Name = "DGV"
+        Me.DGV.RowHeadersWidth = 50
+        Me.DGV.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DGV.Size = New System.Drawing.Size(496, 420)
+        Me.DGV.TabIndex = 1
+        '
+        'Cln_select
+        '
+        Me.Cln_select.HeaderText = "انتخاب"
+        Me.Cln_select.Name = "Cln_select"
+        Me.Cln_select.Visible = False
+        Me.Cln_select.Width = 50
+        '
+        'Cln_Id
+        '
+        Me.Cln_Id.DataPropertyName = "Id"
+        Me.Cln_Id.HeaderText = "کد"
+        Me.Cln_Id.Name = "Cln_Id"
+        Me.Cln_Id.ReadOnly = True
+        Me.Cln_Id.Width = 60
+        '
+        'Cln_Nam
+        '
+        Me.Cln_Nam.DataPropertyName = "Nam"
+        Me.Cln_Nam.HeaderText = "نام موزع"
+        Me.Cln_Nam.Name = "Cln_Nam"
+        Me.Cln_Nam.ReadOnly = True
+        Me.Cln_Nam.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        '
+        'Cln_Tell
+        '
+        Me.Cln_Tell.DataPropertyName = "Tell"
+        Me.Cln_Tell.HeaderText = "تلفن"
+        Me.Cln_Tell.Name = "Cln_Tell"
+        Me.Cln_Tell.ReadOnly = True
+        Me.Cln_Tell.Width = 90
+        '
+        'BtnOk
+        '
+        Me.BtnOk.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.BtnOk.Location = New System.Drawing.Point(12, 472)
+        Me.BtnOk.Name = "BtnOk"
+        Me.BtnOk.Size = New System.Drawing.Size(100, 30)
+        Me.BtnOk.TabIndex = 2
+        Me.BtnOk.Text = "تایید (F2)"
+        Me.BtnOk.UseVisualStyleBackColor = True
+        '
+        'BtnNewP
+        '
+        Me.BtnNewP.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.BtnNewP.Location = New System.Drawing.Point(118, 472)
+        Me.BtnNewP.Name = "BtnNewP"
+        Me.BtnNewP.Size = New System.Drawing.Size(100, 30)
+        Me.BtnNewP.TabIndex = 3
+        Me.BtnNewP.Text = "جدید (F3)"
+        Me.BtnNewP.UseVisualStyleBackColor = True
+        Me.BtnNewP.Enabled = False
+        '
+        'BtnExit
+        '
+        Me.BtnExit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.BtnExit.Location = New System.Drawing.Point(408, 472)
+        Me.BtnExit.Name = "BtnExit"
+        Me.BtnExit.Size = New System.Drawing.Size(100, 30)
+        Me.BtnExit.TabIndex = 4
+        Me.BtnExit.Text = "انصراف (Esc)"
+        Me.BtnExit.UseVisualStyleBackColor = True
+        '
+        'Reciver_List
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(520, 520)
+        Me.Controls.Add(Me.BtnExit)
+        Me.Controls.Add(Me.BtnNewP)
+        Me.Controls.Add(Me.BtnOk)
+        Me.Controls.Add(Me.DGV)
+        Me.Controls.Add(Me.ChkAll)
+        Me.Controls.Add(Me.TxtSearch)
+        Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Reciver_List"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.RightToLeftLayout = True
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "لیست موزعین"
+        CType(Me.DGV, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents ChkAll As System.Windows.Forms.CheckBox
+    Friend WithEvents DGV As System.Windows.Forms.DataGridView
+    Friend WithEvents Cln_select As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_Tell As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BtnOk As System.Windows.Forms.Button
+    Friend WithEvents BtnNewP As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+End Class
