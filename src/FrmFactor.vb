@@ -276,7 +276,7 @@ Public Class FrmFactor
         Try
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
             Tr = ConectionBank.BeginTransaction()
-            Dim Cols As String = "D_date ,IdUser ,Disc ,Activ" & If(T.HasPeople, " ,IdName", "") & If(T.HasMoney, " ,Discount ,MonAdd ,MonDec", "") & If(T.Stat >= 0, " ,Stat", "") & If(T.TypeFactor >= 0, " ,TypeFactor", "")
+            Dim Cols As String = "D_date ,IdUser ,Disc" & If(Kind <> 7 AndAlso Kind <> 10, " ,Activ", "") & If(T.HasPeople, " ,IdName", "") & If(T.HasMoney, " ,Discount ,MonAdd ,MonDec", "") & If(T.Stat >= 0, " ,Stat", "") & If(T.TypeFactor >= 0, " ,TypeFactor", "")
             Using Cmd As New SqlCommand("", ConectionBank, Tr)
                 Cmd.Parameters.AddWithValue("@D_date", TxtDate.Text)
                 Cmd.Parameters.AddWithValue("@IdUser", Id_User)
