@@ -63,7 +63,7 @@ Public Class FrmFactor
         Return SumRows - Discount - MonDec + MonAdd
     End Function
 
-    Protected ReadOnly Property Kind() As Integer
+    Protected Overridable ReadOnly Property Kind() As Integer
         Get
             Return CmbFac.SelectedIndex
         End Get
