@@ -431,4 +431,24 @@ Partial Public Class AllKalaSod
 
     End Sub
 
+    Private Sub AllKalaSod_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then Me.Close()
+    End Sub
+    Private Sub TxtIdFac_Enter(sender As Object, e As System.EventArgs) Handles TxtIdFac.Enter
+        TxtIdFac.ForeColor = Color.Black
+        If TxtIdFac.Text = "شماره فاکتور" Then
+            TxtIdFac.Text = ""
+        Else
+            TxtIdFac.SelectAll()
+        End If
+    End Sub
+    Private Sub TxtIdFac_Leave(sender As Object, e As System.EventArgs) Handles TxtIdFac.Leave
+        If TxtIdFac.Text = "" Then
+            TxtIdFac.Text = "شماره فاکتور"
+            TxtIdFac.ForeColor = Color.Gray
+        Else
+            TxtIdFac.ForeColor = Color.Black
+        End If
+    End Sub
+
 End Class
