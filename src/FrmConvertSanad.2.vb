@@ -2,7 +2,7 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmConvertSanad
     Inherits System.Windows.Forms.Form
 
-    Private Sub DGV_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGV_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellDoubleClick
         ' Only a double-click in the Cln_IdSanad column opens the voucher form. A double-click in
         ' any other column falls to the Else, which opens the source record chosen by
         ' Cln_IdTypeSanad.
@@ -469,5 +469,8 @@ Partial Public Class FrmConvertSanad
                 End Try
             End If
         End If
+    End Sub
+    Private Sub FrmConvertSanad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
 End Class
