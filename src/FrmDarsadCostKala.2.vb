@@ -15,7 +15,7 @@ Partial Public Class FrmDarsadCostKala
     ''' again. A TextBox raises nothing when the new text equals the old, so the nesting ends once
     ''' the text is stable.
     ''' </summary>
-    Private Sub txt_dgv_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txt_dgv_TextChanged(sender As Object, e As EventArgs) Handles txt_dgv.TextChanged
 
 
         ' Any exception, such as a cell value that cannot be converted, ends the handler silently.

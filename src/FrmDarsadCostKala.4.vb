@@ -68,7 +68,7 @@ Partial Public Class FrmDarsadCostKala
             Return False
         End Try
     End Function
-    Private Sub FrmDarsadCostKala_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub FrmDarsadCostKala_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         GetKey(e)
     End Sub
     Private Sub BtnAdvance_KeyDown(sender As Object, e As KeyEventArgs) Handles BtnAdvance.KeyDown
@@ -109,5 +109,37 @@ Partial Public Class FrmDarsadCostKala
             Me.flag_cell_edited = False
         End If
 
+    End Sub
+    Private Sub DGV_KeyDown(sender As Object, e As KeyEventArgs) Handles DGV.KeyDown
+        GetKey(e)
+    End Sub
+    Private Sub DGV_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles DGV.EditingControlShowing
+        If TypeOf e.Control Is DataGridViewTextBoxEditingControl Then txt_dgv = CType(e.Control, DataGridViewTextBoxEditingControl)
+    End Sub
+    Private Sub DGV_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGV.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGV.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGV.DefaultCellStyle.Font, brushRowPostPaint, DGV.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGV.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGV.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+    Private Sub ChkSabad_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSabad.CheckedChanged
+        ChkComSabad.Enabled = ChkSabad.Checked
+    End Sub
+    Private Sub ChkMultiKala_CheckedChanged(sender As Object, e As EventArgs) Handles ChkMultiKala.CheckedChanged
+        BtnMultiSelectKala.Enabled = ChkMultiKala.Checked
+    End Sub
+    ''' <summary>
+    ''' IdSabad holds the item's baskets as ",1,2,", so each checked basket becomes one Like term.
+    ''' </summary>
+    Private Sub ChkComSabad_CheckedValuesChanged(sender As Object, e As EventArgs) Handles ChkComSabad.CheckedValuesChanged
+        FilterIdSabad = ""
+        If ChkComSabad.CheckedValues Is Nothing Then Exit Sub
+        For Each IdSabad As Object In ChkComSabad.CheckedValues
+            FilterIdSabad = FilterIdSabad & IIf(FilterIdSabad = "", "", " or ") & "IdSabad Like '%," & IdSabad & ",%'"
+        Next
+        If FilterIdSabad <> "" Then FilterIdSabad = "(" & FilterIdSabad & ")"
+    End Sub
+    Private Sub TxtSearch_TextChanged(sender As Object, e As EventArgs) Handles TxtSearch.TextChanged
+        If dv IsNot Nothing Then btnFilter.PerformClick()
     End Sub
 End Class
