@@ -8,7 +8,7 @@ Partial Public Class FrmDefineSalaryParameter
     Friend WithEvents Cln_Date1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Date2 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Private Sub TxtSubSystem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtSubSystem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtSubSystem.KeyPress
         ' The typed key is handed to the picker as its first search character, and e.Handled keeps
         ' it out of the box. Additions pick from Charge_List; deductions pick from Daramad_List.
         If RdBtnEzafat.Checked = True Then
@@ -41,7 +41,7 @@ Partial Public Class FrmDefineSalaryParameter
 
     End Sub
 
-    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
 
         If String.IsNullOrEmpty(TxtPameter.Text.Trim) = True Then
             MessageBox.Show("نام پارامتر حقوقی را وارد کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -532,7 +532,7 @@ Partial Public Class FrmDefineSalaryParameter
 
     End Sub
 
-    Private Sub RdBtnEzafat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RdBtnEzafat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdBtnEzafat.CheckedChanged
         If RdBtnEzafat.Checked = True Then
             SetLblText(True)
             ' Choosing additions resets the type to the first item in the list.
@@ -542,7 +542,7 @@ Partial Public Class FrmDefineSalaryParameter
         End If
     End Sub
 
-    Private Sub RdBtnKosorat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RdBtnKosorat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdBtnKosorat.CheckedChanged
         If RdBtnKosorat.Checked = True Then
             SetLblText(False)
         Else
@@ -551,7 +551,7 @@ Partial Public Class FrmDefineSalaryParameter
         End If
     End Sub
 
-    Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNew.Click
         ParameterTypeInsert = 0
         ParameterActivityBtn(True)
 
@@ -575,7 +575,7 @@ Partial Public Class FrmDefineSalaryParameter
 
     End Sub
 
-    Private Sub BtnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEdit.Click
         ParameterTypeInsert = 1
         ParameterActivityBtn(True)
         ' AreYouEditP compares against this value, so it must be captured before the fields become
@@ -591,7 +591,7 @@ Partial Public Class FrmDefineSalaryParameter
 
     End Sub
 
-    Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
         If DGVParameter.RowCount < 1 Then
             MessageBox.Show("ردیفی حقوقی برای حذف وجود ندارد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -641,9 +641,34 @@ Partial Public Class FrmDefineSalaryParameter
             Return False
         End Try
     End Function
-    Private Sub BtnCancel_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCancel.Click
 
         ParameterActivityBtn(False)
     End Sub
 
+    Private Sub ChkFormula_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkFormula.CheckedChanged
+        ' Same rule as ParameterActivityBtn: the formula button follows an enabled, checked box.
+        If ChkFormula.Enabled = True And ChkFormula.Checked = True Then
+            BtnFormula.Enabled = True
+        Else
+            BtnFormula.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkTime.CheckedChanged
+        If ChkTime.Enabled = True And ChkTime.Checked = True Then
+            Me.FarsiDate1.Enabled = True
+            Me.FarsiDate2.Enabled = True
+        Else
+            Me.FarsiDate1.Enabled = False
+            Me.FarsiDate2.Enabled = False
+        End If
+    End Sub
+
+    Private Sub DGVPersonnelItem_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGVPersonnelItem.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGVPersonnelItem.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGVPersonnelItem.DefaultCellStyle.Font, brushRowPostPaint, DGVPersonnelItem.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGVPersonnelItem.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGVPersonnelItem.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
 End Class

@@ -60,10 +60,10 @@ Partial Public Class FrmDefineSalaryParameter
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineSalaryParameter", "ParameterRGActWithDB")
         End Try
     End Sub
-    Private Sub BtnTransfer_Click(sender As Object, e As EventArgs)
+    Private Sub BtnTransfer_Click(sender As Object, e As EventArgs) Handles BtnTransfer.Click
     End Sub
 
-    Private Sub BtnSaveGroup_Click(sender As Object, e As EventArgs)
+    Private Sub BtnSaveGroup_Click(sender As Object, e As EventArgs) Handles BtnSaveGroup.Click
         ' The statement type is passed with its single quotes included. The grid is then reloaded
         ' and the buttons return to browse mode.
         OccupationalGroupActivityWithDataBase(CStr(IIf(GroupTypeInsert = 0, "'Insert'", "'Update'")))
@@ -71,7 +71,7 @@ Partial Public Class FrmDefineSalaryParameter
         GroupActivityBtn(False)
     End Sub
 
-    Private Sub BtnNewGroup_Click(sender As Object, e As EventArgs)
+    Private Sub BtnNewGroup_Click(sender As Object, e As EventArgs) Handles BtnNewGroup.Click
         GroupTypeInsert = 0
         GroupActivityBtn(True)
         TxtGroup.Text = ""
@@ -79,12 +79,12 @@ Partial Public Class FrmDefineSalaryParameter
         TxtIdGroup.Text = "0"
     End Sub
 
-    Private Sub BtnEditGroup_Click(sender As Object, e As EventArgs)
+    Private Sub BtnEditGroup_Click(sender As Object, e As EventArgs) Handles BtnEditGroup.Click
         GroupTypeInsert = 1
         GroupActivityBtn(True)
     End Sub
 
-    Private Sub BtnDeleteGroup_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDeleteGroup_Click(sender As Object, e As EventArgs) Handles BtnDeleteGroup.Click
         Dim Ans As String
         ' Guards the CurrentRow access below, which needs at least one row.
         If DGVGroup.RowCount < 1 Then
@@ -103,11 +103,11 @@ Partial Public Class FrmDefineSalaryParameter
         GroupActivityBtn(False)
     End Sub
 
-    Private Sub BtnCancelGroup_Click(sender As Object, e As EventArgs)
+    Private Sub BtnCancelGroup_Click(sender As Object, e As EventArgs) Handles BtnCancelGroup.Click
         GroupActivityBtn(False)
     End Sub
 
-    Private Sub DGVGroup_RowEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DGVGroup_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DGVGroup.RowEnter
         Try
             If DGVGroup.Rows.Count > 0 Then
                 TxtIdGroup.Text = DGVGroup("Cln_GroupId", e.RowIndex).Value
@@ -124,7 +124,7 @@ Partial Public Class FrmDefineSalaryParameter
         End Try
     End Sub
 
-    Private Sub BtnNewGroupRParameter_Click(sender As Object, e As EventArgs)
+    Private Sub BtnNewGroupRParameter_Click(sender As Object, e As EventArgs) Handles BtnNewGroupRParameter.Click
         Try
             Fnew = True
             Dim Frm = New ParameterRGroup_List
@@ -136,7 +136,7 @@ Partial Public Class FrmDefineSalaryParameter
         End Try
     End Sub
 
-    Private Sub BtnEditGroupRParameter_Click(sender As Object, e As EventArgs)
+    Private Sub BtnEditGroupRParameter_Click(sender As Object, e As EventArgs) Handles BtnEditGroupRParameter.Click
         Try
             Fnew = True
             Dim Frm = New ParameterRGroup_List
@@ -161,7 +161,7 @@ Partial Public Class FrmDefineSalaryParameter
 
     End Sub
 
-    Private Sub DGVGroupRP_RowEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DGVGroupRP_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DGVGroupRP.RowEnter
 
         If DGVGroupRP.Rows.Count > 0 Then
             GrpIdInRelation = DGVGroupRP("Cln_RGId", e.RowIndex).Value
@@ -170,7 +170,7 @@ Partial Public Class FrmDefineSalaryParameter
         End If
     End Sub
 
-    Private Sub TxtGroupRP_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TxtGroupRP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtGroupRP.KeyPress
         ' Enter does not open the lookup. Any other key opens it with that character as the first
         ' search text.
         If e.KeyChar = Chr(Keys.Enter) Then Exit Sub
@@ -192,7 +192,7 @@ Partial Public Class FrmDefineSalaryParameter
         End If
     End Sub
 
-    Private Sub TxtPeopleRG_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TxtPeopleRG_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPeopleRG.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then Exit Sub
         Dim Frm = New People_List
         Frm.TxtSearch.Text = e.KeyChar
@@ -209,7 +209,7 @@ Partial Public Class FrmDefineSalaryParameter
         End If
     End Sub
 
-    Private Sub TxtSearch_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TxtSearch_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtSearch.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then Exit Sub
         Dim Frm = New People_List
         Frm.TxtSearch.Text = e.KeyChar
@@ -228,7 +228,7 @@ Partial Public Class FrmDefineSalaryParameter
         End If
     End Sub
 
-    Private Sub BtnDeleteGRP_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDeleteGRP_Click(sender As Object, e As EventArgs) Handles BtnDeleteGRP.Click
         Dim Ans As String
 
         If DGVPersonnelList.RowCount < 1 Then
@@ -295,7 +295,7 @@ Partial Public Class FrmDefineSalaryParameter
         End Try
     End Function
 
-    Private Sub BtnNewGRP_Click(sender As Object, e As EventArgs)
+    Private Sub BtnNewGRP_Click(sender As Object, e As EventArgs) Handles BtnNewGRP.Click
         Try
             Fnew = True
             Dim Frm = New PersonnelRGroup
@@ -307,7 +307,7 @@ Partial Public Class FrmDefineSalaryParameter
         End Try
     End Sub
 
-    Private Sub BtnEditGRP_Click(sender As Object, e As EventArgs)
+    Private Sub BtnEditGRP_Click(sender As Object, e As EventArgs) Handles BtnEditGRP.Click
         Try
             Fnew = True
             Dim Frm = New PersonnelRGroup
@@ -379,7 +379,7 @@ group by PersonnelId,Define_People.Nam "
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineSalaryParameter", "ParameterRelatedToPersonnel")
         End Try
     End Sub
-    Private Sub DGVPersonnelList_RowEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DGVPersonnelList_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DGVPersonnelList.RowEnter
         If DGVPersonnelList.Rows.Count > 0 Then
             ' Cached for the edit button and copied into the text boxes.
             PersonelId = DGVPersonnelList("Cln_PersonnelId", e.RowIndex).Value
@@ -394,7 +394,7 @@ group by PersonnelId,Define_People.Nam "
         End If
     End Sub
 
-    Private Sub BtnDeleteGroupRParameter_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDeleteGroupRParameter_Click(sender As Object, e As EventArgs) Handles BtnDeleteGroupRParameter.Click
         Dim Ans As String
 
         If DGVGroupRP.RowCount < 1 Then
