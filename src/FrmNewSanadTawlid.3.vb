@@ -218,7 +218,7 @@ Partial Public Class FrmNewSanadTawlid
         If e.KeyCode = Keys.Enter Then CType(TxtDate, Control).Focus()
     End Sub
 
-    Private Sub txtSarbar_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtSarbar_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSarbarRate.KeyDown
         If e.KeyCode = Keys.Enter Then TxtDisc.Focus()
     End Sub
 
@@ -258,4 +258,7 @@ Partial Public Class FrmNewSanadTawlid
 
     End Sub
 
+    Private Sub FrmNewSanadTawlid_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then Me.Close()
+    End Sub
 End Class
