@@ -448,13 +448,13 @@ Partial Public Class FrmNewAnbarHandling
     Private Sub DGV1_CellErrorTextChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellErrorTextChanged
 
     End Sub
-    Private Sub DGV1_EditingControlShowing1(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
+    Private Sub DGV1_EditingControlShowing1(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DGV.EditingControlShowing
         ' Keeps the current editor so CellEndEdit can clear rejected input; the cast assumes the
         ' editor is a text box editor.
         txt_dgv = CType(e.Control, DataGridViewTextBoxEditingControl)
 
     End Sub
-    Private Sub txt_dgv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txt_dgv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_dgv.KeyDown
 
         Try
 
