@@ -954,7 +954,7 @@ AND chk_state.d_date >= (select m=CASE when (select D_date from ListsanadDouble 
         End Try
     End Sub
 
-    Private Sub FrmSelectMoeinForAutoDocument_Load(sender As Object, e As EventArgs)
+    Private Sub FrmSelectMoeinForAutoDocument_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The query is built once when the form loads. Changing StateSanad or AutoId afterwards
         ' has no effect until RefreshBank runs again.
         RefreshBank()
