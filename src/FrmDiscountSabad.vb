@@ -103,4 +103,8 @@ Partial Public Class FrmDiscountSabad
         txt_dgv = CType(e.Control, DataGridViewTextBoxEditingControl)
     End Sub
 
+    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
+        Me.Close()
+    End Sub
+
 End Class
