@@ -418,4 +418,23 @@ Partial Public Class FrmFloatingCoding
         End Try
     End Sub
 
+    Private Sub BtnCancelManual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelManual.Click
+        DisableManual(False)
+        BtnSaveManual.Enabled = False
+    End Sub
+
+    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
+        DisableOne(False)
+        BtnSave.Enabled = False
+    End Sub
+
+    Private Sub BtnSelectedCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSelectedCancel.Click
+        DisableSelectedFloating(False)
+        BtnSelectedSave.Enabled = False
+    End Sub
+
+    Private Sub ChkRAuto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkRAuto.CheckedChanged
+        CmbRAuto.Enabled = ChkRAuto.Checked
+    End Sub
+
 End Class
