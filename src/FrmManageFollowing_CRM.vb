@@ -248,4 +248,72 @@ Partial Public Class FrmManageFollowing_CRM
         ComboBox9.Enabled = False
     End Sub
 
+    ''' <summary>
+    ''' The lists are read once when the form opens. Every limit box starts disabled until its check box is ticked.
+    ''' </summary>
+    Private Sub FrmManageFollowing_CRM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GetInfoOlaviat()
+        GetInfoStateFollow()
+        GetInfoPeygiri()
+        disable()
+        Load_Data_Pre()
+        Load_Data_Today()
+        Load_Data_Next()
+    End Sub
+
+    Private Sub ChkBoxVaziatPeygiri1_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxVaziatPeygiri1.CheckedChanged
+        ComboBox7.Enabled = ChkBoxVaziatPeygiri1.Checked
+    End Sub
+    Private Sub ChkBoxNahvePeygiri1_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxNahvePeygiri1.CheckedChanged
+        ComboBox8.Enabled = ChkBoxNahvePeygiri1.Checked
+    End Sub
+    Private Sub ChkBoxOlaviat1_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxOlaviat1.CheckedChanged
+        ComboBox9.Enabled = ChkBoxOlaviat1.Checked
+    End Sub
+    Private Sub ChkBoxpeople1_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxpeople1.CheckedChanged
+        TxtPeople1.Enabled = ChkBoxpeople1.Checked
+    End Sub
+    Private Sub ChkBoxVaziatPeygiri2_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxVaziatPeygiri2.CheckedChanged
+        ComboBox4.Enabled = ChkBoxVaziatPeygiri2.Checked
+    End Sub
+    Private Sub ChkBoxNahvePeygiri2_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxNahvePeygiri2.CheckedChanged
+        ComboBox5.Enabled = ChkBoxNahvePeygiri2.Checked
+    End Sub
+    Private Sub ChkBoxOlaviat2_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxOlaviat2.CheckedChanged
+        ComboBox6.Enabled = ChkBoxOlaviat2.Checked
+    End Sub
+    Private Sub ChkBoxPeople2_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxPeople2.CheckedChanged
+        TextBox1.Enabled = ChkBoxPeople2.Checked
+    End Sub
+    Private Sub ChkBoxvaziatPeygiri_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxvaziatPeygiri.CheckedChanged
+        ComboBox3.Enabled = ChkBoxvaziatPeygiri.Checked
+    End Sub
+    Private Sub ChkBoxNahvepeygiri_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBoxNahvepeygiri.CheckedChanged
+        ComboBox1.Enabled = ChkBoxNahvepeygiri.Checked
+    End Sub
+    Private Sub ChkOlaviat_CheckedChanged(sender As Object, e As EventArgs) Handles ChkOlaviat.CheckedChanged
+        ComboBox2.Enabled = ChkOlaviat.Checked
+    End Sub
+    Private Sub ChkPeople_CheckedChanged(sender As Object, e As EventArgs) Handles ChkPeople.CheckedChanged
+        TxtPeopleNam.Enabled = ChkPeople.Checked
+    End Sub
+
+    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        ' A click on a follow-up lists its activities in the grid beside it.
+        If e.RowIndex < 0 Then Exit Sub
+        Load_Data_PreDetail(DataGridView1.Item(DataGridViewTextBoxColumn27.Index, e.RowIndex).Value)
+    End Sub
+
+    Private Sub DataGridView2_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellClick
+        ' A click on a follow-up lists its activities in the grid beside it.
+        If e.RowIndex < 0 Then Exit Sub
+        Load_Data_TodayDetail(DataGridView2.Item(DataGridViewTextBoxColumn25.Index, e.RowIndex).Value)
+    End Sub
+
+    Private Sub DataGridView3_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView3.CellClick
+        ' A click on a follow-up lists its activities in the grid beside it.
+        If e.RowIndex < 0 Then Exit Sub
+        Load_Data_NextDetail(DataGridView3.Item(DataGridViewTextBoxColumn8.Index, e.RowIndex).Value)
+    End Sub
+
 End Class
