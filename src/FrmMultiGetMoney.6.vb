@@ -165,4 +165,16 @@ Partial Public Class FrmMultiGetMoney
         GetLabelMon()
     End Sub
 
+    Private Sub DGV_KeyDown(sender As Object, e As KeyEventArgs) Handles DGV.KeyDown
+        GetKey(e)
+    End Sub
+    ''' <summary>
+    ''' The exit-invoice number is read with CLng, so only digits, Backspace and Tab reach the box.
+    ''' </summary>
+    Private Sub TxtExitFactor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtExitFactor.KeyPress
+        If Not Char.IsNumber(e.KeyChar) Then : e.Handled = True : End If
+        If e.KeyChar = ChrW(Keys.Back) Then : e.Handled = False : End If
+        If e.KeyChar = ChrW(Keys.Tab) Then : e.Handled = False : End If
+    End Sub
+
 End Class

@@ -280,4 +280,8 @@ Partial Public Class FrmMultiGetMoneywithoutfactor
     End Sub
 #End Region
 
+    Private Sub DGV_KeyDown(sender As Object, e As KeyEventArgs) Handles DGV.KeyDown
+        GetKey(e)
+    End Sub
+
 End Class
