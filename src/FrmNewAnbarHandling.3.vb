@@ -505,4 +505,27 @@ Partial Public Class FrmNewAnbarHandling
 
     End Sub
 
+    Private Sub DGV_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGV.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGV.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGV.DefaultCellStyle.Font, brushRowPostPaint, DGV.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGV.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGV.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+    Private Sub TxtNamKala_Enter(sender As Object, e As System.EventArgs) Handles TxtNamKala.Enter
+        TxtNamKala.ForeColor = Color.Black
+        If TxtNamKala.Text = "جستجوی کالا" Then
+            TxtNamKala.Text = ""
+        Else
+            TxtNamKala.SelectAll()
+        End If
+    End Sub
+    Private Sub TxtNamKala_Leave(sender As Object, e As System.EventArgs) Handles TxtNamKala.Leave
+        If TxtNamKala.Text = "" Then
+            TxtNamKala.Text = "جستجوی کالا"
+            TxtNamKala.ForeColor = Color.Gray
+        Else
+            TxtNamKala.ForeColor = Color.Black
+        End If
+    End Sub
+
 End Class
