@@ -144,4 +144,14 @@ Partial Public Class FrmNewAnbarToAnbarShow
 
     End Sub
 
+    Private Sub DGV1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGV1.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGV1.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGV1.DefaultCellStyle.Font, brushRowPostPaint, DGV1.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGV1.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGV1.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+    Private Sub DGV1_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles DGV1.EditingControlShowing
+        If TypeOf e.Control Is DataGridViewTextBoxEditingControl Then txt_dgv = CType(e.Control, DataGridViewTextBoxEditingControl)
+    End Sub
+
 End Class
