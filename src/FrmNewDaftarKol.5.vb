@@ -130,4 +130,126 @@ Partial Public Class FrmNewDaftarKol
             CmbTafsil.Enabled = False
         End If
     End Sub
+
+    Private Sub ChkGroupCoding_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkGroupCoding.CheckedChanged
+        If ChkGroupCoding.Checked = True Then
+            TxtIdGroupDouble.Enabled = True
+            CmbGroup.Enabled = True
+        Else
+            TxtIdGroupDouble.Enabled = False
+            CmbGroup.Enabled = False
+            ChkKolCoding.Checked = False
+            ChkMoeinCoding.Checked = False
+        End If
+    End Sub
+
+    Private Sub ChkKolCoding_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkKolCoding.CheckedChanged
+        If ChkKolCoding.Checked = True Then
+            If ChkGroupCoding.Checked = False Then
+                ChkKolCoding.Checked = False
+            Else
+                TxtIdkol.Enabled = True
+                CmbKol.Enabled = True
+            End If
+        Else
+            ChkMoeinCoding.Checked = False
+            TxtIdkol.Enabled = False
+            CmbKol.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkMoeinCoding_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkMoeinCoding.CheckedChanged
+        If ChkMoeinCoding.Checked = True Then
+            If ChkGroupCoding.Checked = False Then
+                ChkMoeinCoding.Checked = False
+            Else
+                If ChkKolCoding.Checked = False Then
+                    ChkMoeinCoding.Checked = False
+                Else
+                    TxtIdmoein.Enabled = True
+                    CmbMoein.Enabled = True
+                End If
+            End If
+        Else
+            TxtIdmoein.Enabled = False
+            CmbMoein.Enabled = False
+        End If
+    End Sub
+
+    Private Sub CmbKol_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbKol.SelectedValueChanged
+        If IsNumeric(CmbKol.SelectedValue) Then
+            TxtIdkol.Text = CmbKol.SelectedValue
+            Get_moein_s(CmbMoein, CmbKol, CmbGroup)
+        End If
+    End Sub
+
+    Private Sub CmbMoein_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbMoein.SelectedValueChanged
+        Try
+            If IsNumeric(CmbMoein.SelectedValue) Then
+                TxtIdmoein.Text = CmbMoein.SelectedValue
+                Get_Tafsil_s(CmbTafsil, CmbMoein, CmbKol, CmbGroup)
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub TxtAzSanad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtAzSanad.KeyPress
+        If Not Char.IsNumber(e.KeyChar) Then
+            e.Handled = True
+        End If
+        If e.KeyChar = Chr(8) Then
+            e.Handled = False
+        End If
+        If e.KeyChar = vbTab Then
+            e.Handled = False
+        End If
+    End Sub
+
+    Private Sub TxtTaSanad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtTaSanad.KeyPress
+        If Not Char.IsNumber(e.KeyChar) Then
+            e.Handled = True
+        End If
+        If e.KeyChar = Chr(8) Then
+            e.Handled = False
+        End If
+        If e.KeyChar = vbTab Then
+            e.Handled = False
+        End If
+    End Sub
+
+    Private Sub ChkVisitor_CheckedChanged(sender As Object, e As EventArgs) Handles ChkVisitor.CheckedChanged
+        TxtVisitor.Text = ""
+        TxtIdVisitor.Text = ""
+        If ChkVisitor.Checked Then
+            TxtVisitor.Enabled = True
+            TxtVisitor.Focus()
+        Else
+            TxtVisitor.Enabled = False
+        End If
+    End Sub
+
+    Private Sub TxtVisitor_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TxtVisitor.KeyDown
+        If e.KeyCode = Keys.Delete Then
+            TxtVisitor.Text = ""
+            TxtIdVisitor.Text = ""
+        End If
+    End Sub
+
+    Private Sub TxtVisitor_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtVisitor.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
+        Using frm As New Visitor_List
+            frm.TxtSearch.Text = e.KeyChar
+            frm.ShowDialog()
+        End Using
+        e.Handled = True
+        TxtVisitor.Focus()
+        If Tmp_Namkala <> "" Then
+            TxtVisitor.Text = Tmp_Namkala
+            TxtIdVisitor.Text = IdKala
+        Else
+            TxtVisitor.Text = ""
+            TxtIdVisitor.Text = ""
+        End If
+    End Sub
 End Class
