@@ -340,4 +340,23 @@ Partial Public Class FrmNewFormulProduction
     End Sub
 
 
+
+    Private Sub txtManualCode_KeyDown(sender As Object, e As KeyEventArgs) Handles txtManualCode.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            txtDisc.Focus()
+        End If
+        GetKey(e)
+    End Sub
+
+    Private Sub txtDisc_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDisc.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            DGV1.Focus()
+        End If
+        GetKey(e)
+    End Sub
+
+    Private Sub DGV2_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DGV2.EditingControlShowing
+        ' Kept so that txt_dgv2_KeyDown receives keys typed in the cell editor.
+        txt_dgv2 = e.Control
+    End Sub
 End Class
