@@ -263,7 +263,7 @@ SetFocusDGV2:
                     If DGV2.CurrentCell.ColumnIndex = DGV2.Columns("Cln_Disc2").Index And Not DGV2.CurrentRow.Index = DGV2.Rows.Count - 1 Then
                         flag_cell_edited = True
                         FirstLoad = 0
-                        nextColumn = DGV2.Columns("cln_name").Index
+                        nextColumn = DGV2.Columns("cln_name2").Index
                         nextRow = DGV2.CurrentRow.Index + 1
                     ElseIf DGV2.CurrentCell.ColumnIndex = DGV2.Columns("cln_b2").Index Then
                         flag_cell_edited = True
@@ -295,15 +295,15 @@ SetFocusDGV2:
                             DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
 
                         Else
-                            DGV2("Cln_name", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_Count", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_Disc", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_b", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_AllJoz", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_code", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_DK", DGV2.CurrentRow.Index).Value = False
-                            DGV2("Cln_KOL", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_JOZ", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_Count2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_b2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_AllJoz2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_code2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = False
+                            DGV2("Cln_KOL2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value = ""
                             DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value = ""
                         End If
                     End If

@@ -171,4 +171,26 @@ Partial Public Class FrmNewTranslateProduction
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Laid out like FrmNewAnbar2AnbarTow_Load: the warehouse lists are filled first, because
+    ''' GetInfoSanad and GetDefaultValue set SelectedValue on them. A document number in TxtSanad
+    ''' opens that document; otherwise the last source warehouse and the next code are suggested.
+    ''' </summary>
+    Private Sub FrmNewTranslateProduction_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        InComFromKalaselect = 0
+        SetCmbFromAnbar()
+        SetCmbFromProAnbar()
+        SetCmbToProAnbar()
+        SetCmbToAnbar()
+        AreKalaDup()
+        BarcodeStat = GetSetBarcode()
+        If Not String.IsNullOrEmpty(TxtSanad.Text.Trim) Then
+            GetInfoSanad(TxtSanad.Text)
+        Else
+            GetDefaultValue()
+        End If
+        FirstLoad = 1
+        DGV1.Focus()
+    End Sub
+
 End Class
