@@ -81,6 +81,26 @@ Partial Public Module PublicFunction
 #End Region
 
 #Region "Factors"
+    ''' <summary>
+    ''' Factor kinds by their state numbers (GetNameSanad_Farsi, GetTableNameFactor): the purchase,
+    ''' consignment purchase and receipt go to ListFactorBuy, the sale, consignment sale and
+    ''' pre-factor of sale to ListFactorSell.
+    ''' </summary>
+    Public Enum Halat_factor
+        sabtFactorKharid = 0
+        FactorBackBuy = 1
+        takmil_Kharid = 2
+        FactorSell = 3
+        FactorBackSell = 4
+        factorNaghd_Foroosh = 5
+        factorDamage = 6
+        preFactorSell = 7
+        FactorService = 8
+        preFactorBuyToFactor = 9
+        preFactorBuy = 10
+        preFactorBackSell = 11
+    End Enum
+
     ''' <summary>The Persian name of factor kind State (Del_Factor's states; 9, 10, 11 are the receipt and the purchase and return pre-factors).</summary>
     Public Function GetTypeFactor(ByVal State As Integer) As String
         Select Case State

@@ -139,6 +139,17 @@ Partial Public Module PublicFunction
 #End Region
 
 #Region "Coding"
+    ''' <summary>The name of account code Refrence (Define_Coding), or "" when there is none.</summary>
+    Public Function GetRefName(ByVal Refrence As Object) As String
+        Try
+            Dim o As Object = Scalar("SELECT TOP 1 Nam FROM Define_Coding WHERE Refrence=@Refrence", "@Refrence", Refrence)
+            Return If(o Is Nothing OrElse o Is DBNull.Value, "", CStr(o))
+        Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "PublicFunction", "GetRefName")
+            Return ""
+        End Try
+    End Function
+
     ''' <summary>
     ''' The floating tafsil codes used under the moein chosen in CmbMoein (articles whose
     ''' FloatMoeinRef is that moein's code), as Id FloatingCoding and Nam TafsilName.
