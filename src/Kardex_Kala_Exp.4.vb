@@ -2,7 +2,7 @@ Partial Public Class Kardex_Kala_Exp
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills the running balance of the stock card. The query returns, per batch (and expiry when
+    ''' Fills the running balance of the stock card. The query returns, per batch (and expiry, column Shamsi, when
     ''' ExpState is 1), its detail rows (idd 0) in date order followed by its subtotal row (idd 1),
     ''' whose KolMandeh and JozMandeh are already the batch's totals. Each detail row gets the
     ''' balance after it: the previous row's plus its input less its output. The counts are
@@ -14,7 +14,7 @@ Partial Public Class Kardex_Kala_Exp
         Dim Key As String = Nothing
         For Each r As DataRow In dt.Rows
             Dim RowKey As String = CStr(If(r("Batch") Is DBNull.Value, "", r("Batch")))
-            If PublicFunction.ExpState = 1 AndAlso dt.Columns.Contains("ShamsiExp") Then RowKey &= "|" & CStr(If(r("ShamsiExp") Is DBNull.Value, "", r("ShamsiExp")))
+            If PublicFunction.ExpState = 1 AndAlso dt.Columns.Contains("Shamsi") Then RowKey &= "|" & CStr(If(r("Shamsi") Is DBNull.Value, "", r("Shamsi")))
             If CInt(r("idd")) = 1 Then
                 ' The subtotal closes its batch; the next detail row starts a new balance.
                 Key = Nothing
