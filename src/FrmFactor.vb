@@ -350,20 +350,79 @@ Public Class FrmFactor
     End Sub
 
     Private Sub BtnPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPrint.Click
+        If Val(LEdit.Text) <= 0 Then
+            MessageBox.Show("ابتدا فاکتور را ذخیره کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
+            Exit Sub
+        End If
+        PrintFactor(CLng(LEdit.Text), Kind, TxtIdPeople.Text, Me)
+    End Sub
+
+    ''' <summary>The user-designed layout type of a kind; Nothing when the kind has none.</summary>
+    Public Shared Function CustomTypeOf(ByVal Kind As Integer) As CustomReportType?
+        Select Case Kind
+            Case 0, 2, 9 : Return CustomReportType.CRP_Factor_Buy_Custom
+            Case 3, 5 : Return CustomReportType.CRP_Factor_Sell_Custom
+            Case 6 : Return CustomReportType.CRP_Factor_Damage_Custom
+            Case 7 : Return CustomReportType.CRP_Pish_Factor_Custom
+            Case 8 : Return CustomReportType.CRP_Factor_Service_Custom
+            Case 10 : Return CustomReportType.CRP_Pish_Factor_Buy_Custom
+        End Select
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Prints an invoice. With UseCustomReport the user's layout for the kind and the customer's
+    ''' group is used (frmCustomReportSelector asks which one while ShowCustomReportSelector is
+    ''' set; otherwise its default is taken); else the program's own layout (FrmPrint "FACTOR").
+    ''' </summary>
+    Public Shared Sub PrintFactor(ByVal Id As Long, ByVal Kind As Integer, ByVal IdPeople As String, ByVal Owner As IWin32Window)
         Try
-            If Val(LEdit.Text) <= 0 Then
-                MessageBox.Show("ابتدا فاکتور را ذخیره کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
-                Exit Sub
+            Dim CustomType As CustomReportType? = CustomTypeOf(Kind)
+            If UseCustomReport AndAlso CustomType.HasValue Then
+                ' Opened by name like Frm_MainTabs does, so the invoice forms do not depend on the
+                ' custom-report classes being built.
+                Dim Sel As Object = System.Reflection.Assembly.GetExecutingAssembly().CreateInstance("CYVOVO.frmCustomReportSelector")
+                If Sel IsNot Nothing Then
+                    Dim GroupId As String = ""
+                    ' The layouts are chosen per customer group (Define_Group_P) of the invoice's customer.
+                    Using Cmd As New SqlCommand(If(TablesOf(Kind).HasPeople, "SELECT Define_People.IdGroup FROM " & TablesOf(Kind).List & " AS L INNER JOIN Define_People ON Define_People.ID = L.IdName WHERE L.IdFactor = @Id", "SELECT ''"), New SqlConnection(DataSource))
+                        Cmd.Parameters.AddWithValue("@Id", Id)
+                        Cmd.Connection.Open()
+                        GroupId = Convert.ToString(Cmd.ExecuteScalar())
+                        Cmd.Connection.Close()
+                    End Using
+                    Sel.LoadData(CustomType.Value, GroupId)
+                    If ShowCustomReportSelector Then
+                        Sel.ShowDialog(Owner)
+                        If Not Sel.isSelectedAnyReport Then Sel.Dispose() : Exit Sub
+                    End If
+                    If Sel.isSelectedCustomReport Then
+                        Dim Item As Object = Sel.SelectedCustomReport
+                        Item.MakeSafeFileName(Item)
+                        Dim Rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+                        Rpt.Load(Item.FileName)
+                        Rpt.SetDataSource(FrmPrint.FactorData(Id, Kind))
+                        Sel.Dispose()
+                        Using F As New FrmPrint
+                            F.CHoose = ""
+                            F.CRV.ReportSource = Rpt
+                            F.Pic1.Visible = False
+                            F.ShowDialog(Owner)
+                        End Using
+                        Exit Sub
+                    End If
+                    Sel.Dispose()
+                End If
             End If
             Using F As New FrmPrint
                 F.CHoose = "FACTOR"
-                F.IdFactor = CLng(LEdit.Text)
-                F.str9 = TxtIdPeople.Text
+                F.IdFactor = Id
+                F.str9 = IdPeople
                 F.State = CStr(Kind)
-                F.ShowDialog()
+                F.ShowDialog(Owner)
             End Using
         Catch ex As Exception
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "BtnPrint_Click")
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmFactor", "PrintFactor")
         End Try
     End Sub
 

@@ -140,12 +140,7 @@ Public Class ManageFactor
     Private Sub BtnPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPrint.Click
         Try
             If CurrentId() = 0 Then Exit Sub
-            Using F As New FrmPrint
-                F.CHoose = "FACTOR"
-                F.IdFactor = CurrentId()
-                F.State = CStr(CmbFac.SelectedIndex)
-                F.ShowDialog()
-            End Using
+            FrmFactor.PrintFactor(CurrentId(), CmbFac.SelectedIndex, "", Me)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "ManageFactor", "BtnPrint_Click")
         End Try
