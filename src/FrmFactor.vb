@@ -129,6 +129,8 @@ Public Class FrmFactor
             Dim H As DataRow = Head.Rows(0)
             LEdit.Text = CStr(Id)
             TxtIdFactor.Text = CStr(Id)
+            ' A saved invoice keeps its kind: its rows are in that kind's tables.
+            CmbFac.Enabled = False
             TxtDate.Text = CStr(H("D_date"))
             TxtDisc.Text = If(H("Disc") Is DBNull.Value, "", CStr(H("Disc")))
             If T.HasPeople Then
@@ -321,6 +323,7 @@ Public Class FrmFactor
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             LEdit.Text = CStr(Id)
             TxtIdFactor.Text = CStr(Id)
+            CmbFac.Enabled = False
             TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString(), "فاکتور " & KindNames(Kind), "ثبت", "شماره فاکتور: " & Id, "")
             Return Id
         Catch ex As Exception
@@ -341,7 +344,7 @@ Public Class FrmFactor
     End Sub
 
     Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnNew.Click
-        LEdit.Text = "0" : TxtIdFactor.Text = ""
+        LEdit.Text = "0" : TxtIdFactor.Text = "" : CmbFac.Enabled = True
         TxtPeople.Text = "" : TxtIdPeople.Text = "" : TxtDisc.Text = ""
         TxtDiscount.Text = "0" : TxtMonAdd.Text = "0" : TxtMonDec.Text = "0"
         TxtDate.Text = GetDate(0)

@@ -27,7 +27,10 @@ Public Class FrmPrint
     Public DtTraz As New DataTable("DtTraz")
     Public DtsSetFactor As DataSetFactor = Nothing
 
-    Private Sub FrmPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    ' Built each time the window is shown: callers that use the default instance (FrmPrint.CHoose
+    ' = ... : FrmPrint.ShowDialog()) show the same form again with new values.
+    Private Sub FrmPrint_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Me.Visible Then Exit Sub
         Try
             If String.IsNullOrEmpty(CHoose) Then Exit Sub
             Dim Rpt As ReportDocument = MakeReport()
@@ -37,7 +40,7 @@ Public Class FrmPrint
             End If
             CRV.ReportSource = Rpt
         Catch ex As Exception
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmPrint", "FrmPrint_Load")
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmPrint", "FrmPrint_VisibleChanged")
         Finally
             Pic1.Visible = False
         End Try
