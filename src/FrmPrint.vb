@@ -160,12 +160,15 @@ Public Class FrmPrint
     Public Shared Function FactorData(ByVal Id As Long, ByVal Kind As Integer) As DataSetFactor
         Dim Ds As New DataSetFactor
         Dim T As FrmFactor.FactorTables = FrmFactor.TablesOf(Kind)
-        Dim Query As String = "SELECT R.KolCount ,R.JozCount ,R.Fe ,R.DarsadDiscount ,R.DarsadMon ,R.Mon ,R.KalaDisc ,K.Nam AS NamKala" &
-            " ,L.IdFactor ,L.D_date AS d_date ,P.Nam AS People ,P.Address ,P.Tell1 AS Tell ,L.Disc ,N'" & FrmFactor.KindNames(Kind) & "' AS TypeFac" &
-            " ,L.Discount AS DiscountC ,L.MonAdd AS [Add] ,L.MonDec AS [Dec]" &
+        ' Columns a kind's tables do not have are given as 0 or empty.
+        Dim Query As String = "SELECT R.KolCount ," & If(Kind = 8, "0", "R.JozCount") & " AS JozCount ,R.Fe" &
+            If(Kind = 6, " ,0 AS DarsadDiscount ,0 AS DarsadMon", " ,R.DarsadDiscount ,R.DarsadMon") & " ,R.Mon ,R.KalaDisc ,K.Nam AS NamKala" &
+            " ,L.IdFactor ,L.D_date AS d_date ," & If(T.HasPeople, "P.Nam AS People ,P.Address ,P.Tell1 AS Tell", "N'' AS People ,N'' AS Address ,N'' AS Tell") &
+            " ,L.Disc ,N'" & FrmFactor.KindNames(Kind) & "' AS TypeFac" &
+            If(T.HasMoney, " ,L.Discount AS DiscountC ,L.MonAdd AS [Add] ,L.MonDec AS [Dec]", " ,0 AS DiscountC ,0 AS [Add] ,0 AS [Dec]") &
             " ,( SELECT TOP 1 CompanyName FROM Define_Company WHERE IdUser = @IdUser ) AS CompanyName" &
             " FROM " & T.List & " AS L INNER JOIN " & T.Rows & " AS R ON R.IdFactor = L.IdFactor" &
-            " INNER JOIN " & T.Item & " AS K ON K.ID = R." & T.ItemId & " INNER JOIN Define_People AS P ON P.ID = L.IdName" &
+            " INNER JOIN " & T.Item & " AS K ON K.ID = R." & T.ItemId & If(T.HasPeople, " LEFT JOIN Define_People AS P ON P.ID = L.IdName", "") &
             " WHERE L.IdFactor = @IdFactor"
         Using Da As New SqlDataAdapter(Query, DataSource)
             Da.SelectCommand.Parameters.AddWithValue("@IdFactor", Id)
