@@ -29,7 +29,7 @@ Partial Class GroupAttribute_List
         Me.BtnOk = New System.Windows.Forms.Button()
         Me.BtnExit = New System.Windows.Forms.Button()
         Me.BtnNewP = New System.Windows.Forms.Button()
-        Me.Cln_Select = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.cln_select = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Cln_Id = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_Nam = New System.Windows.Forms.DataGridViewTextBoxColumn()
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -67,7 +67,7 @@ Partial Class GroupAttribute_List
         Me.DGV.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DGV.BackgroundColor = System.Drawing.Color.White
         Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_Select, Me.Cln_Id, Me.Cln_Nam})
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cln_select, Me.Cln_Id, Me.Cln_Nam})
         Me.DGV.Location = New System.Drawing.Point(12, 42)
         Me.DGV.MultiSelect = False
         Me.DGV.Name = "DGV"
@@ -76,13 +76,13 @@ Partial Class GroupAttribute_List
         Me.DGV.Size = New System.Drawing.Size(436, 288)
         Me.DGV.TabIndex = 1
         '
-        'Cln_Select
+        'cln_select
         '
-        Me.Cln_Select.DataPropertyName = "Sel"
-        Me.Cln_Select.HeaderText = "انتخاب"
-        Me.Cln_Select.Name = "Cln_Select"
-        Me.Cln_Select.Width = 45
-        Me.Cln_Select.Visible = False
+        Me.cln_select.DataPropertyName = "Sel"
+        Me.cln_select.HeaderText = "انتخاب"
+        Me.cln_select.Name = "cln_select"
+        Me.cln_select.Width = 45
+        Me.cln_select.Visible = False
         '
         'Cln_Id
         '
@@ -165,7 +165,7 @@ Partial Class GroupAttribute_List
     Friend WithEvents BtnOk As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
     Friend WithEvents BtnNewP As System.Windows.Forms.Button
-    Friend WithEvents Cln_Select As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents cln_select As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

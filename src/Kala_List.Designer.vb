@@ -31,7 +31,7 @@ Partial Class Kala_List
         Me.BtnNewKala = New System.Windows.Forms.Button()
         Me.BtnSetting = New System.Windows.Forms.Button()
         Me.CmbCategory = New System.Windows.Forms.ComboBox()
-        Me.Cln_Select = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.Cln_select = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Cln_Id = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_IdManual = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_Nam = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -74,7 +74,7 @@ Partial Class Kala_List
         Me.DGV.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DGV.BackgroundColor = System.Drawing.Color.White
         Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_Select, Me.Cln_Id, Me.Cln_IdManual, Me.Cln_Nam, Me.Cln_OneGroup, Me.Cln_TwoGroup, Me.Cln_Vahed, Me.Cln_Cashing})
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_select, Me.Cln_Id, Me.Cln_IdManual, Me.Cln_Nam, Me.Cln_OneGroup, Me.Cln_TwoGroup, Me.Cln_Vahed, Me.Cln_Cashing})
         Me.DGV.Location = New System.Drawing.Point(12, 42)
         Me.DGV.MultiSelect = False
         Me.DGV.Name = "DGV"
@@ -83,13 +83,13 @@ Partial Class Kala_List
         Me.DGV.Size = New System.Drawing.Size(736, 368)
         Me.DGV.TabIndex = 1
         '
-        'Cln_Select
+        'Cln_select
         '
-        Me.Cln_Select.DataPropertyName = "Sel"
-        Me.Cln_Select.HeaderText = "انتخاب"
-        Me.Cln_Select.Name = "Cln_Select"
-        Me.Cln_Select.Width = 45
-        Me.Cln_Select.Visible = False
+        Me.Cln_select.DataPropertyName = "Sel"
+        Me.Cln_select.HeaderText = "انتخاب"
+        Me.Cln_select.Name = "Cln_select"
+        Me.Cln_select.Width = 45
+        Me.Cln_select.Visible = False
         '
         'Cln_Id
         '
@@ -234,7 +234,7 @@ Partial Class Kala_List
     Friend WithEvents BtnNewKala As System.Windows.Forms.Button
     Friend WithEvents BtnSetting As System.Windows.Forms.Button
     Friend WithEvents CmbCategory As System.Windows.Forms.ComboBox
-    Friend WithEvents Cln_Select As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Cln_select As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_IdManual As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn
