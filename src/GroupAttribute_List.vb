@@ -107,10 +107,9 @@ Public Class GroupAttribute_List
 
     Private Sub BtnNewP_Click(sender As Object, e As EventArgs) Handles BtnNewP.Click
         Try
-            ' The definition form is found by its name, as the menu opens forms, and the list is read
-            ' again afterwards so a new row shows.
-            Using F As Form = CType(Reflection.Assembly.GetExecutingAssembly().CreateInstance(GetType(GroupAttribute_List).Namespace & ".FrmAttributePeople"), Form)
-                If F IsNot Nothing Then F.ShowDialog()
+            ' The list is read again afterwards so a new row shows.
+            Using F As New FrmAttributePeople
+                F.ShowDialog()
             End Using
             GetData()
         Catch ex As Exception
