@@ -131,25 +131,8 @@ Public Class User_List
     End Sub
 
     ''' <summary>
-    ''' Opens DefineUser in new mode (Fnew) and reloads the list, so the new row can be picked.
-    ''' The form is found by name, since it may be missing from the build.
     ''' </summary>
     Private Sub BtnNewP_Click(sender As Object, e As EventArgs) Handles BtnNewP.Click
-        Try
-            Dim T As Type = Me.GetType().Assembly.GetType("CYVOVO.DefineUser")
-            If T Is Nothing Then Exit Sub
-            Fnew = True
-            Using F As Form = CType(Activator.CreateInstance(T), Form)
-                F.ShowDialog()
-            End Using
-            Fnew = False
-            FillList()
-            SetFilter()
-            TxtSearch.Focus()
-        Catch ex As Exception
-            Fnew = False
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "User_List", "BtnNewP_Click")
-        End Try
     End Sub
 
     Private Sub DGV_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DGV.RowPostPaint
