@@ -84,4 +84,45 @@ Partial Public Class FrmPrimaryKala_TTAC
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Private Sub DGV_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGV.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGV.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGV.DefaultCellStyle.Font, brushRowPostPaint, DGV.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGV.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGV.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub DGV_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles DGV.EditingControlShowing
+        If TypeOf e.Control Is DataGridViewTextBoxEditingControl Then txt_dgv = CType(e.Control, DataGridViewTextBoxEditingControl)
+    End Sub
+
+    ''' <summary>
+    ''' Ticks or clears the select column on every row.
+    ''' </summary>
+    Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
+        For i As Integer = 0 To DGV.RowCount - 1
+            DGV("Cln_Select", i).Value = ChkAll.Checked
+        Next
+    End Sub
+
+    Private Sub TxtNameKala_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtNameKala.KeyDown
+        If e.KeyCode = Keys.Delete Then
+            TxtNameKala.Text = ""
+            TxtIdKala.Text = ""
+        End If
+    End Sub
+
+    Private Sub TxtNameKala_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtNameKala.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
+        Using kala As New Kala_List
+            kala.TxtSearch.Text = e.KeyChar
+            kala.ShowDialog()
+        End Using
+        e.Handled = True
+        TxtNameKala.Focus()
+        If Tmp_Namkala <> "" Then
+            TxtNameKala.Text = Tmp_Namkala
+            TxtIdKala.Text = IdKala
+        End If
+    End Sub
 End Class
