@@ -216,6 +216,14 @@ Partial Public Class FrmProfileKala
         End Using
     End Sub
 
+    Private Sub DGV3_RowPostPaint(sender As System.Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGV3.RowPostPaint
+
+        Using b As SolidBrush = New SolidBrush(DGV3.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGV3.DefaultCellStyle.Font, b, DGV3.Size.Width - 40, 6)
+            e.Graphics.DrawString((e.RowIndex + 1).ToString(), DGV3.DefaultCellStyle.Font, b, e.RowBounds.Location.X + DGV3.Size.Width - 40, e.RowBounds.Location.Y)
+        End Using
+    End Sub
+
     Private Sub FrmProfileKala_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Access_Form = Get_Access_Form("F195")
 
