@@ -363,4 +363,54 @@ Partial Public Class FrmTTMSExport
         CbSeasons_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 
+
+    ''' <summary>
+    ''' Opens on the season of today's date. Setting SelectedIndex raises CbSeasons_SelectedIndexChanged,
+    ''' which loads the four grids.
+    ''' </summary>
+    Private Sub FrmTTMSExport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Txtyear.Text = GetDate(0).Substring(0, 4)
+        CbSeasons.SelectedIndex = (CInt(GetDate(0).Substring(5, 2)) - 1) \ 3
+    End Sub
+
+    ''' <summary>
+    ''' Season n (0 = spring) covers months 3n+1 to 3n+3 of the year in Txtyear. Dates are
+    ''' compared as yyyy/MM/dd text, so winter ends at 12/30 in every year.
+    ''' </summary>
+    Private Sub CbSeasons_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbSeasons.SelectedIndexChanged
+        If CbSeasons.SelectedIndex < 0 Or Not IsNumeric(Txtyear.Text) Then Exit Sub
+        Dim EndDay() As String = {"03/31", "06/31", "09/30", "12/30"}
+        TxtDate1.Text = Txtyear.Text & "/" & Format(CbSeasons.SelectedIndex * 3 + 1, "00") & "/01"
+        TxtDate2.Text = Txtyear.Text & "/" & EndDay(CbSeasons.SelectedIndex)
+        ShowFactors()
+    End Sub
+
+    Private Sub DGVBuy_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGVBuy.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGVBuy.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGVBuy.DefaultCellStyle.Font, brushRowPostPaint, DGVBuy.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGVBuy.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGVBuy.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub DGVBackBuy_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGVBackBuy.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGVBackBuy.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGVBackBuy.DefaultCellStyle.Font, brushRowPostPaint, DGVBackBuy.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGVBackBuy.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGVBackBuy.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub DGVSel_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGVSel.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGVSel.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGVSel.DefaultCellStyle.Font, brushRowPostPaint, DGVSel.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGVSel.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGVSel.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub DGVBackSel_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGVBackSel.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGVBackSel.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGVBackSel.DefaultCellStyle.Font, brushRowPostPaint, DGVBackSel.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGVBackSel.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGVBackSel.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
 End Class

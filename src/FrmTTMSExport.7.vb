@@ -179,7 +179,7 @@ Partial Public Class FrmTTMSExport
         End Try
     End Sub
 #End Region
-    Private Sub BtnExcelExportKala_Click(sender As Object, e As EventArgs)
+    Private Sub BtnExcelExportKala_Click(sender As Object, e As EventArgs) Handles BtnExcelExportKala.Click
         Try
 
             ' At least one mode must be checked. Each checked mode then needs rows in at least one
