@@ -693,4 +693,49 @@ Partial Public Class FrmTransferSanadToTaxPeriod
             Exit Sub
         End Try
     End Sub
+
+    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox1.CheckedChanged
+        ' The current-period twin of CheckBox2.
+        Try
+            For i = 0 To Me.DGVCurrent.Rows.Count - 2
+                DGVCurrent.Item("Cln_SelectCurrent", i).Value = Me.CheckBox1.Checked
+            Next
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub BtnRefresh_Click(sender As Object, e As EventArgs) Handles BtnRefresh.Click
+        RefreshBank()
+    End Sub
+
+    Private Sub ChkOficialFactor_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkOficialFactor.CheckedChanged
+        RefreshBank()
+    End Sub
+
+    Private Sub ChkPeople_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkPeople.CheckedChanged
+        TxtPeople.Enabled = ChkPeople.Checked
+        ' As with ChkSanad, unticking clears the pick so no stale id stays in the filter.
+        If ChkPeople.Checked = False Then TxtPeople.Clear() : TxtIdPeople.Clear()
+        TxtPeople.Focus()
+        RefreshBank()
+    End Sub
+
+    Private Sub TxtPeople_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtPeople.KeyPress
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then Exit Sub
+        Dim f_People As New People_List
+        f_People.TxtSearch.Text = e.KeyChar
+        f_People.ShowDialog()
+        f_People.Dispose()
+        e.Handled = True
+        TxtPeople.Focus()
+        If Not Tmp_Namkala = "" Then
+            Me.TxtPeople.Text = Tmp_Namkala
+            Me.TxtIdPeople.Text = IdKala
+            Me.RefreshBank()
+        Else
+            Me.TxtPeople.Text = ""
+            Me.TxtIdPeople.Text = ""
+        End If
+    End Sub
 End Class
