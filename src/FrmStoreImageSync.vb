@@ -37,7 +37,7 @@ Partial Public Class FrmStoreImageSync
 
     End Function
 
-    Private Async Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Async Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         Try
 
