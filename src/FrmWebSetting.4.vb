@@ -108,7 +108,7 @@ Partial Public Class FrmWebSetting
     Private Sub btnCancel_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles btnCancel.KeyDown
         getKey(e)
     End Sub
-    Private Sub btnSave_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnSave_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles BtnSave.KeyDown
         getKey(e)
     End Sub
     Private Sub txtIP_KeyDown(sender As Object, e As KeyEventArgs) Handles txtIP.KeyDown
@@ -120,16 +120,16 @@ Partial Public Class FrmWebSetting
     Private Sub txtCompanyName_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCompanyName.KeyDown
         getKey(e)
     End Sub
-    Private Sub chkMojodyMosbat_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub chkMojodyMosbat_KeyDown(sender As Object, e As KeyEventArgs) Handles chkMojodyMosbat.KeyDown
         getKey(e)
     End Sub
-    Private Sub chkHaveCost_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub chkHaveCost_KeyDown(sender As Object, e As KeyEventArgs) Handles chkHaveCost.KeyDown
         getKey(e)
     End Sub
-    Private Sub ChkShowCost_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ChkShowCost_KeyDown(sender As Object, e As KeyEventArgs) Handles ChkShowCost.KeyDown
         getKey(e)
     End Sub
-    Private Sub ChkShowMojody_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ChkShowMojody_KeyDown(sender As Object, e As KeyEventArgs) Handles ChkShowMojody.KeyDown
         getKey(e)
     End Sub
     Private Sub BtnBanner_Click(sender As Object, e As EventArgs) Handles BtnBanner.Click
@@ -465,4 +465,40 @@ Partial Public Class FrmWebSetting
         Return "خالی"
     End Function
 
+    Private Sub ChkCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkCheck.CheckedChanged
+        ' Same rule as ChkLend: the cheque days box works only while cheque payment is allowed.
+        If ChkCheck.Checked = True Then
+            TxtDayChk.Enabled = True
+        Else
+            TxtDayChk.Text = "0"
+            TxtDayChk.Enabled = False
+        End If
+    End Sub
+    Private Sub TxtSMSNumber2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtSMSNumber2.KeyPress
+        If Char.IsNumber(e.KeyChar) = False Then
+            e.Handled = True
+        End If
+        If e.KeyChar = Chr(Keys.Back) Then
+            e.Handled = False
+        End If
+        If e.KeyChar = Chr(Keys.Tab) Then
+            e.Handled = False
+        End If
+    End Sub
+    Private Sub TxtBankName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtBankName.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
+        Using frm As New bank_List
+            frm.TxtSearch.Text = e.KeyChar
+            frm.ShowDialog()
+        End Using
+        e.Handled = True
+        TxtBankName.Focus()
+        If Tmp_Namkala <> "" Then
+            TxtBankName.Text = Tmp_Namkala
+            TxtIdBank.Text = IdKala
+        Else
+            TxtBankName.Text = ""
+            TxtIdBank.Text = ""
+        End If
+    End Sub
 End Class
