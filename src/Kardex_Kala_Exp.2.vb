@@ -466,4 +466,96 @@ Partial Public Class Kardex_Kala_Exp
         If BtnShowSanad.Enabled Then BtnShowSanad_Click(Nothing, Nothing)
     End Sub
 
+
+    Private Sub ChkTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkTime.CheckedChanged
+        ' As in FrmGardeshKala: turning the time limit off unchecks and clears both dates.
+        If ChkTime.Checked Then
+            ChkAzDate.Enabled = True
+            ChkTaDate.Enabled = True
+            FarsiDate1.Enabled = True
+            FarsiDate2.Enabled = True
+        Else
+            ChkAzDate.Enabled = False
+            ChkTaDate.Checked = False
+            ChkAzDate.Checked = False
+            ChkTaDate.Enabled = False
+            FarsiDate1.Enabled = False
+            FarsiDate2.Enabled = False
+            FarsiDate1.ThisText = ""
+            FarsiDate2.ThisText = ""
+        End If
+    End Sub
+    Private Sub ChkAzDate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkAzDate.CheckedChanged
+        If ChkAzDate.Checked Then
+            FarsiDate1.ThisText = GetDate(0)
+            FarsiDate1.Enabled = True
+            FarsiDate1.Focus()
+        Else
+            FarsiDate1.Enabled = False
+            FarsiDate1.ThisText = ""
+        End If
+    End Sub
+    Private Sub ChkTaDate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkTaDate.CheckedChanged
+        If ChkTaDate.Checked Then
+            FarsiDate2.ThisText = GetDate(0)
+            FarsiDate2.Enabled = True
+            FarsiDate2.Focus()
+        Else
+            FarsiDate2.Enabled = False
+            FarsiDate2.ThisText = ""
+        End If
+    End Sub
+    Private Sub TxtName_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtName.KeyDown
+        If e.KeyCode = Keys.Delete Then
+            TxtName.Text = ""
+            TxtIdName.Text = ""
+        End If
+        GetKey(e)
+    End Sub
+    ''' <summary>
+    ''' Any key other than Enter opens the goods picker, as TxtPart does for batches; a pick
+    ''' refreshes the kardex.
+    ''' </summary>
+    Private Sub TxtName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtName.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
+        Using kala As New Kala_List
+            kala.TxtSearch.Text = e.KeyChar
+            kala.ShowDialog()
+        End Using
+        e.Handled = True
+        TxtName.Focus()
+        If Tmp_Namkala <> "" Then
+            TxtName.Text = Tmp_Namkala
+            TxtIdName.Text = IdKala
+            BtnMoein_Click(Nothing, Nothing)
+        End If
+    End Sub
+    Private Sub DGV_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV.KeyDown
+        GetKey(e)
+    End Sub
+    Private Sub DGV_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGV.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGV.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGV.DefaultCellStyle.Font, brushRowPostPaint, DGV.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGV.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGV.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+    Private Sub DataGridView1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
+        GetKey(e)
+    End Sub
+    Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DataGridView1.DefaultCellStyle.Font, brushRowPostPaint, DataGridView1.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DataGridView1.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DataGridView1.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+    Private Sub DataGridView2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView2.KeyDown
+        GetKey(e)
+    End Sub
+    Private Sub DataGridView2_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView2.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DataGridView2.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DataGridView2.DefaultCellStyle.Font, brushRowPostPaint, DataGridView2.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DataGridView2.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DataGridView2.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
 End Class
