@@ -339,4 +339,43 @@ Partial Public Class FrmNewAnbar2AnbarTow
         DGV1.Focus()
     End Sub
 
+    Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Shaped like FrmNewAnbarToAnbarShow.Btnsave_Click: the cell being edited is committed
+    ''' first, then a sample is saved or edited when the sample box is ticked, otherwise the
+    ''' document (new when TxtSanad is blank). The form closes only when the save succeeds.
+    ''' </summary>
+    Private Sub Btnsave_Click(sender As Object, e As EventArgs) Handles Btnsave.Click
+        Try
+            If String.IsNullOrEmpty(TxtKalaDate.ThisText) Then
+                MessageBox.Show("تاریخ را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                TxtKalaDate.Focus()
+                Exit Sub
+            End If
+            DGV1.CommitEdit(DataGridViewDataErrorContexts.RowDeletion)
+            DGV1.EndEdit()
+            DGV1.RefreshEdit()
+            If DGV1.Rows.Count <= 1 Then
+                MessageBox.Show("اطلاعاتی جهت ثبت وجود ندارد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+            If ChkSampleTranslate.Checked Then
+                If String.IsNullOrEmpty(TxtIdSample.Text) Then
+                    If SaveKalaSample() Then Me.Close()
+                Else
+                    If EditKalaSample() Then Me.Close()
+                End If
+            ElseIf String.IsNullOrEmpty(TxtSanad.Text) Then
+                If SaveKala() Then Me.Close()
+            Else
+                If EditKala() Then Me.Close()
+            End If
+        Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewAnbar2AnbarTow", "Btnsave_Click")
+        End Try
+    End Sub
+
 End Class
