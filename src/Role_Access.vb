@@ -53,4 +53,13 @@ Partial Public Class Role_Access
         End Try
     End Sub
 
+    ''' <summary>
+    ''' GetAccess leaves the save button off because the tree then matches the database. Ticks
+    ''' set while the tree is built arrive with TreeViewAction.Unknown, so only the user's own
+    ''' changes switch it on.
+    ''' </summary>
+    Private Sub TV_AfterCheck(sender As Object, e As TreeViewEventArgs) Handles TV.AfterCheck
+        If e.Action <> TreeViewAction.Unknown Then Button3.Enabled = True
+    End Sub
+
 End Class
