@@ -124,4 +124,169 @@ Partial Public Class frmNewReviewAccount
         End Try
     End Sub
 
+
+#Region "Limits"
+    Private Sub Chkdate_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chkdate.CheckedChanged
+        ' As in FrmFloatingDaftarKol: turning the date limit off disables the month list and both
+        ' dates, and clears the from/to checks.
+        If Chkdate.Checked = True Then
+            CmboListMon.Enabled = True
+            ChkAzDate.Enabled = True
+            ChkTaDate.Enabled = True
+        Else
+            CmboListMon.Enabled = False
+            FarsiDateta.Enabled = False
+            FarsiDateaz.Enabled = False
+            ChkAzDate.Checked = False
+            ChkTaDate.Checked = False
+            ChkAzDate.Enabled = False
+            ChkTaDate.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkAzDate_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkAzDate.CheckedChanged
+        FarsiDateaz.Enabled = ChkAzDate.Checked
+    End Sub
+
+    Private Sub ChkTaDate_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkTaDate.CheckedChanged
+        FarsiDateta.Enabled = ChkTaDate.Checked
+    End Sub
+
+    Private Sub CmboListMon_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmboListMon.SelectedIndexChanged
+        Try
+            ChkAzDate.Checked = True
+            ChkTaDate.Checked = True
+            FarsiDateaz.Enabled = True
+            FarsiDateta.Enabled = True
+            FarsiDateaz.ThisText = GetStartDateMonth(CmboListMon.SelectedIndex)
+            FarsiDateta.ThisText = GetEndDateMonth(CmboListMon.SelectedIndex)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub ChkFloatingCenter_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkFloatingCenter.CheckedChanged
+        CmbCenter.Enabled = ChkFloatingCenter.Checked
+    End Sub
+
+    Private Sub ChkId_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkId.CheckedChanged
+        If ChkId.Checked = True Then
+            ChkAzId.Enabled = True
+            ChkTaId.Enabled = True
+        Else
+            ChkAzId.Checked = False
+            ChkTaId.Checked = False
+            ChkAzId.Enabled = False
+            ChkTaId.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkAzId_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkAzId.CheckedChanged
+        TxtIdAz.Enabled = ChkAzId.Checked
+    End Sub
+
+    Private Sub ChkTaId_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkTaId.CheckedChanged
+        TxtIdTa.Enabled = ChkTaId.Checked
+    End Sub
+
+    Private Sub ChkSubHeading_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkSubHeading.CheckedChanged
+        If ChkSubHeading.Checked = True Then
+            ChkAzSubHeading.Enabled = True
+            ChkTaSubHeading.Enabled = True
+        Else
+            ChkAzSubHeading.Checked = False
+            ChkTaSubHeading.Checked = False
+            ChkAzSubHeading.Enabled = False
+            ChkTaSubHeading.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkAzSubHeading_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkAzSubHeading.CheckedChanged
+        txtSubHeading1.Enabled = ChkAzSubHeading.Checked
+    End Sub
+
+    Private Sub ChkTaSubHeading_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkTaSubHeading.CheckedChanged
+        txtSubHeading2.Enabled = ChkTaSubHeading.Checked
+    End Sub
+
+    Private Sub ChkDateFollowUp_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkDateFollowUp.CheckedChanged
+        If ChkDateFollowUp.Checked = True Then
+            ChkDateFollowUpAz.Enabled = True
+            ChkDateFollowUpTa.Enabled = True
+        Else
+            ChkDateFollowUpAz.Checked = False
+            ChkDateFollowUpTa.Checked = False
+            ChkDateFollowUpAz.Enabled = False
+            ChkDateFollowUpTa.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkDateFollowUpAz_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkDateFollowUpAz.CheckedChanged
+        txtFollowDateAz.Enabled = ChkDateFollowUpAz.Checked
+    End Sub
+
+    Private Sub ChkDateFollowUpTa_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkDateFollowUpTa.CheckedChanged
+        txtFollowDateTa.Enabled = ChkDateFollowUpTa.Checked
+    End Sub
+
+    Private Sub ChkIdFollowUp_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkIdFollowUp.CheckedChanged
+        If ChkIdFollowUp.Checked = True Then
+            ChkIdFollowUpAz.Enabled = True
+            ChkIdFollowUpTa.Enabled = True
+        Else
+            ChkIdFollowUpAz.Checked = False
+            ChkIdFollowUpTa.Checked = False
+            ChkIdFollowUpAz.Enabled = False
+            ChkIdFollowUpTa.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ChkIdFollowUpAz_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkIdFollowUpAz.CheckedChanged
+        txtIdFollowUpAz.Enabled = ChkIdFollowUpAz.Checked
+    End Sub
+
+    Private Sub ChkIdFollowUpTa_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkIdFollowUpTa.CheckedChanged
+        txtIdFollowUpTa.Enabled = ChkIdFollowUpTa.Checked
+    End Sub
+#End Region
+
+    Private Sub Dgvkol_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles Dgvkol.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(Dgvkol.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", Dgvkol.DefaultCellStyle.Font, brushRowPostPaint, Dgvkol.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), Dgvkol.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + Dgvkol.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub DgvMoein_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DgvMoein.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DgvMoein.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DgvMoein.DefaultCellStyle.Font, brushRowPostPaint, DgvMoein.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DgvMoein.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DgvMoein.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub DgvTafsil_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DgvTafsil.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DgvTafsil.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DgvTafsil.DefaultCellStyle.Font, brushRowPostPaint, DgvTafsil.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DgvTafsil.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DgvTafsil.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub DgvGTafsil_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DgvGTafsil.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DgvGTafsil.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DgvGTafsil.DefaultCellStyle.Font, brushRowPostPaint, DgvGTafsil.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DgvGTafsil.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DgvGTafsil.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub DGVReView_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DGVReView.RowPostPaint
+        Using brushRowPostPaint As New SolidBrush(DGVReView.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString("رديف", DGVReView.DefaultCellStyle.Font, brushRowPostPaint, DGVReView.Size.Width - 40, 6)
+            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGVReView.DefaultCellStyle.Font, brushRowPostPaint, e.RowBounds.Location.X + DGVReView.Size.Width - 40, CType(e.RowBounds.Location.Y, System.Single))
+        End Using
+    End Sub
+
+    Private Sub frmNewReviewAccount_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then Me.Close()
+    End Sub
+
 End Class
