@@ -501,4 +501,36 @@ Partial Public Class FrmWebSetting
             TxtIdBank.Text = ""
         End If
     End Sub
+    Private Sub TxtPeopleName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPeopleName.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
+        Using frm As New People_List
+            frm.TxtSearch.Text = e.KeyChar
+            frm.ShowDialog()
+        End Using
+        e.Handled = True
+        TxtPeopleName.Focus()
+        If Tmp_Namkala <> "" Then
+            TxtPeopleName.Text = Tmp_Namkala
+            TxtIdPeople.Text = IdKala
+        Else
+            TxtPeopleName.Text = ""
+            TxtIdPeople.Text = ""
+        End If
+    End Sub
+    Private Sub TxtGroupName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtGroupName.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
+        Using frm As New Group_List
+            frm.TxtSearch.Text = e.KeyChar
+            frm.ShowDialog()
+        End Using
+        e.Handled = True
+        TxtGroupName.Focus()
+        If Tmp_Namkala <> "" Then
+            TxtGroupName.Text = Tmp_Namkala
+            TxtIdGroup.Text = IdKala
+        Else
+            TxtGroupName.Text = ""
+            TxtIdGroup.Text = ""
+        End If
+    End Sub
 End Class
