@@ -142,4 +142,19 @@ Partial Public Class FrmDarsadCostKala
     Private Sub TxtSearch_TextChanged(sender As Object, e As EventArgs) Handles TxtSearch.TextChanged
         If dv IsNot Nothing Then btnFilter.PerformClick()
     End Sub
+    ''' <summary>
+    ''' The picked ids are kept as "12,40" for btnFilter's "Idkala in (...)" term.
+    ''' </summary>
+    Private Sub BtnMultiSelectKala_Click(sender As Object, e As EventArgs) Handles BtnMultiSelectKala.Click
+        Using kala As New Kala_List
+            kala.ChkAll.Visible = True
+            kala.DGV.Columns.Item("Cln_select").Visible = True
+            kala.ShowDialog()
+        End Using
+        StrMultiIdkala = ""
+        For Each FRow In AllSelectKala
+            StrMultiIdkala &= FRow.IdKala & ","
+        Next
+        If StrMultiIdkala <> "" Then StrMultiIdkala = StrMultiIdkala.Substring(0, StrMultiIdkala.Length - 1)
+    End Sub
 End Class
