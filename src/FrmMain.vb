@@ -134,7 +134,7 @@ Public Class FrmMain
         {"روابط", "Tab_RelationKalaAndAnbar", "هدف سبد کالا", "FrmDefineGoalSabadKala"},
         {"روابط", "Tab_RelationKalaAndAnbar", "سهمیه بندی ویزیتور _ کالا", "FrmDefineVisitorSharekala"},
         {"روابط", "Tab_RelationKalaAndAnbar", "رابطه کالا و سطوح قیمت", "DefineLevelCostKala"},
-        {"روابط", "Tab_RelationKalaAndAnbar", "قیمت گذاری کالا", "FrmDarsadCostKala"},
+        {"روابط", "Tab_RelationKalaAndAnbar", "قیمت گذاری کالا (جدید)", "FrmDarsadCostKala"},
         {"روابط", "Tab_RelationKalaAndAnbar", "تاریخچه کالا و قیمت در شهرستان", "FrmCostKala_LOG"},
         {"روابط", "Tab_RelationDiscounts", "سبدکالا و تخفیف حجمی-ریالی", "FrmSabadRDiscount"},
         {"روابط", "Tab_RelationDiscounts", "سبدکالا و تخفیف حجمی-عددی", "FrmSabadRDiscount1"},
@@ -224,11 +224,11 @@ Public Class FrmMain
         {"عملیات حسابداری", "Tab_FinancialAccounting", " انواع دریافت و پرداخت", "FrmMoeinRelSubSystem"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "گروه های شناور", "FrmFloatingGroup"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "انتقال به دوره مالیاتی", "FrmTransferSanadToTaxPeriod"},
-        {"عملیات حسابداری", "Tab_FinancialAccounting", "لیست اسناد", "FrmAccountingListOne"},
+        {"عملیات حسابداری", "Tab_FinancialAccounting", "لیست آرتیکل اسناد", "FrmAccountingListOne"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "لیست اسناد اول دوره", "FrmPrimarysanadList"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "معین های سند اتوماتیک", "FrmSelectMoeinForAutoDocument"},
-        {"عملیات حسابداری", "Tab_FinancialAccounting", "گزارش دفاتر", "FrmFloatingDaftarKol"},
-        {"عملیات حسابداری", "Tab_FinancialAccounting", "مرور حساب", "frmNewReviewAccount"},
+        {"عملیات حسابداری", "Tab_FinancialAccounting", "گزارش دفاتر شناور", "FrmFloatingDaftarKol"},
+        {"عملیات حسابداری", "Tab_FinancialAccounting", "مرور حساب جدید", "frmNewReviewAccount"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "بهای تمام شده موثر", "FrmFeEffective"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "سرفصل جدید", "DefineOtherSarFasl"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "اعمال سرفصل", "FrmSetRefrence"},
@@ -271,7 +271,6 @@ Public Class FrmMain
         {"مدیریت انبار", "Tab_OperationsAnbar", "انبار گردانی", "FrmNewAnbarHandling"},
         {"مدیریت انبار", "Tab_OperationsAnbar", "انتقال کالا از انبار به انبار", "FrmNewAnbar2AnbarTow"},
         {"مدیریت انبار", "Tab_OperationsAnbar", "نمایش انتقال کالا از انبار به انبار", "FrmNewAnbarToAnbarShow"},
-        {"مدیریت انبار", "Tab_OperationsAnbar", "سری ساخت کالا", "FrmkalaBatch"},
         {"مدیریت انبار", "Tab_OperationsAnbar", "ویرایش دسته جمعی کالا", "FrmEditAllkala"},
         {"مدیریت طرف حساب", "Tab_ReportPeople", "معین طرف حساب", "Moein_People"},
         {"مدیریت طرف حساب", "Tab_ReportPeople", "معین مالی کالایی", "Moein_KalaPeople"},
@@ -304,7 +303,7 @@ Public Class FrmMain
         {"مدیریت مالی", "Tab_ReportsodKhales", "ترازنامهT", "TrazTwo"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "ترازنامه دو ستونی", "Traz2Column"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "ترازنامه چهار ستونی", "Traz4Column"},
-        {"مدیریت مالی", "Tab_ReportsodKhales", "سود کالا", "SodKala"},
+        {"مدیریت مالی", "Tab_ReportsodKhales", "سود کالای فاکتور", "SodKala"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "شیوه محاسبه سود و زیان ناویژه", "FrmInfoFrmNewSodKhales"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "صورت سود و زیان", "S_SodoZian"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "گزارش هیبریدی", "FrmShowReportHybrid"},
@@ -402,7 +401,7 @@ Public Class FrmMain
         {"زیر سیستم ها", "Tab_Taxsystem", "دریافت فایل خرید و فروش", "FrmTTMSExport"},
         {"زیر سیستم ها", "Tab_ProductionLine", "حواله انبار تولید", "FrmTranslateProduction"},
         {"زیر سیستم ها", "Tab_ProductionLine", "فرمول ساخت", "ManageFormulSakht2"},
-        {"زیر سیستم ها", "Tab_ProductionLine", "فرمول ساخت", "FrmNewFormulProduction"},
+        {"زیر سیستم ها", "Tab_ProductionLine", "فرمول ساخت (جدید)", "FrmNewFormulProduction"},
         {"زیر سیستم ها", "Tab_ProductionLine", "انتقال تولید", "FrmNewTranslateProduction"},
         {"زیر سیستم ها", "Tab_ProductionLine", "تولید", "FrmNewSanadTawlid"},
         {"زیر سیستم ها", "Tab_TTAC", "تنظیمات پایه شرکت", "Frm_SettingTTAC"},
@@ -521,17 +520,13 @@ Public Class FrmMain
     End Function
 
     ''' <summary>The leaf items of the menu (the entries of MenuTable).</summary>
-    Public Function MenuEntries() As List(Of ToolStripMenuItem)
+    Public Function MenuEntries(Optional ByVal Items As ToolStripItemCollection = Nothing) As List(Of ToolStripMenuItem)
         Dim Result As New List(Of ToolStripMenuItem)
-        Dim Stack As New Stack(Of ToolStripItemCollection)
-        Stack.Push(MainMenu.Items)
-        While Stack.Count > 0
-            For Each Itm As ToolStripItem In Stack.Pop()
-                Dim Mnu As ToolStripMenuItem = TryCast(Itm, ToolStripMenuItem)
-                If Mnu Is Nothing Then Continue For
-                If Mnu.DropDownItems.Count > 0 Then Stack.Push(Mnu.DropDownItems) Else Result.Add(Mnu)
-            Next
-        End While
+        For Each Itm As ToolStripItem In If(Items, MainMenu.Items)
+            Dim Mnu As ToolStripMenuItem = TryCast(Itm, ToolStripMenuItem)
+            If Mnu Is Nothing Then Continue For
+            If Mnu.DropDownItems.Count > 0 Then Result.AddRange(MenuEntries(Mnu.DropDownItems)) Else Result.Add(Mnu)
+        Next
         Return Result
     End Function
 
