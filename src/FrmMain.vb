@@ -54,7 +54,8 @@ Public Class FrmMain
         {"Tab_DevicePos", "ارتباط با کارتخوان"},
         {"Tab_Holding", "هلدینگ"},
         {"Tab_CatalogMaker", "کاتالوگ ساز"},
-        {"Tab_ProductionLine", "خط تولید"}
+        {"Tab_ProductionLine", "خط تولید"},
+        {"Tab_Almass", "الماس"}
     }
 
     ''' <summary>One line per menu entry: menu caption, tab (ZarinTab.TabName, "" = directly under the menu), caption, FormName.</summary>
@@ -471,9 +472,22 @@ Public Class FrmMain
         {"تنظیمات", "Tab_SystemSettings", "بهینه سازی پایگاه داده", "FrmDatabaseOptimization"},
         {"تنظیمات", "Tab_SystemSettings", "گزارش لاگ‌های سیستم", "FrmShowDatabaseLog"},
         {"تنظیمات", "Tab_SystemSettings", "انتقال اسناد ( بستن دوره با تاریخ)", "FrmTransferSanadEndAccounting"},
-        {"تنظیمات", "Tab_SystemSettings", "انجام بروزرسانی ها", "FrmAlmasSync"},
-        {"تنظیمات", "Tab_SystemSettings", "خروجی فایل دریافت", "FrmAlmasExitSanad"}
+        {"زیر سیستم ها", "Tab_Almass", "انجام بروزرسانی ها", "FrmAlmasSync"},
+        {"زیر سیستم ها", "Tab_Almass", "خروجی فایل دریافت", "FrmAlmasExitSanad"}
     }
+
+    ''' <summary>The entries of MenuTable that the menu data does not list (forms nothing else opens); only their tab's flag applies.</summary>
+    Private Shared ReadOnly FormsOutsideMenuData As String() = {
+        "FrmAccountingListOne", "FrmPrimarysanadList", "FrmSelectMoeinForAutoDocument", "FrmFloatingDaftarKol", "frmNewReviewAccount", "FrmFeEffective", "DefineOtherSarFasl", "FrmSetRefrence",
+        "FrmShowItemWithoutRefrence", "FrmSetStartDate", "ConvertStatePreFactorBuy", "FormSetstartId", "SetStartIdFactorFrom", "frmReportDataList", "FrmShowGetPaySanadR", "FrmMultiGetMoney",
+        "FrmMultiGetMoneywithoutfactor", "FrmShowTodayChk", "FrmChequeTimeline", "FrmNewAnbarHandling", "FrmNewAnbar2AnbarTow", "FrmNewAnbarToAnbarShow", "FrmEditAllkala", "FrmShowNegativeStock",
+        "CRRpt_Tarakom", "DefineLevelCostKala", "FrmDarsadCostKala", "FrmCostKala_LOG", "Frm_DefineSpecialKalaDisc", "FrmDiscountSabad", "FrmAddEditSabadRowRAward", "FrmDefineSabadRCity",
+        "FrmTransferGroupP", "FrmTransferPath", "FrmAddVisitCycle", "FrmWorkDay", "RelationVisitorFrosh_Two", "SodKala", "FrmInfoFrmNewSodKhales", "S_SodoZian",
+        "FrmShowReportHybrid", "FrmStoreCategory", "FrmStoreBank", "FrmStoreMoreConfig", "FrmStoreWebProduct", "FrmCatalogCategory", "Frmmobile_HeaderAndFooter", "Frm_Mobile_setting_IMEI",
+        "FrmMobileFactorAutoSaveError", "FrmTelegramManagement", "FrmWhatsappSetting", "FrmManageFollowing_CRM", "FrmNewPeygiri", "FrmShivePeygiri", "FrmDefine_OlaviatCrm", "FrmNewNoSell",
+        "AttributePeople_list", "ListMaliat", "FrmAdd_EditeBimehManagement", "FrmBackupBimeh", "FrmFixConflict_ChrgeSalaryItem", "FrmNewFormulProduction", "FrmNewTranslateProduction", "FrmNewSanadTawlid",
+        "Frm_DefineUserGroup", "Frm_User_Access3_New", "FrmDatabaseOptimization", "FrmShowDatabaseLog", "FrmTransferSanadEndAccounting", "FrmAlmasSync", "FrmAlmasExitSanad", "FrmDashBoard",
+        "NewFrmMain", "FrmLock"}
 
     Public Sub New()
         InitializeComponent()
@@ -684,7 +698,11 @@ Public Class FrmMain
             If Tab = "" Then Continue For
             If Not TabOk.ContainsKey(Tab) Then TabOk(Tab) = TabActive.ContainsKey(Tab) AndAlso CreateObject.CheckFeature(Tab, TabActive(Tab))
             Dim Key As String = Tab & "|" & Mnu.Name
-            Mnu.Enabled = TabOk(Tab) AndAlso (Not ItemActive.ContainsKey(Key) OrElse ItemActive(Key))
+            If FormsOutsideMenuData.Contains(Mnu.Name) Then
+                Mnu.Enabled = TabOk(Tab)
+            Else
+                Mnu.Enabled = TabOk(Tab) AndAlso ItemActive.ContainsKey(Key) AndAlso ItemActive(Key)
+            End If
         Next
     End Sub
 
