@@ -129,6 +129,8 @@ Public Class FrmFactor
             Dim H As DataRow = Head.Rows(0)
             LEdit.Text = CStr(Id)
             TxtIdFactor.Text = CStr(Id)
+            ' A saved invoice keeps its kind: its rows are in that kind's tables.
+            CmbFac.Enabled = False
             TxtDate.Text = CStr(H("D_date"))
             TxtDisc.Text = If(H("Disc") Is DBNull.Value, "", CStr(H("Disc")))
             If T.HasPeople Then
@@ -165,41 +167,6 @@ Public Class FrmFactor
     End Sub
 
 #Region "Rows and totals"
-
-    Private Sub TxtPeople_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TxtPeople.KeyPress
-        Try
-            If e.KeyChar = vbCr Then Exit Sub
-            Using F As New People_List
-                F.TxtSearch.Text = e.KeyChar
-                F.BtnNewP.Enabled = True
-                F.ShowDialog()
-            End Using
-            e.Handled = True
-            If Tmp_Namkala <> "" Then
-                TxtPeople.Text = Tmp_Namkala
-                TxtIdPeople.Text = IdKala
-            End If
-        Catch ex As Exception
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "TxtPeople_KeyPress")
-        End Try
-    End Sub
-
-    Private Sub BtnAddKala_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnAddKala.Click
-        Try
-            If Kind = 8 Then
-                ' Services are picked from CmbService (Define_Service).
-                If CmbService.SelectedValue IsNot Nothing Then AddRow(CmbService.SelectedValue, CmbService.Text, False, 1, 0)
-                Exit Sub
-            End If
-            Using F As New Kala_List
-                F.BtnNewKala.Enabled = False
-                F.ShowDialog()
-            End Using
-            If Tmp_Namkala <> "" Then AddRow(IdKala, Tmp_Namkala, DK, 1, 0)
-        Catch ex As Exception
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "BtnAddKala_Click")
-        End Try
-    End Sub
 
     ''' <summary>Adds a row, or one more of an item already in the grid.</summary>
     Protected Sub AddRow(ByVal Id As Object, ByVal Nam As Object, ByVal RowDK As Boolean, ByVal Count As Double, ByVal Fe As Double)
@@ -321,6 +288,7 @@ Public Class FrmFactor
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             LEdit.Text = CStr(Id)
             TxtIdFactor.Text = CStr(Id)
+            CmbFac.Enabled = False
             TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString(), "فاکتور " & KindNames(Kind), "ثبت", "شماره فاکتور: " & Id, "")
             Return Id
         Catch ex As Exception
@@ -341,7 +309,7 @@ Public Class FrmFactor
     End Sub
 
     Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnNew.Click
-        LEdit.Text = "0" : TxtIdFactor.Text = ""
+        LEdit.Text = "0" : TxtIdFactor.Text = "" : CmbFac.Enabled = True
         TxtPeople.Text = "" : TxtIdPeople.Text = "" : TxtDisc.Text = ""
         TxtDiscount.Text = "0" : TxtMonAdd.Text = "0" : TxtMonDec.Text = "0"
         TxtDate.Text = GetDate(0)
@@ -350,20 +318,79 @@ Public Class FrmFactor
     End Sub
 
     Private Sub BtnPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPrint.Click
+        If Val(LEdit.Text) <= 0 Then
+            MessageBox.Show("ابتدا فاکتور را ذخیره کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
+            Exit Sub
+        End If
+        PrintFactor(CLng(LEdit.Text), Kind, TxtIdPeople.Text, Me)
+    End Sub
+
+    ''' <summary>The user-designed layout type of a kind; Nothing when the kind has none.</summary>
+    Public Shared Function CustomTypeOf(ByVal Kind As Integer) As CustomReportType?
+        Select Case Kind
+            Case 0, 2, 9 : Return CustomReportType.CRP_Factor_Buy_Custom
+            Case 3, 5 : Return CustomReportType.CRP_Factor_Sell_Custom
+            Case 6 : Return CustomReportType.CRP_Factor_Damage_Custom
+            Case 7 : Return CustomReportType.CRP_Pish_Factor_Custom
+            Case 8 : Return CustomReportType.CRP_Factor_Service_Custom
+            Case 10 : Return CustomReportType.CRP_Pish_Factor_Buy_Custom
+        End Select
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Prints an invoice. With UseCustomReport the user's layout for the kind and the customer's
+    ''' group is used (frmCustomReportSelector asks which one while ShowCustomReportSelector is
+    ''' set; otherwise its default is taken); else the program's own layout (FrmPrint "FACTOR").
+    ''' </summary>
+    Public Shared Sub PrintFactor(ByVal Id As Long, ByVal Kind As Integer, ByVal IdPeople As String, ByVal Owner As IWin32Window)
         Try
-            If Val(LEdit.Text) <= 0 Then
-                MessageBox.Show("ابتدا فاکتور را ذخیره کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
-                Exit Sub
+            Dim CustomType As CustomReportType? = CustomTypeOf(Kind)
+            If UseCustomReport AndAlso CustomType.HasValue Then
+                ' Opened by name like Frm_MainTabs does, so the invoice forms do not depend on the
+                ' custom-report classes being built.
+                Dim Sel As Object = System.Reflection.Assembly.GetExecutingAssembly().CreateInstance("CYVOVO.frmCustomReportSelector")
+                If Sel IsNot Nothing Then
+                    Dim GroupId As String = ""
+                    ' The layouts are chosen per customer group (Define_Group_P) of the invoice's customer.
+                    Using Cmd As New SqlCommand(If(TablesOf(Kind).HasPeople, "SELECT Define_People.IdGroup FROM " & TablesOf(Kind).List & " AS L INNER JOIN Define_People ON Define_People.ID = L.IdName WHERE L.IdFactor = @Id", "SELECT ''"), New SqlConnection(DataSource))
+                        Cmd.Parameters.AddWithValue("@Id", Id)
+                        Cmd.Connection.Open()
+                        GroupId = Convert.ToString(Cmd.ExecuteScalar())
+                        Cmd.Connection.Close()
+                    End Using
+                    Sel.LoadData(CustomType.Value, GroupId)
+                    If ShowCustomReportSelector Then
+                        Sel.ShowDialog(Owner)
+                        If Not Sel.isSelectedAnyReport Then Sel.Dispose() : Exit Sub
+                    End If
+                    If Sel.isSelectedCustomReport Then
+                        Dim Item As Object = Sel.SelectedCustomReport
+                        Item.MakeSafeFileName(Item)
+                        Dim Rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+                        Rpt.Load(Item.FileName)
+                        Rpt.SetDataSource(FrmPrint.FactorData(Id, Kind))
+                        Sel.Dispose()
+                        Using F As New FrmPrint
+                            F.CHoose = ""
+                            F.CRV.ReportSource = Rpt
+                            F.Pic1.Visible = False
+                            F.ShowDialog(Owner)
+                        End Using
+                        Exit Sub
+                    End If
+                    Sel.Dispose()
+                End If
             End If
             Using F As New FrmPrint
                 F.CHoose = "FACTOR"
-                F.IdFactor = CLng(LEdit.Text)
-                F.str9 = TxtIdPeople.Text
+                F.IdFactor = Id
+                F.str9 = IdPeople
                 F.State = CStr(Kind)
-                F.ShowDialog()
+                F.ShowDialog(Owner)
             End Using
         Catch ex As Exception
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "BtnPrint_Click")
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmFactor", "PrintFactor")
         End Try
     End Sub
 
