@@ -26,7 +26,7 @@ Partial Class Reciver_List
         Me.TxtSearch = New System.Windows.Forms.TextBox()
         Me.ChkAll = New System.Windows.Forms.CheckBox()
         Me.DGV = New System.Windows.Forms.DataGridView()
-        Me.Cln_select = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.Cln_Select = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Cln_Id = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_Nam = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_Tell = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -67,7 +67,7 @@ Partial Class Reciver_List
         Me.DGV.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DGV.BackgroundColor = System.Drawing.Color.White
         Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_select, Me.Cln_Id, Me.Cln_Nam, Me.Cln_Tell})
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_Select, Me.Cln_Id, Me.Cln_Nam, Me.Cln_Tell})
         Me.DGV.Location = New System.Drawing.Point(12, 42)
         Me.DGV.MultiSelect = False
         Me.DGV.Name = "DGV"
@@ -76,12 +76,12 @@ Partial Class Reciver_List
         Me.DGV.Size = New System.Drawing.Size(496, 420)
         Me.DGV.TabIndex = 1
         '
-        'Cln_select
+        'Cln_Select
         '
-        Me.Cln_select.HeaderText = "انتخاب"
-        Me.Cln_select.Name = "Cln_select"
-        Me.Cln_select.Visible = False
-        Me.Cln_select.Width = 50
+        Me.Cln_Select.HeaderText = "انتخاب"
+        Me.Cln_Select.Name = "Cln_Select"
+        Me.Cln_Select.Visible = False
+        Me.Cln_Select.Width = 50
         '
         'Cln_Id
         '
@@ -170,7 +170,7 @@ Partial Class Reciver_List
     Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
     Friend WithEvents ChkAll As System.Windows.Forms.CheckBox
     Friend WithEvents DGV As System.Windows.Forms.DataGridView
-    Friend WithEvents Cln_select As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Cln_Select As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Tell As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Picker over Define_Reciver. The pick comes back in IdKala and Tmp_Namkala, or in AllSelectKala when
-''' the caller shows ChkAll and Cln_select.
+''' the caller shows ChkAll and Cln_Select.
 ''' </summary>
 Public Class Reciver_List
     Dim Ds As New DataSet
@@ -79,7 +79,7 @@ Public Class Reciver_List
     End Sub
 
     Private Sub DGV_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellDoubleClick
-        If e.RowIndex >= 0 AndAlso DGV.Columns(e.ColumnIndex).Name <> "Cln_select" Then PickRow()
+        If e.RowIndex >= 0 AndAlso DGV.Columns(e.ColumnIndex).Name <> "Cln_Select" Then PickRow()
     End Sub
 
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
@@ -98,7 +98,7 @@ Public Class Reciver_List
             If ChkAll.Visible = True Then
                 ReDim AllSelectKala(-1)
                 For I As Integer = 0 To DGV.RowCount - 1
-                    If DGV("Cln_select", I).Value IsNot Nothing AndAlso DGV("Cln_select", I).Value IsNot DBNull.Value AndAlso CBool(DGV("Cln_select", I).Value) Then AddSelected(I)
+                    If DGV("Cln_Select", I).Value IsNot Nothing AndAlso DGV("Cln_Select", I).Value IsNot DBNull.Value AndAlso CBool(DGV("Cln_Select", I).Value) Then AddSelected(I)
                 Next
                 If AllSelectKala.Length = 0 Then AddSelected(R)
             End If
@@ -126,7 +126,7 @@ Public Class Reciver_List
     ''' <summary>Ticks or unticks the rows the current filter shows.</summary>
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         For I As Integer = 0 To DGV.RowCount - 1
-            DGV("Cln_select", I).Value = ChkAll.Checked
+            DGV("Cln_Select", I).Value = ChkAll.Checked
         Next
     End Sub
 
