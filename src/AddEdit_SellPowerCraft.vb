@@ -72,19 +72,15 @@ Public Class AddEdit_SellPowerCraft
     End Function
 
     ''' <summary>
-    ''' Any key but Enter opens the goods list (Kala_List, found by name since it may be missing from the
-    ''' build) seeded with the key; its pick comes back in IdKala and Tmp_Namkala, as for every goods lookup.
+    ''' Any key but Enter opens the goods list (Kala_List) seeded with the key; its pick comes back in IdKala
+    ''' and Tmp_Namkala, as for every goods lookup.
     ''' </summary>
     Private Sub TxtKala_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtKala.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
         e.Handled = True
         Try
-            Dim T As Type = Me.GetType().Assembly.GetType("CYVOVO.Kala_List")
-            If T Is Nothing Then Exit Sub
-            Tmp_Namkala = ""
-            Using F As Form = CType(Activator.CreateInstance(T), Form)
-                Dim S = F.Controls.Find("TxtSearch", True)
-                If S.Length > 0 Then S(0).Text = e.KeyChar
+            Using F As New Kala_List
+                F.TxtSearch.Text = e.KeyChar
                 F.ShowDialog()
             End Using
             If Tmp_Namkala <> "" Then
