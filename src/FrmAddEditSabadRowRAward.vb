@@ -9,6 +9,7 @@ Public Class FrmAddEditSabadRowRAward
     Public Exdate As String = ""
     Dim strgroup As String = ""
     Dim strArr As String()
+    Dim str As String = ""
     Public ActivDate As Boolean = False
     Public Activ As Boolean = False
     Public Date1 As String = ""
