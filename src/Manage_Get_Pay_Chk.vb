@@ -51,6 +51,13 @@ Public Class Manage_Get_Pay_Chk
                     Da.SelectCommand.Parameters.AddWithValue("@D1", FarsiDate1.ThisText)
                     Da.SelectCommand.Parameters.AddWithValue("@D2", FarsiDate2.ThisText)
                 End If
+                If ShowSpecialSanad Then
+                    Da.SelectCommand.CommandText &= " AND Id=@Id"
+                    Da.SelectCommand.Parameters.AddWithValue("@Id", CLng(Val(TxtSanad.Text)))
+                Else
+                    Da.SelectCommand.CommandText &= " AND Current_State=@State"
+                    Da.SelectCommand.Parameters.AddWithValue("@State", If(Rdo1.Checked, 1, If(Rdo2.Checked, 2, If(Rdo3.Checked, 3, If(Rdo4.Checked, 4, 0)))))
+                End If
                 Da.SelectCommand.CommandText &= " ORDER BY PayDate"
                 Da.Fill(Dt)
             End Using
