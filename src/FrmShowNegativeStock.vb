@@ -311,7 +311,7 @@ Public Class FrmShowNegativeStock
                     ' A transfer with no TransId is opened by its IdSanad in FrmAnbarToAnbar. One
                     ' with a positive TransId is opened in FrmAnbar2AnbarTwo.
                     If DGV.CurrentRow.Cells("ClnTransId").Value Is DBNull.Value Then
-                        Using F As New FrmAnbarToAnbar
+                        Using F As New FrmNewAnbarToAnbarShow
                             F.fromConvert = True
                             F.RdBtnTranslateSanad.Checked = True
                             F.TxtTranslateSanad.Text = DGV("ClnIdFactor", DGV.CurrentRow.Index).Value
@@ -319,7 +319,7 @@ Public Class FrmShowNegativeStock
                         End Using
                     Else
                         If DGV.CurrentRow.Cells("ClnTransId").Value > 0 Then
-                            Using F As New FrmAnbar2AnbarTwo()
+                            Using F As New FrmNewAnbar2AnbarTow()
                                 F.fromConvert = True
                                 F.RdBtnTranslateSanad.Checked = True
                                 F.TxtTranslateSanad.Text = DGV("ClnTransId", DGV.CurrentRow.Index).Value

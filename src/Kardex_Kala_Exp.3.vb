@@ -95,14 +95,14 @@ Partial Public Class Kardex_Kala_Exp
                 ' positive TransId opens the two-step form by TransId instead. A zero or negative
                 ' TransId opens nothing.
                 If DGV.CurrentRow.Cells("Cln_TransId").Value Is DBNull.Value Then
-                    Using frmTranslate As New FrmAnbarToAnbar
+                    Using frmTranslate As New FrmNewAnbarToAnbarShow
                         frmTranslate.fromConvert = True
                         frmTranslate.RdBtnTranslateSanad.Checked = True
                         frmTranslate.TxtTranslateSanad.Text = DGV.Item("Cln_AutoId", DGV.CurrentRow.Index).Value
                         frmTranslate.ShowDialog()
                     End Using
                 ElseIf DGV.CurrentRow.Cells("Cln_TransId").Value > 0 Then
-                    Using frmTranslate As New FrmAnbar2AnbarTwo
+                    Using frmTranslate As New FrmNewAnbar2AnbarTow
                         frmTranslate.fromConvert = True
                         frmTranslate.RdBtnTranslateSanad.Checked = True
                         frmTranslate.TxtTranslateSanad.Text = DGV.Item("Cln_TransId", DGV.CurrentRow.Index).Value
@@ -120,14 +120,14 @@ Partial Public Class Kardex_Kala_Exp
                 ' Same routing as code 7: a null TransId goes to the single-step form, a positive
                 ' one to the two-step form.
                 If DGV.CurrentRow.Cells("Cln_TransId").Value Is DBNull.Value Then
-                    Using frmTranslate As New FrmAnbarToAnbar
+                    Using frmTranslate As New FrmNewAnbarToAnbarShow
                         frmTranslate.fromConvert = True
                         frmTranslate.RdBtnTranslateSanad.Checked = True
                         frmTranslate.TxtTranslateSanad.Text = DGV.Item("Cln_AutoId", DGV.CurrentRow.Index).Value
                         frmTranslate.ShowDialog()
                     End Using
                 ElseIf DGV.CurrentRow.Cells("Cln_TransId").Value > 0 Then
-                    Using frmTranslate As New FrmAnbar2AnbarTwo
+                    Using frmTranslate As New FrmNewAnbar2AnbarTow
                         frmTranslate.fromConvert = True
                         frmTranslate.RdBtnTranslateSanad.Checked = True
                         frmTranslate.TxtTranslateSanad.Text = DGV.Item("Cln_TransId", DGV.CurrentRow.Index).Value
@@ -141,7 +141,7 @@ Partial Public Class Kardex_Kala_Exp
         End If
         If DGV.CurrentRow.Cells("Cln_Pre").Value = 6 Then
             Try
-                Using frmTranslate As New FrmTranslateProduction
+                Using frmTranslate As New FrmNewTranslateProduction
                     frmTranslate.fromConvert = True
                     frmTranslate.RdBtnTranslateSanad.Checked = True
                     ' The production document id is looked up from the row's AutoId, not passed
@@ -157,7 +157,7 @@ Partial Public Class Kardex_Kala_Exp
         ' Tested with exact equality, so code 1.5 never falls into the code 1 branch above.
         If DGV.CurrentRow.Cells("Cln_Pre").Value = 1.5 Then
             Try
-                Using frmTranslate As New FrmTranslateProduction
+                Using frmTranslate As New FrmNewTranslateProduction
                     frmTranslate.fromConvert = True
                     frmTranslate.RdBtnTranslateSanad.Checked = True
                     frmTranslate.TxtTranslateSanad.Text = GetIdsanadProduction(CLng(DGV.Item("Cln_AutoId", DGV.CurrentRow.Index).Value))
