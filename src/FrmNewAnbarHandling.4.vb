@@ -24,13 +24,13 @@ Partial Public Class FrmNewAnbarHandling
             End Using
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             If dt.Rows.Count = 0 Then
-                DGV.Item("Cln_name", r).Value = ""
+                DGV.Item("cln_name", r).Value = ""
                 Exit Sub
             End If
             Dim k As DataRow = dt.Rows(0)
-            DGV.Item("Cln_name", r).Value = k("Nam")
-            DGV.Item("Cln_type", r).Value = k("GroupKala")
-            DGV.Item("Cln_code", r).Value = k("Id")
+            DGV.Item("cln_name", r).Value = k("Nam")
+            DGV.Item("cln_type", r).Value = k("GroupKala")
+            DGV.Item("Cln_Code", r).Value = k("Id")
             DGV.Item("Cln_ManCode", r).Value = k("ManCode")
             DGV.Item("Cln_Vahed", r).Value = k("Vahed")
             DGV.Item("Cln_DK", r).Value = k("DK")
@@ -39,11 +39,11 @@ Partial Public Class FrmNewAnbarHandling
             If CBool(k("DK")) AndAlso CDbl(k("DK_JOZ")) > 0 Then
                 Dim Parts As Double = CDbl(k("JozCount")) * CDbl(k("DK_KOL"))
                 Dim Whole As Double = Math.Floor(Parts / CDbl(k("DK_JOZ")))
-                DGV.Item("Cln_Count", r).Value = Whole
-                DGV.Item("Cln_b", r).Value = Math.Round(Parts - Whole * CDbl(k("DK_JOZ")), 2)
+                DGV.Item("cln_count", r).Value = Whole
+                DGV.Item("cln_b", r).Value = Math.Round(Parts - Whole * CDbl(k("DK_JOZ")), 2)
             Else
-                DGV.Item("Cln_Count", r).Value = k("KolCount")
-                DGV.Item("Cln_b", r).Value = 0
+                DGV.Item("cln_count", r).Value = k("KolCount")
+                DGV.Item("cln_b", r).Value = 0
             End If
         Catch ex As Exception
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()

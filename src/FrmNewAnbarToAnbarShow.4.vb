@@ -51,12 +51,12 @@ Partial Public Class FrmNewAnbarToAnbarShow
                     Dim r As Integer = DGV1.RowCount - 1
                     TxtKalaDate.ThisText = rd("D_date")
                     DGV1.Item("Cln_Id", r).Value = rd("Id")
-                    DGV1.Item("Cln_name", r).Value = rd("NamKala")
-                    DGV1.Item("Cln_Count", r).Value = rd("Kol")
-                    DGV1.Item("Cln_b", r).Value = rd("Joz")
+                    DGV1.Item("cln_name", r).Value = rd("NamKala")
+                    DGV1.Item("cln_count", r).Value = rd("Kol")
+                    DGV1.Item("cln_b", r).Value = rd("Joz")
                     DGV1.Item("Cln_Disc", r).Value = rd("Disc")
-                    DGV1.Item("Cln_type", r).Value = rd("GroupKala")
-                    DGV1.Item("Cln_code", r).Value = rd("IdKala")
+                    DGV1.Item("cln_type", r).Value = rd("GroupKala")
+                    DGV1.Item("Cln_Code", r).Value = rd("IdKala")
                     DGV1.Item("Cln_OneAnbar", r).Value = rd("OneAnbar")
                     DGV1.Item("Cln_CodeOneAnbar", r).Value = rd("IdOneAnbar")
                     DGV1.Item("Cln_TwoAnbar", r).Value = rd("TwoAnbar")
@@ -71,7 +71,7 @@ Partial Public Class FrmNewAnbarToAnbarShow
                     If ExpState = 1 And PartNumber = 0 Then
                         DGV1.Item("Cln_Batch", r).Value = rd("batch")
                         DGV1.Item("Cln_ShamsiExp", r).Value = rd("ShamsiExp")
-                        DGV1.Item("Cln_MiladiExp", r).Value = rd("miladiExp")
+                        DGV1.Item("Cln_miladiExp", r).Value = rd("miladiExp")
                     ElseIf ExpState = 0 And PartNumber = 1 Then
                         DGV1.Item("Cln_Batch", r).Value = rd("batch")
                     End If
@@ -133,9 +133,9 @@ Partial Public Class FrmNewAnbarToAnbarShow
             For z As Integer = 0 To DGV1.Rows.Count - 2
                 sc.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = DGV1.Item("Cln_CodeOneAnbar", z).Value
                 sc.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = DGV1.Item("Cln_CodeTwoAnbar", z).Value
-                sc.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_code", z).Value
-                sc.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDbl(DGV1.Item("Cln_Count", z).Value)
-                sc.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", z).Value = True, CDbl(DGV1.Item("Cln_b", z).Value), 0)
+                sc.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", z).Value
+                sc.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_count", z).Value)
+                sc.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", z).Value = True, CDbl(DGV1.Item("cln_b", z).Value), 0)
                 sc.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = If(DGV1.Item("Cln_Disc", z).Value Is Nothing OrElse DGV1.Item("Cln_Disc", z).Value Is DBNull.Value, "", DGV1.Item("Cln_Disc", z).Value)
                 sc.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText
                 sc.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)

@@ -88,11 +88,11 @@ Partial Public Class FrmNewTranslateProduction
                 Dim b As Decimal = Valid2CurrencyNumber(CDec(If(r("DK"), r("CountJoz") * r("DK_KOL") Mod r("DK_JOZ"), 0)), 7)
                 If CBool(r("isPrimKala")) Then
                     Dim i As Integer = DGV1.Rows.Add()
-                    DGV1.Item("Cln_name", i).Value = r("NamKala")
-                    DGV1.Item("Cln_code", i).Value = r("IdKala")
+                    DGV1.Item("cln_name", i).Value = r("NamKala")
+                    DGV1.Item("Cln_Code", i).Value = r("IdKala")
                     DGV1.Item("Cln_Vahed1", i).Value = r("Vahed")
-                    DGV1.Item("Cln_Count", i).Value = Count
-                    DGV1.Item("Cln_b", i).Value = b
+                    DGV1.Item("cln_count", i).Value = Count
+                    DGV1.Item("cln_b", i).Value = b
                     DGV1.Item("Cln_AllJoz", i).Value = Valid2CurrencyNumber(AllJoz, 7)
                     DGV1.Item("Cln_RateCount", i).Value = If(ProductAll > 0, Valid2CurrencyNumber(AllJoz / ProductAll, 7), 0)
                     DGV1.Item("Cln_DK", i).Value = r("DK")
@@ -107,11 +107,11 @@ Partial Public Class FrmNewTranslateProduction
                     DGV1.Columns("Cln_Mon").ReadOnly = True
                 Else
                     Dim i As Integer = DGV2.Rows.Add()
-                    DGV2.Item("Cln_name2", i).Value = r("NamKala")
-                    DGV2.Item("Cln_code2", i).Value = r("IdKala")
+                    DGV2.Item("cln_name2", i).Value = r("NamKala")
+                    DGV2.Item("Cln_Code2", i).Value = r("IdKala")
                     DGV2.Item("Cln_Vahed2", i).Value = r("Vahed")
-                    DGV2.Item("Cln_Count2", i).Value = Count
-                    DGV2.Item("Cln_b2", i).Value = b
+                    DGV2.Item("cln_count2", i).Value = Count
+                    DGV2.Item("cln_b2", i).Value = b
                     DGV2.Item("Cln_AllJoz2", i).Value = Valid2CurrencyNumber(AllJoz, 7)
                     DGV2.Item("Cln_DK2", i).Value = r("DK")
                     DGV2.Item("Cln_KOL2", i).Value = r("DK_KOL")
