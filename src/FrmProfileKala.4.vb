@@ -35,7 +35,7 @@ Partial Public Class FrmProfileKala
                 " ,EndFe = ROUND((K.Mon - ISNULL(K.DarsadMon, 0)) / NULLIF(CASE WHEN " & JozField & " > 0 THEN " & JozField & " ELSE K.KolCount END, 0), 0)" &
                 " ,Qty = CASE WHEN " & JozField & " > 0 THEN " & JozField & " ELSE K.KolCount END ,NetMon = K.Mon - ISNULL(K.DarsadMon, 0)" &
                 " FROM KalaFactor" & Kind & " AS K INNER JOIN ListFactor" & Kind & " AS L ON K.IdFactor = L.IdFactor LEFT JOIN Define_People ON Define_People.ID = L.IdName" &
-                " WHERE K.Activ = 1 AND L.Activ = 1 AND " & KalaField & " = @IdKala" & Where & " ORDER BY L.D_date DESC ,L.IdFactor DESC"
+                " WHERE " & If(Kind = "Service", "", "K.Activ = 1 AND ") & "L.Activ = 1 AND " & KalaField & " = @IdKala" & Where & " ORDER BY L.D_date DESC ,L.IdFactor DESC"
             Dim Dt As New DataTable
             Using Da As New SqlDataAdapter(Sql, DataSource)
                 Da.SelectCommand.Parameters.AddWithValue("@Count", CLng(TxtCount.Text))
