@@ -38,6 +38,8 @@ Partial Class FrmStoreAttributeList
         Me.ClnAttributeId = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ClnValueId = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.BtnSelect = New System.Windows.Forms.Button()
+        Me.BtnNewAttribute = New System.Windows.Forms.Button()
+        Me.BtnAddValue = New System.Windows.Forms.Button()
         Me.GroupBox4.SuspendLayout()
         Me.GrBox1.SuspendLayout()
         CType(Me.DGV1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -194,6 +196,26 @@ Partial Class FrmStoreAttributeList
         Me.BtnSelect.Text = "انتخاب"
         Me.BtnSelect.UseVisualStyleBackColor = False
         '
+        'BtnNewAttribute
+        '
+        Me.BtnNewAttribute.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.BtnNewAttribute.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BtnNewAttribute.Location = New System.Drawing.Point(112, 593)
+        Me.BtnNewAttribute.Name = "BtnNewAttribute"
+        Me.BtnNewAttribute.Size = New System.Drawing.Size(98, 34)
+        Me.BtnNewAttribute.TabIndex = 78
+        Me.BtnNewAttribute.Text = "ثبت ویژگی"
+        '
+        'BtnAddValue
+        '
+        Me.BtnAddValue.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.BtnAddValue.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BtnAddValue.Location = New System.Drawing.Point(216, 593)
+        Me.BtnAddValue.Name = "BtnAddValue"
+        Me.BtnAddValue.Size = New System.Drawing.Size(98, 34)
+        Me.BtnAddValue.TabIndex = 79
+        Me.BtnAddValue.Text = "ثبت مقادیر"
+        '
         'FrmStoreAttributeList
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 21.0!)
@@ -201,6 +223,8 @@ Partial Class FrmStoreAttributeList
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(469, 636)
         Me.Controls.Add(Me.BtnSelect)
+        Me.Controls.Add(Me.BtnNewAttribute)
+        Me.Controls.Add(Me.BtnAddValue)
         Me.Controls.Add(Me.GrBox1)
         Me.Controls.Add(Me.GroupBox4)
         Me.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Bold)
@@ -224,6 +248,8 @@ Partial Class FrmStoreAttributeList
     Friend WithEvents GrBox1 As System.Windows.Forms.GroupBox
     Public WithEvents DGV1 As System.Windows.Forms.DataGridView
     Friend WithEvents BtnSelect As System.Windows.Forms.Button
+    Friend WithEvents BtnNewAttribute As System.Windows.Forms.Button
+    Friend WithEvents BtnAddValue As System.Windows.Forms.Button
     Friend WithEvents ClnAttributeName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ClnValueName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ClnSelect As System.Windows.Forms.DataGridViewCheckBoxColumn
