@@ -64,6 +64,7 @@ Partial Class DefinePeople
         Me.BtnEdit = New System.Windows.Forms.Button()
         Me.BtnSave = New System.Windows.Forms.Button()
         Me.BtnCancel = New System.Windows.Forms.Button()
+        Me.BtnRelation = New System.Windows.Forms.Button()
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -422,6 +423,16 @@ Partial Class DefinePeople
         Me.BtnCancel.UseVisualStyleBackColor = True
         Me.Controls.Add(Me.BtnCancel)
         '
+        'BtnRelation
+        '
+        Me.BtnRelation.Location = New System.Drawing.Point(450, 615)
+        Me.BtnRelation.Name = "BtnRelation"
+        Me.BtnRelation.Size = New System.Drawing.Size(100, 30)
+        Me.BtnRelation.TabIndex = 34
+        Me.BtnRelation.Text = "روابط"
+        Me.BtnRelation.UseVisualStyleBackColor = True
+        Me.Controls.Add(Me.BtnRelation)
+        '
         'DefinePeople
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -484,4 +495,5 @@ Partial Class DefinePeople
     Friend WithEvents BtnEdit As System.Windows.Forms.Button
     Friend WithEvents BtnSave As System.Windows.Forms.Button
     Friend WithEvents BtnCancel As System.Windows.Forms.Button
+    Friend WithEvents BtnRelation As System.Windows.Forms.Button
 End Class
