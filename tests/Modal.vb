@@ -1,0 +1,42 @@
+' Runs program code that opens modal windows (a report window, a file dialog, a MessageBox): each
+' window that opens is given to Seen (which may read it or press one of its buttons) and is then
+' closed, so a test never waits on a dialog. The windows seen come back as "Type:Title".
+Friend Module Modal
+    Friend Function Run(ByVal Action As Action, Optional ByVal Seen As Action(Of Form) = Nothing) As List(Of String)
+        Dim Titles As New List(Of String)
+        Dim Handled As New HashSet(Of Form)
+        Using T As New Timer With {.Interval = 100}
+            AddHandler T.Tick,
+                Sub()
+                    For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If Not F.Modal OrElse Handled.Contains(F) Then Continue For
+                        Handled.Add(F)
+                        Titles.Add(F.GetType().Name & ":" & F.Text)
+                        Try
+                            If Seen IsNot Nothing Then Seen(F)
+                        Finally
+                            If F.Visible AndAlso F.DialogResult = DialogResult.None Then F.DialogResult = DialogResult.Cancel
+                        End Try
+                    Next
+                End Sub
+            T.Start()
+            Action()
+            T.Stop()
+        End Using
+        Return Titles
+    End Function
+
+    ' Clicks the button captioned Caption (ignoring the & of its access key) inside Owner.
+    Friend Function Press(ByVal Owner As Control, ByVal Caption As String) As Boolean
+        For Each C As Control In Owner.Controls
+            If TypeOf C Is Button AndAlso C.Text.Replace("&", "") = Caption Then CType(C, Button).PerformClick() : Return True
+            If Press(C, Caption) Then Return True
+        Next
+        Return False
+    End Function
+
+    ' Calls a form's private handler or method as the program's events would.
+    Friend Function Invoke(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
+        Return Target.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Target, Args)
+    End Function
+End Module
