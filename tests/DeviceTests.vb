@@ -1,0 +1,55 @@
+Imports ClosedXML.Excel
+
+' Devices and files. FrmTTMSExport cannot be made on Mono (its OleDbConnection field throws
+' "OleDb is not implemented"), so the Excel export is taken through FrmAlmasExitSanad.
+Public Class DeviceTests
+    ' FrmAlmasExitSanad turns the mobile receipts into Almas ids and writes cash rows to sheet
+    ' "naghd" and cheque rows to sheet "check" of the workbook named in its save dialog.
+    <Fact>
+    Public Sub AlmasExitSanad_ExportDTToExcel_SplitsReceiptsBySheet()
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "almas" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Dir)
+        Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Using F As New CYVOVO.FrmAlmasExitSanad
+                For Each C As String In "RowID CashCode AccBankCode Price id FinalDateF AccountCode CenterCode1D RowDesc BillAccNo BillBankName BillBranchName FirstPerson PaymentDesc custcode BillBookNo Typ".Split(" "c)
+                    F.DGV.Columns.Add(C, C)
+                Next
+                Dim Map As New DataTable
+                Map.Columns.Add("Type") : Map.Columns.Add("IdZarin") : Map.Columns.Add("IdAlmas")
+                Map.Rows.Add("0", "12", "P-700") : Map.Rows.Add("5", "3", "BOX-9")
+                F.GetType().GetField("DtSoftwareInterfaces", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F, Map)
+                Dim Cash As New DataTable
+                For Each C As String In "IdBox SanadCash IdMobile MobileDate IdNameSanad DiscCash PeopleName AllDiscSanad".Split(" "c)
+                    Cash.Columns.Add(C)
+                Next
+                Cash.Rows.Add("3", "250000", "41", "1403/12/30", "12", "نقد", "علی", "دریافت")
+                Dim Chk As New DataTable
+                For Each C As String In "SanadChkCash NumChk MobileChkDate IdNameSanad DiscChk Number_N N_Bank Shobeh PeopleName".Split(" "c)
+                    Chk.Columns.Add(C)
+                Next
+                Chk.Rows.Add("900000", "55501", "1404/01/15", "12", "چک", "1234", "ملی", "مرکزی", "علی")
+                Modal.Invoke(F, "InsertExiteSanadCash", Cash)
+                Modal.Invoke(F, "InsertExiteSanadChek", Chk)
+                F.SaveFileD.FileName = IO.Path.Combine(Dir, "almas.xlsx")
+                Dim Seen = Modal.Run(Sub() F.ExportDTToExcel(), Sub(W) Modal.Press(W, "Save"))
+                Assert.Single(Seen)
+                Assert.StartsWith("DialogForm", Seen(0))
+            End Using
+            Using Wb As New XLWorkbook(IO.Path.Combine(Dir, "almas.xlsx"))
+                Dim Naghd = Wb.Worksheet("naghd"), Check = Wb.Worksheet("check"), Variz = Wb.Worksheet("variz")
+                Assert.Equal("CashCode", Naghd.Cell(1, 2).GetString())
+                Assert.Equal("BillBookNo", Check.Cell(1, 16).GetString())
+                Assert.True(Check.Cell(1, 17).IsEmpty())
+                Assert.Equal({"BOX-9", "250000", "P-700", "P-700"}, {Naghd.Cell(2, 2).GetString(), Naghd.Cell(2, 4).GetString(), Naghd.Cell(2, 8).GetString(), Naghd.Cell(2, 15).GetString()})
+                Assert.Equal({"900000", "55501", "1234", "ملی"}, {Check.Cell(2, 4).GetString(), Check.Cell(2, 5).GetString(), Check.Cell(2, 10).GetString(), Check.Cell(2, 11).GetString()})
+                Assert.Equal(2, Naghd.LastRowUsed().RowNumber())
+                Assert.Equal(2, Check.LastRowUsed().RowNumber())
+                Assert.Equal(1, Variz.LastRowUsed().RowNumber())
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+            IO.Directory.Delete(Dir, True)
+        End Try
+    End Sub
+End Class
