@@ -35,6 +35,25 @@ Friend Module Modal
         Return False
     End Function
 
+    ' What a report viewer shows: each table row as "a|b|c", then each parameter as "Name=Value".
+    Friend Function Shown(ByVal Viewer As Control) As List(Of String)
+        Dim Lines As New List(Of String)
+        For Each Page As TabPage In CType(Viewer.Controls(0), TabControl).TabPages
+            For Each Grid As DataGridView In Page.Controls.OfType(Of DataGridView)()
+                If TypeOf Grid.DataSource Is DataTable Then
+                    For Each R As DataRow In CType(Grid.DataSource, DataTable).Rows
+                        Lines.Add(String.Join("|", R.ItemArray))
+                    Next
+                Else
+                    For Each R As DataGridViewRow In Grid.Rows
+                        Lines.Add(R.Cells(0).Value & "=" & R.Cells(1).Value)
+                    Next
+                End If
+            Next
+        Next
+        Return Lines
+    End Function
+
     ' Calls a form's private handler or method as the program's events would.
     Friend Function Invoke(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
         Return Target.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Target, Args)

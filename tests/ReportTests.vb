@@ -24,29 +24,53 @@ Public Class ReportTests
             F.ChkAzDate.Checked = True
             F.FarsiDate1.ThisText = "1403/12/30"
             F.TxtSarmayeh.Text = "5000000"
-            Dim Shown As New List(Of String)
+            Dim Shown As List(Of String) = Nothing
             Dim Report As Object = Nothing
             Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "BtnPrint_Click", F.BtnPrint, EventArgs.Empty),
                 Sub(W)
                     Dim P As CYVOVO.FrmPrint = TryCast(W, CYVOVO.FrmPrint)
                     If P Is Nothing Then Exit Sub
                     Report = P.CRV.ReportSource
-                    For Each Page As TabPage In CType(P.CRV.Controls(0), TabControl).TabPages
-                        Dim Dt As DataTable = CType(CType(Page.Controls(0), DataGridView).DataSource, DataTable)
-                        If Dt IsNot Nothing Then
-                            For Each R As DataRow In Dt.Rows
-                                Shown.Add(String.Join("|", R.ItemArray))
-                            Next
-                        Else
-                            For Each R As DataGridViewRow In CType(Page.Controls(0), DataGridView).Rows
-                                Shown.Add(R.Cells(0).Value & "=" & R.Cells(1).Value)
-                            Next
-                        End If
-                    Next
+                    Shown = Modal.Shown(P.CRV)
                 End Sub)
             Assert.Equal({"FrmPrint:" & New CYVOVO.FrmPrint().Text}, Seen)
             Assert.IsType(Of CYVOVO.CRP_Report_Sarmayeh_Darsad)(Report)
             Assert.Equal({"علی|4000000|25|1250000", "رضا|6000000|75|3750000", "Str1=1403/12/30", "Str2=--", "Str3=5,000,000"}, Shown)
+        End Using
+    End Sub
+
+    ' Typed DataSets: FrmServiceDateReport puts the ticked service rows into DataSetFactor's
+    ' DataTable2 for FrmPrint's service report, headed by the chosen customer and dates.
+    <Fact>
+    Public Sub ServiceDateReport_PrintList_FillsDataSetFactorWithTickedRows()
+        Using F As New CYVOVO.FrmServiceDateReport
+            For Each T In {({"7", "علی", "سرویس کولر", "2", "150000", "1403/12/30", "0912", "تهران", True}),
+                           ({"8", "رضا", "تعمیر", "1", "90000", "1404/01/05", "0913", "قم", False}),
+                           ({"9", "علی", "شارژ گاز", "1", "70000", "1404/01/07", "0912", "تهران", True})}
+                Dim R As DataGridViewRow = F.DGV.Rows(F.DGV.Rows.Add())
+                For Each C In {"ClnIdFactor", "ClnPeopleName", "ClnKalaName", "ClnCount", "ClnMon", "ClnServiceDate", "ClnTell", "ClnAddress", "ClnSelect"}.Select(Function(N, I) New With {N, I})
+                    R.Cells(C.N).Value = T(C.I)
+                Next
+            Next
+            F.ChkPeople.Checked = True
+            F.TxtPeople.Text = "علی"
+            F.ChkDate.Checked = True
+            F.FarsiDate1.ThisText = "1403/12/01"
+            F.FarsiDate2.ThisText = "1404/01/31"
+            Dim Data As CYVOVO.DataSetFactor = Nothing, Report As Object = Nothing, Shown As List(Of String) = Nothing
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "BtnPrintList_Click", F.BtnPrintList, EventArgs.Empty),
+                Sub(W)
+                    Dim P As CYVOVO.FrmPrint = TryCast(W, CYVOVO.FrmPrint)
+                    If P Is Nothing Then Exit Sub
+                    Data = P.DtsSetFactor : Report = P.CRV.ReportSource : Shown = Modal.Shown(P.CRV)
+                End Sub)
+            Assert.Single(Seen)
+            Assert.IsType(Of CYVOVO.CRP_Report_Service_Kala)(Report)
+            Assert.Equal({"7 سرویس کولر 2 150000 1403/12/30 تهران", "9 شارژ گاز 1 70000 1404/01/07 تهران"},
+                         Data.DataTable2.Rows.Cast(Of CYVOVO.DataSetFactor.DataTable2Row)().Select(Function(R) R.IdFactor & " " & R.NamKala & " " & R.KolCount & " " & R.Mon & " " & R.D_date & " " & R.Disc))
+            Assert.Equal(" طرف حساب: علی///" & " از تاریخ: 1403/12/01 تا تاریخ: 1404/01/31", Shown.Last().Substring(5))
+            Assert.Equal(3, Shown.Count)
+            Assert.True(F.Enabled)
         End Using
     End Sub
 End Class
