@@ -1,0 +1,38 @@
+' Rules of the forms whose layouts were rebuilt: the code's rules must find the controls, columns
+' and choices the new layouts give them.
+Public Class FormRuleTests
+    ' ReportCompareSell: grouping by customer or visitor (Combo1 > 3) allows only "no price"
+    ' (Combo2 index 3) and drops the per-row sum; ChkAll ticks every goods row; the rounding
+    ' digits stay between 0 and 5.
+    <Fact>
+    Public Sub ReportCompareSell_ChoicesTicksAndRoundingFollowTheRules()
+        Using F As New CYVOVO.ReportCompareSell
+            F.DGV.Rows.Add("قند", 1, False)
+            F.DGV.Rows.Add("چای", 2, False)
+            F.ChkAll.Checked = Not F.ChkAll.Checked
+            F.ChkAll.Checked = True
+            Assert.All(F.DGV.Rows.Cast(Of DataGridViewRow), Sub(R) Assert.Equal(True, R.Cells("Cln_Select").Value))
+            F.Combo1.SelectedIndex = 0 : F.Combo2.SelectedIndex = 0
+            F.ChkShowSumFeInRow.Checked = True
+            F.Combo1.SelectedIndex = 4
+            Assert.Equal({"بدون مبلغ", "False", "False"}, {F.Combo2.Text, F.Combo2.Enabled.ToString, F.ChkShowSumFeInRow.Checked.ToString})
+            F.Combo1.SelectedIndex = 1
+            Assert.True(F.Combo2.Enabled)
+            Dim Seen = Modal.Run(
+                Sub()
+                    F.TxtRoundNumber.Text = ""
+                    Modal.Invoke(F, "PicBPlusOne_Click", F.PicBPlusOne, EventArgs.Empty)
+                    Assert.Equal("1", F.TxtRoundNumber.Text)
+                    F.TxtRoundNumber.Text = "5"
+                    Modal.Invoke(F, "PicBPlusOne_Click", F.PicBPlusOne, EventArgs.Empty)
+                    Assert.Equal("5", F.TxtRoundNumber.Text)
+                    Modal.Invoke(F, "PicBMinusOne_Click", F.PicBMinusOne, EventArgs.Empty)
+                    Assert.Equal("4", F.TxtRoundNumber.Text)
+                    F.TxtRoundNumber.Text = "0"
+                    Modal.Invoke(F, "PicBMinusOne_Click", F.PicBMinusOne, EventArgs.Empty)
+                    Assert.Equal("0", F.TxtRoundNumber.Text)
+                End Sub)
+            Assert.Empty(Seen)
+        End Using
+    End Sub
+End Class
