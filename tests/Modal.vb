@@ -8,16 +8,17 @@ Friend Module Modal
         Using T As New Timer With {.Interval = 100}
             AddHandler T.Tick,
                 Sub()
-                    For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                        If Not F.Modal OrElse Handled.Contains(F) Then Continue For
-                        Handled.Add(F)
-                        Titles.Add(F.GetType().Name & ":" & F.Text)
-                        Try
-                            If Seen IsNot Nothing Then Seen(F)
-                        Finally
-                            If F.Visible AndAlso F.DialogResult = DialogResult.None Then F.DialogResult = DialogResult.Cancel
-                        End Try
-                    Next
+                    ' Only the top window is taken: a window's own Load may still open a box above it.
+                    Dim F As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(W) W.Modal AndAlso W.Visible)
+                    If F Is Nothing OrElse Handled.Contains(F) Then Exit Sub
+                    Handled.Add(F)
+                    Dim Msg = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    Titles.Add(F.GetType().Name & ":" & F.Text & If(Msg Is Nothing, "", ":" & CStr(Msg.GetValue(F))))
+                    Try
+                        If Seen IsNot Nothing Then Seen(F)
+                    Finally
+                        If F.Visible AndAlso F.DialogResult = DialogResult.None Then F.DialogResult = DialogResult.Cancel
+                    End Try
                 End Sub
             T.Start()
             Action()
