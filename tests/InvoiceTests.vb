@@ -1,0 +1,50 @@
+' Invoices: FrmFactor opened from the main menu as a parallel window; goods come from Kala_List,
+' each row's amount and the invoice total follow RowMon and FactorSum, and an invoice without a
+' customer is refused by CheckFactor before anything is written.
+Public Class InvoiceTests
+    <Fact>
+    Public Sub Factor_RowsTotalsAndSaveCheck()
+        CYVOVO.STParallelForm = True
+        Try
+            Using M As New CYVOVO.FrmMain
+                ' No server: the store list's query fails in Load and its error box is closed.
+                Modal.Run(Sub() M.MenuEntries().Single(Function(I) I.Name = "FrmFactor_3").PerformClick())
+            End Using
+            Using F As CYVOVO.FrmFactor = Application.OpenForms.OfType(Of CYVOVO.FrmFactor)().Single()
+                Assert.Equal({"فروش", "True"}, {F.CmbFac.Text, F.TxtPeople.Enabled.ToString})
+                For N As Integer = 1 To 2
+                    Modal.Run(Sub() F.BtnAddKala.PerformClick(),
+                        Sub(W)
+                            Dim L As CYVOVO.Kala_List = TryCast(W, CYVOVO.Kala_List)
+                            If L Is Nothing Then Exit Sub
+                            Dim Dt As New DataTable
+                            For Each C As String In "Id IdManual Nam IdCodeOne IdCodeTwo NamOne NamTwo DK DK_KOL DK_JOZ Vahed Cashing Sel".Split(" "c)
+                                Dt.Columns.Add(C)
+                            Next
+                            Dt.Rows.Add(12, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", False, 0, 0, "بسته", 0, False)
+                            L.GetType().GetField("Dt", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(L, Dt)
+                            L.DGV.DataSource = Dt.DefaultView
+                            L.DGV.CurrentCell = L.DGV("Cln_Nam", 0)
+                            L.BtnOk.PerformClick()
+                        End Sub)
+                Next
+                ' The same goods picked twice is one row of 2.
+                Assert.Equal(1, F.DGV.Rows.Count)
+                Assert.Equal(2.0, Val(F.DGV("Cln_KolCount", 0).Value))
+                F.DGV("Cln_Fe", 0).Value = 1500
+                F.DGV("Cln_DarsadDiscount", 0).Value = 10
+                Modal.Invoke(F, "DGV_CellEndEdit", F.DGV, New DataGridViewCellEventArgs(F.DGV.Columns("Cln_Fe").Index, 0))
+                Assert.Equal({300.0, 2700.0}, {CDbl(F.DGV("Cln_DarsadMon", 0).Value), CDbl(F.DGV("Cln_Mon", 0).Value)})
+                F.TxtDiscount.Text = "200"
+                F.TxtMonAdd.Text = "50"
+                F.TxtMonDec.Text = "30"
+                Assert.Equal({(2700).ToString("N0"), (2520).ToString("N0")}, {F.TxtSumMon.Text, F.TxtAllMon.Text})
+                Dim Seen = Modal.Run(Sub() F.BtnSave.PerformClick())
+                Assert.Equal({"MessageBoxForm:هشدار:طرف حساب را انتخاب کنید"}, Seen)
+                F.Close()
+            End Using
+        Finally
+            CYVOVO.STParallelForm = False
+        End Try
+    End Sub
+End Class
