@@ -73,4 +73,24 @@ Public Class ReportTests
             Assert.True(F.Enabled)
         End Using
     End Sub
+
+    ' FrmPrint's choice of report: every key its callers set (FrmDarsadSarmaye, FrmPilotTaraz,
+    ' FrmNewDaftarKol, Kardex_Kala_Exp, ...) has a layout, each invoice kind its own, and an
+    ' unknown key is refused with a message instead of an empty window.
+    <Fact>
+    Public Sub FrmPrint_ReportFor_KnowsEveryCallersKey()
+        For Each Code As String In {"DARSADSARMAYE", "FACTOR", "GARDESHKALA", "KALABATCH", "KALARDISCOUNT", "KARDEXKALA_EXP", "MOJODYMONEYKALAEXP", "PORSANT",
+                         "REPORTSERVICEDATE", "REPORTVISITPEOPLE", "SABADRDISCOUNT", "SODPART", "TRAZDOBLEXPERIMENTAL", "DOUBLEDAFTARKOL",
+                         "DOUBLEDAFTARKOLCIRCULATION", "TARAZ8DOBL6", "TARAZ8DOBL8", "ReportReciver"}
+            Assert.True(CYVOVO.FrmPrint.ReportFor(Code) IsNot Nothing, Code)
+        Next
+        Assert.Equal({"CRP_Factor_Buy_A4EF", "CRP_Factor_sell_A4ES3", "CRP_Factor_Damage_A4E_K", "CRP_Factor_PishSell_A4E_K", "CRP_Factor_Service_A4E", "CRP_Factor_Buy_A4EF"},
+                     {0, 3, 6, 7, 8, 10}.Select(Function(K) CYVOVO.FrmPrint.ReportFor("FACTOR", CStr(K)).GetType().Name))
+        Assert.Null(CYVOVO.FrmPrint.ReportFor("NOSUCH"))
+        Using P As New CYVOVO.FrmPrint With {.CHoose = "NOSUCH"}
+            Assert.Equal({"MessageBoxForm:هشدار:گزارش انتخاب شده تعریف نشده است"}, Modal.Run(Sub() P.Show()))
+            Assert.Null(P.CRV.ReportSource)
+            P.Close()
+        End Using
+    End Sub
 End Class
