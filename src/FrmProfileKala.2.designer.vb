@@ -69,5 +69,6 @@ Partial Class FrmProfileKala
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents TSBtnVideo As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents TSBtnRelation As System.Windows.Forms.ToolStripButton
     Friend WithEvents TxtDescribKala As System.Windows.Forms.TextBox
 End Class

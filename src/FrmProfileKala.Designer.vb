@@ -105,6 +105,7 @@ Partial Class FrmProfileKala
         Me.GropBoxMojodi = New System.Windows.Forms.GroupBox()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.TSBtnVideo = New System.Windows.Forms.ToolStripSplitButton()
+        Me.TSBtnRelation = New System.Windows.Forms.ToolStripButton()
         Me.Cln_Ostan = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_City = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_Cost = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -1083,7 +1084,7 @@ Partial Class FrmProfileKala
         '
         Me.StatusStrip1.BackColor = System.Drawing.Color.Transparent
         Me.StatusStrip1.Font = New System.Drawing.Font("B Traffic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBtnVideo})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBtnVideo, Me.TSBtnRelation})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 575)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.ManagerRenderMode
@@ -1104,6 +1105,8 @@ Partial Class FrmProfileKala
         Me.TSBtnVideo.Size = New System.Drawing.Size(105, 29)
         Me.TSBtnVideo.Text = "ویدیو آموزشی"
         Me.TSBtnVideo.ToolTipText = "مشاهده انلاین ویدیو آموزشی"
+        Me.TSBtnRelation.Name = "TSBtnRelation"
+        Me.TSBtnRelation.Text = "روابط کالا"
         '
         'Cln_Ostan
         '
