@@ -36,11 +36,11 @@ Module Main
 
         If args.Name.ToUpper.Contains("CRYSTAL") Then
             MessageBox.Show("Please install latest version of Crystal Reports and run program again", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Application.Exit()
         End If
 
-        ' Runs for every assembly the runtime cannot find, so any missing one closes the program,
-        ' not only Crystal Reports; returning Nothing lets that load fail.
-        Application.Exit()
+        ' Runs for every assembly the runtime cannot find (also the optional satellite resource
+        ' assemblies of the current culture); returning Nothing lets that load fail.
         Return Nothing
     End Function
 #End Region

@@ -33,4 +33,17 @@ Public Class StartTests
             Assert.False(ok.Handled)
         End Using
     End Sub
+    <Fact>
+    Public Sub AssemblyResolve_ForACulturesResources_KeepsTheProgramOpen()
+        ' A message box under fa-IR looks for the framework's Persian resources; that must not close the program.
+        Dim handler = GetType(CYVOVO.LoginForm).Assembly.GetType("CYVOVO.Main").GetMethod("MyResolveEventHandler", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Using f As New Form
+            f.Show()
+            Dim r = handler.Invoke(Nothing, {Nothing, New ResolveEventArgs("System.Windows.Forms.resources, Version=4.0.0.0, Culture=fa-IR")})
+            Application.DoEvents()
+            Assert.Null(r)
+            Assert.True(f.Visible)
+            Assert.Contains(f, Application.OpenForms.Cast(Of Form))
+        End Using
+    End Sub
 End Class
