@@ -52,4 +52,22 @@ Public Class DeviceTests
             IO.Directory.Delete(Dir, True)
         End Try
     End Sub
+
+    ' Card readers: FrmHavalehBank's POS button sends the amount through PosDeviceList. No reader
+    ' answers here, so each reader kind's refusal is shown and no trace number or bank is filled;
+    ' with no connection set nothing is sent.
+    <Fact>
+    Public Sub HavalehBank_PosButton_ShowsTheReadersRefusal()
+        Using F As New CYVOVO.FrmHavalehBank
+            F.txtMon.Text = "250,000"
+            Dim Results As New List(Of String)
+            For Each Setting In {New With {.Kind = 0, .Media = ""}, New With {.Kind = 0, .Media = "LAN"}, New With {.Kind = 1, .Media = "Network"}}
+                CYVOVO.PosType = Setting.Kind : CYVOVO.PosMediaType = Setting.Media : CYVOVO.POSIpAddress = "192.168.1.50"
+                Assert.Empty(Modal.Run(Sub() Modal.Invoke(F, "BtnPos_Click", F.BtnPos, EventArgs.Empty)))
+                Results.Add(F.TxtPosResult.Text & "|" & F.TxtFollowupId.Text & "|" & F.TxtIdBank.Text)
+            Next
+            Assert.Equal({"||", "دستگاه کارتخوان پاسخ نداد (192.168.1.50)، تراکنش انجام نشد||", "عملیات با مشکل مواجه شد مجددا تلاش کنید||"}, Results)
+        End Using
+        CYVOVO.PosType = 0 : CYVOVO.PosMediaType = ""
+    End Sub
 End Class
