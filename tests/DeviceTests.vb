@@ -70,4 +70,36 @@ Public Class DeviceTests
         End Using
         CYVOVO.PosType = 0 : CYVOVO.PosMediaType = ""
     End Sub
+
+    ' QR: FrmGenerateQrBarCode_visitor draws the login QR (database, server and a new 20-character
+    ' code, with the program's icon in the middle), saves it under the web folder and keeps a 3.5
+    ' times enlarged copy without its bottom 20 pixels as the PNG it shows.
+    <Fact>
+    Public Sub QrVisitor_GenerateQrBarCode_SavesTheEnlargedCode()
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "qr" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Dir)
+        Dim Old As String = Environment.CurrentDirectory
+        Try
+            Environment.CurrentDirectory = Dir
+            ' The installed program has its icon in its folder.
+            Using B As New Bitmap(32, 32), Ico As Icon = Icon.FromHandle(B.GetHicon()), S As New IO.FileStream("CYVOVO.ico", IO.FileMode.Create)
+                Ico.Save(S)
+            End Using
+            Using F As New CYVOVO.FrmGenerateQrBarCode_visitor
+                Dim Seen As List(Of String) = Nothing, Ok As Boolean
+                Seen = Modal.Run(Sub() Ok = CBool(Modal.Invoke(F, "GenerateQrBarCode", "Db_1403", "10.0.0.5")))
+                Assert.Empty(Seen)
+                Assert.True(Ok)
+                Dim Code As String = CStr(F.GetType().GetField("QRCode", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
+                Assert.Matches("^[A-Za-z0-9]{20}$", Code)
+                Assert.EndsWith("Db_1403\" & Code & ".png", F.PicBoxQr.ImageLocation)
+                Using Jpg As Image = Image.FromFile(F.PicBoxQr.ImageLocation.Replace(".png", ".jpg")), Png As Image = Image.FromFile(F.PicBoxQr.ImageLocation)
+                    Assert.Equal(New Size(CInt(Jpg.Width * 3.5F), CInt((Jpg.Height - 20) * 3.5F)), Png.Size)
+                End Using
+            End Using
+        Finally
+            Environment.CurrentDirectory = Old
+            IO.Directory.Delete(Dir, True)
+        End Try
+    End Sub
 End Class
