@@ -30,4 +30,27 @@ Public Class EventTests
             Assert.Equal({"True", "True", "-"}, F.DGVCurrent.Rows.Cast(Of DataGridViewRow).Select(Function(R) If(CStr(R.Cells("Cln_SelectCurrent").Value), "-")))
         End Using
     End Sub
+
+    ' FrmNewAnbarHandling's goods search box shows a grey placeholder while empty and clears it
+    ' on entry; Kardex_Kala_Exp's time limit: a ticked "from" bound starts at today, and turning
+    ' the limit off unticks both bounds and empties both dates.
+    <Fact>
+    Public Sub SearchPlaceholderAndKardexTimeLimit()
+        Using F As New CYVOVO.FrmNewAnbarHandling
+            F.TxtNamKala.Text = ""
+            Modal.Invoke(F, "TxtNamKala_Leave", F.TxtNamKala, EventArgs.Empty)
+            Assert.Equal({"جستجوی کالا", Color.Gray.Name}, {F.TxtNamKala.Text, F.TxtNamKala.ForeColor.Name})
+            Modal.Invoke(F, "TxtNamKala_Enter", F.TxtNamKala, EventArgs.Empty)
+            Assert.Equal({"", Color.Black.Name}, {F.TxtNamKala.Text, F.TxtNamKala.ForeColor.Name})
+        End Using
+        Using K As New CYVOVO.Kardex_Kala_Exp
+            K.ChkTime.Checked = Not K.ChkTime.Checked
+            K.ChkTime.Checked = True
+            K.ChkAzDate.Checked = True
+            Assert.Equal(CYVOVO.GetDate(0), K.FarsiDate1.ThisText)
+            K.ChkTaDate.Checked = True
+            K.ChkTime.Checked = False
+            Assert.Equal({"False", "False", "", ""}, {K.ChkAzDate.Checked.ToString, K.ChkTaDate.Checked.ToString, K.FarsiDate1.ThisText, K.FarsiDate2.ThisText})
+        End Using
+    End Sub
 End Class
