@@ -333,6 +333,14 @@ Partial Public Class Role_Access
             End If
             Dim Flags As String = ""
             If Row.Table.Columns.Contains(F) AndAlso Row(F) IsNot DBNull.Value Then Flags = Row(F).ToString
+            ' The F columns are varbinary, encrypted as Get_Access_Form reads them.
+            If Row.Table.Columns.Contains(F) AndAlso TypeOf Row(F) Is Byte() Then
+                Dim des As New System.Security.Cryptography.DESCryptoServiceProvider
+                Dim sec As New Security
+                des.IV = sec.Kiv
+                des.Key = sec.Kkey
+                Flags = sec.StringDecrypt(CType(Row(F), Byte()), des.CreateDecryptor)
+            End If
             Dim Paths() As String = Item.Substring(Item.IndexOf(":") + 1).Split("|"c)
             For k As Integer = 0 To Paths.Length - 1
                 If Paths(k) = "-" Then Continue For
