@@ -45,10 +45,10 @@ Partial Public Class FrmDiscountSabad
         DGV("Cln_Namkala", R).Value = Tmp_Namkala
         DGV("Cln_Code", R).Value = IdKala
         DGV("Cln_IdService", R).Value = 0
-        DGV("Cln_DKOL", R).Value = 0
-        DGV("Cln_DJOZ", R).Value = 0
-        DGV("Cln_DK", R).Value = DK
-        DGV("Cln_KOL", R).Value = DK_KOL
+        DGV("Cln_DKol", R).Value = 0
+        DGV("Cln_DJoz", R).Value = 0
+        DGV("Cln_Dk", R).Value = DK
+        DGV("Cln_Kol", R).Value = DK_KOL
         DGV("Cln_JOZ", R).Value = DK_JOZ
         DGV("Cln_Replace", R).Value = "جایگزین"
         If ExpState = 1 Then
@@ -83,10 +83,10 @@ Partial Public Class FrmDiscountSabad
         DGV("Cln_Namkala", R).Value = Tmp_Namkala
         DGV("Cln_Code", R).Value = 0
         DGV("Cln_IdService", R).Value = IdKala
-        DGV("Cln_DKOL", R).Value = 0
-        DGV("Cln_DJOZ", R).Value = 0
-        DGV("Cln_DK", R).Value = False
-        DGV("Cln_KOL", R).Value = 0
+        DGV("Cln_DKol", R).Value = 0
+        DGV("Cln_DJoz", R).Value = 0
+        DGV("Cln_Dk", R).Value = False
+        DGV("Cln_Kol", R).Value = 0
         DGV("Cln_JOZ", R).Value = 0
         DGV("Cln_Replace", R).Value = ""
         DGV.CurrentCell = DGV("Cln_DKol", R)
@@ -123,7 +123,7 @@ Partial Public Class FrmDiscountSabad
                 If Not CBool(DGV("Cln_Dk", R).Value) Then
                     DGV("Cln_DJoz", R).Value = 0
                 Else
-                    DGV("Cln_DJoz", R).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Kol", R).Value) * CDbl(DGV("Cln_Joz", R).Value)), "###.##").ToString().Replace(".", "/")
+                    DGV("Cln_DJoz", R).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Kol", R).Value) * CDbl(DGV("Cln_JOZ", R).Value)), "###.##").ToString().Replace(".", "/")
                 End If
                 If DGV("Cln_DJoz", R).Value = "" Then
                     DGV("Cln_DJoz", R).Value = 0
@@ -136,7 +136,7 @@ Partial Public Class FrmDiscountSabad
                 If Not CBool(DGV("Cln_Dk", R).Value) Then
                     txt_dgv.Text = 0
                 Else
-                    DGV("Cln_DKol", R).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Joz", R).Value) * CDbl(DGV("Cln_Kol", R).Value)), "###.##").ToString().Replace(".", "/")
+                    DGV("Cln_DKol", R).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_JOZ", R).Value) * CDbl(DGV("Cln_Kol", R).Value)), "###.##").ToString().Replace(".", "/")
                 End If
                 If DGV("Cln_DKol", R).Value = "" Then
                     DGV("Cln_DKol", R).Value = 0
