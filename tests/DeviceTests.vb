@@ -62,11 +62,11 @@ Public Class DeviceTests
             F.txtMon.Text = "250,000"
             Dim Results As New List(Of String)
             For Each Setting In {New With {.Kind = 0, .Media = ""}, New With {.Kind = 0, .Media = "LAN"}, New With {.Kind = 1, .Media = "Network"}}
-                CYVOVO.PosType = Setting.Kind : CYVOVO.PosMediaType = Setting.Media : CYVOVO.POSIpAddress = "192.168.1.50"
+                CYVOVO.PosType = Setting.Kind : CYVOVO.PosMediaType = Setting.Media : CYVOVO.POSIpAddress = "127.0.0.1"
                 Assert.Empty(Modal.Run(Sub() Modal.Invoke(F, "BtnPos_Click", F.BtnPos, EventArgs.Empty)))
                 Results.Add(F.TxtPosResult.Text & "|" & F.TxtFollowupId.Text & "|" & F.TxtIdBank.Text)
             Next
-            Assert.Equal({"||", "دستگاه کارتخوان پاسخ نداد (192.168.1.50)، تراکنش انجام نشد||", "عملیات با مشکل مواجه شد مجددا تلاش کنید||"}, Results)
+            Assert.Equal({"||", "دستگاه کارتخوان پاسخ نداد (127.0.0.1)، تراکنش انجام نشد||", "عملیات با مشکل مواجه شد مجددا تلاش کنید||"}, Results)
         End Using
         CYVOVO.PosType = 0 : CYVOVO.PosMediaType = ""
     End Sub
@@ -81,13 +81,11 @@ Public Class DeviceTests
         Dim Old As String = Environment.CurrentDirectory
         Try
             Environment.CurrentDirectory = Dir
-            ' The installed program has its icon in its folder.
-            Using B As New Bitmap(32, 32), Ico As Icon = Icon.FromHandle(B.GetHicon()), S As New IO.FileStream("CYVOVO.ico", IO.FileMode.Create)
-                Ico.Save(S)
-            End Using
+            ' The program is started from its folder, where its icon lies.
+            IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(CYVOVO.LoginForm).Assembly.Location), "CYVOVO.ico"), "CYVOVO.ico")
             Using F As New CYVOVO.FrmGenerateQrBarCode_visitor
                 Dim Seen As List(Of String) = Nothing, Ok As Boolean
-                Seen = Modal.Run(Sub() Ok = CBool(Modal.Invoke(F, "GenerateQrBarCode", "Db_1403", "10.0.0.5")))
+                Seen = Modal.Run(Sub() Ok = CBool(Modal.Invoke(F, "GenerateQrBarCode", "Db_1403", "127.0.0.1")))
                 Assert.Empty(Seen)
                 Assert.True(Ok)
                 Dim Code As String = CStr(F.GetType().GetField("QRCode", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
