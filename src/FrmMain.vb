@@ -420,7 +420,6 @@ Public Class FrmMain
         {"زیر سیستم ها", "Tab_CRM", "گزارش عدم فروش", "FrmNotSell"},
         {"زیر سیستم ها", "Tab_CRM", "پوشش مشتری", "FrmPosheshM"},
         {"زیر سیستم ها", "Tab_CRM", "مدیریت پیگیری", "FrmManageFollowing_CRM"},
-        {"زیر سیستم ها", "Tab_CRM", "پیگیری جدید", "FrmNewPeygiri"},
         {"زیر سیستم ها", "Tab_CRM", "نحوه پیگیری", "FrmShivePeygiri"},
         {"زیر سیستم ها", "Tab_CRM", "تعریف اولویت", "FrmDefine_OlaviatCrm"},
         {"زیر سیستم ها", "Tab_CRM", "عدم فروش", "FrmNewNoSell"},
@@ -485,7 +484,7 @@ Public Class FrmMain
         "CRRpt_Tarakom", "DefineLevelCostKala", "FrmDarsadCostKala", "FrmCostKala_LOG", "Frm_DefineSpecialKalaDisc", "FrmDiscountSabad", "FrmAddEditSabadRowRAward", "FrmDefineSabadRCity",
         "FrmTransferGroupP", "FrmTransferPath", "FrmAddVisitCycle", "FrmWorkDay", "RelationVisitorFrosh_Two", "SodKala", "FrmInfoFrmNewSodKhales", "S_SodoZian",
         "FrmShowReportHybrid", "FrmStoreCategory", "FrmStoreBank", "FrmStoreMoreConfig", "FrmStoreWebProduct", "FrmCatalogCategory", "FrmCatalogSuggestKala", "Frmmobile_HeaderAndFooter", "Frm_Mobile_setting_IMEI",
-        "FrmMobileFactorAutoSaveError", "FrmTelegramManagement", "FrmWhatsappSetting", "FrmManageFollowing_CRM", "FrmNewPeygiri", "FrmShivePeygiri", "FrmDefine_OlaviatCrm", "FrmNewNoSell",
+        "FrmMobileFactorAutoSaveError", "FrmTelegramManagement", "FrmWhatsappSetting", "FrmManageFollowing_CRM", "FrmShivePeygiri", "FrmDefine_OlaviatCrm", "FrmNewNoSell",
         "AttributePeople_list", "ListMaliat", "FrmAdd_EditeBimehManagement", "FrmBackupBimeh", "FrmFixConflict_ChrgeSalaryItem", "FrmNewFormulProduction", "FrmNewTranslateProduction", "FrmNewSanadTawlid",
         "Frm_DefineUserGroup", "Frm_User_Access3_New", "FrmDatabaseOptimization", "FrmShowDatabaseLog", "FrmTransferSanadEndAccounting", "FrmAlmasSync", "FrmAlmasExitSanad", "FrmDashBoard",
         "NewFrmMain", "FrmLock"}
@@ -511,6 +510,7 @@ Public Class FrmMain
                 Case "FrmSalaryManagement" : AddHandler Item.Click, AddressOf BtnSalaryManagement_Activate
                 Case "Frm_add_sanad" : AddHandler Item.Click, AddressOf BtnNewSanad_Activate
                 Case "FrmCatalogMaker" : AddHandler Item.Click, AddressOf BtnNewCatalog_Activate
+                Case "FrmNewNoSell" : AddHandler Item.Click, AddressOf MNU_NoSell_Click
                 Case Else : AddHandler Item.Click, AddressOf MenuItem_Click
             End Select
             Parent.DropDownItems.Add(Item)
@@ -713,6 +713,17 @@ Public Class FrmMain
             Frm_MainTabs.ShowFormByName(CStr(sender.Name))
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "MenuItem_Click")
+        End Try
+    End Sub
+
+    ''' <summary>A new no-sell entry: FrmNewNoSell opens in its new state (TxtState 0).</summary>
+    Private Sub MNU_NoSell_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Dim F As New FrmNewNoSell
+            F.TxtState.Text = "0"
+            F.ShowDialog()
+        Catch ex As Exception
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "MNU_NoSell_Click")
         End Try
     End Sub
 
