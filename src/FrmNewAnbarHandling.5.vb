@@ -6,6 +6,17 @@ Partial Public Class FrmNewAnbarHandling
         DGV.Focus()
     End Sub
 
+    Private Sub DGV_UserDeletedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles DGV.UserDeletedRow
+        Try
+            ' As in FrmNewAnbar2AnbarTow: after a deletion, selection moves to the name cell
+            ' unless the first column is current.
+            If DGV.CurrentCell.ColumnIndex > 0 Then
+                DGV("cln_name", DGV.CurrentRow.Index).Selected = True
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Enter opens the warehouse list that CellEndEdit sends the user to; Delete clears the choice
     ''' back to id 0, the designer's "no warehouse".
