@@ -81,4 +81,63 @@ Partial Public Class frmNewReviewAccount
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "frmNewReviewAccount", "txtSearchTafsil_KeyPress")
         End Try
     End Sub
+    ''' <summary>
+    ''' A double-click on a turnover line opens its document in the document editor, set up as
+    ''' Frm_ShowSanad's BtnEditSanad does (from and to number both the line's document); the page
+    ''' is reloaded after the editor closes so edits there show here.
+    ''' </summary>
+    Private Sub DGVGMoein_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVGMoein.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        ShowSanadDouble(DGVGMoein.Item("Cln_gtIdSanadManual1", e.RowIndex).Value)
+    End Sub
+
+    Private Sub DgvGTafsil_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgvGTafsil.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        ShowSanadDouble(DgvGTafsil.Item("Cln_gtIdSanadManual", e.RowIndex).Value)
+    End Sub
+
+    Private Sub ShowSanadDouble(ByVal IdSanad As Object)
+        Try
+            If IdSanad Is Nothing OrElse IdSanad Is DBNull.Value OrElse IdSanad.ToString.Trim = "" Then Exit Sub
+            If hasNewFloatingCoding Then
+                Using FrmNewAddSanad As New Frm_New_add_sanad
+                    FrmNewAddSanad.TabControl1.SelectedIndex = 1
+                    FrmNewAddSanad.IncomeFromShowSanad = True
+                    FrmNewAddSanad.ChkNumbersanad.Checked = True
+                    FrmNewAddSanad.ChkAzSanad.Enabled = True
+                    FrmNewAddSanad.ChkTaSanad.Enabled = True
+                    FrmNewAddSanad.ChkAzSanad.Checked = True
+                    FrmNewAddSanad.ChkTaSanad.Checked = True
+                    FrmNewAddSanad.TxtAzSanad.Enabled = True
+                    FrmNewAddSanad.TxtTaSanad.Enabled = True
+                    FrmNewAddSanad.TxtAzSanad.Text = IdSanad.ToString
+                    FrmNewAddSanad.TxtTaSanad.Text = IdSanad.ToString
+                    FrmNewAddSanad.ChkTime.Checked = False
+                    FrmNewAddSanad.BtnShow_Click(Nothing, Nothing)
+                    FrmNewAddSanad.ShowDialog()
+                End Using
+            Else
+                Using FrmAddSanad As New Frm_add_sanad
+                    FrmAddSanad.IncomeFromShowSanad = True
+                    FrmAddSanad.TabControl1.SelectedIndex = 1
+                    FrmAddSanad.ChkNumbersanad.Checked = True
+                    FrmAddSanad.ChkAzSanad.Enabled = True
+                    FrmAddSanad.ChkTaSanad.Enabled = True
+                    FrmAddSanad.ChkAzSanad.Checked = True
+                    FrmAddSanad.ChkTaSanad.Checked = True
+                    FrmAddSanad.TxtAzSanad.Enabled = True
+                    FrmAddSanad.TxtTaSanad.Enabled = True
+                    FrmAddSanad.TxtAzSanad.Text = IdSanad.ToString
+                    FrmAddSanad.TxtTaSanad.Text = IdSanad.ToString
+                    FrmAddSanad.ChkTime.Checked = False
+                    FrmAddSanad.BtnShow_Click(Nothing, Nothing)
+                    FrmAddSanad.ShowDialog()
+                End Using
+            End If
+            SetFilter()
+            count(TabcLevel.SelectedTab.Name)
+        Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "frmNewReviewAccount", "ShowSanadDouble")
+        End Try
+    End Sub
 End Class
