@@ -60,12 +60,15 @@ Partial Public Class FrmNewAnbarHandling
             Dim g As DataGridView = If(Surplus, DGV1, DGV2)
             Dim s As String = If(Surplus, "1", "2")
             Dim i As Integer = g.Rows.Add()
-            For Each c As String In {"type", "name", "Vahed", "Count", "b", "KolCountN", "JozCountN", "Buy", "Code", "DK", "KOL", "JOZ", "Batch", "ShamsiExp", "MiladiExp"}
-                If g.Columns.Contains("Cln_" & c & s) AndAlso DGV.Columns.Contains("Cln_" & c) Then g.Item("Cln_" & c & s, i).Value = r.Cells("Cln_" & c).Value
+            ' Mono matches column names case-sensitively: each DGV column as the designer names it.
+            For Each c As String() In {({"cln_type", "Cln_type"}), ({"cln_name", "Cln_name"}), ({"Cln_Vahed", "Cln_Vahed"}), ({"cln_count", "Cln_Count"}), ({"cln_b", "Cln_b"}),
+                                       ({"Cln_KolCountN", "Cln_KolCountN"}), ({"Cln_JozCountN", "Cln_JozCountN"}), ({"cln_Buy", "Cln_Buy"}), ({"Cln_Code", "Cln_Code"}), ({"Cln_DK", "Cln_DK"}),
+                                       ({"Cln_KOL", "Cln_KOL"}), ({"Cln_JOZ", "Cln_JOZ"}), ({"Cln_Batch", "Cln_Batch"}), ({"Cln_shamsiExp", "Cln_ShamsiExp"}), ({"Cln_MiladiExp", "Cln_MiladiExp"})}
+                g.Item(c(1) & s, i).Value = r.Cells(c(0)).Value
             Next
             g.Item("Cln_DifferenceKol" & s, i).Value = Math.Abs(dKol)
             g.Item("Cln_DifferenceJoz" & s, i).Value = Math.Abs(dJoz)
-            Dim Mon As Double = Math.Abs(dKol) * Num(r.Cells("Cln_Buy").Value)
+            Dim Mon As Double = Math.Abs(dKol) * Num(r.Cells("cln_Buy").Value)
             g.Item("Cln_Money" & s, i).Value = Mon
             If Surplus Then Sum1 += Mon Else Sum2 += Mon
         Next
@@ -123,8 +126,8 @@ Partial Public Class FrmNewAnbarHandling
                     cmd.Parameters.AddWithValue("@realJozCount", Num(r.Cells("Cln_JozCountN").Value))
                     cmd.Parameters.AddWithValue("@DifferenceKol", dKol)
                     cmd.Parameters.AddWithValue("@DifferenceJoz", dJoz)
-                    cmd.Parameters.AddWithValue("@Fe", Num(r.Cells("Cln_Buy").Value))
-                    cmd.Parameters.AddWithValue("@SumFe", Num(r.Cells("Cln_Money").Value))
+                    cmd.Parameters.AddWithValue("@Fe", Num(r.Cells("cln_Buy").Value))
+                    cmd.Parameters.AddWithValue("@SumFe", Num(r.Cells("cln_Money").Value))
                     cmd.Parameters.AddWithValue("@Batch", P(r.Cells("Cln_Batch").Value))
                     cmd.Parameters.AddWithValue("@ShamsiExp", P(r.Cells("Cln_shamsiExp").Value))
                     cmd.Parameters.AddWithValue("@MiladiExp", P(r.Cells("Cln_MiladiExp").Value))
@@ -182,8 +185,8 @@ Partial Public Class FrmNewAnbarHandling
                 DGV.Item("cln_b", i).Value = d("sysJozCount")
                 DGV.Item("Cln_KolCountN", i).Value = d("realKolCount")
                 DGV.Item("Cln_JozCountN", i).Value = d("realJozCount")
-                DGV.Item("Cln_Buy", i).Value = d("Fe")
-                DGV.Item("Cln_Money", i).Value = d("SumFe")
+                DGV.Item("cln_Buy", i).Value = d("Fe")
+                DGV.Item("cln_Money", i).Value = d("SumFe")
                 DGV.Item("Cln_Batch", i).Value = d("Batch")
                 DGV.Item("Cln_shamsiExp", i).Value = If(d("ShamsiExp") Is DBNull.Value, "", CDate(d("ShamsiExp")).ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture))
                 DGV.Item("Cln_MiladiExp", i).Value = If(d("MiladiExp") Is DBNull.Value, "", CDate(d("MiladiExp")).ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture))
