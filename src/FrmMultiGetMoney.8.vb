@@ -3,18 +3,22 @@ Partial Public Class FrmMultiGetMoney
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Saves the edited receipts row by row through Editpay. Only edit mode (LEdit "1") has a
-    ''' save routine in this form; the form closes once every row is saved.
+    ''' Saves the edited receipts row by row through Editpay (LEdit "1"), or the new ones through
+    ''' SaveNewPay; the form closes once every row is saved.
     ''' </summary>
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
         Try
             DGV.EndEdit()
             If DGV.RowCount <= 0 Then Exit Sub
-            If LEdit.Text <> "1" Then Exit Sub
             Me.Enabled = False
-            For i As Integer = 0 To DGV.RowCount - 1
-                If Editpay(i) = False Then Exit Sub
-            Next
+            If LEdit.Text = "1" Then
+                For i As Integer = 0 To DGV.RowCount - 1
+                    If Editpay(i) = False Then Exit Sub
+                Next
+            ElseIf SaveNewPay() = False Then
+                Me.Enabled = True
+                Exit Sub
+            End If
             LOk.Text = "1"
             ExitForm = False
             Me.Enabled = True
