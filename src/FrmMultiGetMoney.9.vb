@@ -139,7 +139,7 @@ Partial Public Class FrmMultiGetMoney
                             Cmd.Parameters.AddWithValue("@T", 0)
                             Cmd.Parameters.AddWithValue("@IDBank", CLng(Val(Convert.ToString(DGV.Item("Cln_IdBank", i).Value))))
                             Cmd.Parameters.AddWithValue("@IdUser", IdUser)
-                            Cmd.Parameters.AddWithValue("@Idpos", If(Val(Convert.ToString(DGV.Item("Cln_Idpos", i).Value)) = 0, DBNull.Value, DGV.Item("Cln_Idpos", i).Value))
+                            Cmd.Parameters.AddWithValue("@Idpos", If(Val(Convert.ToString(DGV.Item("Cln_IdPos", i).Value)) = 0, DBNull.Value, DGV.Item("Cln_IdPos", i).Value))
                             IdBankMoein = CLng(Cmd.ExecuteScalar())
                         End If
                     End Using
