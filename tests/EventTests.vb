@@ -1,4 +1,5 @@
-' Handlers the events helper joined to their controls: select-all boxes and the goods box keys.
+' Handlers the events helpers joined to their controls (select-all boxes, goods box keys, boxes that
+' enable their fields, digit-only boxes, grid editors), one test per form or pair of small forms.
 Public Class EventTests
     ' FrmPrimaryKala_TTAC: ChkAll ticks and clears every row (the grid has no new-row line);
     ' Delete in the goods box clears the name and id; Enter does not open the goods picker.
@@ -51,6 +52,190 @@ Public Class EventTests
             K.ChkTaDate.Checked = True
             K.ChkTime.Checked = False
             Assert.Equal({"False", "False", "", ""}, {K.ChkAzDate.Checked.ToString, K.ChkTaDate.Checked.ToString, K.FarsiDate1.ThisText, K.FarsiDate2.ThisText})
+        End Using
+    End Sub
+
+    ' FrmManageFollowing_CRM: the customer box and the second priority list work only while
+    ' their boxes are ticked.
+    <Fact>
+    Public Sub ManageFollowingCRM_FilterBoxesEnableTheirFields()
+        Using F As New CYVOVO.FrmManageFollowing_CRM
+            F.ChkPeople.Checked = True : F.ChkBoxOlaviat2.Checked = True
+            Assert.Equal({True, True}, {F.TxtPeopleNam.Enabled, F.ComboBox6.Enabled})
+            F.ChkPeople.Checked = False : F.ChkBoxOlaviat2.Checked = False
+            Assert.Equal({False, False}, {F.TxtPeopleNam.Enabled, F.ComboBox6.Enabled})
+        End Using
+    End Sub
+
+    ' FrmNewDaftarKol: kol coding needs group coding, group coding opens its double-id box, and the
+    ' "from document" box takes digits only.
+    <Fact>
+    Public Sub NewDaftarKol_CodingLevelsAndDocumentNumber()
+        Using F As New CYVOVO.FrmNewDaftarKol
+            F.ChkGroupCoding.Checked = False
+            F.ChkKolCoding.Checked = True
+            Assert.Equal({False, False}, {F.ChkKolCoding.Checked, F.TxtIdGroupDouble.Enabled})
+            F.ChkGroupCoding.Checked = True
+            F.ChkKolCoding.Checked = True
+            Assert.Equal({True, True}, {F.ChkKolCoding.Checked, F.TxtIdGroupDouble.Enabled})
+            Dim X As New KeyPressEventArgs("x"c), D As New KeyPressEventArgs("7"c)
+            Modal.Invoke(F, "TxtAzSanad_KeyPress", F.TxtAzSanad, X)
+            Modal.Invoke(F, "TxtAzSanad_KeyPress", F.TxtAzSanad, D)
+            Assert.Equal({True, False}, {X.Handled, D.Handled})
+        End Using
+    End Sub
+
+    ' FrmMultiGetMoney: the exit-invoice box takes digits only, a clicked row becomes RowNumber,
+    ' and a cash amount typed in the grid shows thousands separators.
+    <Fact>
+    Public Sub MultiGetMoney_DigitsRowAndCashFormat()
+        Using F As New CYVOVO.FrmMultiGetMoney
+            Dim X As New KeyPressEventArgs("x"c), D As New KeyPressEventArgs("5"c)
+            Modal.Invoke(F, "TxtExitFactor_KeyPress", F.TxtExitFactor, X)
+            Modal.Invoke(F, "TxtExitFactor_KeyPress", F.TxtExitFactor, D)
+            Assert.Equal({True, False}, {X.Handled, D.Handled})
+            F.DGV.Rows.Add(3)
+            Modal.Invoke(F, "DGV_CellClick", F.DGV, New DataGridViewCellEventArgs(0, 2))
+            Assert.Equal(2, F.GetType().GetField("RowNumber", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
+            F.LEdit.Text = "0"
+            F.DGV.CurrentCell = F.DGV("Cln_MonCash", 1)
+            F.txt_dgv.Text = "1234567"
+            Assert.Equal((1234567).ToString("#,#"), F.txt_dgv.Text)
+        End Using
+    End Sub
+
+    ' AllKalaSod's invoice-number box shows its grey placeholder while empty and clears it on entry;
+    ' FrmDarsadCostKala's basket list works only with the basket box ticked.
+    <Fact>
+    Public Sub AllKalaSodPlaceholderAndDarsadCostKalaBasket()
+        Using F As New CYVOVO.AllKalaSod
+            F.TxtIdFac.Text = ""
+            Modal.Invoke(F, "TxtIdFac_Leave", F.TxtIdFac, EventArgs.Empty)
+            Assert.Equal({"شماره فاکتور", Color.Gray.Name}, {F.TxtIdFac.Text, F.TxtIdFac.ForeColor.Name})
+            Modal.Invoke(F, "TxtIdFac_Enter", F.TxtIdFac, EventArgs.Empty)
+            Assert.Equal({"", Color.Black.Name}, {F.TxtIdFac.Text, F.TxtIdFac.ForeColor.Name})
+        End Using
+        Using D As New CYVOVO.FrmDarsadCostKala
+            D.ChkSabad.Checked = True
+            Assert.True(D.ChkComSabad.Enabled)
+            D.ChkSabad.Checked = False
+            Assert.False(D.ChkComSabad.Enabled)
+        End Using
+    End Sub
+
+    ' FrmDefineSalaryParameter: the two dates of the time limit follow ChkTime.
+    <Fact>
+    Public Sub DefineSalaryParameter_TimeBoxEnablesDates()
+        Using F As New CYVOVO.FrmDefineSalaryParameter
+            F.ChkTime.Checked = True
+            Assert.Equal({True, True}, {F.FarsiDate1.Enabled, F.FarsiDate2.Enabled})
+            F.ChkTime.Checked = False
+            Assert.Equal({False, False}, {F.FarsiDate1.Enabled, F.FarsiDate2.Enabled})
+        End Using
+    End Sub
+
+    ' FrmFloatingCoding: the automatic-code list follows its box; a new centre saved without a code
+    ' is refused with a warning and stays open for editing.
+    <Fact>
+    Public Sub FloatingCoding_AutoCodeAndSaveWithoutCode()
+        Using F As New CYVOVO.FrmFloatingCoding
+            F.ChkRAuto.Checked = True
+            Assert.True(F.CmbRAuto.Enabled)
+            F.ChkRAuto.Checked = False
+            Assert.False(F.CmbRAuto.Enabled)
+            Modal.Invoke(F, "BtnNew_Click", F.BtnNew, EventArgs.Empty)
+            F.TxtName.Text = "مرکز"
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "BtnSave_Click", F.BtnSave, EventArgs.Empty))
+            Assert.Equal({"MessageBoxForm:هشدار:کد مرکز شناور را وارد کنید"}, Seen)
+            Assert.Equal({True, True}, {F.BtnSave.Enabled, F.TxtCode.Enabled})
+        End Using
+    End Sub
+
+    ' FrmWebSetting: the cheque-days box follows cheque payment (and falls back to 0 when it is
+    ' turned off); "add" on the content page opens save and cancel.
+    <Fact>
+    Public Sub WebSetting_ChequeDaysAndAddContent()
+        Using F As New CYVOVO.FrmWebSetting
+            F.ChkCheck.Checked = True
+            F.TxtDayChk.Text = "30"
+            Assert.True(F.TxtDayChk.Enabled)
+            F.ChkCheck.Checked = False
+            Assert.Equal({"False", "0"}, {F.TxtDayChk.Enabled.ToString, F.TxtDayChk.Text})
+            F.BtnSave1.Enabled = False : F.BtnCancel1.Enabled = False
+            Modal.Invoke(F, "BtnAdd1_Click", F.BtnAdd1, EventArgs.Empty)
+            Assert.Equal({True, True, False}, {F.BtnSave1.Enabled, F.BtnCancel1.Enabled, F.BtnAdd1.Enabled})
+        End Using
+    End Sub
+
+    ' Role_Access: a tick the user makes in the permission tree enables "save"; the code's own
+    ' ticks (action Unknown) do not; FrmAdd_EditeBimehManagement holds an insurance percent at 100.
+    <Fact>
+    Public Sub RoleAccessUserTickAndBimehPercentCap()
+        Using F As New CYVOVO.Role_Access
+            F.Button3.Enabled = False
+            Modal.Invoke(F, "TV_AfterCheck", F.TV, New TreeViewEventArgs(New TreeNode("F1"), TreeViewAction.Unknown))
+            Assert.False(F.Button3.Enabled)
+            Modal.Invoke(F, "TV_AfterCheck", F.TV, New TreeViewEventArgs(New TreeNode("F1"), TreeViewAction.ByMouse))
+            Assert.True(F.Button3.Enabled)
+        End Using
+        Using B As New CYVOVO.FrmAdd_EditeBimehManagement
+            B.DGV.Rows.Add(1)
+            B.DGV.CurrentCell = B.DGV("Cln_DarsadP", 0)
+            B.txt_dgv.Text = "150"
+            Assert.Equal("100", B.txt_dgv.Text)
+        End Using
+    End Sub
+
+    ' frmNewReviewAccount: the id range boxes follow ChkId; Enter in the detail-account search box
+    ' filters the detail accounts by name and totals what is left.
+    <Fact>
+    Public Sub NewReviewAccount_IdRangeAndTafsilSearch()
+        Using F As New CYVOVO.frmNewReviewAccount
+            F.ChkId.Checked = True
+            Assert.Equal({True, True}, {F.ChkAzId.Enabled, F.ChkTaId.Enabled})
+            F.ChkAzId.Checked = True
+            F.ChkId.Checked = False
+            Assert.Equal({False, False, False}, {F.ChkAzId.Enabled, F.ChkTaId.Enabled, F.ChkAzId.Checked})
+            Dim Ds As DataSet = F.GetType().GetField("Ds_tafsil", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
+            Dim T As DataTable = Ds.Tables.Add()
+            T.Columns.Add("nam2") : T.Columns.Add("bedmon", GetType(Double)) : T.Columns.Add("besmon", GetType(Double))
+            T.Rows.Add("علی رضایی", 5000, 1000) : T.Rows.Add("حسن کریمی", 700, 0) : T.Rows.Add("رضا علی", 200, 900)
+            F.ChkWithoutTafsilfilter.Checked = False
+            F.txtSearchTafsil.Text = "علی"
+            Dim E As New KeyPressEventArgs(ChrW(13))
+            Modal.Invoke(F, "txtSearchTafsil_KeyPress", F.txtSearchTafsil, E)
+            Assert.True(E.Handled)
+            Assert.Equal(2, T.DefaultView.Count)
+            Assert.Equal({Format(5200, "###,###,###,##0"), Format(1900, "###,###,###,##0"), Format(3300, "###,###,###,##0")}, {F.txtBed.Text, F.TxtBes.Text, F.txtMandeh.Text})
+        End Using
+    End Sub
+
+    ' FrmNewAnbarToAnbarShow's cell editor swallows Enter and Delete and lets other keys through.
+    <Fact>
+    Public Sub NewAnbarToAnbarShow_EditorSwallowsEnterAndDelete()
+        Using A As New CYVOVO.FrmNewAnbarToAnbarShow
+            Dim Enter As New KeyEventArgs(Keys.Enter), Del As New KeyEventArgs(Keys.Delete), Key As New KeyEventArgs(Keys.A)
+            For Each E As KeyEventArgs In {Enter, Del, Key}
+                Modal.Invoke(A, "txt_dgv_KeyDown", A.txt_dgv, E)
+            Next
+            Assert.Equal({True, True, False}, {Enter.Handled, Del.Handled, Key.Handled})
+        End Using
+    End Sub
+
+    ' FrmDiscountSabad: a Kol award typed for goods counted in Kol and Joz converts to its Joz
+    ' award by the goods' Kol/Joz ratio.
+    <Fact>
+    Public Sub DiscountSabad_KolAwardBecomesJozAward()
+        Using F As New CYVOVO.FrmDiscountSabad
+            Dim R As Integer = F.DGV.Rows.Add()
+            F.DGV("Cln_Namkala", R).Value = "چای"
+            F.DGV("Cln_Dk", R).Value = True
+            F.DGV("Cln_Kol", R).Value = 12
+            F.DGV("Cln_JOZ", R).Value = 24
+            F.DGV.CurrentCell = F.DGV("Cln_DKol", R)
+            F.txt_dgv = New DataGridViewTextBoxEditingControl
+            F.txt_dgv.Text = "2"
+            Assert.Equal("4", CStr(F.DGV("Cln_DJoz", R).Value))
         End Using
     End Sub
 End Class
