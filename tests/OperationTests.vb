@@ -1,0 +1,129 @@
+' The operation, document and report forms the menu opens (FrmMain entries through
+' Frm_MainTabs.ShowFormByName), one test per kind, each through a rule of the form's own code that
+' runs without a server: what it refuses before anything is written, and what it works out.
+Public Class OperationTests
+    Private Shared Function Entry(ByVal M As CYVOVO.FrmMain, ByVal Name As String) As ToolStripMenuItem
+        Return M.MenuEntries().Single(Function(I) I.Name = Name)
+    End Function
+
+    ' Runs a menu entry and hands its form (not the boxes its Load may show first) to Use. Forms
+    ' ShowFormByName creates by name are not disposed by it, so they are disposed here.
+    Private Shared Function OpenFromMenu(Of T As Form)(ByVal Name As String, ByVal Use As Action(Of T)) As List(Of String)
+        CYVOVO.STParallelForm = False
+        Dim Opened As New List(Of Form)
+        Using M As New CYVOVO.FrmMain
+            Try
+                Return Modal.Run(Sub() Entry(M, Name).PerformClick(),
+                    Sub(W)
+                        Opened.Add(W)
+                        If TypeOf W Is CYVOVO.FrmAskToNewOrEdit Then CType(W, CYVOVO.FrmAskToNewOrEdit).BtnNew.PerformClick()
+                        If TypeOf W Is T Then Use(CType(W, T))
+                    End Sub)
+            Finally
+                Opened.ForEach(Sub(W) W.Dispose())
+            End Try
+        End Using
+    End Function
+
+    ' Receipts and payments: "payment to a party" (FrmGetPay_1) opens on its kind, names the party
+    ' side and leaves received cheques off; saving is refused without a party, an amount, the box
+    ' for cash or the bank for a transfer; a kind recorded elsewhere (party to party) is not saved.
+    <Fact>
+    Public Sub GetPay_KindAndRefusals()
+        Dim State As New List(Of String), Refused As New List(Of String)
+        OpenFromMenu(Of CYVOVO.FrmGetPay)("FrmGetPay_1",
+            Sub(F)
+                State.Add(String.Join("|", F.CmbSanad.Text, F.LName.Text, F.TxtChk.Enabled, F.BtnSave.Enabled))
+                Refused = Modal.Run(
+                    Sub()
+                        F.BtnSave.PerformClick()
+                        F.TxtName.Text = "علی" : F.TxtIdName.Text = "7"
+                        F.BtnSave.PerformClick()
+                        F.TxtCash.Text = "1000"
+                        F.BtnSave.PerformClick()
+                        F.TxtCash.Text = "0" : F.TxtMonHavaleh.Text = "500"
+                        F.BtnSave.PerformClick()
+                    End Sub)
+                F.CmbSanad.SelectedIndex = 2
+                State.Add(String.Join("|", F.CmbSanad.Text, F.LName.Text, F.TxtChk.Enabled, F.BtnSave.Enabled))
+            End Sub)
+        Assert.Equal({"پرداخت به طرف حساب|پرداخت به|False|True", "طرف حساب به طرف حساب|دریافت از|True|False"}, State)
+        Assert.Equal({"MessageBoxForm:هشدار:طرف حساب را انتخاب کنید", "MessageBoxForm:هشدار:مبلغ سند وارد نشده است",
+                      "MessageBoxForm:هشدار:صندوق را انتخاب کنید", "MessageBoxForm:هشدار:بانک حواله را انتخاب کنید"}, Refused)
+    End Sub
+
+    ' Documents: the menu's "accounting documents" saves a document only when it balances: at
+    ' least two articles, each only debit or only credit, equal totals, and every article's account.
+    <Fact>
+    Public Sub AddSanad_SavesOnlyBalancedDocuments()
+        Dim Refused As New List(Of String), Sums As New List(Of String)
+        OpenFromMenu(Of CYVOVO.Frm_add_sanad)("Frm_add_sanad",
+            Sub(F)
+                Dim Items As DataTable = F.DgvItems.DataSource
+                Dim Article = Function(Bed As Decimal, Bes As Decimal) As DataRow
+                                  Dim R As DataRow = Items.NewRow
+                                  R("Bed") = Bed : R("Bes") = Bes
+                                  Items.Rows.Add(R)
+                                  Return R
+                              End Function
+                Article(1000, 0)
+                Refused.AddRange(Modal.Run(Sub() F.BtnSave.PerformClick()))
+                Dim Second As DataRow = Article(5, 600)
+                Refused.AddRange(Modal.Run(Sub() F.BtnSave.PerformClick()))
+                Second("Bed") = 0D
+                Refused.AddRange(Modal.Run(Sub() F.BtnSave.PerformClick()))
+                Modal.Invoke(F, "DgvItems_CellEndEdit", F.DgvItems, New DataGridViewCellEventArgs(0, 0))
+                Sums.Add(F.LSum.Text)
+                Second("Bes") = 1000D
+                Refused.AddRange(Modal.Run(Sub() F.BtnSave.PerformClick()))
+            End Sub)
+        Assert.Equal({"MessageBoxForm:هشدار:سند باید حداقل دو آرتیکل داشته باشد", "MessageBoxForm:هشدار:آرتیکل 2 باید فقط بدهکار یا فقط بستانکار باشد",
+                      "MessageBoxForm:هشدار:جمع بدهکار و بستانکار برابر نیست", "MessageBoxForm:هشدار:حساب همه آرتیکل ها را انتخاب کنید"}, Refused)
+        Assert.Equal({"جمع بدهکار : " & FormatNumber(1000, 0) & "   جمع بستانکار : " & FormatNumber(600, 0) & "   اختلاف : " & FormatNumber(400, 0)}, Sums)
+    End Sub
+
+    ' Kardex: the menu's goods kardex refuses to show without goods, and keeps the running balance
+    ' in packs and pieces row by row (opening stock, a sale, a sales return).
+    <Fact>
+    Public Sub KardexKala_RefusalAndRunningBalance()
+        Dim Refused As New List(Of String)
+        OpenFromMenu(Of CYVOVO.Kardex_Kala)("Kardex_Kala",
+            Sub(F)
+                F.TxtIdName.Text = ""
+                Refused = Modal.Run(Sub() F.BtnShow.PerformClick())
+            End Sub)
+        Assert.Equal({"MessageBoxForm:هشدار: کالایی انتخاب نشده است"}, Refused)
+        Dim Dt As New DataTable
+        For Each C As String In {"InKol", "InJoz", "OutKol", "OutJoz"}
+            Dt.Columns.Add(C)
+        Next
+        Dt.Rows.Add(10, 120, 0, 0) : Dt.Rows.Add(0, 0, 3, 36) : Dt.Rows.Add(1, 12, 0, 0)
+        CYVOVO.Kardex_Kala.AddRunningBalance(Dt)
+        Assert.Equal({"10|120", "7|84", "8|96"}, Dt.Rows.Cast(Of DataRow).Select(Function(R) R("KolMandeh") & "|" & R("JozMandeh")))
+    End Sub
+
+    ' Others: the menu's customer inquiry refuses to show without a party, opens FrmValue only for
+    ' an id above zero, and FrmValue names the balance's side.
+    <Fact>
+    Public Sub CustomerInquiry_OpensFrmValueForAParty()
+        Dim Before As String = CYVOVO.NamUser
+        CYVOVO.NamUser = "admin"
+        Try
+            Dim Refused As New List(Of String), Opened As New List(Of String)
+            OpenFromMenu(Of CYVOVO.FrmCustomerFinancialStatus)("FrmCustomerFinancialStatus",
+                Sub(F)
+                    Refused = Modal.Run(Sub() F.BtnShow.PerformClick())
+                    F.Txtname.Text = "علی" : F.TxtIdname.Text = "0"
+                    Opened.AddRange(Modal.Run(Sub() F.BtnShow.PerformClick()))
+                    F.TxtIdname.Text = "7"
+                    Opened.AddRange(Modal.Run(Sub() F.BtnShow.PerformClick(), Sub(W) If TypeOf W Is CYVOVO.FrmValue Then Opened.Add("LCode=" & CType(W, CYVOVO.FrmValue).LCode.Text)))
+                End Sub)
+            Assert.Equal({"MessageBoxForm:هشدار:طرف حساب را انتخاب کنید"}, Refused)
+            Assert.Contains("LCode=7", Opened)
+            Assert.Single(Opened.Where(Function(S) S.StartsWith("FrmValue:")))
+            Assert.Equal({"بدهکار", "بستانکار", "بی حساب"}, {CYVOVO.FrmValue.BalanceState(250), CYVOVO.FrmValue.BalanceState(-1), CYVOVO.FrmValue.BalanceState(0)})
+        Finally
+            CYVOVO.NamUser = Before
+        End Try
+    End Sub
+End Class
