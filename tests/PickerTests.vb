@@ -58,4 +58,67 @@ Public Class PickerTests
             Assert.Equal({"عباس", "8", "0913", "قم"}, {F.Txtname.Text, F.TxtIdname.Text, CYVOVO.TmpTell1, CYVOVO.TmpAddress})
         End Using
     End Sub
+
+    ' Ledger accounts: FrmSetRefrence's buyer box opens Moein_List with the typed key and shows the
+    ' picked account's reference, name, group, kol and moein.
+    <Fact>
+    Public Sub MoeinList_PickFillsFrmSetRefrence()
+        Using F As New CYVOVO.FrmSetRefrence
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "TxtBuyer_KeyPress", F.TxtBuyer, New KeyPressEventArgs("ب"c)),
+                Sub(W)
+                    Dim L As CYVOVO.Moein_List = TryCast(W, CYVOVO.Moein_List)
+                    If L Is Nothing Then Exit Sub
+                    Assert.Equal("ب", L.TxtSearch.Text)
+                    L.DGV.DataSource = Table("refrence Nam Idgroup idKol Idmoein", {10301, "بدهکاران", 1, 3, 1}, {10302, "بستانکاران", 1, 3, 2}).DefaultView
+                    L.DGV.CurrentCell = L.DGV("Cln_Nam", 1)
+                    L.BtnOk.PerformClick()
+                End Sub)
+            Assert.Contains(Seen, Function(S) S.StartsWith("Moein_List:"))
+            Assert.Equal({"10302", "بستانکاران", "1", "3", "2"}, {F.TxtBuyer.Text, F.LblBuyer.Text, F.TxtGroupBuyer.Text, F.TxtKolBuyer.Text, F.TxtMoeinBuyer.Text})
+        End Using
+    End Sub
+
+    ' Several picks: ReportCompareSell's user box opens User_List with ChkAll shown; the ticked users
+    ' come back in AllSelectKala and are listed by name and id.
+    <Fact>
+    Public Sub UserList_TickedPicksFillReportCompareSell()
+        Using F As New CYVOVO.ReportCompareSell
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "TxtUser_KeyPress", F.TxtUser, New KeyPressEventArgs("م"c)),
+                Sub(W)
+                    Dim L As CYVOVO.User_List = TryCast(W, CYVOVO.User_List)
+                    If L Is Nothing Then Exit Sub
+                    Assert.True(L.ChkAll.Visible)
+                    L.DGV.DataSource = Table("Id Nam", {3, "مدیر"}, {5, "مریم"}, {8, "محمد"}).DefaultView
+                    L.DGV("Cln_select", 0).Value = True
+                    L.DGV("Cln_select", 2).Value = True
+                    L.DGV.CurrentCell = L.DGV("Cln_Nam", 1)
+                    L.BtnOk.PerformClick()
+                End Sub)
+            Assert.Contains(Seen, Function(S) S.StartsWith("User_List:"))
+            Assert.Equal({"مدیر , محمد , ", "3,8"}, {F.TxtUser.Text, F.TxtIdUser.Text})
+            Assert.Empty(CYVOVO.AllSelectKala)
+        End Using
+    End Sub
+
+    ' Batches: FrmSodPart's batch box opens FrmBatchList for the chosen goods and shows the picked
+    ' batch from IdBatchForKala and NamBatchForKala.
+    <Fact>
+    Public Sub BatchList_PickFillsFrmSodPart()
+        Using F As New CYVOVO.FrmSodPart
+            F.TxtName.Text = "شربت" : F.TxtIdName.Text = "21"
+            Dim E As New KeyPressEventArgs("1"c)
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "TextBox1_KeyPress", F.TxtPart, E),
+                Sub(W)
+                    Dim L As CYVOVO.FrmBatchList = TryCast(W, CYVOVO.FrmBatchList)
+                    If L Is Nothing Then Exit Sub
+                    Assert.Equal("21", L.TxtIdKalaBatch.Text)
+                    L.DGV.DataSource = Table("Sel Batch ShamsiExp MiladiExp", {False, "B-100", "1406/01/01", "2027/03/21"}, {False, "B-200", "1406/06/01", "2027/08/23"}).DefaultView
+                    L.DGV.CurrentCell = L.DGV("Cln_Batch", 1)
+                    L.BtnOk.PerformClick()
+                End Sub)
+            Assert.Contains(Seen, Function(S) S.StartsWith("FrmBatchList:"))
+            Assert.True(E.Handled)
+            Assert.Equal({"B-200", "B-200", "1406/06/01"}, {F.TxtPart.Text, F.TxtIdPart.Text, CYVOVO.TmpShamsiEXP})
+        End Using
+    End Sub
 End Class
