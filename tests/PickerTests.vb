@@ -64,15 +64,19 @@ Public Class PickerTests
     <Fact>
     Public Sub MoeinList_PickFillsFrmSetRefrence()
         Using F As New CYVOVO.FrmSetRefrence
+            Dim List As CYVOVO.Moein_List = Nothing
             Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "TxtBuyer_KeyPress", F.TxtBuyer, New KeyPressEventArgs("ب"c)),
                 Sub(W)
                     Dim L As CYVOVO.Moein_List = TryCast(W, CYVOVO.Moein_List)
                     If L Is Nothing Then Exit Sub
+                    List = L
                     Assert.Equal("ب", L.TxtSearch.Text)
                     L.DGV.DataSource = Table("refrence Nam Idgroup idKol Idmoein", {10301, "بدهکاران", 1, 3, 1}, {10302, "بستانکاران", 1, 3, 2}).DefaultView
                     L.DGV.CurrentCell = L.DGV("Cln_Nam", 1)
                     L.BtnOk.PerformClick()
                 End Sub)
+            ' The caller leaves the list undisposed; it is disposed here so no finalizer disposes it later.
+            List.Dispose()
             Assert.Contains(Seen, Function(S) S.StartsWith("Moein_List:"))
             Assert.Equal({"10302", "بستانکاران", "1", "3", "2"}, {F.TxtBuyer.Text, F.LblBuyer.Text, F.TxtGroupBuyer.Text, F.TxtKolBuyer.Text, F.TxtMoeinBuyer.Text})
         End Using
@@ -107,18 +111,45 @@ Public Class PickerTests
         Using F As New CYVOVO.FrmSodPart
             F.TxtName.Text = "شربت" : F.TxtIdName.Text = "21"
             Dim E As New KeyPressEventArgs("1"c)
+            Dim List As CYVOVO.FrmBatchList = Nothing
             Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "TextBox1_KeyPress", F.TxtPart, E),
                 Sub(W)
                     Dim L As CYVOVO.FrmBatchList = TryCast(W, CYVOVO.FrmBatchList)
                     If L Is Nothing Then Exit Sub
+                    List = L
                     Assert.Equal("21", L.TxtIdKalaBatch.Text)
                     L.DGV.DataSource = Table("Sel Batch ShamsiExp MiladiExp", {False, "B-100", "1406/01/01", "2027/03/21"}, {False, "B-200", "1406/06/01", "2027/08/23"}).DefaultView
                     L.DGV.CurrentCell = L.DGV("Cln_Batch", 1)
                     L.BtnOk.PerformClick()
                 End Sub)
+            ' The caller leaves the list undisposed; it is disposed here so no finalizer disposes it later.
+            List.Dispose()
             Assert.Contains(Seen, Function(S) S.StartsWith("FrmBatchList:"))
             Assert.True(E.Handled)
             Assert.Equal({"B-200", "B-200", "1406/06/01"}, {F.TxtPart.Text, F.TxtIdPart.Text, CYVOVO.TmpShamsiEXP})
+        End Using
+    End Sub
+
+    ' Banks: FrmFloatingCoding's section box, with "bank" chosen, opens bank_List; the pick itself
+    ' fills the caller's section boxes, and the caller then filters its grid by them. The list finds
+    ' its caller as the active window, which Xvfb (no window manager) never reports, so it is told here.
+    <Fact>
+    Public Sub BankList_PickFillsFrmFloatingCoding()
+        Using F As New CYVOVO.FrmFloatingCoding
+            F.CmbDefine.SelectedIndex = 2
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "TxtNameSection_KeyPress", F.TxtNameSection, New KeyPressEventArgs("م"c)),
+                Sub(W)
+                    Dim L As CYVOVO.bank_List = TryCast(W, CYVOVO.bank_List)
+                    If L Is Nothing Then Exit Sub
+                    L.GetType().GetField("CallerForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(L, F)
+                    L.DGV.DataSource = Table("Id Nam shobeh number_n refrence", {4, "ملی", "مرکزی", "111", "10101"}, {6, "ملت", "بازار", "222", "10102"}).DefaultView
+                    L.DGV.CurrentCell = L.DGV("Cln_Nam", 1)
+                    L.BtnOk.PerformClick()
+                End Sub)
+            Assert.Contains(Seen, Function(S) S.StartsWith("bank_List:"))
+            Assert.Equal({"6", "ملت"}, {F.TxtIdSection.Text, F.TxtNameSection.Text})
+            Dim Dv As DataView = F.GetType().GetField("dv", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
+            Assert.Equal("id=6  and st =2", Dv.RowFilter.Trim())
         End Using
     End Sub
 End Class
