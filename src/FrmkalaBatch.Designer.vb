@@ -168,7 +168,7 @@ Partial Class FrmkalaBatch
         Me.Cln_Batch.DefaultCellStyle = DataGridViewCellStyle2
         Me.Cln_Batch.HeaderText = "سری ساخت"
         Me.Cln_Batch.MaxInputLength = 20
-        Me.Cln_Batch.Name = "Cln_Batch"
+        Me.Cln_Batch.Name = "cln_batch"
         Me.Cln_Batch.ReadOnly = True
         Me.Cln_Batch.Width = 110
         '
@@ -201,7 +201,7 @@ Partial Class FrmkalaBatch
         '
         Me.Cln_kolcount.DataPropertyName = "kolcount"
         Me.Cln_kolcount.HeaderText = "تعداد کل"
-        Me.Cln_kolcount.Name = "Cln_kolcount"
+        Me.Cln_kolcount.Name = "cln_kolcount"
         Me.Cln_kolcount.ReadOnly = True
         Me.Cln_kolcount.Width = 79
         '
@@ -209,7 +209,7 @@ Partial Class FrmkalaBatch
         '
         Me.Cln_Jozcount.DataPropertyName = "Jozcount"
         Me.Cln_Jozcount.HeaderText = "تعداد جز"
-        Me.Cln_Jozcount.Name = "Cln_Jozcount"
+        Me.Cln_Jozcount.Name = "cln_jozcount"
         Me.Cln_Jozcount.ReadOnly = True
         Me.Cln_Jozcount.Width = 85
         '
@@ -217,7 +217,7 @@ Partial Class FrmkalaBatch
         '
         Me.Cln_IdKala.DataPropertyName = "IdKala"
         Me.Cln_IdKala.HeaderText = "کد کالا"
-        Me.Cln_IdKala.Name = "Cln_IdKala"
+        Me.Cln_IdKala.Name = "Cln_Idkala"
         Me.Cln_IdKala.ReadOnly = True
         Me.Cln_IdKala.Visible = False
         '

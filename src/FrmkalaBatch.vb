@@ -784,7 +784,7 @@ ORDER BY ShamsiExp", ConectionBank)
             ' outputs keep their reset values.
             If DGV.RowCount > 0 And DGV.CurrentRow IsNot Nothing Then
                 ' Cells are looked up by column Name, not by DataPropertyName. These names must
-                ' match the designer, and the lookup ignores case, so "cln_batch" finds Cln_Batch.
+                ' match the designer's Name exactly: Mono looks columns up case-sensitively.
                 NamAnbar_select = DGV.Item("cln_NamAnbar", DGV.CurrentRow.Index).Value
                 ' Batch and both expiry dates arrive as '' rather than NULL from the query, so
                 ' these string assignments get text even when no value was recorded.
