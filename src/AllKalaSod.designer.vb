@@ -426,21 +426,21 @@ Partial Class AllKalaSod
         '
         Me.Cln_Batch.DataPropertyName = "Batch"
         Me.Cln_Batch.HeaderText = "بچ"
-        Me.Cln_Batch.Name = "Cln_Batch"
+        Me.Cln_Batch.Name = "cln_batch"
         Me.Cln_Batch.Width = 70
         '
         'Cln_ShamsiExp
         '
         Me.Cln_ShamsiExp.DataPropertyName = "ShamsiExp"
         Me.Cln_ShamsiExp.HeaderText = "انقضاء(شمسی)"
-        Me.Cln_ShamsiExp.Name = "Cln_ShamsiExp"
+        Me.Cln_ShamsiExp.Name = "cln_ShamsiExp"
         Me.Cln_ShamsiExp.Width = 75
         '
         'Cln_miladiExp
         '
         Me.Cln_miladiExp.DataPropertyName = "MiladiExp"
         Me.Cln_miladiExp.HeaderText = "انقضاء(میلادی)"
-        Me.Cln_miladiExp.Name = "Cln_miladiExp"
+        Me.Cln_miladiExp.Name = "cln_MiladiExp"
         Me.Cln_miladiExp.Width = 75
         '
         'Cln_EndMon
