@@ -238,7 +238,7 @@ Partial Class AttributePeople_list
         '
         Me.CLn_IdV.DataPropertyName = "IdV"
         Me.CLn_IdV.HeaderText = "IdV"
-        Me.CLn_IdV.Name = "CLn_IdV"
+        Me.CLn_IdV.Name = "Cln_IdV"
         Me.CLn_IdV.Visible = False
         '
         'Cln_Select
