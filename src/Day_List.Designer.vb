@@ -171,7 +171,7 @@ Partial Class Day_List
         '
         Me.Cln_Id.DataPropertyName = "Id"
         Me.Cln_Id.HeaderText = "کد"
-        Me.Cln_Id.Name = "Cln_Id"
+        Me.Cln_Id.Name = "Cln_id"
         Me.Cln_Id.Visible = False
         '
         'Cln_Select
