@@ -21,12 +21,12 @@ Public Class FrmAddEditSabadRowRAward
         ' The PartNumber and ExpState settings decide which batch and expiry columns are shown.
         ' Save and Edit follow the same settings when they choose which columns to write.
         If PartNumber = 1 Then
-            DGV.Columns("cln_batch").Visible = True
-            DGV.Columns("cln_batch").HeaderText = StrLabelBatchNam
+            DGV.Columns("Cln_Batch").Visible = True
+            DGV.Columns("Cln_Batch").HeaderText = StrLabelBatchNam
         ElseIf ExpState = 1 Then
             DGV.Columns("Cln_ShamsiExp").Visible = True
-            DGV.Columns("cln_batch").Visible = True
-            DGV.Columns("cln_batch").HeaderText = StrLabelBatchNam
+            DGV.Columns("Cln_Batch").Visible = True
+            DGV.Columns("Cln_Batch").HeaderText = StrLabelBatchNam
         End If
         GetGroup()
         If EditStat Then
@@ -148,11 +148,11 @@ Public Class FrmAddEditSabadRowRAward
                 Else
                     DGV("Cln_Row", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_Namkala", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DKOL", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DJOZ", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_IdKala", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DK", DGV.CurrentRow.Index).Value = False
-                    DGV("Cln_KOL", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Dk", DGV.CurrentRow.Index).Value = False
+                    DGV("Cln_Kol", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = ""
                 End If
         End Select
@@ -177,8 +177,8 @@ Public Class FrmAddEditSabadRowRAward
                     DGV("Cln_Namkala", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_Row", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_IdKala", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DK", DGV.CurrentRow.Index).Value = False
-                    DGV("Cln_KOL", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Dk", DGV.CurrentRow.Index).Value = False
+                    DGV("Cln_Kol", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = ""
                 End If
             End If
@@ -211,8 +211,8 @@ Public Class FrmAddEditSabadRowRAward
             If Tmp_Namkala <> "" Then
                 DGV("Cln_Namkala", DGV.CurrentRow.Index).Value = Tmp_Namkala
                 DGV("Cln_IdKala", DGV.CurrentRow.Index).Value = IdKala
-                DGV("Cln_DK", DGV.CurrentRow.Index).Value = DK
-                DGV("Cln_KOL", DGV.CurrentRow.Index).Value = DK_KOL
+                DGV("Cln_Dk", DGV.CurrentRow.Index).Value = DK
+                DGV("Cln_Kol", DGV.CurrentRow.Index).Value = DK_KOL
                 DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = DK_JOZ
                 If DGV("Cln_Row", DGV.CurrentRow.Index).Value Is Nothing Or DGV("Cln_Row", DGV.CurrentRow.Index).Value = "" Then
                     ' An empty row count is set to 0 so the cell holds a number. Saving still
@@ -385,7 +385,7 @@ Public Class FrmAddEditSabadRowRAward
                     ' and drops the zero before the point, so 1 / 3 * 2 shows "/67", and 0 gives
                     ' "", which the next check turns into 0. The "." becomes "/" here, and Save
                     ' and Edit turn it back before storing.
-                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Kol", DGV.CurrentRow.Index).Value) * CDbl(DGV("Cln_Joz", DGV.CurrentRow.Index).Value)), "###.##").ToString().Replace(".", "/")
+                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Kol", DGV.CurrentRow.Index).Value) * CDbl(DGV("Cln_JOZ", DGV.CurrentRow.Index).Value)), "###.##").ToString().Replace(".", "/")
                 End If
                 If DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = "" Then
                     DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = 0
@@ -406,7 +406,7 @@ Public Class FrmAddEditSabadRowRAward
                 Else
                     ' This is the reverse of the DKol rule: DJoz / Joz * Kol. With Joz 24 and Kol
                     ' 12, typing 4 gives 2.
-                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Joz", DGV.CurrentRow.Index).Value) * CDbl(DGV("Cln_Kol", DGV.CurrentRow.Index).Value)), "###.##").ToString().Replace(".", "/")
+                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_JOZ", DGV.CurrentRow.Index).Value) * CDbl(DGV("Cln_Kol", DGV.CurrentRow.Index).Value)), "###.##").ToString().Replace(".", "/")
                 End If
                 If DGV("Cln_DKol", DGV.CurrentRow.Index).Value = "" Then
                     DGV("Cln_DKol", DGV.CurrentRow.Index).Value = 0
