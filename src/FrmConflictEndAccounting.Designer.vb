@@ -137,7 +137,7 @@ Partial Class FrmConflictEndAccounting
         Me.Cln_IdSanad.DataPropertyName = "IdSanad"
         Me.Cln_IdSanad.FillWeight = 14.92537!
         Me.Cln_IdSanad.HeaderText = "شماره سند"
-        Me.Cln_IdSanad.Name = "Cln_IdSanad"
+        Me.Cln_IdSanad.Name = "Cln_Idsanad"
         Me.Cln_IdSanad.ReadOnly = True
         Me.Cln_IdSanad.Width = 90
         '
