@@ -11,7 +11,7 @@ Partial Public Class FrmDarsadCostKala
 
         ' RowCount - 2 leaves out the trailing new-entry row.
         For i As Integer = 0 To DGV.RowCount - 2
-            If DGV("Cln_name", i).Value = "" Then MessageBox.Show(" وضعيت سطر شماره{ " & i + 1 & " }  معلوم نيست يا به آن مقدار بدهيد يا آن را پاك كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Sub
+            If DGV("Cln_Name", i).Value = "" Then MessageBox.Show(" وضعيت سطر شماره{ " & i + 1 & " }  معلوم نيست يا به آن مقدار بدهيد يا آن را پاك كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Sub
         Next
 
         Dim param As Integer = 2
@@ -22,7 +22,7 @@ Partial Public Class FrmDarsadCostKala
             ' Each row is compared with every row, itself included, so a count above 1 means the
             ' item appears at least twice. The first such row is the one reported.
             For z As Integer = 0 To DGV.RowCount - param
-                If DGV("Cln_IdKala", i).Value = DGV("Cln_IdKala", z).Value Then
+                If DGV("Cln_Idkala", i).Value = DGV("Cln_Idkala", z).Value Then
                     cnt = cnt + 1
                 End If
             Next
@@ -67,11 +67,11 @@ Partial Public Class FrmDarsadCostKala
             For m As Integer = 0 To DGV.RowCount - 2
                 ' Only items with no row in Define_CostKalaDarsad are inserted; items already
                 ' present are skipped without error.
-                DT.DefaultView.RowFilter = "IdKala=" & CLng(DGV("Cln_IdKala", m).Value)
+                DT.DefaultView.RowFilter = "IdKala=" & CLng(DGV("Cln_Idkala", m).Value)
                 If DT.DefaultView.Count <= 0 Then
                     ' Only PackagingCost tolerates DBNull (as 0). Any other empty numeric cell
                     ' makes CDbl throw, and that rolls back the whole save.
-                    strValues = strValues & ",(" & CLng(DGV("Cln_IdKala", m).Value) & "," & CDbl(DGV("Cln_Buy_Bazar", m).Value) & "," & CDbl(DGV("ClnDarsad1", m).Value) & "," & CDbl(DGV("Cln_Cost", m).Value) & "," & CDbl(DGV("ClnDarsad2", m).Value) & "," & CDbl(DGV("Cln_BCost", m).Value) & "," & CDbl(DGV("ClnDarsad3", m).Value) & "," & CDbl(DGV("Cln_EndCost", m).Value) & "," & CDbl(DGV("ClnDarsad4", m).Value) & "," & CDbl(DGV("Cln_CostLevel_4", m).Value) & "," & CDbl(DGV("ClnDarsad5", m).Value) & "," & CDbl(DGV("Cln_CostLevel_5", m).Value) & "," & CDbl(DGV("Cln_Buy", m).Value) & ",@Desc" & m & "," & If(DGV("Cln_PackagingCost", m).Value Is DBNull.Value, 0.0, CDbl(DGV("Cln_PackagingCost", m).Value)) & "," & CDbl(DGV("Cln_CostFinal", m).Value) & ")"
+                    strValues = strValues & ",(" & CLng(DGV("Cln_Idkala", m).Value) & "," & CDbl(DGV("Cln_Buy_Bazar", m).Value) & "," & CDbl(DGV("ClnDarsad1", m).Value) & "," & CDbl(DGV("Cln_Cost", m).Value) & "," & CDbl(DGV("ClnDarsad2", m).Value) & "," & CDbl(DGV("Cln_BCost", m).Value) & "," & CDbl(DGV("ClnDarsad3", m).Value) & "," & CDbl(DGV("Cln_EndCost", m).Value) & "," & CDbl(DGV("Clndarsad4", m).Value) & "," & CDbl(DGV("Cln_CostLevel_4", m).Value) & "," & CDbl(DGV("ClnDarsad5", m).Value) & "," & CDbl(DGV("Cln_CostLevel_5", m).Value) & "," & CDbl(DGV("Cln_Buy", m).Value) & ",@Desc" & m & "," & If(DGV("Cln_PackagingCost", m).Value Is DBNull.Value, 0.0, CDbl(DGV("Cln_PackagingCost", m).Value)) & "," & CDbl(DGV("Cln_CostFinal", m).Value) & ")"
                     ' Each row's description gets its own parameter (@Desc0, @Desc1, ...). A
                     ' 1000-row batch uses 1000 parameters, under SQL Server's 2100 limit. A null
                     ' description becomes "" through the concatenation.
@@ -80,7 +80,7 @@ Partial Public Class FrmDarsadCostKala
                     ' The inserted id is added to DT so the filter also skips it if it appears
                     ' again later in the grid.
                     Dim nr As DataRow = DT.NewRow
-                    nr("IdKala") = CLng(DGV("Cln_IdKala", m).Value)
+                    nr("IdKala") = CLng(DGV("Cln_Idkala", m).Value)
                     DT.Rows.Add(nr)
                     If m > cnt Then
                         ' SQL Server accepts at most 1000 rows in one VALUES list, so a batch is

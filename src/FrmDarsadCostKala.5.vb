@@ -253,10 +253,10 @@ Partial Public Class FrmDarsadCostKala
 
                     ElseIf e.ColumnIndex = DGV.Columns("ClnDarsad3").Index Then
                         flag_cell_edited = True
-                        nextColumn = DGV.Columns("ClnDarsad4").Index
+                        nextColumn = DGV.Columns("Clndarsad4").Index
                         nextRow = DGV.CurrentRow.Index
 
-                    ElseIf e.ColumnIndex = DGV.Columns("ClnDarsad4").Index Then
+                    ElseIf e.ColumnIndex = DGV.Columns("Clndarsad4").Index Then
                         flag_cell_edited = True
                         nextColumn = DGV.Columns("ClnDarsad5").Index
                         nextRow = DGV.CurrentRow.Index

@@ -400,7 +400,7 @@ Partial Class FrmDarsadCostKala
         DataGridViewCellStyle17.NullValue = "0"
         Me.Cln_Costlevel_5.DefaultCellStyle = DataGridViewCellStyle17
         Me.Cln_Costlevel_5.HeaderText = "سطح 5"
-        Me.Cln_Costlevel_5.Name = "Cln_Costlevel_5"
+        Me.Cln_Costlevel_5.Name = "Cln_CostLevel_5"
         Me.Cln_Costlevel_5.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         '
         'Cln_One
