@@ -133,7 +133,7 @@ Public Class FrmDefineGroup_P_Anbar
                 FRM.EDIT = 1
                 ' These shared values are set before ShowDialog. The array is cut to zero and then
                 ' grown by one for each DGV2 row, so nothing from an earlier edit is left in it.
-                TxtIdOstan = DGV("Cln_IdGroup", DGV.CurrentRow.Index).Value
+                TxtIdOstan = DGV("Cln_Idgroup", DGV.CurrentRow.Index).Value
                 Tmp_OneGroup = DGV("Cln_NamGroup", DGV.CurrentRow.Index).Value
                 Array.Resize(AllSelectKala, 0)
                 For i As Integer = 0 To DGV2.RowCount - 1
@@ -163,7 +163,7 @@ Public Class FrmDefineGroup_P_Anbar
             If MSG = vbYes Then
                 ' Only the link rows for this group are removed. The define_group_p row itself is
                 ' kept, and it drops out of the list because of the join in str.
-                Deletegroup(DGV("Cln_IdGroup", DGV.CurrentRow.Index).Value)
+                Deletegroup(DGV("Cln_Idgroup", DGV.CurrentRow.Index).Value)
                 RefreshBank()
             End If
         Catch ex As Exception
