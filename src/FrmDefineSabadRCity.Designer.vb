@@ -177,7 +177,7 @@ Partial Class FrmDefineSabadRCity
         '
         Me.Cln_IdCity.DataPropertyName = "IdCity"
         Me.Cln_IdCity.HeaderText = "IdCity"
-        Me.Cln_IdCity.Name = "Cln_IdCity"
+        Me.Cln_IdCity.Name = "Cln_Idcity"
         Me.Cln_IdCity.ReadOnly = True
         Me.Cln_IdCity.Visible = False
         '
