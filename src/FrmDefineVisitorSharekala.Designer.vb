@@ -227,7 +227,7 @@ Partial Class FrmDefineVisitorSharekala
         DataGridViewCellStyle10.BackColor = System.Drawing.Color.MistyRose
         Me.Cln_Number_Share.DefaultCellStyle = DataGridViewCellStyle10
         Me.Cln_Number_Share.HeaderText = "تعداد سهمیه"
-        Me.Cln_Number_Share.Name = "Cln_Number_Share"
+        Me.Cln_Number_Share.Name = "Cln_Number_share"
         Me.Cln_Number_Share.ReadOnly = True
         Me.Cln_Number_Share.Width = 65
         '
