@@ -33,12 +33,12 @@ Partial Public Class FrmDiscountSabad
                     DGV("Cln_KolCount", DGV.CurrentRow.Index).Value = False
                     DGV("Cln_JozCount", DGV.CurrentRow.Index).Value = False
                     DGV("Cln_Namkala", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DKOL", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DJOZ", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_code", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Code", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_IdService", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DK", DGV.CurrentRow.Index).Value = False
-                    DGV("Cln_KOL", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Dk", DGV.CurrentRow.Index).Value = False
+                    DGV("Cln_Kol", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_Batch", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_ShamsiExp", DGV.CurrentRow.Index).Value = ""
@@ -89,12 +89,12 @@ Partial Public Class FrmDiscountSabad
                 If String.IsNullOrEmpty(CbSabad.Text) Or Trim(DGV("Cln_Namkala", DGV.CurrentRow.Index).Value) = "" Then
                     e.Handled = True
                     DGV("Cln_Namkala", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DKOL", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DJOZ", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_code", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Code", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_IdService", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DK", DGV.CurrentRow.Index).Value = False
-                    DGV("Cln_KOL", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Dk", DGV.CurrentRow.Index).Value = False
+                    DGV("Cln_Kol", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_Batch", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_ShamsiExp", DGV.CurrentRow.Index).Value = ""
@@ -110,12 +110,12 @@ Partial Public Class FrmDiscountSabad
                     DGV("Cln_KolCount", DGV.CurrentRow.Index).Value = False
                     DGV("Cln_JozCount", DGV.CurrentRow.Index).Value = False
                     DGV("Cln_Namkala", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DKOL", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DJOZ", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_code", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Code", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_IdService", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DK", DGV.CurrentRow.Index).Value = False
-                    DGV("Cln_KOL", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Dk", DGV.CurrentRow.Index).Value = False
+                    DGV("Cln_Kol", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_Batch", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_ShamsiExp", DGV.CurrentRow.Index).Value = ""
@@ -131,12 +131,12 @@ Partial Public Class FrmDiscountSabad
                     DGV("Cln_KolCount", DGV.CurrentRow.Index).Value = False
                     DGV("Cln_JozCount", DGV.CurrentRow.Index).Value = False
                     DGV("Cln_Namkala", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DKOL", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DJOZ", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_code", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Code", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_IdService", DGV.CurrentRow.Index).Value = ""
-                    DGV("Cln_DK", DGV.CurrentRow.Index).Value = False
-                    DGV("Cln_KOL", DGV.CurrentRow.Index).Value = ""
+                    DGV("Cln_Dk", DGV.CurrentRow.Index).Value = False
+                    DGV("Cln_Kol", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_Batch", DGV.CurrentRow.Index).Value = ""
                     DGV("Cln_ShamsiExp", DGV.CurrentRow.Index).Value = ""
@@ -178,10 +178,10 @@ Partial Public Class FrmDiscountSabad
                     DGV("Cln_Namkala", DGV.CurrentRow.Index).Value = Tmp_Namkala
                     DGV("Cln_Code", DGV.CurrentRow.Index).Value = IdKala
                     DGV("Cln_IdService", DGV.CurrentRow.Index).Value = 0
-                    DGV("Cln_DKOL", DGV.CurrentRow.Index).Value = 0
-                    DGV("Cln_DJOZ", DGV.CurrentRow.Index).Value = 0
-                    DGV("Cln_DK", DGV.CurrentRow.Index).Value = DK
-                    DGV("Cln_KOL", DGV.CurrentRow.Index).Value = DK_KOL
+                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = 0
+                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = 0
+                    DGV("Cln_Dk", DGV.CurrentRow.Index).Value = DK
+                    DGV("Cln_Kol", DGV.CurrentRow.Index).Value = DK_KOL
                     DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = DK_JOZ
                     DGV("Cln_Replace", DGV.CurrentRow.Index).Value = "جایگزین"
                     DGV("Cln_Namkala", DGV.CurrentRow.Index).Selected = False
@@ -412,12 +412,12 @@ Partial Public Class FrmDiscountSabad
             FillCbSabad()
             ' PartNumber is checked first, so with both flags set only the batch column is shown.
             If PartNumber = 1 Then
-                DGV.Columns("cln_batch").Visible = True
-                DGV.Columns("cln_batch").HeaderText = StrLabelBatchNam
+                DGV.Columns("Cln_Batch").Visible = True
+                DGV.Columns("Cln_Batch").HeaderText = StrLabelBatchNam
             ElseIf ExpState = 1 Then ''ò« „Â ≈»—œ«— 
                 DGV.Columns("Cln_ShamsiExp").Visible = True
-                DGV.Columns("cln_batch").Visible = True
-                DGV.Columns("cln_batch").HeaderText = StrLabelBatchNam
+                DGV.Columns("Cln_Batch").Visible = True
+                DGV.Columns("Cln_Batch").HeaderText = StrLabelBatchNam
             End If
             GetGroup()
             ' Replacement entries refer to row indexes, so entries left from an earlier opening

@@ -47,12 +47,12 @@ Partial Public Class FrmDiscountSabad
             DGV("Cln_KolCount", R).Value = True
             DGV("Cln_JozCount", R).Value = False
             DGV("Cln_Namkala", R).Value = If(Dt.Rows.Count > 0, Dt.Rows(0)("Nam"), "")
-            DGV("Cln_DKOL", R).Value = Kol
-            DGV("Cln_DJOZ", R).Value = Joz
+            DGV("Cln_DKol", R).Value = Kol
+            DGV("Cln_DJoz", R).Value = Joz
             DGV("Cln_Code", R).Value = IdKala
             DGV("Cln_IdService", R).Value = IdService
-            DGV("Cln_DK", R).Value = If(Dt.Rows.Count > 0, Dt.Rows(0)("DK"), False)
-            DGV("Cln_KOL", R).Value = If(Dt.Rows.Count > 0, Dt.Rows(0)("DK_KOL"), 0)
+            DGV("Cln_Dk", R).Value = If(Dt.Rows.Count > 0, Dt.Rows(0)("DK"), False)
+            DGV("Cln_Kol", R).Value = If(Dt.Rows.Count > 0, Dt.Rows(0)("DK_KOL"), 0)
             DGV("Cln_JOZ", R).Value = If(Dt.Rows.Count > 0, Dt.Rows(0)("DK_JOZ"), 0)
             DGV("Cln_IdSabadDiscount", R).Value = IdDiscount
             If IdService <= 0 Then DGV("Cln_Replace", R).Value = "جایگزین"
