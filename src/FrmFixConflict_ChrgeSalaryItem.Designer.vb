@@ -185,7 +185,7 @@ Partial Class FrmFixConflict_ChrgeSalaryItem
         'Cln_select
         '
         Me.Cln_select.HeaderText = "انتخاب "
-        Me.Cln_select.Name = "Cln_select"
+        Me.Cln_select.Name = "Cln_Select"
         Me.Cln_select.Width = 55
         '
         'ChkAll
