@@ -606,7 +606,7 @@ Partial Class FrmGetPayMobile
         '
         Me.cln_DistributeId.DataPropertyName = "DistributeId"
         Me.cln_DistributeId.HeaderText = "DistributeId"
-        Me.cln_DistributeId.Name = "cln_DistributeId"
+        Me.cln_DistributeId.Name = "Cln_DistributeId"
         Me.cln_DistributeId.ReadOnly = True
         Me.cln_DistributeId.Visible = False
         '
