@@ -71,7 +71,7 @@ Public Class FrmManageKalaPrice
                 Using Kala_List As New Kala_List
                     Kala_List.TxtSearch.Text = e.KeyChar
                     Kala_List.ChkAll.Visible = True
-                    Kala_List.DGV.Columns("Cln_Select").Visible = True
+                    Kala_List.DGV.Columns("Cln_select").Visible = True
                     Kala_List.ShowDialog()
                 End Using
 
