@@ -344,16 +344,16 @@ Public Class FrmManageKalaPrice
                 ' default of True. It never holds data and is skipped.
                 If RowItem.Index = DGV.RowCount - 1 Then Continue For
 
-                If RowItem.Cells("ClnNamekala").Value Is DBNull.Value OrElse RowItem.Cells("ClnNamekala").Value Is Nothing Then
+                If RowItem.Cells("ClnNameKala").Value Is DBNull.Value OrElse RowItem.Cells("ClnNameKala").Value Is Nothing Then
                     MessageBox.Show(" وضعيت سطر شماره{ " & RowItem.Index + 1 & " }  معلوم نيست يا به آن مقدار بدهيد يا آن را پاك كنيد ", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     DGV.Focus()
-                    DGV("ClnNamekala", RowItem.Index).Selected = True
+                    DGV("ClnNameKala", RowItem.Index).Selected = True
                     Exit Sub
                 End If
-                If String.IsNullOrEmpty(RowItem.Cells("ClnNamekala").Value) Then
+                If String.IsNullOrEmpty(RowItem.Cells("ClnNameKala").Value) Then
                     MessageBox.Show(" وضعيت سطر شماره{ " & RowItem.Index + 1 & " }  معلوم نيست يا به آن مقدار بدهيد يا آن را پاك كنيد ", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     DGV.Focus()
-                    DGV("ClnNamekala", RowItem.Index).Selected = True
+                    DGV("ClnNameKala", RowItem.Index).Selected = True
                     Exit Sub
                 End If
 
@@ -386,7 +386,7 @@ Public Class FrmManageKalaPrice
                 NewRow = TblSave.NewRow
                 NewRow("RowIndex") = RowItem.Index
                 NewRow("Id") = RowItem.Cells("ClnId").Value
-                NewRow("IdKala") = RowItem.Cells("ClnIdkala").Value
+                NewRow("IdKala") = RowItem.Cells("ClnIdKala").Value
                 NewRow("Value") = RowItem.Cells("ClnValuesJson").Value
                 TblSave.Rows.Add(NewRow)
 
