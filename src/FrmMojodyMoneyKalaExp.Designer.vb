@@ -704,7 +704,7 @@ Partial Class FrmMojodyMoneyKalaExp
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.Cln_JozCount.DefaultCellStyle = DataGridViewCellStyle6
         Me.Cln_JozCount.HeaderText = "تعداد جزء"
-        Me.Cln_JozCount.Name = "Cln_JozCount"
+        Me.Cln_JozCount.Name = "cln_JozCount"
         Me.Cln_JozCount.ReadOnly = True
         Me.Cln_JozCount.Width = 90
         '
@@ -716,7 +716,7 @@ Partial Class FrmMojodyMoneyKalaExp
         DataGridViewCellStyle7.NullValue = "0"
         Me.Cln_Fe.DefaultCellStyle = DataGridViewCellStyle7
         Me.Cln_Fe.HeaderText = "فی خرید"
-        Me.Cln_Fe.Name = "Cln_Fe"
+        Me.Cln_Fe.Name = "cln_fe"
         Me.Cln_Fe.ReadOnly = True
         Me.Cln_Fe.Width = 80
         '
@@ -739,7 +739,7 @@ Partial Class FrmMojodyMoneyKalaExp
         DataGridViewCellStyle9.NullValue = "0"
         Me.Cln_EndFe.DefaultCellStyle = DataGridViewCellStyle9
         Me.Cln_EndFe.HeaderText = "فی تمام شده"
-        Me.Cln_EndFe.Name = "Cln_EndFe"
+        Me.Cln_EndFe.Name = "cln_endfe"
         '
         'Cln_EndMon
         '

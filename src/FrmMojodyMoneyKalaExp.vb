@@ -204,11 +204,11 @@ Public Class FrmMojodyMoneyKalaExp
         ' Rows whose Activ value is true are painted gray. Count cells are yellow for zero, pink
         ' for negative and white for positive.
         If DGV("Cln_Active", e.RowIndex).Value Then DGV.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.Gray
-        If DGV("cln_KolCount", e.RowIndex).Value = 0 Then
+        If DGV("Cln_KolCount", e.RowIndex).Value = 0 Then
             DGV.Rows(e.RowIndex).Cells("Cln_KolCount").Style.BackColor = Color.Yellow
-        ElseIf DGV("cln_KolCount", e.RowIndex).Value < 0 Then
+        ElseIf DGV("Cln_KolCount", e.RowIndex).Value < 0 Then
             DGV.Rows(e.RowIndex).Cells("Cln_KolCount").Style.BackColor = Color.Pink
-        ElseIf DGV("cln_KolCount", e.RowIndex).Value > 0 Then
+        ElseIf DGV("Cln_KolCount", e.RowIndex).Value > 0 Then
             DGV.Rows(e.RowIndex).Cells("Cln_KolCount").Style.BackColor = Color.White
         End If
         If DGV("cln_JozCount", e.RowIndex).Value = 0 Then
