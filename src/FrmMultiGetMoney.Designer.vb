@@ -702,7 +702,7 @@ Partial Class FrmMultiGetMoney
         '
         Me.Cln_IdPos.DataPropertyName = "IdPos"
         Me.Cln_IdPos.HeaderText = "IdPos"
-        Me.Cln_IdPos.Name = "Cln_IdPos"
+        Me.Cln_IdPos.Name = "Cln_Idpos"
         Me.Cln_IdPos.Visible = False
         Me.Cln_IdPos.Width = 40
         '
