@@ -57,7 +57,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 
                     OrderCmd1.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = cmbFromAnbar.SelectedValue
                     OrderCmd1.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = cmbToAnbar.SelectedValue
-                    OrderCmd1.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_code", z).Value
+                    OrderCmd1.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", z).Value
                     ' When Cln_DK is checked, Kol = AllJoz * KOL / JOZ and Joz = AllJoz. For
                     ' example, AllJoz 12, KOL 1 and JOZ 6 give Kol 2 and Joz 12. When it is
                     ' unchecked, Kol = AllJoz and Joz = 0. A "/" in the amount is replaced by "."
@@ -77,7 +77,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     ListDelayPrintArray(z).IdFactor = OrderCmd1.ExecuteScalar
                     ListDelayPrintArray(z).D_Date = cmbFromAnbar.SelectedValue
                     ListDelayPrintArray(z).Darsad = cmbToAnbar.SelectedValue
-                    ListDelayPrintArray(z).Disc = DGV1.Item("Cln_name", z).Value
+                    ListDelayPrintArray(z).Disc = DGV1.Item("cln_name", z).Value
                     ' These are the same Kol and Joz values that were sent to the database,
                     ' recomputed for the log text. Keep this in step with the formula above.
                     ListDelayPrintArray(z).EndDate = (If(DGV1.Item("Cln_DK", z).Value = True, (CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")) * CDbl(DGV1.Item("Cln_KOL", z).Value) / CDbl(DGV1.Item("Cln_JOZ", z).Value)), CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", "."))))
@@ -137,9 +137,9 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 For z As Integer = 0 To DGV1.Rows.Count - 2
                     OrderCmd.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = DGV1.Item("Cln_CodeOneAnbar", z).Value
                     OrderCmd.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = DGV1.Item("Cln_CodeTwoAnbar", z).Value
-                    OrderCmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_code", z).Value
-                    OrderCmd.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDbl(DGV1.Item("Cln_Count", z).Value)
-                    OrderCmd.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = CDbl(DGV1.Item("Cln_b", z).Value)
+                    OrderCmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", z).Value
+                    OrderCmd.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_count", z).Value)
+                    OrderCmd.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_b", z).Value)
                     OrderCmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
                     OrderCmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText()
                     OrderCmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = Nothing, DBNull.Value, Id_User)
@@ -238,7 +238,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     Array.Resize(ListDelayPrintArray, ListDelayPrintArray.Length + 1)
                     CMD_InserLaghv11.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = cmbFromAnbar.SelectedValue
                     CMD_InserLaghv11.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = cmbToAnbar.SelectedValue
-                    CMD_InserLaghv11.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_code", z).Value
+                    CMD_InserLaghv11.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", z).Value
                     CMD_InserLaghv11.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", z).Value = True, (CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")) * CDbl(DGV1.Item("Cln_KOL", z).Value) / CDbl(DGV1.Item("Cln_JOZ", z).Value)), CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")))
                     CMD_InserLaghv11.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", z).Value = True, CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")), 0)
                     CMD_InserLaghv11.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
@@ -261,7 +261,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     ListDelayPrintArray(z).IdFactor = CMD_InserLaghv11.ExecuteScalar
                     ListDelayPrintArray(z).D_Date = cmbFromAnbar.SelectedValue
                     ListDelayPrintArray(z).Darsad = cmbToAnbar.SelectedValue
-                    ListDelayPrintArray(z).Disc = DGV1.Item("Cln_name", z).Value
+                    ListDelayPrintArray(z).Disc = DGV1.Item("cln_name", z).Value
                     ListDelayPrintArray(z).EndDate = (If(DGV1.Item("Cln_DK", z).Value = True, (CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")) * CDbl(DGV1.Item("Cln_KOL", z).Value) / CDbl(DGV1.Item("Cln_JOZ", z).Value)), CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", "."))))
                     ListDelayPrintArray(z).Kind = (If(DGV1.Item("Cln_DK", z).Value = True, CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")), 0))
                     CMD_InserLaghv11.Parameters.Clear()

@@ -41,7 +41,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
             End Using
             Using cmd As New SqlCommand("INSERT INTO kalaSampleTranslateAnbar (IdKala,Kol,Joz,Disc,D_date,IdUser,Fe,Idsanad) VALUES(@IdKala,@Kol,@Joz,@Disc,@D_date,@IdUser,@Fe,@Idsanad);SELECT @@IDENTITY ", ConectionBank)
                 For i As Integer = 0 To DGV1.Rows.Count - 2
-                    cmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_code", i).Value
+                    cmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", i).Value
                     cmd.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", i).Value = True, ((CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", "."))) * CDbl(DGV1.Item("Cln_KOL", i).Value)) / CDbl(DGV1.Item("Cln_JOZ", i).Value), CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".")))
                     cmd.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", i).Value = True, CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".")), 0)
                     cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", i).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Item("Cln_Disc", i).Value), "", DGV1.Item("Cln_Disc", i).Value)
@@ -104,7 +104,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 ' row is the empty new-row. A grid holding only that row saves a template with no
                 ' lines.
                 For i As Integer = 0 To DGV1.Rows.Count - 2
-                    cmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_code", i).Value
+                    cmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", i).Value
                     ' When the item is DK, Kol is AllJoz scaled by KOL/JOZ, e.g. AllJoz 30, KOL 1,
                     ' JOZ 12 gives Kol 2.5. Otherwise AllJoz is stored as Kol and Joz as 0. A "/"
                     ' decimal separator is replaced with "." before conversion.
@@ -222,16 +222,16 @@ Partial Public Class FrmNewAnbar2AnbarTow
                         TxtKalaDate.ThisText = rd.Item("D_Date")
                         DGV1.Item("Cln_Id", DGV1.RowCount - 1).Value = rd.Item("Id")
                         DGV1.Item("Cln_ManualCode", DGV1.RowCount - 1).Value = rd.Item("KalaManualCode")
-                        DGV1.Item("Cln_name", DGV1.RowCount - 1).Value = rd.Item("NamKala")
-                        DGV1.Item("Cln_Count", DGV1.RowCount - 1).Value = If(rd.Item("DK") = True, (rd.Item("Joz") * rd.Item("DK_KOL")) \ rd.Item("DK_JOZ"), rd.Item("Kol"))
+                        DGV1.Item("cln_name", DGV1.RowCount - 1).Value = rd.Item("NamKala")
+                        DGV1.Item("cln_count", DGV1.RowCount - 1).Value = If(rd.Item("DK") = True, (rd.Item("Joz") * rd.Item("DK_KOL")) \ rd.Item("DK_JOZ"), rd.Item("Kol"))
                         DGV1.Item("Cln_Disc", DGV1.RowCount - 1).Value = rd.Item("Disc")
                         ' This reverses the save formula: for DK items Cln_Count takes the whole
                         ' part (integer division) and Cln_b the remainder, e.g. Joz 30, DK_KOL 1,
                         ' DK_JOZ 12 gives Count 2 and b 6.
-                        DGV1.Item("Cln_b", DGV1.RowCount - 1).Value = If(rd.Item("DK") = True, (rd.Item("Joz") * rd.Item("DK_KOL")) Mod rd.Item("DK_JOZ"), 0)
+                        DGV1.Item("cln_b", DGV1.RowCount - 1).Value = If(rd.Item("DK") = True, (rd.Item("Joz") * rd.Item("DK_KOL")) Mod rd.Item("DK_JOZ"), 0)
                         DGV1.Item("Cln_AllJoz", DGV1.RowCount - 1).Value = If(rd.Item("DK") = True, rd.Item("Joz"), rd.Item("Kol"))
-                        DGV1.Item("Cln_type", DGV1.RowCount - 1).Value = rd.Item("GroupKala")
-                        DGV1.Item("Cln_code", DGV1.RowCount - 1).Value = rd.Item("IdKala")
+                        DGV1.Item("cln_type", DGV1.RowCount - 1).Value = rd.Item("GroupKala")
+                        DGV1.Item("Cln_Code", DGV1.RowCount - 1).Value = rd.Item("IdKala")
                         DGV1.Item("Cln_DK", DGV1.RowCount - 1).Value = rd.Item("DK")
                         DGV1.Item("Cln_KOL", DGV1.RowCount - 1).Value = rd.Item("DK_KOL")
                         DGV1.Item("Cln_JOZ", DGV1.RowCount - 1).Value = rd.Item("DK_JOZ")
@@ -327,8 +327,8 @@ Partial Public Class FrmNewAnbar2AnbarTow
         DGV1.AllowUserToAddRows = True
         DGV1.AllowUserToDeleteRows = True
 
-        DGV1.Columns("Cln_Name").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DGV1.Item("Cln_Name", 0).Selected = True
+        DGV1.Columns("cln_name").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        DGV1.Item("cln_name", 0).Selected = True
         FirstLoad = 1
         ' This reads the source warehouse only after a document or sample has set it.
         SelectAnbarId = cmbFromAnbar.SelectedValue

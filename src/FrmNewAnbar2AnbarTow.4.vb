@@ -24,7 +24,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 
                         For Each j As DataGridViewRow In DGV1.Rows
                             ' A DBNull or empty code counts as 0.
-                            IdSearchKala = IIf(DGV1.Rows(i).Cells("Cln_code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_code").Value), 0, DGV1.Rows(i).Cells("Cln_code").Value)
+                            IdSearchKala = IIf(DGV1.Rows(i).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_Code").Value), 0, DGV1.Rows(i).Cells("Cln_Code").Value)
                             If IdSearchKala = IdKala Then
 
                                 ' The uncommitted new row cannot be removed, so adding rows is
@@ -54,13 +54,13 @@ Partial Public Class FrmNewAnbar2AnbarTow
                         Next
                     End If
 
-                    DGV1("Cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
+                    DGV1("cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
                     ' This branch requires BarcodeStat, so the count here is always 1.
-                    DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = If(BarcodeStat = True, 1, 0)
+                    DGV1("cln_count", DGV1.CurrentRow.Index).Value = If(BarcodeStat = True, 1, 0)
                     DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                    DGV1("Cln_b", DGV1.CurrentRow.Index).Value = 0
-                    DGV1("Cln_type", DGV1.CurrentRow.Index).Value = Tmp_OneGroup & " - " & Tmp_TwoGroup
-                    DGV1("Cln_code", DGV1.CurrentRow.Index).Value = IdKala
+                    DGV1("cln_b", DGV1.CurrentRow.Index).Value = 0
+                    DGV1("cln_type", DGV1.CurrentRow.Index).Value = Tmp_OneGroup & " - " & Tmp_TwoGroup
+                    DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = IdKala
                     DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = DK
                     DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = DK_KOL
                     DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value = DK_JOZ
@@ -77,7 +77,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     If DGV1.CurrentRow.Index >= 0 Then
                         ' This prices one unit: quantity 1 with "KOL" when JOZ <= 0, otherwise JOZ
                         ' with "JOZ".
-                        Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, 1, CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
+                        Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, 1, CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
                         DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                         ' FeOLD keeps the looked-up cost next to Fe.
                         DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
@@ -94,7 +94,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     ' No item matched, so the row is dropped and focus returns to the name cell of
                     ' the last row.
                     DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
-                    DGV1("Cln_name", DGV1.RowCount - 1).Selected = True
+                    DGV1("cln_name", DGV1.RowCount - 1).Selected = True
                 End If
 
             ElseIf e.ColumnIndex = DGV1.Columns("Cln_ManualCode").Index Then
@@ -103,13 +103,13 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 CalculateKalaBarcodeOrManualCode("", If(String.IsNullOrEmpty(DGV1("Cln_ManualCode", DGV1.CurrentRow.Index).Value), "", DGV1("Cln_ManualCode", DGV1.CurrentRow.Index).Value))
 
                 If Tmp_Namkala <> "" Then
-                    DGV1("Cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
-                    DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = 0
+                    DGV1("cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
+                    DGV1("cln_count", DGV1.CurrentRow.Index).Value = 0
                     DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
                     DGV1("Cln_Mon", DGV1.CurrentRow.Index).Value = 0
-                    DGV1("Cln_b", DGV1.CurrentRow.Index).Value = 0
-                    DGV1("Cln_type", DGV1.CurrentRow.Index).Value = Tmp_OneGroup & " - " & Tmp_TwoGroup
-                    DGV1("Cln_code", DGV1.CurrentRow.Index).Value = IdKala
+                    DGV1("cln_b", DGV1.CurrentRow.Index).Value = 0
+                    DGV1("cln_type", DGV1.CurrentRow.Index).Value = Tmp_OneGroup & " - " & Tmp_TwoGroup
+                    DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = IdKala
                     DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = DK
                     DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = DK_KOL
                     DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value = DK_JOZ
@@ -122,7 +122,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                         cmbFromAnbar.SelectedValue = Idanbar
                     End If
                     If DGV1.CurrentRow.Index >= 0 Then
-                        Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, 1, CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
+                        Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, 1, CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
                         DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                         DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                         If ShowFeInTranslateAnbar Then
@@ -142,7 +142,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 ' The row is only re-priced when it has no cost yet. Here the count is the
                 ' quantity when JOZ <= 0.
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
-                    Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
+                    Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                 End If
@@ -158,7 +158,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 End If
             ElseIf e.ColumnIndex = DGV1.Columns("cln_b").Index Then
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
-                    Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
+                    Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                 End If
@@ -282,14 +282,14 @@ Partial Public Class FrmNewAnbar2AnbarTow
                             DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
                         Else
 
-                            DGV1("Cln_name", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("cln_name", DGV1.CurrentRow.Index).Value = ""
                             DGV1("Cln_ManualCode", DGV1.CurrentRow.Index).Value = ""
-                            DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("cln_count", DGV1.CurrentRow.Index).Value = ""
                             DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                            DGV1("Cln_b", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("cln_b", DGV1.CurrentRow.Index).Value = ""
                             DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value = ""
-                            DGV1("Cln_type", DGV1.CurrentRow.Index).Value = ""
-                            DGV1("Cln_code", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("cln_type", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = ""
                             DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False
                             DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = ""
                             DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value = ""
@@ -330,7 +330,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                                 FifoCostKalaArray(0).co = CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value)
                             Else
                                 FifoCostKalaArray(0).str = "KOL"
-                                FifoCostKalaArray(0).co = CDbl(DGV1("Cln_Count", DGV1.CurrentRow.Index).Value)
+                                FifoCostKalaArray(0).co = CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value)
                             End If
                             Dim n As Integer = 0
                             ' FSELL is set only when the same item appears in an earlier row. It
@@ -340,7 +340,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                                     If Not CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value) = CDbl("0") Then
                                         FifoCostKalaArray(0).FSELL = CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value)
                                     Else
-                                        FifoCostKalaArray(0).FSELL = CDbl(DGV1("Cln_Count", DGV1.CurrentRow.Index).Value)
+                                        FifoCostKalaArray(0).FSELL = CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value)
                                     End If
                                 End If
                             Next

@@ -17,9 +17,9 @@ Partial Public Class FrmNewAnbar2AnbarTow
 		End Using
 
 		If DGV1.Item("Cln_DK", e.RowIndex).Value = False Then
-			DGV1.Rows(e.RowIndex).Cells("Cln_b").Style.BackColor = Color.Gainsboro
+			DGV1.Rows(e.RowIndex).Cells("cln_b").Style.BackColor = Color.Gainsboro
 		Else
-			DGV1.Rows(e.RowIndex).Cells("Cln_b").Style.BackColor = Nothing
+			DGV1.Rows(e.RowIndex).Cells("cln_b").Style.BackColor = Nothing
 		End If
 		If PublicFunction.ShowFeInTranslateAnbar Then
 			DGV1.Rows(e.RowIndex).Cells("Cln_Mon").Style.BackColor = Color.Gainsboro
@@ -32,7 +32,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 			' After a deletion, selection moves to the name cell unless the first column is
 			' current.
 			If DGV1.CurrentCell.ColumnIndex > 0 Then
-				DGV1("Cln_Name", DGV1.CurrentRow.Index).Selected = True
+				DGV1("cln_name", DGV1.CurrentRow.Index).Selected = True
 			End If
 		Catch ex As Exception
 		End Try
@@ -52,15 +52,15 @@ Partial Public Class FrmNewAnbar2AnbarTow
 			End If
 
 			' A key typed on a row without an item name clears every cell in that row.
-			If Trim(DGV1("Cln_name", DGV1.CurrentRow.Index).Value) = "" Then
+			If Trim(DGV1("cln_name", DGV1.CurrentRow.Index).Value) = "" Then
 				e.Handled = True
-				DGV1("Cln_name", DGV1.CurrentRow.Index).Value = ""
+				DGV1("cln_name", DGV1.CurrentRow.Index).Value = ""
 				DGV1("Cln_ManualCode", DGV1.CurrentRow.Index).Value = ""
-				DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = ""
+				DGV1("cln_count", DGV1.CurrentRow.Index).Value = ""
 				DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-				DGV1("Cln_b", DGV1.CurrentRow.Index).Value = ""
-				DGV1("Cln_type", DGV1.CurrentRow.Index).Value = ""
-				DGV1("Cln_code", DGV1.CurrentRow.Index).Value = ""
+				DGV1("cln_b", DGV1.CurrentRow.Index).Value = ""
+				DGV1("cln_type", DGV1.CurrentRow.Index).Value = ""
+				DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = ""
 				DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value = ""
 				DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False
 				DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = ""
@@ -103,7 +103,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 					For Each Dr As DataGridViewRow In DGV1.Rows
 						' An empty or DBNull code cell reads as 0 when compared with the chosen
 						' item.
-						Kod_Kala_From_DGV = IIf(DGV1.Rows(i).Cells("Cln_code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_code").Value), 0, DGV1.Rows(i).Cells("Cln_code").Value)
+						Kod_Kala_From_DGV = IIf(DGV1.Rows(i).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_Code").Value), 0, DGV1.Rows(i).Cells("Cln_Code").Value)
 						If Kod_Kala_From_DGV = PublicFunction.IdKala Then
 							' A repeated item adds DK_KOL to the existing row's count, or 1 when
 							' DK_KOL is zero or less. For example, a count of 2 with DK_KOL 0
@@ -122,13 +122,13 @@ Partial Public Class FrmNewAnbar2AnbarTow
 					Next
 				End If
 
-				DGV1("Cln_name", DGV1.CurrentRow.Index).Value = PublicFunction.Tmp_Namkala
+				DGV1("cln_name", DGV1.CurrentRow.Index).Value = PublicFunction.Tmp_Namkala
 				DGV1("Cln_ManualCode", DGV1.CurrentRow.Index).Value = PublicFunction.Manualid
-				DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = PublicFunction.KolCount
+				DGV1("cln_count", DGV1.CurrentRow.Index).Value = PublicFunction.KolCount
 				DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-				DGV1("Cln_b", DGV1.CurrentRow.Index).Value = 0
-				DGV1("Cln_type", DGV1.CurrentRow.Index).Value = PublicFunction.Tmp_OneGroup + " - " + PublicFunction.Tmp_TwoGroup
-				DGV1("Cln_code", DGV1.CurrentRow.Index).Value = PublicFunction.IdKala
+				DGV1("cln_b", DGV1.CurrentRow.Index).Value = 0
+				DGV1("cln_type", DGV1.CurrentRow.Index).Value = PublicFunction.Tmp_OneGroup + " - " + PublicFunction.Tmp_TwoGroup
+				DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = PublicFunction.IdKala
 				DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = PublicFunction.DK
 				DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = PublicFunction.DK_KOL
 				DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value = PublicFunction.DK_JOZ
@@ -143,7 +143,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 					cmbFromAnbar.SelectedValue = PublicFunction.Idanbar
 				End If
 				Try
-					DGV1("Cln_name", DGV1.CurrentRow.Index).Selected = False
+					DGV1("cln_name", DGV1.CurrentRow.Index).Selected = False
 				Catch ex As Exception
 
 				End Try
@@ -154,7 +154,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 				DGV1.Focus()
 				Try
 					DGV1("Cln_Vahed", DGV1.CurrentRow.Index).Selected = True
-					DGV1("Cln_name", DGV1.CurrentRow.Index).Selected = True
+					DGV1("cln_name", DGV1.CurrentRow.Index).Selected = True
 				Catch ex As Exception
 
 				End Try
@@ -166,7 +166,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 				InComFromKalaselect = 0
 				' Cln_b takes input only on named rows with Cln_DK set. These are the same rows
 				' RowPostPaint leaves unshaded.
-				If DGV1("Cln_name", DGV1.CurrentRow.Index).Value = "" Or DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False Then
+				If DGV1("cln_name", DGV1.CurrentRow.Index).Value = "" Or DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False Then
 					e.Handled = True
 					Exit Sub
 				Else
@@ -187,7 +187,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 
 			If DGV1.CurrentCell.ColumnIndex = DGV1.Columns.Item("cln_count").Index Then
 				InComFromKalaselect = 0
-				If DGV1("Cln_name", DGV1.CurrentRow.Index).Value = "" Then
+				If DGV1("cln_name", DGV1.CurrentRow.Index).Value = "" Then
 					e.Handled = True
 					Exit Sub
 				Else
@@ -206,7 +206,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 			' Fe refuses keys on a row with no item name and accepts any key otherwise.
 			If (DGV1.CurrentCell.ColumnIndex = DGV1.Columns.Item("Cln_Fe").Index) Then
 				InComFromKalaselect = 0
-				If (DGV1("Cln_name", DGV1.CurrentRow.Index).Value = "") Then
+				If (DGV1("cln_name", DGV1.CurrentRow.Index).Value = "") Then
 					e.Handled = True
 					Exit Sub
 				Else

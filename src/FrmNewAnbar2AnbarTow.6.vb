@@ -198,13 +198,13 @@ Partial Public Class FrmNewAnbar2AnbarTow
             If (RowIndex <> DGV1.RowCount - 1) Then
                 DGV1.Rows.RemoveAt(RowIndex)
             Else
-                DGV1("Cln_name", RowIndex).Value = ""
+                DGV1("cln_name", RowIndex).Value = ""
                 DGV1("Cln_ManualCode", RowIndex).Value = ""
-                DGV1("Cln_Count", RowIndex).Value = ""
+                DGV1("cln_count", RowIndex).Value = ""
                 DGV1("Cln_Disc", RowIndex).Value = ""
-                DGV1("Cln_b", RowIndex).Value = ""
-                DGV1("Cln_type", RowIndex).Value = ""
-                DGV1("Cln_code", RowIndex).Value = ""
+                DGV1("cln_b", RowIndex).Value = ""
+                DGV1("cln_type", RowIndex).Value = ""
+                DGV1("Cln_Code", RowIndex).Value = ""
                 DGV1("Cln_AllJoz", RowIndex).Value = ""
 
                 DGV1("Cln_DK", RowIndex).Value = False
