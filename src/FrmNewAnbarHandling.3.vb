@@ -359,12 +359,12 @@ Partial Public Class FrmNewAnbarHandling
                     ' each conversion below.
                     Dim resultExp As Boolean = PublicFunction.ShortFormDateFormat(Convert.ToString(PublicFunction.CurrectDateFormat(CStr(DGV.Item(DGV.CurrentCell.ColumnIndex, e.RowIndex).Value), 0)), "انقضای")
                     If resultExp Then
-                        If DGV.CurrentCell.ColumnIndex = DGV.Columns("Cln_ShamsiExp").Index Then
-                            Dim Miladi As String = PublicFunction.ShamsiToMiladi(PublicFunction.CurrectDateFormat(DGV.Item("Cln_ShamsiExp", e.RowIndex).Value.ToString, 0))
+                        If DGV.CurrentCell.ColumnIndex = DGV.Columns("Cln_shamsiExp").Index Then
+                            Dim Miladi As String = PublicFunction.ShamsiToMiladi(PublicFunction.CurrectDateFormat(DGV.Item("Cln_shamsiExp", e.RowIndex).Value.ToString, 0))
                             DGV.Item("Cln_MiladiExp", e.RowIndex).Value = Miladi.Trim.ToString
                         ElseIf DGV.CurrentCell.ColumnIndex = DGV.Columns("Cln_MiladiExp").Index Then
                             Dim Shamsi As String = PublicFunction.MiladiToShamsi(PublicFunction.CurrectDateFormat(DGV.Item("Cln_MiladiExp", e.RowIndex).Value.ToString, 0))
-                            DGV.Item("Cln_ShamsiExp", e.RowIndex).Value = Shamsi.Trim.ToString
+                            DGV.Item("Cln_shamsiExp", e.RowIndex).Value = Shamsi.Trim.ToString
                         End If
                         ' checkBatchAndExp returns True when the same item and batch already
                         ' carries another expiry; both date cells are then emptied.
@@ -392,38 +392,38 @@ Partial Public Class FrmNewAnbarHandling
                         ' empty cell sorts below the cap and passes.
                         If Not DGV.Item("Cln_shamsiExp", e.RowIndex).Value.ToString < Date_Min Then
                             MessageBox.Show("تاریخ انقضای شمسی انتخاب شده بیشتر از 20 سال می باشد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            DGV.Item("Cln_ShamsiExp", e.RowIndex).Value = ""
+                            DGV.Item("Cln_shamsiExp", e.RowIndex).Value = ""
                             DGV.Item("Cln_MiladiExp", e.RowIndex).Value = ""
                         End If
 
                         If Not DGV.Item("Cln_MiladiExp", e.RowIndex).Value.ToString < Date_Miladi Then
                             MessageBox.Show("تاریخ انقضای میلادی انتخاب شده بیشتر از 20 سال می باشد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            DGV.Item("Cln_ShamsiExp", e.RowIndex).Value = ""
+                            DGV.Item("Cln_shamsiExp", e.RowIndex).Value = ""
                             DGV.Item("Cln_MiladiExp", e.RowIndex).Value = ""
                         End If
                         ' Lengths 1 to 9 are rejected; an empty cell is allowed because an earlier
                         ' check may have emptied it.
                         If DGV.Item("Cln_shamsiExp", e.RowIndex).Value.ToString.Length < 10 And DGV.Item("Cln_shamsiExp", e.RowIndex).Value.ToString.Length > 0 Then
                             MessageBox.Show(" تاریخ شمسی اشتباه است لطفا آن را اصلاح كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            DGV.Item("Cln_ShamsiExp", e.RowIndex).Value = ""
+                            DGV.Item("Cln_shamsiExp", e.RowIndex).Value = ""
                             DGV.Item("Cln_MiladiExp", e.RowIndex).Value = ""
                         End If
                         If DGV.Item("Cln_MiladiExp", e.RowIndex).Value.ToString.Length < 10 And DGV.Item("Cln_MiladiExp", e.RowIndex).Value.ToString.Length > 0 Then
                             MessageBox.Show(" تاریخ میلادی اشتباه است لطفا آن را اصلاح كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            DGV.Item("Cln_ShamsiExp", e.RowIndex).Value = ""
+                            DGV.Item("Cln_shamsiExp", e.RowIndex).Value = ""
                             DGV.Item("Cln_MiladiExp", e.RowIndex).Value = ""
                         End If
                         Dim dateout2 As DateTime
-                        If Not DateTime.TryParseExact(DGV.Item("Cln_ShamsiExp", e.RowIndex).Value, "yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dateout2) Then
+                        If Not DateTime.TryParseExact(DGV.Item("Cln_shamsiExp", e.RowIndex).Value, "yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dateout2) Then
 
                             MessageBox.Show(" تاریخ شمسی  با فرمت اشتباه وارد شده است لطفا با فرمت yyyy/MM/dd وارد كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            DGV.Item("Cln_ShamsiExp", e.RowIndex).Value = ""
+                            DGV.Item("Cln_shamsiExp", e.RowIndex).Value = ""
                             DGV.Item("Cln_MiladiExp", e.RowIndex).Value = ""
                         End If
                         If Not DateTime.TryParseExact(DGV.Item("Cln_MiladiExp", e.RowIndex).Value, "yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dateout2) Then
 
                             MessageBox.Show(" تاریخ میلادی  با فرمت اشتباه وارد شده است لطفا با فرمت yyyy/MM/dd وارد كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            DGV.Item("Cln_ShamsiExp", e.RowIndex).Value = ""
+                            DGV.Item("Cln_shamsiExp", e.RowIndex).Value = ""
                             DGV.Item("Cln_MiladiExp", e.RowIndex).Value = ""
 
                         End If
@@ -431,7 +431,7 @@ Partial Public Class FrmNewAnbarHandling
                     Else
                         ' On a failed format both cells are emptied, so the pair never holds one
                         ' converted date without its partner.
-                        DGV.Item("Cln_ShamsiExp", DGV.CurrentRow.Index).Value = ""
+                        DGV.Item("Cln_shamsiExp", DGV.CurrentRow.Index).Value = ""
                         DGV.Item("Cln_MiladiExp", DGV.CurrentRow.Index).Value = ""
                         Exit Sub
                     End If
@@ -466,18 +466,18 @@ Partial Public Class FrmNewAnbarHandling
 
             ' Any key except Delete, typed while the name cell is blank, is swallowed and wipes
             ' the whole row, so a row without an item keeps no counts.
-            If Trim(DGV.Item("Cln_name", DGV.CurrentRow.Index).Value) = "" Then
+            If Trim(DGV.Item("cln_name", DGV.CurrentRow.Index).Value) = "" Then
                 e.Handled = True
                 ' delRowsFlag is True only during these clears. An exception before the reset
                 ' leaves it True, since the Catch does not touch it.
                 delRowsFlag = True
-                DGV.Item("Cln_name", DGV.CurrentRow.Index).Value = ""
-                DGV.Item("Cln_Count", DGV.CurrentRow.Index).Value = ""
+                DGV.Item("cln_name", DGV.CurrentRow.Index).Value = ""
+                DGV.Item("cln_count", DGV.CurrentRow.Index).Value = ""
                 DGV.Item("Cln_Buy", DGV.CurrentRow.Index).Value = ""
                 DGV.Item("Cln_Money", DGV.CurrentRow.Index).Value = ""
-                DGV.Item("Cln_b", DGV.CurrentRow.Index).Value = ""
-                DGV.Item("Cln_type", DGV.CurrentRow.Index).Value = ""
-                DGV.Item("Cln_code", DGV.CurrentRow.Index).Value = ""
+                DGV.Item("cln_b", DGV.CurrentRow.Index).Value = ""
+                DGV.Item("cln_type", DGV.CurrentRow.Index).Value = ""
+                DGV.Item("Cln_Code", DGV.CurrentRow.Index).Value = ""
                 DGV.Item("Cln_ManCode", DGV.CurrentRow.Index).Value = ""
                 ' Cln_DK is a check box column, so it resets to False rather than an empty string.
                 DGV.Item("Cln_DK", DGV.CurrentRow.Index).Value = False

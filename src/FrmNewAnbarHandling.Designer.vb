@@ -501,7 +501,7 @@ Partial Class FrmNewAnbarHandling
         Me.cln_Buy.DefaultCellStyle = DataGridViewCellStyle11
         Me.cln_Buy.HeaderText = "فی"
         Me.cln_Buy.MaxInputLength = 20
-        Me.cln_Buy.Name = "cln_Buy"
+        Me.cln_Buy.Name = "Cln_Buy"
         Me.cln_Buy.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.cln_Buy.Width = 95
         '
@@ -514,7 +514,7 @@ Partial Class FrmNewAnbarHandling
         DataGridViewCellStyle12.NullValue = Nothing
         Me.cln_Money.DefaultCellStyle = DataGridViewCellStyle12
         Me.cln_Money.HeaderText = "جمع كل مبلغ"
-        Me.cln_Money.Name = "cln_Money"
+        Me.cln_Money.Name = "Cln_Money"
         Me.cln_Money.ReadOnly = True
         Me.cln_Money.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.cln_Money.Width = 115
