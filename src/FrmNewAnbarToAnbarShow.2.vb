@@ -47,12 +47,12 @@ Partial Public Class FrmNewAnbarToAnbarShow
                         ' leaves that one date.
                         TxtKalaDate.ThisText = ReadData("D_Date")
                         DGV1.Item("Cln_Id", DGV1.RowCount - 1).Value = ReadData("Id")
-                        DGV1.Item("Cln_name", DGV1.RowCount - 1).Value = ReadData("NamKala")
-                        DGV1.Item("Cln_Count", DGV1.RowCount - 1).Value = ReadData("Kol")
+                        DGV1.Item("cln_name", DGV1.RowCount - 1).Value = ReadData("NamKala")
+                        DGV1.Item("cln_count", DGV1.RowCount - 1).Value = ReadData("Kol")
                         DGV1.Item("Cln_Disc", DGV1.RowCount - 1).Value = ReadData("Disc")
-                        DGV1.Item("Cln_b", DGV1.RowCount - 1).Value = ReadData("Joz")
-                        DGV1.Item("Cln_type", DGV1.RowCount - 1).Value = ReadData("GroupKala")
-                        DGV1.Item("Cln_code", DGV1.RowCount - 1).Value = ReadData("IdKala")
+                        DGV1.Item("cln_b", DGV1.RowCount - 1).Value = ReadData("Joz")
+                        DGV1.Item("cln_type", DGV1.RowCount - 1).Value = ReadData("GroupKala")
+                        DGV1.Item("Cln_Code", DGV1.RowCount - 1).Value = ReadData("IdKala")
                         DGV1.Item("Cln_TwoAnbar", DGV1.RowCount - 1).Value = ReadData("TwoAnbar")
                         DGV1.Item("Cln_CodeTwoAnbar", DGV1.RowCount - 1).Value = ReadData("IdTwoAnbar")
                         DGV1.Item("Cln_DK", DGV1.RowCount - 1).Value = ReadData("DK")
@@ -67,7 +67,7 @@ Partial Public Class FrmNewAnbarToAnbarShow
                         If ExpState = 1 And PartNumber = 0 Then
                             DGV1.Item("Cln_Batch", DGV1.RowCount - 1).Value = ReadData("batch")
                             DGV1.Item("Cln_ShamsiExp", DGV1.RowCount - 1).Value = ReadData("ShamsiExp")
-                            DGV1.Item("Cln_MiladiExp", DGV1.RowCount - 1).Value = ReadData("miladiExp")
+                            DGV1.Item("Cln_miladiExp", DGV1.RowCount - 1).Value = ReadData("miladiExp")
                         ElseIf ExpState = 0 And PartNumber = 1 Then
                             DGV1.Item("Cln_Batch", DGV1.RowCount - 1).Value = ReadData("batch")
                         End If
@@ -136,7 +136,7 @@ Partial Public Class FrmNewAnbarToAnbarShow
         ' With ExpState 1 and PartNumber 0, batch and both expiry columns stay visible. With
         ' PartNumber 1 alone, only batch shows.
         If ExpState = 0 And PartNumber = 0 Then
-            DGV1.Columns("Cln_BATCH").Visible = False
+            DGV1.Columns("Cln_Batch").Visible = False
             DGV1.Columns("Cln_ShamsiExp").Visible = False
             DGV1.Columns("Cln_miladiExp").Visible = False
         ElseIf ExpState = 0 And PartNumber = 1 Then
@@ -147,12 +147,12 @@ Partial Public Class FrmNewAnbarToAnbarShow
         ' When extra batch or expiry columns are shown, the name column is frozen, so it stays in
         ' view while scrolling sideways. Otherwise it fills the spare width.
         If ExpState = 1 Or PartNumber = 1 Or SecondaryBatchState = 1 Then
-            DGV1.Columns("Cln_Name").AutoSizeMode = DataGridViewAutoSizeColumnMode.NotSet
-            DGV1.Columns("Cln_Name").Frozen = True
-            DGV1.Item("Cln_Name", 0).Selected = True
+            DGV1.Columns("cln_name").AutoSizeMode = DataGridViewAutoSizeColumnMode.NotSet
+            DGV1.Columns("cln_name").Frozen = True
+            DGV1.Item("cln_name", 0).Selected = True
         Else
-            DGV1.Columns("Cln_Name").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DGV1.Item("Cln_Name", 0).Selected = True
+            DGV1.Columns("cln_name").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            DGV1.Item("cln_name", 0).Selected = True
         End If
 
         ' Makes the whole grid read-only, whatever the column-level settings above.

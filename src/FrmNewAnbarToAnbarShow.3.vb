@@ -21,22 +21,22 @@ Partial Public Class FrmNewAnbarToAnbarShow
                     Dim dr As New DialogResult
                     dr = (MessageBox.Show("آیا می خواهید برای کالای جاری سری ساخت فرعی وارد کنید؟", "سئوال", MessageBoxButtons.YesNo, MessageBoxIcon.Question))
                     If dr = Windows.Forms.DialogResult.No Then Exit Sub
-                    If DGV1("cln_batch", DGV1.CurrentRow.Index).Value = "" Then
+                    If DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value = "" Then
                         MessageBox.Show("کاربر گرامی " & PublicFunction.StrLabelBatchNam & " وارد نشده ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Exit Sub
                     End If
                     ' A checked Cln_DK row takes its count from Cln_b, otherwise from Cln_Count.
                     If DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = True Then
-                        PublicFunction.CountSecondaryBatch = DGV1("Cln_b", DGV1.CurrentRow.Index).Value.ToString
+                        PublicFunction.CountSecondaryBatch = DGV1("cln_b", DGV1.CurrentRow.Index).Value.ToString
                     Else
-                        PublicFunction.CountSecondaryBatch = DGV1("Cln_Count", DGV1.CurrentRow.Index).Value.ToString
+                        PublicFunction.CountSecondaryBatch = DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString
                     End If
 
                     Using FrmSecondaryBatch As New FrmSecondaryBatch
                         Dim Statefactor As Integer = 9
                         FrmSecondaryBatch.TxtKala.Text = DGV1("cln_name", DGV1.CurrentRow.Index).Value
                         FrmSecondaryBatch.TxtIdkala.Text = DGV1("Cln_Code", DGV1.CurrentRow.Index).Value
-                        FrmSecondaryBatch.TxtBatch.Text = DGV1("cln_batch", DGV1.CurrentRow.Index).Value
+                        FrmSecondaryBatch.TxtBatch.Text = DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value
                         FrmSecondaryBatch.TxtStatefactor.Text = Statefactor
                         ' An empty document number is passed as "-1".
                         FrmSecondaryBatch.TxtIdFactor.Text = IIf(TxtSanad.Text = "", "-1", TxtSanad.Text)

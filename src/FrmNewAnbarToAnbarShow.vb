@@ -66,7 +66,7 @@ Partial Public Class FrmNewAnbarToAnbarShow
                 If DGV1.Rows.Count <= 1 Then
                     MessageBox.Show("اطلاعاتی جهت ثبت وجود ندارد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
-                ElseIf (DGV1.Item("Cln_Name", DGV1.RowCount - 1).Value <> "" And Not fromTawlid) Then
+                ElseIf (DGV1.Item("cln_name", DGV1.RowCount - 1).Value <> "" And Not fromTawlid) Then
                     MessageBox.Show(" وضعيت سطر شماره{ " & DGV1.RowCount & " }  معلوم نيست يا به آن مقدار بدهيد يا آن را پاك كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
@@ -100,7 +100,7 @@ Partial Public Class FrmNewAnbarToAnbarShow
                 ' validated.
                 For az As Integer = 0 To DGV1.RowCount - 2
 
-                    If Trim(DGV1.Item("Cln_Name", az).Value) = "" Or Trim(DGV1.Item("Cln_Oneanbar", az).Value) = "" Or Trim(DGV1.Item("Cln_Twoanbar", az).Value) = "" Then
+                    If Trim(DGV1.Item("cln_name", az).Value) = "" Or Trim(DGV1.Item("Cln_OneAnbar", az).Value) = "" Or Trim(DGV1.Item("Cln_TwoAnbar", az).Value) = "" Then
                         MessageBox.Show(" وضعيت سطر شماره{ " & (az + 1) & " }  معلوم نيست يا به آن مقدار بدهيد يا آن را پاك كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
 
@@ -130,14 +130,14 @@ Partial Public Class FrmNewAnbarToAnbarShow
                     ElseIf DGV1.Item("Cln_CodeOneAnbar", az).Value = DGV1.Item("Cln_CodeTwoAnbar", az).Value Then
                         MessageBox.Show(" انبار های  سطر شماره{ " & (az + 1) & " }  یکسان است لطفا آن را اصلاح كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
-                    ElseIf DGV1.Item("Cln_Count", az).Value <= 0 Then
+                    ElseIf DGV1.Item("cln_count", az).Value <= 0 Then
                         MessageBox.Show(" تعداد سطر شماره{ " & (az + 1) & " }  اشتباه است لطفا آن را اصلاح كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
                     Else
 
                         ' The ratio in Cln_b only has to be positive when Cln_DK is ticked.
                         If DGV1.Item("Cln_DK", az).Value = True Then
-                            If DGV1.Item("Cln_b", az).Value <= 0 Then
+                            If DGV1.Item("cln_b", az).Value <= 0 Then
                                 MessageBox.Show(" نسبت جزء سطر شماره{ " & (az + 1) & " }  اشتباه است لطفا آن را اصلاح كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                 Exit Sub
                             End If
@@ -146,7 +146,7 @@ Partial Public Class FrmNewAnbarToAnbarShow
                         ' The stock check against the source warehouse is skipped only for Tawlid
                         ' entries where ExitSanad is False. It runs row by row, so a Yes answer
                         ' moves on to the next row.
-                        If Not (fromTawlid And Not ExitSanad) And Not AreYouNativeKalaAnbar(DGV1.Item("Cln_code", az).Value, DGV1.Item("Cln_Count", az).Value, DGV1.Item("Cln_b", az).Value, DGV1.Item("Cln_CodeOneAnbar", az).Value, 0, 0) Then
+                        If Not (fromTawlid And Not ExitSanad) And Not AreYouNativeKalaAnbar(DGV1.Item("Cln_Code", az).Value, DGV1.Item("cln_count", az).Value, DGV1.Item("cln_b", az).Value, DGV1.Item("Cln_CodeOneAnbar", az).Value, 0, 0) Then
                             ' When MAnbar is set, the user may confirm and save despite the
                             ' shortfall. Otherwise the save is blocked.
                             If MAnbar Then
