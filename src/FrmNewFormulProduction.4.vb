@@ -99,15 +99,15 @@ Partial Public Class FrmNewFormulProduction
                         If res("isPrimKala") Then
                             DGV1.Rows.Add()
                             DGV1("Cln_Id", DGV1.RowCount - 1).Value = res("Id")
-                            DGV1("Cln_name", DGV1.RowCount - 1).Value = res("NamKala")
-                            DGV1("Cln_Count", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"),
+                            DGV1("cln_name", DGV1.RowCount - 1).Value = res("NamKala")
+                            DGV1("cln_count", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"),
                                                                                                  res("CountJoz") * res("DK_KOL") \ res("DK_JOZ"),
                                                                                                  res("CountKol")), 7)
                             DGV1("Cln_Disc", DGV1.RowCount - 1).Value = res("Disc")
-                            DGV1("Cln_b", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"),
+                            DGV1("cln_b", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"),
                                                                                                res("CountJoz") * res("DK_KOL") Mod res("DK_JOZ"), 0), 7)
                             DGV1("Cln_AllJoz", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"), res("CountJoz"), res("CountKol")), 7)
-                            DGV1("Cln_code", DGV1.RowCount - 1).Value = res("IdKala")
+                            DGV1("Cln_Code", DGV1.RowCount - 1).Value = res("IdKala")
                             DGV1("Cln_DK", DGV1.RowCount - 1).Value = res("DK")
                             DGV1("Cln_KOL", DGV1.RowCount - 1).Value = res("DK_KOL")
                             DGV1("Cln_JOZ", DGV1.RowCount - 1).Value = res("DK_JOZ")
@@ -132,15 +132,15 @@ Partial Public Class FrmNewFormulProduction
                         Else
                             DGV2.Rows.Add()
                             DGV2("Cln_Id2", DGV2.RowCount - 1).Value = res("Id")
-                            DGV2("Cln_name2", DGV2.RowCount - 1).Value = res("NamKala")
-                            DGV2("Cln_Count2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"),
+                            DGV2("cln_name2", DGV2.RowCount - 1).Value = res("NamKala")
+                            DGV2("cln_count2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"),
                                                                                                  res("CountJoz") * res("DK_KOL") \ res("DK_JOZ"),
                                                                                                  res("CountKol")), 7)
                             DGV2("Cln_Disc2", DGV2.RowCount - 1).Value = res("Disc")
-                            DGV2("Cln_b2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"),
+                            DGV2("cln_b2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"),
                                                                                                res("CountJoz") * res("DK_KOL") Mod res("DK_JOZ"), 0), 7)
                             DGV2("Cln_AllJoz2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(If(res("DK"), res("CountJoz"), res("CountKol")), 7)
-                            DGV2("Cln_code2", DGV2.RowCount - 1).Value = res("IdKala")
+                            DGV2("Cln_Code2", DGV2.RowCount - 1).Value = res("IdKala")
                             DGV2("Cln_DK2", DGV2.RowCount - 1).Value = res("DK")
                             DGV2("Cln_KOL2", DGV2.RowCount - 1).Value = res("DK_KOL")
                             DGV2("Cln_JOZ2", DGV2.RowCount - 1).Value = res("DK_JOZ")

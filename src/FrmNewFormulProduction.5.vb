@@ -24,7 +24,7 @@ Partial Public Class FrmNewFormulProduction
                         For Each ROW As DataGridViewRow In DGV1.Rows
                             ' A DBNull or empty code reads as 0, so blank rows are compared as
                             ' code 0.
-                            codekala = CLng(IIf(DGV1.Rows(I).Cells("Cln_code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(I).Cells("Cln_code").Value), 0, DGV1.Rows(I).Cells("Cln_code").Value))
+                            codekala = CLng(IIf(DGV1.Rows(I).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(I).Cells("Cln_Code").Value), 0, DGV1.Rows(I).Cells("Cln_Code").Value))
                             If codekala = IdKala Then
                                 ' The new-row placeholder is switched off around the removal and
                                 ' restored before the last row is selected, so selection lands on
@@ -51,13 +51,13 @@ Partial Public Class FrmNewFormulProduction
                             I = I + 1
                         Next
                     End If
-                    DGV1("Cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
+                    DGV1("cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
                     ' BarcodeStat is always true in this branch, so a new line starts at count 1.
-                    DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = If(BarcodeStat, 1, 0)
+                    DGV1("cln_count", DGV1.CurrentRow.Index).Value = If(BarcodeStat, 1, 0)
                     DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                    DGV1("Cln_b", DGV1.CurrentRow.Index).Value = 0
+                    DGV1("cln_b", DGV1.CurrentRow.Index).Value = 0
                     DGV1("Cln_type", DGV1.CurrentRow.Index).Value = Tmp_OneGroup + " - " + Tmp_TwoGroup
-                    DGV1("Cln_code", DGV1.CurrentRow.Index).Value = IdKala
+                    DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = IdKala
                     DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = DK
                     DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = DK_KOL
                     DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value = DK_JOZ
@@ -85,7 +85,7 @@ Partial Public Class FrmNewFormulProduction
                 Else
                     ' No product matched the scanned text, so the row is discarded.
                     DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
-                    DGV1("Cln_name", DGV1.RowCount - 1).Selected = True
+                    DGV1("cln_name", DGV1.RowCount - 1).Selected = True
                 End If
                 Exit Sub
             ElseIf e.ColumnIndex = DGV1.Columns("cln_count").Index Then
@@ -205,12 +205,12 @@ Partial Public Class FrmNewFormulProduction
                     If Not (DGV1.CurrentRow.Index = DGV1.RowCount - 1) Then
                         DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
                     Else
-                        DGV1("Cln_name", DGV1.CurrentRow.Index).Value = ""
-                        DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = ""
+                        DGV1("cln_name", DGV1.CurrentRow.Index).Value = ""
+                        DGV1("cln_count", DGV1.CurrentRow.Index).Value = ""
                         DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                        DGV1("Cln_b", DGV1.CurrentRow.Index).Value = ""
+                        DGV1("cln_b", DGV1.CurrentRow.Index).Value = ""
                         DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value = ""
-                        DGV1("Cln_code", DGV1.CurrentRow.Index).Value = ""
+                        DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = ""
                         DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False
                         DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = ""
                         DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value = ""
@@ -246,7 +246,7 @@ Partial Public Class FrmNewFormulProduction
             If Not (DGV1.CurrentCell.ColumnIndex < 0) Then
                 ' Refocuses the name cell of the row being left. FirstLoad = 1 is read by
                 ' CellEndEdit.
-                DGV1("Cln_Name", DGV1.CurrentRow.Index).Selected = True
+                DGV1("cln_name", DGV1.CurrentRow.Index).Selected = True
                 FirstLoad = 1
             End If
         Catch ex As Exception
@@ -261,16 +261,16 @@ Partial Public Class FrmNewFormulProduction
         End Using
         ' Grey marks b as unused on rows without DK.
         If DGV1("Cln_DK", e.RowIndex).Value = False Then
-            DGV1.Rows(e.RowIndex).Cells("Cln_b").Style.BackColor = Color.Gainsboro
+            DGV1.Rows(e.RowIndex).Cells("cln_b").Style.BackColor = Color.Gainsboro
         Else
-            DGV1.Rows(e.RowIndex).Cells("Cln_b").Style.BackColor = Nothing
+            DGV1.Rows(e.RowIndex).Cells("cln_b").Style.BackColor = Nothing
         End If
     End Sub
     Private Sub DGV1_UserDeletedRow(ByVal sender As Object, ByVal e As DataGridViewRowEventArgs) Handles DGV1.UserDeletedRow
         Try
             CalculateMon()
             ' Selection returns to the name column unless it is already the first column.
-            If DGV1.CurrentCell.ColumnIndex > 0 Then DGV1("Cln_Name", DGV1.CurrentRow.Index).Selected = True
+            If DGV1.CurrentCell.ColumnIndex > 0 Then DGV1("cln_name", DGV1.CurrentRow.Index).Selected = True
         Catch ex As Exception
         End Try
     End Sub
@@ -283,13 +283,13 @@ Partial Public Class FrmNewFormulProduction
                 e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 e.Handled = True
-            ElseIf Trim(DGV2("Cln_name2", DGV2.CurrentRow.Index).Value) = "" Then
+            ElseIf Trim(DGV2("cln_name2", DGV2.CurrentRow.Index).Value) = "" Then
                 e.Handled = True
-                DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = ""
-                DGV2("Cln_Count2", DGV2.CurrentRow.Index).Value = ""
+                DGV2("cln_name2", DGV2.CurrentRow.Index).Value = ""
+                DGV2("cln_count2", DGV2.CurrentRow.Index).Value = ""
                 DGV2("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
-                DGV2("Cln_b2", DGV2.CurrentRow.Index).Value = ""
-                DGV2("Cln_code2", DGV2.CurrentRow.Index).Value = ""
+                DGV2("cln_b2", DGV2.CurrentRow.Index).Value = ""
+                DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value = ""
                 DGV2("Cln_AllJoz2", DGV2.CurrentRow.Index).Value = ""
                 DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = False
                 DGV2("Cln_KOL2", DGV2.CurrentRow.Index).Value = ""
@@ -305,13 +305,13 @@ Partial Public Class FrmNewFormulProduction
                 e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 e.Handled = True
-            ElseIf Trim(DGV1("Cln_name", DGV1.CurrentRow.Index).Value) = "" Then
+            ElseIf Trim(DGV1("cln_name", DGV1.CurrentRow.Index).Value) = "" Then
                 e.Handled = True
-                DGV1("Cln_name", DGV1.CurrentRow.Index).Value = ""
-                DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = ""
+                DGV1("cln_name", DGV1.CurrentRow.Index).Value = ""
+                DGV1("cln_count", DGV1.CurrentRow.Index).Value = ""
                 DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                DGV1("Cln_b", DGV1.CurrentRow.Index).Value = ""
-                DGV1("Cln_code", DGV1.CurrentRow.Index).Value = ""
+                DGV1("cln_b", DGV1.CurrentRow.Index).Value = ""
+                DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = ""
                 DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value = ""
                 DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False
                 DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = ""

@@ -31,7 +31,7 @@ Partial Public Class FrmNewFormulProduction
                     For Each row As DataGridViewRow In DGV2.Rows
                         ' A code that is DBNull or blank is read as 0, so rows without an item
                         ' compare as code 0.
-                        CodeKala = IIf(DGV2.Rows(l).Cells("Cln_code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(l).Cells("Cln_code2").Value), 0, DGV2.Rows(l).Cells("Cln_code2").Value)
+                        CodeKala = IIf(DGV2.Rows(l).Cells("Cln_Code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(l).Cells("Cln_Code2").Value), 0, DGV2.Rows(l).Cells("Cln_Code2").Value)
                         If CodeKala = IdKala Then
                             ' The count grows by DK_KOL, or by 1 when DK_KOL is zero or negative.
                             ' For example, count 2 with DK_KOL 12 becomes 14. The decimal point is
@@ -55,11 +55,11 @@ Partial Public Class FrmNewFormulProduction
 
                 ' When there is no merge, the picked item fills the current row, with count, b and
                 ' Fe starting at 0.
-                DGV2.Item("Cln_name2", DGV2.CurrentRow.Index).Value = Tmp_Namkala
-                DGV2.Item("Cln_Count2", DGV2.CurrentRow.Index).Value = 0
+                DGV2.Item("cln_name2", DGV2.CurrentRow.Index).Value = Tmp_Namkala
+                DGV2.Item("cln_count2", DGV2.CurrentRow.Index).Value = 0
                 DGV2.Item("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
-                DGV2.Item("Cln_b2", DGV2.CurrentRow.Index).Value = 0
-                DGV2.Item("Cln_code2", DGV2.CurrentRow.Index).Value = IdKala
+                DGV2.Item("cln_b2", DGV2.CurrentRow.Index).Value = 0
+                DGV2.Item("Cln_Code2", DGV2.CurrentRow.Index).Value = IdKala
                 DGV2.Item("Cln_DK2", DGV2.CurrentRow.Index).Value = DK
                 DGV2.Item("Cln_KOL2", DGV2.CurrentRow.Index).Value = DK_KOL
                 DGV2.Item("Cln_JOZ2", DGV2.CurrentRow.Index).Value = DK_JOZ
@@ -70,7 +70,7 @@ Partial Public Class FrmNewFormulProduction
                 ' Commits the values written above before the selection is cleared.
                 DGV2.EndEdit()
                 Try
-                    DGV2.Item("Cln_name2", DGV2.CurrentRow.Index).Selected = False
+                    DGV2.Item("cln_name2", DGV2.CurrentRow.Index).Selected = False
                 Catch ex As Exception
 
                 End Try
@@ -80,7 +80,7 @@ Partial Public Class FrmNewFormulProduction
             Else
                 DGV2.Focus()
                 Try
-                    DGV2.Item("Cln_name2", DGV2.CurrentRow.Index).Selected = False
+                    DGV2.Item("cln_name2", DGV2.CurrentRow.Index).Selected = False
                 Catch ex As Exception
 
                 End Try
@@ -93,7 +93,7 @@ Partial Public Class FrmNewFormulProduction
             ' every key is swallowed.
             If DGV2.CurrentCell.ColumnIndex = DGV2.Columns("cln_b2").Index Then
                 InComFromKalaselect = 0
-                If DGV2.Item("Cln_name2", DGV2.CurrentRow.Index).Value = "" Or DGV2.Item("Cln_DK2", DGV2.CurrentRow.Index).Value = False Then
+                If DGV2.Item("cln_name2", DGV2.CurrentRow.Index).Value = "" Or DGV2.Item("Cln_DK2", DGV2.CurrentRow.Index).Value = False Then
                     e.Handled = True
                     Exit Sub
                 End If
@@ -120,7 +120,7 @@ Partial Public Class FrmNewFormulProduction
             ' Count follows the same character rules as b, but needs only an item name, not DK.
             If DGV2.CurrentCell.ColumnIndex = DGV2.Columns("cln_count2").Index Then
                 InComFromKalaselect = 0
-                If DGV2.Item("Cln_name2", DGV2.CurrentRow.Index).Value = "" Then
+                If DGV2.Item("cln_name2", DGV2.CurrentRow.Index).Value = "" Then
                     e.Handled = True
                     Exit Sub
                 End If
@@ -143,7 +143,7 @@ Partial Public Class FrmNewFormulProduction
             ' The percent column needs an item name but filters no characters.
             If DGV2.CurrentCell.ColumnIndex = DGV2.Columns("Cln_Darsad").Index Then
                 InComFromKalaselect = 0
-                If DGV2.Item("Cln_name2", DGV2.CurrentRow.Index).Value = "" Then
+                If DGV2.Item("cln_name2", DGV2.CurrentRow.Index).Value = "" Then
                     e.Handled = True
                     Exit Sub
                 End If
@@ -174,7 +174,7 @@ Partial Public Class FrmNewFormulProduction
                 If KalDup = True Then
                     Dim l As Integer = 0
                     For Each row As DataGridViewRow In DGV1.Rows
-                        CodeKala = IIf(DGV1.Rows(l).Cells("Cln_code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(l).Cells("Cln_code").Value), 0, DGV1.Rows(l).Cells("Cln_code").Value)
+                        CodeKala = IIf(DGV1.Rows(l).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(l).Cells("Cln_Code").Value), 0, DGV1.Rows(l).Cells("Cln_Code").Value)
                         If CodeKala = IdKala Then
                             DGV1.Item("cln_count", l).Value = Valid2CurrencyNumber(CDec(DGV1.Item("cln_count", l).Value) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
                             DGV1.Item("Cln_AllJoz", l).Value = Valid2CurrencyNumber(CDec(DGV1.Item("Cln_AllJoz", l).Value) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
@@ -189,11 +189,11 @@ Partial Public Class FrmNewFormulProduction
                     Next
                 End If
 
-                DGV1.Item("Cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
-                DGV1.Item("Cln_Count", DGV1.CurrentRow.Index).Value = 0
+                DGV1.Item("cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
+                DGV1.Item("cln_count", DGV1.CurrentRow.Index).Value = 0
                 DGV1.Item("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                DGV1.Item("Cln_b", DGV1.CurrentRow.Index).Value = 0
-                DGV1.Item("Cln_code", DGV1.CurrentRow.Index).Value = IdKala
+                DGV1.Item("cln_b", DGV1.CurrentRow.Index).Value = 0
+                DGV1.Item("Cln_Code", DGV1.CurrentRow.Index).Value = IdKala
                 DGV1.Item("Cln_DK", DGV1.CurrentRow.Index).Value = DK
                 DGV1.Item("Cln_KOL", DGV1.CurrentRow.Index).Value = DK_KOL
                 DGV1.Item("Cln_JOZ", DGV1.CurrentRow.Index).Value = DK_JOZ
@@ -203,7 +203,7 @@ Partial Public Class FrmNewFormulProduction
 
                 DGV1.EndEdit()
                 Try
-                    DGV1.Item("Cln_name", DGV1.CurrentRow.Index).Selected = False
+                    DGV1.Item("cln_name", DGV1.CurrentRow.Index).Selected = False
                 Catch ex As Exception
 
                 End Try
@@ -211,7 +211,7 @@ Partial Public Class FrmNewFormulProduction
             Else
                 DGV1.Focus()
                 Try
-                    DGV1.Item("Cln_name", DGV1.CurrentRow.Index).Selected = False
+                    DGV1.Item("cln_name", DGV1.CurrentRow.Index).Selected = False
                 Catch ex As Exception
 
                 End Try
@@ -222,7 +222,7 @@ Partial Public Class FrmNewFormulProduction
             Barcode = True
             If DGV1.CurrentCell.ColumnIndex = DGV1.Columns("cln_b").Index Then
                 InComFromKalaselect = 0
-                If DGV1.Item("Cln_name", DGV1.CurrentRow.Index).Value = "" Or DGV1.Item("Cln_DK", DGV1.CurrentRow.Index).Value = False Then
+                If DGV1.Item("cln_name", DGV1.CurrentRow.Index).Value = "" Or DGV1.Item("Cln_DK", DGV1.CurrentRow.Index).Value = False Then
                     e.Handled = True
                     Exit Sub
                 End If
@@ -244,7 +244,7 @@ Partial Public Class FrmNewFormulProduction
             End If
             If DGV1.CurrentCell.ColumnIndex = DGV1.Columns("cln_count").Index Then
                 InComFromKalaselect = 0
-                If DGV1.Item("Cln_name", DGV1.CurrentRow.Index).Value = "" Then
+                If DGV1.Item("cln_name", DGV1.CurrentRow.Index).Value = "" Then
                     e.Handled = True
                     Exit Sub
                 End If
@@ -266,7 +266,7 @@ Partial Public Class FrmNewFormulProduction
             End If
             If DGV1.CurrentCell.ColumnIndex = DGV1.Columns("Cln_Darsad1").Index Then
                 InComFromKalaselect = 0
-                If DGV1.Item("Cln_name", DGV1.CurrentRow.Index).Value = "" Then
+                If DGV1.Item("cln_name", DGV1.CurrentRow.Index).Value = "" Then
                     e.Handled = True
                     Exit Sub
                 End If

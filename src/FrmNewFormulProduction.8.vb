@@ -13,7 +13,7 @@ Partial Public Class FrmNewFormulProduction
                 ' removed without the stock check.
                 If Not (DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value Is DBNull.Value Or DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value Is DBNull.Value Or DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value Is DBNull.Value) Then
                     '--------اگر کالا ثبت شده است پس پدر دارد در نتیجه این کالا مادر دارد
-                    If Not PublicFunction.AreYouNativeKalaAnbarbatch(CLng(DGV2("Cln_code2", DGV2.CurrentRow.Index).Value), CDbl(DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value), CDbl(DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value), CLng(DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value), If((Not DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value Is DBNull.Value) And PublicFunction.PartNumber = 1L, DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value.ToString, ""), "", "") Then
+                    If Not PublicFunction.AreYouNativeKalaAnbarbatch(CLng(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value), CDbl(DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value), CDbl(DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value), CLng(DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value), If((Not DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value Is DBNull.Value) And PublicFunction.PartNumber = 1L, DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value.ToString, ""), "", "") Then
                         ' With MAnbar the user may still go ahead, and No keeps the row. Without
                         ' it the delete is always cancelled.
                         If PublicFunction.MAnbar Then
@@ -226,7 +226,7 @@ Partial Public Class FrmNewFormulProduction
                         For Each dr As DataGridViewRow In DGV1.Rows
                             ' A code that is DBNull, Nothing or empty is read as 0, so blank rows
                             ' and the placeholder never match a picked good.
-                            TmpKalaCode = IIf(DGV1.Rows(j).Cells("Cln_code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(j).Cells("Cln_code").Value), 0, DGV1.Rows(j).Cells("Cln_code").Value)
+                            TmpKalaCode = IIf(DGV1.Rows(j).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(j).Cells("Cln_Code").Value), 0, DGV1.Rows(j).Cells("Cln_Code").Value)
                             If TmpKalaCode = PublicFunction.AllSelectKala(i).IdKala Then
                                 ' A repeated pick adds DK_KOL when it is above zero, otherwise 1.
                                 ' The grid shows the decimal point as "/", so 2 plus 0.25 is
@@ -256,12 +256,12 @@ Partial Public Class FrmNewFormulProduction
                     ' at index u and not after the blank row.
                     DGV1.AllowUserToAddRows = False
                     DGV1.Rows.Add()
-                    DGV1("Cln_name", u).Value = PublicFunction.AllSelectKala(i).Namekala
+                    DGV1("cln_name", u).Value = PublicFunction.AllSelectKala(i).Namekala
                     ' New rows start with count and Fe at 0, so their cost stays 0 until edited.
-                    DGV1("Cln_Count", u).Value = 0
+                    DGV1("cln_count", u).Value = 0
                     DGV1("Cln_Disc", u).Value = ""
-                    DGV1("Cln_b", u).Value = 0
-                    DGV1("Cln_code", u).Value = PublicFunction.AllSelectKala(i).IdKala
+                    DGV1("cln_b", u).Value = 0
+                    DGV1("Cln_Code", u).Value = PublicFunction.AllSelectKala(i).IdKala
                     DGV1("Cln_DK", u).Value = PublicFunction.AllSelectKala(i).Dk
                     DGV1("Cln_KOL", u).Value = PublicFunction.AllSelectKala(i).DK_KOL
                     DGV1("Cln_JOZ", u).Value = PublicFunction.AllSelectKala(i).DK_JOZ
@@ -274,7 +274,7 @@ Partial Public Class FrmNewFormulProduction
                 Array.Resize(PublicFunction.AllSelectKala, 0)
                 DGV1.EndEdit()
                 Try
-                    DGV1("Cln_name", DGV1.CurrentRow.Index).Selected = False
+                    DGV1("cln_name", DGV1.CurrentRow.Index).Selected = False
                 Catch ex As Exception
                 End Try
                 ' This tells DGV1_SelectionChanged that the rows came from the multi-pick dialog.
@@ -283,7 +283,7 @@ Partial Public Class FrmNewFormulProduction
                 DGV1.Focus()
                 Try
                     DGV1("Cln_Vahed", DGV1.CurrentRow.Index).Selected = True
-                    DGV1("Cln_name", DGV1.CurrentRow.Index).Selected = True
+                    DGV1("cln_name", DGV1.CurrentRow.Index).Selected = True
                 Catch ex As Exception
                 End Try
             End If

@@ -54,7 +54,7 @@ Partial Public Class FrmNewFormulProduction
                         For Each row As DataGridViewRow In DGV2.Rows
                             ' Empty code cells read as 0, so the blank entry row matches only an
                             ' item whose IdKala is 0.
-                            Tmp_code = IIf(DGV2.Rows(i).Cells("Cln_code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_code2").Value), 0, DGV2.Rows(i).Cells("Cln_code2").Value)
+                            Tmp_code = IIf(DGV2.Rows(i).Cells("Cln_Code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_Code2").Value), 0, DGV2.Rows(i).Cells("Cln_Code2").Value)
                             If Tmp_code = PublicFunction.IdKala Then
                                 ' The add-row is turned off for the removal and back on
                                 ' afterwards, so the grid again ends with its blank entry row.
@@ -79,12 +79,12 @@ Partial Public Class FrmNewFormulProduction
                     ' Reached only when no existing row was merged, so this row becomes the item.
                     ' BarcodeStat is always True here, so the count starts at 1; AllJoz starts at
                     ' DK_JOZ when DK is set, else at 1.
-                    DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = PublicFunction.Tmp_Namkala
-                    DGV2("Cln_Count2", DGV2.CurrentRow.Index).Value = If(BarcodeStat = True, 1, 0)
+                    DGV2("cln_name2", DGV2.CurrentRow.Index).Value = PublicFunction.Tmp_Namkala
+                    DGV2("cln_count2", DGV2.CurrentRow.Index).Value = If(BarcodeStat = True, 1, 0)
                     DGV2("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
-                    DGV2("Cln_b2", DGV2.CurrentRow.Index).Value = 0
+                    DGV2("cln_b2", DGV2.CurrentRow.Index).Value = 0
                     DGV2("Cln_type2", DGV2.CurrentRow.Index).Value = PublicFunction.Tmp_OneGroup & " - " & PublicFunction.Tmp_TwoGroup
-                    DGV2("Cln_code2", DGV2.CurrentRow.Index).Value = PublicFunction.IdKala
+                    DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value = PublicFunction.IdKala
                     DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = PublicFunction.DK
                     DGV2("Cln_KOL2", DGV2.CurrentRow.Index).Value = PublicFunction.DK_KOL
                     DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value = PublicFunction.DK_JOZ
@@ -109,7 +109,7 @@ Partial Public Class FrmNewFormulProduction
                     InComFromKalaselect = 1
                 Else
                     DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
-                    DGV2("Cln_name2", DGV2.RowCount - 1).Selected = True
+                    DGV2("cln_name2", DGV2.RowCount - 1).Selected = True
                 End If
                 Exit Sub
             ElseIf e.ColumnIndex = DGV2.Columns("cln_count2").Index Then
@@ -162,7 +162,7 @@ Partial Public Class FrmNewFormulProduction
 
                         nextColumn = DGV2.Columns("Cln_Darsad").Index
                         nextRow = DGV2.CurrentRow.Index
-                    ElseIf e.ColumnIndex = DGV2.Columns("cln_Darsad").Index And nextRow <= DGV2.CurrentRow.Index Then
+                    ElseIf e.ColumnIndex = DGV2.Columns("Cln_Darsad").Index And nextRow <= DGV2.CurrentRow.Index Then
                         flag_cell_edited = True
                         nextColumn = DGV2.Columns("Cln_Fe2").Index
                         nextRow = DGV2.CurrentRow.Index
@@ -229,7 +229,7 @@ Partial Public Class FrmNewFormulProduction
                 ' AllJoz counts as 1, while an AllJoz of 0 raises and the catch skips the product
                 ' total.
                 If ChkTotalRawMaterials.Checked Then
-                    If Not String.IsNullOrEmpty(DGV2("Cln_name2", 0).Value) Then
+                    If Not String.IsNullOrEmpty(DGV2("cln_name2", 0).Value) Then
                         DGV2("Cln_Fe2", 0).Value = FormatNumber(CDec(TxtSumMon1.Text.Trim) / If(DGV2("Cln_AllJoz2", 0).Value.ToString.Replace("/", ".") = "", 1, CDec(DGV2("Cln_AllJoz2", 0).Value.ToString.Replace("/", "."))), 0)
                         DGV2("Cln_Mon2", 0).Value = FormatNumber(CDec(DGV2("Cln_AllJoz2", 0).Value.ToString.Replace("/", ".")) * CDbl(DGV2("Cln_Fe2", 0).Value), 0)
                     End If
@@ -315,7 +315,7 @@ Partial Public Class FrmNewFormulProduction
             ' Leaving a row reselects its name cell and sets FirstLoad, which turns on the
             ' redirect in SelectionChanged.
             If Not DGV2.CurrentCell.ColumnIndex < 0 Then
-                DGV2("Cln_Name2", DGV2.CurrentRow.Index).Selected = True
+                DGV2("cln_name2", DGV2.CurrentRow.Index).Selected = True
                 FirstLoad = 1
             End If
         Catch ex As Exception
@@ -330,9 +330,9 @@ Partial Public Class FrmNewFormulProduction
         End Using
         ' b2 is shaded when the row's DK flag is False and unshaded otherwise.
         If DGV2("Cln_DK2", e.RowIndex).Value = False Then
-            DGV2.Rows(e.RowIndex).Cells("Cln_b2").Style.BackColor = Color.Gainsboro
+            DGV2.Rows(e.RowIndex).Cells("cln_b2").Style.BackColor = Color.Gainsboro
         Else
-            DGV2.Rows(e.RowIndex).Cells("Cln_b2").Style.BackColor = Nothing
+            DGV2.Rows(e.RowIndex).Cells("cln_b2").Style.BackColor = Nothing
         End If
 
     End Sub
@@ -342,7 +342,7 @@ Partial Public Class FrmNewFormulProduction
     Private Sub DGV2_UserDeletedRow(ByVal sender As Object, ByVal e As DataGridViewRowEventArgs) Handles DGV2.UserDeletedRow
         Try
             If Not DGV2.CurrentCell.ColumnIndex <= 0 Then
-                DGV2("Cln_Name2", DGV2.CurrentRow.Index).Selected = True
+                DGV2("cln_name2", DGV2.CurrentRow.Index).Selected = True
             End If
             CalculateMon()
         Catch ex As Exception
