@@ -35,9 +35,9 @@ Partial Public Class FrmNewTranslateProduction
 
                             ' Rows with no code, including the row just typed, compare as 0, so
                             ' only a filled row with the same IdKala is merged.
-                            dupli = IIf(DGV2.Rows(i).Cells("Cln_code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_code2").Value),
+                            dupli = IIf(DGV2.Rows(i).Cells("Cln_Code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_Code2").Value),
                               0,
-                              DGV2.Rows(i).Cells("Cln_code2").Value)
+                              DGV2.Rows(i).Cells("Cln_Code2").Value)
 
                             If dupli = IdKala Then
                                 ' Adding rows is switched off while the typed row is removed and
@@ -69,13 +69,13 @@ Partial Public Class FrmNewTranslateProduction
                         Next
                     End If
 
-                    DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = Tmp_Namkala
-                    DGV2("Cln_Count2", DGV2.CurrentRow.Index).Value = If(BarcodeStat = True, 1, 0)
+                    DGV2("cln_name2", DGV2.CurrentRow.Index).Value = Tmp_Namkala
+                    DGV2("cln_count2", DGV2.CurrentRow.Index).Value = If(BarcodeStat = True, 1, 0)
                     DGV2("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
-                    DGV2("Cln_b2", DGV2.CurrentRow.Index).Value = 0
+                    DGV2("cln_b2", DGV2.CurrentRow.Index).Value = 0
                     DGV2("Cln_type2", DGV2.CurrentRow.Index).Value = Tmp_OneGroup + " - " + Tmp_TwoGroup
 
-                    DGV2("Cln_code2", DGV2.CurrentRow.Index).Value = IdKala
+                    DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value = IdKala
                     DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = DK
                     DGV2("Cln_KOL2", DGV2.CurrentRow.Index).Value = DK_KOL
                     DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value = DK_JOZ
@@ -90,7 +90,7 @@ Partial Public Class FrmNewTranslateProduction
                     If Not DGV2.CurrentRow.Index < 0 Then
                         ' The price is looked up by JOZ quantity when the item has JOZ, otherwise
                         ' for one KOL.
-                        Dim f As Double = GetCostKalaWithDiscount(DGV2("Cln_code2", DGV2.CurrentRow.Index).Value, If(CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, 1, CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value)), If(CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", CStr(0), 0, 0)
+                        Dim f As Double = GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value, If(CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, 1, CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value)), If(CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", CStr(0), 0, 0)
 
                         DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value = FormatNumber(f, 0)
                         ' Cln_FeOLD2 keeps the looked-up price next to the editable Cln_Fe2.
@@ -111,7 +111,7 @@ Partial Public Class FrmNewTranslateProduction
                     ' An unknown barcode or name drops the typed row instead of leaving a
                     ' half-filled line.
                     DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
-                    DGV2("Cln_name2", DGV2.RowCount - 1).Selected = True
+                    DGV2("cln_name2", DGV2.RowCount - 1).Selected = True
                 End If
                 Exit Sub
             ElseIf e.ColumnIndex = DGV2.Columns("cln_count2").Index Then
@@ -119,7 +119,7 @@ Partial Public Class FrmNewTranslateProduction
                 ' kept when the quantity changes.
                 If DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value <= 0 Then
 
-                    Dim cost As Double = GetCostKalaWithDiscount(DGV2("Cln_code2", DGV2.CurrentRow.Index).Value,
+                    Dim cost As Double = GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value,
                                                                  If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value), CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value)),
                                                                  If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"),
                                                                  TxtKalaDate.ThisText, "", "True", "True", "", "", CStr(0), 0, 0)
@@ -135,7 +135,7 @@ Partial Public Class FrmNewTranslateProduction
 
             ElseIf e.ColumnIndex = DGV2.Columns("cln_b2").Index Then
                 If DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value <= 0 Then
-                    Dim cost As Double = GetCostKalaWithDiscount(DGV2("Cln_code2", DGV2.CurrentRow.Index).Value,
+                    Dim cost As Double = GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value,
                                                                      If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value), CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value)),
                                                                      If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"),
                                                                      TxtKalaDate.ThisText, "", "True", "True", "", "", CStr(0), 0, 0)
@@ -295,12 +295,12 @@ SetFocusDGV2:
                             DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
 
                         Else
-                            DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_Count2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("cln_name2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("cln_count2", DGV2.CurrentRow.Index).Value = ""
                             DGV2("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_b2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("cln_b2", DGV2.CurrentRow.Index).Value = ""
                             DGV2("Cln_AllJoz2", DGV2.CurrentRow.Index).Value = ""
-                            DGV2("Cln_code2", DGV2.CurrentRow.Index).Value = ""
+                            DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value = ""
                             DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = False
                             DGV2("Cln_KOL2", DGV2.CurrentRow.Index).Value = ""
                             DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value = ""
@@ -320,7 +320,7 @@ SetFocusDGV2:
             ' Leaving a row puts the selection back on its name cell and sets FirstLoad, which
             ' DGV1_SelectionChanged checks.
             If DGV2.CurrentCell.ColumnIndex >= 0 Then
-                DGV2("Cln_Name2", DGV2.CurrentRow.Index).Selected = True
+                DGV2("cln_name2", DGV2.CurrentRow.Index).Selected = True
                 FirstLoad = 1
             End If
 
@@ -339,9 +339,9 @@ SetFocusDGV2:
 
         ' b2 is shaded for rows whose Cln_DK2 is False.
         If DGV2("Cln_DK2", e.RowIndex).Value = False Then
-            DGV2.Rows(e.RowIndex).Cells("Cln_b2").Style.BackColor = Color.Gainsboro
+            DGV2.Rows(e.RowIndex).Cells("cln_b2").Style.BackColor = Color.Gainsboro
         Else
-            DGV2.Rows(e.RowIndex).Cells("Cln_b2").Style.BackColor = Color.Empty
+            DGV2.Rows(e.RowIndex).Cells("cln_b2").Style.BackColor = Color.Empty
         End If
     End Sub
 
@@ -367,7 +367,7 @@ SetFocusDGV2:
             TxtSumMon2.Text = "0"
         End If
 
-        If DGV2.CurrentCell.ColumnIndex > 0 Then DGV2("Cln_Name2", DGV2.CurrentRow.Index).Selected = True
+        If DGV2.CurrentCell.ColumnIndex > 0 Then DGV2("cln_name2", DGV2.CurrentRow.Index).Selected = True
 
     End Sub
 
@@ -382,7 +382,7 @@ SetFocusDGV2:
             If Not (DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value Is DBNull.Value Or
                     DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value Is DBNull.Value Or
                     DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value Is DBNull.Value) Then
-                If Not AreYouNativeKalaAnbar(DGV2("Cln_code2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value, 0, 0) Then
+                If Not AreYouNativeKalaAnbar(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value, 0, 0) Then
                     ' With MAnbar the user may confirm and go ahead. Without it the deletion is
                     ' always cancelled.
                     If MAnbar Then

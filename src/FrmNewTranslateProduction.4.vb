@@ -38,7 +38,7 @@ Partial Public Class FrmNewTranslateProduction
                     Array.Resize(ListDelayPrintArray, ListDelayPrintArray.Length + 1)
                     SaveKala.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = IIf(IdOneAnbar = IdTwoAnbar, 0, IdOneAnbar)
                     SaveKala.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = IdTwoAnbar
-                    SaveKala.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV2.Item("Cln_code2", I).Value
+                    SaveKala.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV2.Item("Cln_Code2", I).Value
                     ' With Cln_DK2 checked, the row is in sub-units: Kol = AllJoz * KOL / JOZ and
                     ' Joz = AllJoz. For example, AllJoz 24, KOL 1 and JOZ 12 give Kol 2 and Joz
                     ' 24. Unchecked, AllJoz is the whole count and Joz is 0. "/" is turned into
@@ -89,7 +89,7 @@ Partial Public Class FrmNewTranslateProduction
                     Array.Resize(ListDelayPrintArray, ListDelayPrintArray.Length + 1)
                     SaveKala.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = IdOneAnbar
                     SaveKala.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = IIf(IdOneAnbar = IdTwoAnbar, 0, IdTwoAnbar)
-                    SaveKala.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_code", I).Value
+                    SaveKala.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", I).Value
                     ' Same unit rule as in FinalProductToAnbar: a checked Cln_DK means AllJoz
                     ' counts sub-units, and Kol becomes AllJoz * KOL / JOZ.
                     SaveKala.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDec(Valid2CurrencyNumber(CStr(If(DGV1.Item("Cln_DK", I).Value = True, CDec(DGV1.Item("Cln_AllJoz", I).Value.ToString.Replace("/", ".")) * CDbl(DGV1.Item("Cln_KOL", I).Value) / CDbl(DGV1.Item("Cln_JOZ", I).Value), CDec(DGV1.Item("Cln_AllJoz", I).Value.ToString.Replace("/", ".")))), 7))

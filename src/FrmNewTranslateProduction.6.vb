@@ -78,22 +78,22 @@ Partial Public Class FrmNewTranslateProduction
                         TxtKalaDate.ThisText = dv("D_Date")
                         DGV1.Item("Cln_Id", DGV1.RowCount - 1).Value = dv("Id")
 
-                        DGV1.Item("Cln_name", DGV1.RowCount - 1).Value = dv("NamKala")
+                        DGV1.Item("cln_name", DGV1.RowCount - 1).Value = dv("NamKala")
                         ' For an item with DK set and DK_JOZ greater than DK_KOL, the stored part
                         ' count Joz is turned into whole units. With DK_KOL 1, DK_JOZ 12 and Joz
                         ' 30, the count is 2.5. Other items show Kol as stored.
-                        DGV1.Item("Cln_Count", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(dv("DK") = True And dv("DK_JOZ") > dv("DK_KOL"), If(dv("DK_KOL") = dv("DK_JOZ"), dv("Kol"), dv("Joz") * dv("DK_KOL") / dv("DK_JOZ")), dv("Kol"))), 7)
+                        DGV1.Item("cln_count", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(dv("DK") = True And dv("DK_JOZ") > dv("DK_KOL"), If(dv("DK_KOL") = dv("DK_JOZ"), dv("Kol"), dv("Joz") * dv("DK_KOL") / dv("DK_JOZ")), dv("Kol"))), 7)
                         DGV1.Item("Cln_Disc", DGV1.RowCount - 1).Value = dv("Disc")
                         ' Multiplication binds before Mod, so this is (Joz * DK_KOL) Mod DK_JOZ.
                         ' With the numbers above it is 30 Mod 12 = 6 leftover parts. Items without
                         ' the conversion get 0.
-                        DGV1.Item("Cln_b", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(dv("DK") = True And dv("DK_JOZ") > dv("DK_KOL"), If(dv("DK_KOL") = dv("DK_JOZ"), dv("Joz"), dv("Joz") * dv("DK_KOL") Mod dv("DK_JOZ")), 0)), 7)
+                        DGV1.Item("cln_b", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(dv("DK") = True And dv("DK_JOZ") > dv("DK_KOL"), If(dv("DK_KOL") = dv("DK_JOZ"), dv("Joz"), dv("Joz") * dv("DK_KOL") Mod dv("DK_JOZ")), 0)), 7)
 
                         ' Shows the quantity in parts: Joz (30 above) for converted items, Kol for
                         ' the rest.
                         DGV1.Item("Cln_AllJoz", DGV1.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(dv("DK") = True And dv("DK_JOZ") > dv("DK_KOL"), dv("Joz"), dv("Kol"))), 7)
 
-                        DGV1.Item("Cln_code", DGV1.RowCount - 1).Value = dv("IdKala")
+                        DGV1.Item("Cln_Code", DGV1.RowCount - 1).Value = dv("IdKala")
                         DGV1.Item("Cln_DK", DGV1.RowCount - 1).Value = dv("DK")
                         DGV1.Item("Cln_KOL", DGV1.RowCount - 1).Value = dv("DK_KOL")
                         DGV1.Item("Cln_JOZ", DGV1.RowCount - 1).Value = dv("DK_JOZ")
@@ -154,14 +154,14 @@ Partial Public Class FrmNewTranslateProduction
                         TxtKalaDate.ThisText = ds("D_Date")
                         DGV2.Item("Cln_Id2", DGV2.RowCount - 1).Value = ds("Id")
 
-                        DGV2.Item("Cln_name2", DGV2.RowCount - 1).Value = ds("NamKala")
-                        DGV2.Item("Cln_Count2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(ds("DK") = True And ds("DK_JOZ") > ds("DK_KOL"), If(ds("DK_KOL") = ds("DK_JOZ"), ds("Kol"), ds("Joz") * ds("DK_KOL") / ds("DK_JOZ")), ds("Kol"))), 7)
+                        DGV2.Item("cln_name2", DGV2.RowCount - 1).Value = ds("NamKala")
+                        DGV2.Item("cln_count2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(ds("DK") = True And ds("DK_JOZ") > ds("DK_KOL"), If(ds("DK_KOL") = ds("DK_JOZ"), ds("Kol"), ds("Joz") * ds("DK_KOL") / ds("DK_JOZ")), ds("Kol"))), 7)
                         DGV2.Item("Cln_Disc2", DGV2.RowCount - 1).Value = ds("Disc")
 
-                        DGV2.Item("Cln_b2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(ds("DK") = True And ds("DK_JOZ") > ds("DK_KOL"), If(ds("DK_KOL") = ds("DK_JOZ"), ds("Joz"), ds("Joz") * ds("DK_KOL") Mod ds("DK_JOZ")), 0)), 7)
+                        DGV2.Item("cln_b2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(ds("DK") = True And ds("DK_JOZ") > ds("DK_KOL"), If(ds("DK_KOL") = ds("DK_JOZ"), ds("Joz"), ds("Joz") * ds("DK_KOL") Mod ds("DK_JOZ")), 0)), 7)
                         DGV2.Item("Cln_AllJoz2", DGV2.RowCount - 1).Value = Valid2CurrencyNumber(CDec(If(ds("DK") = True And ds("DK_JOZ") > ds("DK_KOL"), ds("Joz"), ds("Kol"))), 7)
 
-                        DGV2.Item("Cln_code2", DGV2.RowCount - 1).Value = ds("IdKala")
+                        DGV2.Item("Cln_Code2", DGV2.RowCount - 1).Value = ds("IdKala")
                         DGV2.Item("Cln_DK2", DGV2.RowCount - 1).Value = ds("DK")
                         DGV2.Item("Cln_KOL2", DGV2.RowCount - 1).Value = ds("DK_KOL")
                         DGV2.Item("Cln_JOZ2", DGV2.RowCount - 1).Value = ds("DK_JOZ")

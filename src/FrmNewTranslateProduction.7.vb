@@ -42,13 +42,13 @@ Partial Public Class FrmNewTranslateProduction
                     If (DGV1.Item("Cln_RateCount", i).Value > 0) Then
                         ' With Cln_DK checked the total is divided by Cln_Joz, otherwise by 1.
                         ' Example: rate 2, product total 10, Joz 4 gives 20 / 4 = 5.
-                        Dim Production_MenuCount_Qty As Decimal = PublicFunction.Valid2CurrencyNumber((CDec(DGV1.Item("Cln_RateCount", i).Value) * CDec(DGV2.Item("Cln_AllJoz2", 0).Value.ToString().Replace("/", "."))) / If(DGV1.Item("Cln_DK", i).Value, DGV1.Item("Cln_Joz", i).Value, 1), 7)
-                        DGV1.Item("Cln_Count", i).Value = Math.Round(Production_MenuCount_Qty, 2)
+                        Dim Production_MenuCount_Qty As Decimal = PublicFunction.Valid2CurrencyNumber((CDec(DGV1.Item("Cln_RateCount", i).Value) * CDec(DGV2.Item("Cln_AllJoz2", 0).Value.ToString().Replace("/", "."))) / If(DGV1.Item("Cln_DK", i).Value, DGV1.Item("Cln_JOZ", i).Value, 1), 7)
+                        DGV1.Item("cln_count", i).Value = Math.Round(Production_MenuCount_Qty, 2)
 
                         ' The remainder is kept only when Cln_DK is checked and Joz exceeds
                         ' KOL, otherwise it is 0. Example: total 20, Joz 6 gives 2.
-                        Dim Production_MenuMod_Qty As Decimal = PublicFunction.Valid2CurrencyNumber(If(DGV1.Item("Cln_DK", i).Value And DGV1.Item("Cln_Joz", i).Value > DGV1.Item("Cln_KOL", i).Value, (CDec(DGV1.Item("Cln_RateCount", i).Value) * CDec(DGV2.Item("Cln_AllJoz2", 0).Value.ToString().Replace("/", "."))) Mod DGV1.Item("Cln_Joz", i).Value, 0), 7)
-                        DGV1.Item("Cln_b", i).Value = Math.Round(Production_MenuMod_Qty, 2)
+                        Dim Production_MenuMod_Qty As Decimal = PublicFunction.Valid2CurrencyNumber(If(DGV1.Item("Cln_DK", i).Value And DGV1.Item("Cln_JOZ", i).Value > DGV1.Item("Cln_KOL", i).Value, (CDec(DGV1.Item("Cln_RateCount", i).Value) * CDec(DGV2.Item("Cln_AllJoz2", 0).Value.ToString().Replace("/", "."))) Mod DGV1.Item("Cln_JOZ", i).Value, 0), 7)
+                        DGV1.Item("cln_b", i).Value = Math.Round(Production_MenuMod_Qty, 2)
 
                         ' Slashes in grid text are turned into dots before conversion, so a
                         ' slash acts as the decimal point.
@@ -68,12 +68,12 @@ Partial Public Class FrmNewTranslateProduction
                         ' Each product row takes Cln_Darsad percent of the first component's
                         ' Cln_AllJoz. Here "\" is whole-number division. Example: 50% of 30 is
                         ' 15, and 15 \ 4 = 3.
-                        Dim Production_MenuInvoiceCount_Qty As Decimal = PublicFunction.Valid2CurrencyNumber((CDec(DGV2.Item("Cln_Darsad", i).Value) * CDec(DGV1.Item("Cln_AllJoz", 0).Value.ToString().Replace("/", "."))) / 100 \ If(DGV2.Item("Cln_DK2", i).Value, DGV2.Item("Cln_Joz2", i).Value, 1), 7)
-                        DGV2.Item("Cln_Count2", i).Value = Math.Round(Production_MenuInvoiceCount_Qty, 3)
+                        Dim Production_MenuInvoiceCount_Qty As Decimal = PublicFunction.Valid2CurrencyNumber((CDec(DGV2.Item("Cln_Darsad", i).Value) * CDec(DGV1.Item("Cln_AllJoz", 0).Value.ToString().Replace("/", "."))) / 100 \ If(DGV2.Item("Cln_DK2", i).Value, DGV2.Item("Cln_JOZ2", i).Value, 1), 7)
+                        DGV2.Item("cln_count2", i).Value = Math.Round(Production_MenuInvoiceCount_Qty, 3)
 
                         ' Mod binds after "/", so the remainder is of the percentage share.
                         ' Example: 15 Mod 4 = 3.
-                        DGV2.Item("Cln_b2", i).Value = PublicFunction.Valid2CurrencyNumber(If(DGV2.Item("Cln_DK2", i).Value And DGV2.Item("Cln_Joz2", i).Value > DGV2.Item("Cln_KOL2", i).Value, (CDec(DGV2.Item("Cln_Darsad", i).Value) * CDec(DGV1.Item("Cln_AllJoz", 0).Value.ToString().Replace("/", "."))) / 100 Mod DGV2.Item("Cln_Joz2", i).Value, 0), 7)
+                        DGV2.Item("cln_b2", i).Value = PublicFunction.Valid2CurrencyNumber(If(DGV2.Item("Cln_DK2", i).Value And DGV2.Item("Cln_JOZ2", i).Value > DGV2.Item("Cln_KOL2", i).Value, (CDec(DGV2.Item("Cln_Darsad", i).Value) * CDec(DGV1.Item("Cln_AllJoz", 0).Value.ToString().Replace("/", "."))) / 100 Mod DGV2.Item("Cln_JOZ2", i).Value, 0), 7)
 
                         ' Unlike Cln_AllJoz, this total is not rounded to 2 places before it
                         ' feeds Cln_Mon2.

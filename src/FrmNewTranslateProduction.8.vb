@@ -18,7 +18,7 @@ Partial Public Class FrmNewTranslateProduction
                         For Each rowzz As DataGridViewRow In DGV1.Rows
                             ' An empty or DBNull code reads as 0, so blank rows never match a real
                             ' IdKala.
-                            iDK_KolCode = CLng(IIf(DGV1.Rows(Rowss).Cells("Cln_code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(Rowss).Cells("Cln_code").Value), 0, DGV1.Rows(Rowss).Cells("Cln_code").Value))
+                            iDK_KolCode = CLng(IIf(DGV1.Rows(Rowss).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(Rowss).Cells("Cln_Code").Value), 0, DGV1.Rows(Rowss).Cells("Cln_Code").Value))
                             If iDK_KolCode = IdKala Then
                                 ' Row adding is turned off while the duplicate scan row is removed
                                 ' and turned back on after, so the grid ends with one blank entry
@@ -45,14 +45,14 @@ Partial Public Class FrmNewTranslateProduction
                             End If
                         Next
                     End If
-                    DGV1("Cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
+                    DGV1("cln_name", DGV1.CurrentRow.Index).Value = Tmp_Namkala
                     ' This branch needs BarcodeStat, so a scanned line always starts with a count
                     ' of 1.
-                    DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = If(BarcodeStat = True, 1, 0)
+                    DGV1("cln_count", DGV1.CurrentRow.Index).Value = If(BarcodeStat = True, 1, 0)
                     DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                    DGV1("Cln_b", DGV1.CurrentRow.Index).Value = 0
+                    DGV1("cln_b", DGV1.CurrentRow.Index).Value = 0
                     DGV1("Cln_type", DGV1.CurrentRow.Index).Value = Tmp_OneGroup & " - " & Tmp_TwoGroup
-                    DGV1("Cln_code", DGV1.CurrentRow.Index).Value = IdKala
+                    DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = IdKala
                     DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = DK
                     DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = DK_KOL
                     DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value = DK_JOZ
@@ -63,7 +63,7 @@ Partial Public Class FrmNewTranslateProduction
                     If DGV1.CurrentRow.Index >= 0 Then
                         ' With no positive JOZ the item is priced per "KOL" with quantity 1;
                         ' otherwise it is priced per "JOZ" with the JOZ quantity.
-                        Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, 1D, CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
+                        Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, 1D, CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
                         DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                         ' FeOLD keeps the looked-up price next to Fe, which the user can edit.
                         DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
@@ -80,7 +80,7 @@ Partial Public Class FrmNewTranslateProduction
                     ' An unknown barcode drops the row and sends the selection back to the blank
                     ' entry row.
                     DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
-                    DGV1("Cln_name", DGV1.RowCount - 1).Selected = True
+                    DGV1("cln_name", DGV1.RowCount - 1).Selected = True
                 End If
                 ' The barcode path always ends here and never reaches the navigation or total code
                 ' below.
@@ -90,7 +90,7 @@ Partial Public Class FrmNewTranslateProduction
                 ' the row, including one typed by hand, is kept. The lookup quantity is Cln_JOZ
                 ' when that is positive, otherwise the count.
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
-                    Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
+                    Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                 End If
@@ -103,7 +103,7 @@ Partial Public Class FrmNewTranslateProduction
                 If ShowFeInTranslateAnbar Then DGV1.Columns("Cln_Mon").ReadOnly = True
             ElseIf e.ColumnIndex = DGV1.Columns("cln_b").Index Then
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
-                    Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
+                    Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                 End If
@@ -240,12 +240,12 @@ Partial Public Class FrmNewTranslateProduction
                         If Not DGV1.CurrentRow.Index = DGV1.RowCount - 1 Then
                             DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
                         Else
-                            DGV1("Cln_name", DGV1.CurrentRow.Index).Value = ""
-                            DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("cln_name", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("cln_count", DGV1.CurrentRow.Index).Value = ""
                             DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                            DGV1("Cln_b", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("cln_b", DGV1.CurrentRow.Index).Value = ""
                             DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value = ""
-                            DGV1("Cln_code", DGV1.CurrentRow.Index).Value = ""
+                            DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = ""
                             ' Cln_DK is reset to False rather than "" because it is a check box
                             ' column.
                             DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False
@@ -266,7 +266,7 @@ Partial Public Class FrmNewTranslateProduction
     Private Sub DGV1_RowLeave(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGV1.RowLeave
         Try
             If DGV1.CurrentCell.ColumnIndex >= 0 Then
-                DGV1("Cln_Name", DGV1.CurrentRow.Index).Selected = True
+                DGV1("cln_name", DGV1.CurrentRow.Index).Selected = True
                 FirstLoad = 1
             End If
         Catch ex As Exception
@@ -284,9 +284,9 @@ Partial Public Class FrmNewTranslateProduction
         End Using
         ' Cln_b is greyed out on rows that are not DK.
         If DGV1("Cln_DK", e.RowIndex).Value = False Then
-            DGV1.Rows(e.RowIndex).Cells("Cln_b").Style.BackColor = Color.Gainsboro
+            DGV1.Rows(e.RowIndex).Cells("cln_b").Style.BackColor = Color.Gainsboro
         Else
-            DGV1.Rows(e.RowIndex).Cells("Cln_b").Style.BackColor = Nothing
+            DGV1.Rows(e.RowIndex).Cells("cln_b").Style.BackColor = Nothing
         End If
     End Sub
 
@@ -308,7 +308,7 @@ Partial Public Class FrmNewTranslateProduction
         Else
             TxtSumMon1.Text = "0"
         End If
-        If DGV1.CurrentCell.ColumnIndex > 0 Then DGV1("Cln_Name", DGV1.CurrentRow.Index).Selected = True
+        If DGV1.CurrentCell.ColumnIndex > 0 Then DGV1("cln_name", DGV1.CurrentRow.Index).Selected = True
     End Sub
 
     ''' <summary>
@@ -324,13 +324,13 @@ Partial Public Class FrmNewTranslateProduction
                 e.Handled = True
                 Return
             End If
-            If Trim(DGV2("Cln_name2", DGV2.CurrentRow.Index).Value) = "" Then
+            If Trim(DGV2("cln_name2", DGV2.CurrentRow.Index).Value) = "" Then
                 e.Handled = True
-                DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = ""
-                DGV2("Cln_Count2", DGV2.CurrentRow.Index).Value = ""
+                DGV2("cln_name2", DGV2.CurrentRow.Index).Value = ""
+                DGV2("cln_count2", DGV2.CurrentRow.Index).Value = ""
                 DGV2("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
-                DGV2("Cln_b2", DGV2.CurrentRow.Index).Value = ""
-                DGV2("Cln_code2", DGV2.CurrentRow.Index).Value = ""
+                DGV2("cln_b2", DGV2.CurrentRow.Index).Value = ""
+                DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value = ""
                 DGV2("Cln_AllJoz2", DGV2.CurrentRow.Index).Value = ""
                 DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = False
                 DGV2("Cln_KOL2", DGV2.CurrentRow.Index).Value = ""
@@ -356,13 +356,13 @@ Partial Public Class FrmNewTranslateProduction
                 e.Handled = True
                 Return
             End If
-            If Trim(DGV1("Cln_name", DGV1.CurrentRow.Index).Value) = "" Then
+            If Trim(DGV1("cln_name", DGV1.CurrentRow.Index).Value) = "" Then
                 e.Handled = True
-                DGV1("Cln_name", DGV1.CurrentRow.Index).Value = ""
-                DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = ""
+                DGV1("cln_name", DGV1.CurrentRow.Index).Value = ""
+                DGV1("cln_count", DGV1.CurrentRow.Index).Value = ""
                 DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                DGV1("Cln_b", DGV1.CurrentRow.Index).Value = ""
-                DGV1("Cln_code", DGV1.CurrentRow.Index).Value = ""
+                DGV1("cln_b", DGV1.CurrentRow.Index).Value = ""
+                DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = ""
                 DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value = ""
                 DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False
                 DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = ""

@@ -37,8 +37,8 @@ Partial Public Class FrmNewTranslateProduction
                     For Each RowsAdd As DataGridViewRow In DGV1.Rows
                         ' A code that is DBNull or empty counts as 0, so empty rows never match a
                         ' picked item.
-                        idkalaDup = IIf(DGV1.Rows(j).Cells("Cln_code").Value Is DBNull.Value Or _
-                        String.IsNullOrEmpty(DGV1.Rows(j).Cells("Cln_code").Value) = True, 0, DGV1.Rows(j).Cells("Cln_code").Value)
+                        idkalaDup = IIf(DGV1.Rows(j).Cells("Cln_Code").Value Is DBNull.Value Or _
+                        String.IsNullOrEmpty(DGV1.Rows(j).Cells("Cln_Code").Value) = True, 0, DGV1.Rows(j).Cells("Cln_Code").Value)
                         If idkalaDup = PublicFunction.IdKala Then
                             ' Count grows by DK_KOL, or by 1 when DK_KOL is 0 or less. For
                             ' example, 2 with DK_KOL 0 becomes 3. The dot is stored as "/", the
@@ -64,12 +64,12 @@ Partial Public Class FrmNewTranslateProduction
 
 
                 ' Fill the current row from the pick; count and b start at 0.
-                DGV1("Cln_name", DGV1.CurrentRow.Index).Value = PublicFunction.Tmp_Namkala
-                DGV1("Cln_Count", DGV1.CurrentRow.Index).Value = 0
+                DGV1("cln_name", DGV1.CurrentRow.Index).Value = PublicFunction.Tmp_Namkala
+                DGV1("cln_count", DGV1.CurrentRow.Index).Value = 0
                 DGV1("Cln_Disc", DGV1.CurrentRow.Index).Value = ""
-                DGV1("Cln_b", DGV1.CurrentRow.Index).Value = 0
+                DGV1("cln_b", DGV1.CurrentRow.Index).Value = 0
 
-                DGV1("Cln_code", DGV1.CurrentRow.Index).Value = PublicFunction.IdKala
+                DGV1("Cln_Code", DGV1.CurrentRow.Index).Value = PublicFunction.IdKala
                 DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = PublicFunction.DK
                 DGV1("Cln_KOL", DGV1.CurrentRow.Index).Value = PublicFunction.DK_KOL
                 DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value = PublicFunction.DK_JOZ
@@ -83,7 +83,7 @@ Partial Public Class FrmNewTranslateProduction
 
                 ' Any failure while deselecting is ignored.
                 Try
-                    DGV1("Cln_name", DGV1.CurrentRow.Index).Selected = False
+                    DGV1("cln_name", DGV1.CurrentRow.Index).Selected = False
                 Catch ex As Exception
 
                 End Try
@@ -93,7 +93,7 @@ Partial Public Class FrmNewTranslateProduction
             Else
                 DGV1.Focus()
                 Try
-                    DGV1("Cln_name", DGV1.CurrentRow.Index).Selected = False
+                    DGV1("cln_name", DGV1.CurrentRow.Index).Selected = False
                 Catch ex As Exception
 
                 End Try
@@ -111,7 +111,7 @@ Partial Public Class FrmNewTranslateProduction
         ' appears. Every other key is dropped.
         If DGV1.CurrentCell.ColumnIndex = DGV1.Columns("cln_b").Index Then
             InComFromKalaselect = 0
-            If DGV1("Cln_name", DGV1.CurrentRow.Index).Value = "" Or _
+            If DGV1("cln_name", DGV1.CurrentRow.Index).Value = "" Or _
             DGV1("Cln_DK", DGV1.CurrentRow.Index).Value = False Then
                 e.Handled = True
                 Exit Sub
@@ -138,7 +138,7 @@ Partial Public Class FrmNewTranslateProduction
         If DGV1.CurrentCell.ColumnIndex = DGV1.Columns( _
            "cln_count").Index Then
             InComFromKalaselect = 0
-            If DGV1("Cln_name", DGV1.CurrentRow.Index).Value = "" Then
+            If DGV1("cln_name", DGV1.CurrentRow.Index).Value = "" Then
                 e.Handled = True
                 Exit Sub
             Else
@@ -164,7 +164,7 @@ Partial Public Class FrmNewTranslateProduction
         If DGV1.CurrentCell.ColumnIndex = DGV1.Columns( _
                 "cln_Fe").Index Then
             InComFromKalaselect = 0
-            If DGV1("Cln_name", DGV1.CurrentRow.Index).Value = "" Then
+            If DGV1("cln_name", DGV1.CurrentRow.Index).Value = "" Then
                 e.Handled = True
                 Exit Sub
             End If
@@ -235,8 +235,8 @@ Partial Public Class FrmNewTranslateProduction
                 If KalDup = True Then
                     Dim j As Integer = 0
                     For Each RowsAdd As DataGridViewRow In DGV2.Rows
-                        idkalaDup = IIf(DGV2.Rows(j).Cells("Cln_code2").Value Is DBNull.Value Or _
-                        String.IsNullOrEmpty(DGV2.Rows(j).Cells("Cln_code2").Value) = True, 0, DGV2.Rows(j).Cells("Cln_code2").Value)
+                        idkalaDup = IIf(DGV2.Rows(j).Cells("Cln_Code2").Value Is DBNull.Value Or _
+                        String.IsNullOrEmpty(DGV2.Rows(j).Cells("Cln_Code2").Value) = True, 0, DGV2.Rows(j).Cells("Cln_Code2").Value)
                         If idkalaDup = PublicFunction.IdKala Then
                             ' Same merge rules as DGV1: the increment is DK_KOL, or 1 when it is 0
                             ' or less.
@@ -255,11 +255,11 @@ Partial Public Class FrmNewTranslateProduction
                 End If
 
 
-                DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = PublicFunction.Tmp_Namkala
-                DGV2("Cln_Count2", DGV2.CurrentRow.Index).Value = 0
+                DGV2("cln_name2", DGV2.CurrentRow.Index).Value = PublicFunction.Tmp_Namkala
+                DGV2("cln_count2", DGV2.CurrentRow.Index).Value = 0
                 DGV2("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
-                DGV2("Cln_b2", DGV2.CurrentRow.Index).Value = 0
-                DGV2("Cln_code2", DGV2.CurrentRow.Index).Value = PublicFunction.IdKala
+                DGV2("cln_b2", DGV2.CurrentRow.Index).Value = 0
+                DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value = PublicFunction.IdKala
                 DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = PublicFunction.DK
                 DGV2("Cln_KOL2", DGV2.CurrentRow.Index).Value = PublicFunction.DK_KOL
                 DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value = PublicFunction.DK_JOZ
@@ -267,7 +267,7 @@ Partial Public Class FrmNewTranslateProduction
                 DGV2.EndEdit()
 
                 Try
-                    DGV2("Cln_name2", DGV2.CurrentRow.Index).Selected = False
+                    DGV2("cln_name2", DGV2.CurrentRow.Index).Selected = False
                 Catch ex As Exception
 
                 End Try
@@ -275,7 +275,7 @@ Partial Public Class FrmNewTranslateProduction
             Else
                 DGV2.Focus()
                 Try
-                    DGV2("Cln_name2", DGV2.CurrentRow.Index).Selected = False
+                    DGV2("cln_name2", DGV2.CurrentRow.Index).Selected = False
                 Catch ex As Exception
 
                 End Try
@@ -289,7 +289,7 @@ Partial Public Class FrmNewTranslateProduction
         ' allowed.
         If DGV2.CurrentCell.ColumnIndex = DGV2.Columns("cln_b2").Index Then
             InComFromKalaselect = 0
-            If DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = "" Or _
+            If DGV2("cln_name2", DGV2.CurrentRow.Index).Value = "" Or _
             DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = False Then
                 e.Handled = True
                 Exit Sub
@@ -315,7 +315,7 @@ Partial Public Class FrmNewTranslateProduction
         If DGV2.CurrentCell.ColumnIndex = DGV2.Columns( _
            "cln_count2").Index Then
             InComFromKalaselect = 0
-            If DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = "" Then
+            If DGV2("cln_name2", DGV2.CurrentRow.Index).Value = "" Then
                 e.Handled = True
                 Exit Sub
             Else
@@ -341,7 +341,7 @@ Partial Public Class FrmNewTranslateProduction
         If DGV2.CurrentCell.ColumnIndex = DGV2.Columns( _
                 "cln_Fe2").Index Then
             InComFromKalaselect = 0
-            If DGV2("Cln_name2", DGV2.CurrentRow.Index).Value = "" Then
+            If DGV2("cln_name2", DGV2.CurrentRow.Index).Value = "" Then
                 e.Handled = True
                 Exit Sub
             End If
