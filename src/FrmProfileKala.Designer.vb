@@ -597,7 +597,7 @@ Partial Class FrmProfileKala
         DataGridViewCellStyle48.NullValue = "0"
         Me.cln_Kol1.DefaultCellStyle = DataGridViewCellStyle48
         Me.cln_Kol1.HeaderText = "تعداد کل"
-        Me.cln_Kol1.Name = "cln_Kol1"
+        Me.cln_Kol1.Name = "Cln_Kol1"
         Me.cln_Kol1.ReadOnly = True
         Me.cln_Kol1.Width = 80
         '
