@@ -124,7 +124,7 @@ Partial Class FrmSabadRDiscount
         '
         Me.ClnDAte2.DataPropertyName = "date2"
         Me.ClnDAte2.HeaderText = "تا تاریخ"
-        Me.ClnDAte2.Name = "ClnDAte2"
+        Me.ClnDAte2.Name = "ClnDate2"
         Me.ClnDAte2.ReadOnly = True
         Me.ClnDAte2.Width = 75
         '

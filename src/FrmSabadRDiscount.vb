@@ -202,7 +202,7 @@ Public Class FrmSabadRDiscount
             ' A tier is shown only when basket, date flag, both dates and group all equal those of
             ' the selected DGV1 row. An empty group Id leaves the expression incomplete, and the
             ' error then falls through to the catch.
-            Dtv.RowFilter = "Idsabad=" & DGV1.CurrentRow.Cells("Cln_Idsabad").Value & " And ActiveDate =" & DGV1.CurrentRow.Cells("ClnActiveDate").Value & " And Date1='" & DGV1.CurrentRow.Cells("ClnDate1").Value & "' And Date2='" & DGV1.CurrentRow.Cells("ClnDate2").Value & "' And IdGroup=" & DGV1.CurrentRow.Cells("Cln_IdG").Value
+            Dtv.RowFilter = "Idsabad=" & DGV1.CurrentRow.Cells("Cln_IdSabad").Value & " And ActiveDate =" & DGV1.CurrentRow.Cells("ClnActiveDate").Value & " And Date1='" & DGV1.CurrentRow.Cells("ClnDate1").Value & "' And Date2='" & DGV1.CurrentRow.Cells("ClnDate2").Value & "' And IdGroup=" & DGV1.CurrentRow.Cells("Cln_IdG").Value
             DGV2.DataSource = Dtv
         Catch ex As Exception
             ' Any failure to build the filter shows the IdSabad=0 filter in DGV2 instead of
