@@ -174,7 +174,7 @@ Partial Class FrmSabadRDiscount3
         DataGridViewCellStyle6.BackColor = System.Drawing.Color.LightCyan
         Me.ClnTakol.DefaultCellStyle = DataGridViewCellStyle6
         Me.ClnTakol.HeaderText = "تا      واحد اول"
-        Me.ClnTakol.Name = "ClnTakol"
+        Me.ClnTakol.Name = "ClnTaKol"
         Me.ClnTakol.ReadOnly = True
         Me.ClnTakol.Width = 80
         '

@@ -132,10 +132,10 @@ Public Class FrmSabadRDiscount3
         Try
             ' The index and id are read before the dialog because both grids are rebound after it.
             Dim Slct As Integer = DGV1.CurrentRow.Index
-            Dim IdKala As Integer = CInt(DGV1.CurrentRow.Cells("ClnIdkala").Value)
+            Dim IdKala As Integer = CInt(DGV1.CurrentRow.Cells("ClnIdKala").Value)
             Using Frm As New FrmAddEditSabadRDiscount3
                 Frm.Edit = True
-                Frm.Idkala = DGV1.CurrentRow.Cells("ClnIdkala").Value
+                Frm.Idkala = DGV1.CurrentRow.Cells("ClnIdKala").Value
                 Frm.ActivDate = DGV1.CurrentRow.Cells("ClnActiveDate").Value
                 ' Dates are passed only when ActiveDate is set; otherwise the edit form keeps its
                 ' own values.
@@ -148,7 +148,7 @@ Public Class FrmSabadRDiscount3
                 ReDim AllSelectKala(-1)
                 For Each Dr As DataGridViewRow In DGV2.Rows
                     ReDim Preserve AllSelectKala(AllSelectKala.Length)
-                    AllSelectKala(AllSelectKala.Length - 1).IdKala = DGV1.CurrentRow.Cells("ClnIdkala").Value
+                    AllSelectKala(AllSelectKala.Length - 1).IdKala = DGV1.CurrentRow.Cells("ClnIdKala").Value
                     AllSelectKala(AllSelectKala.Length - 1).Namekala = DGV1.CurrentRow.Cells("ClnNam").Value
                     AllSelectKala(AllSelectKala.Length - 1).Batch = Dr.Cells("ClnDiscount").Value
                     AllSelectKala(AllSelectKala.Length - 1).CostL_4 = Dr.Cells("ClnAzKol").Value
@@ -241,7 +241,7 @@ Public Class FrmSabadRDiscount3
             Exit Sub
         End If
         For Each DRw As DataGridViewRow In DGV1.Rows
-            If DRw.Cells("ClnIdkala").Value = IdKala Then
+            If DRw.Cells("ClnIdKala").Value = IdKala Then
                 DGV1("ClnNam", DRw.Index).Selected = True
                 DGV1_SelectionChanged(Nothing, Nothing)
                 Exit Sub
