@@ -189,7 +189,7 @@ Partial Class FrmSerchFollowUpIdHavale
         '
         Me.Cln_Type.DataPropertyName = "TypeP"
         Me.Cln_Type.HeaderText = "Type"
-        Me.Cln_Type.Name = "Cln_Type"
+        Me.Cln_Type.Name = "cln_Type"
         Me.Cln_Type.ReadOnly = True
         Me.Cln_Type.Visible = False
         '
