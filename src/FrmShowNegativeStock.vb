@@ -212,7 +212,7 @@ Public Class FrmShowNegativeStock
                     Using F As New Kardex_Kala_Exp
                         ' Passes the row's document number, or its TransId when that is null.
                         F.AutoIdForShowRow = If(DGV("ClnIdFactor", DGV.CurrentRow.Index).Value Is DBNull.Value, DGV("ClnTransId", DGV.CurrentRow.Index).Value, DGV("ClnIdFactor", DGV.CurrentRow.Index).Value)
-                        F.TxtIdName.Text = DGV("ClnIdkala", DGV.CurrentRow.Index).Value
+                        F.TxtIdName.Text = DGV("ClnIdKala", DGV.CurrentRow.Index).Value
                         F.TxtName.Text = DGV("ClnNameKala", DGV.CurrentRow.Index).Value
                         F.TxtAnbarNam.Text = CmbAnbar.Text
                         F.TxtIdAnbar.Text = CmbAnbar.SelectedValue
@@ -222,7 +222,7 @@ Public Class FrmShowNegativeStock
                 Else
                     Using F As New Kardex_Anbar
                         F.AutoIdForShowRow = If(DGV("ClnIdFactor", DGV.CurrentRow.Index).Value Is DBNull.Value, DGV("ClnTransId", DGV.CurrentRow.Index).Value, DGV("ClnIdFactor", DGV.CurrentRow.Index).Value)
-                        F.TxtIdName.Text = DGV("ClnIdkala", DGV.CurrentRow.Index).Value
+                        F.TxtIdName.Text = DGV("ClnIdKala", DGV.CurrentRow.Index).Value
                         F.TxtName.Text = DGV("ClnNameKala", DGV.CurrentRow.Index).Value
                         F.TxtDK_Joz.Text = DGV("ClnDKJOZ", DGV.CurrentRow.Index).Value
                         F.TxtAnbarNam.Text = CmbAnbar.Text
@@ -246,7 +246,7 @@ Public Class FrmShowNegativeStock
                 If PublicFunction.ExpState = 1 Or PublicFunction.PartNumber = 1 Then
                     Using F As New Kardex_Kala_Exp
                         F.AutoIdForShowRow = If(DGV("ClnIdFactor", DGV.CurrentRow.Index).Value Is DBNull.Value, DGV("ClnTransId", DGV.CurrentRow.Index).Value, DGV("ClnIdFactor", DGV.CurrentRow.Index).Value)
-                        F.TxtIdName.Text = DGV("ClnIdkala", DGV.CurrentRow.Index).Value
+                        F.TxtIdName.Text = DGV("ClnIdKala", DGV.CurrentRow.Index).Value
                         F.TxtName.Text = DGV("ClnNameKala", DGV.CurrentRow.Index).Value
 
                         F.ShowDialog()
@@ -254,7 +254,7 @@ Public Class FrmShowNegativeStock
                 Else
                     Using F As New Kardex_Kala
                         F.AutoIdForShowRow = If(DGV("ClnIdFactor", DGV.CurrentRow.Index).Value Is DBNull.Value, DGV("ClnTransId", DGV.CurrentRow.Index).Value, DGV("ClnIdFactor", DGV.CurrentRow.Index).Value)
-                        F.TxtIdName.Text = DGV("ClnIdkala", DGV.CurrentRow.Index).Value
+                        F.TxtIdName.Text = DGV("ClnIdKala", DGV.CurrentRow.Index).Value
                         F.TxtName.Text = DGV("ClnNameKala", DGV.CurrentRow.Index).Value
                         F.TxtDkJoz.Text = DGV("ClnDKJOZ", DGV.CurrentRow.Index).Value
 
