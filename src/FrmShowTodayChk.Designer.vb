@@ -293,7 +293,7 @@ Partial Class FrmShowTodayChk
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.Cln_ID.DefaultCellStyle = DataGridViewCellStyle4
         Me.Cln_ID.HeaderText = "سند"
-        Me.Cln_ID.Name = "Cln_ID"
+        Me.Cln_ID.Name = "Cln_Id"
         Me.Cln_ID.ReadOnly = True
         Me.Cln_ID.Width = 80
         '
