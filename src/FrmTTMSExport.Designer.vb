@@ -595,7 +595,7 @@ Partial Class FrmTTMSExport
         'ClnLess5_BB
         '
         Me.ClnLess5_BB.HeaderText = "کمتر از 5 درصد حد نصاب"
-        Me.ClnLess5_BB.Name = "ClnLess5_BB"
+        Me.ClnLess5_BB.Name = "Clnless5_BB"
         Me.ClnLess5_BB.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         '
         'ClnSelect_BB
@@ -738,7 +738,7 @@ Partial Class FrmTTMSExport
         'ClnLess5_S
         '
         Me.ClnLess5_S.HeaderText = "کمتر از 5 درصد حد نصاب"
-        Me.ClnLess5_S.Name = "ClnLess5_S"
+        Me.ClnLess5_S.Name = "Clnless5_S"
         Me.ClnLess5_S.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         '
         'ClnSelect_S
@@ -881,7 +881,7 @@ Partial Class FrmTTMSExport
         'ClnLess5_BS
         '
         Me.ClnLess5_BS.HeaderText = "کمتر از 5 درصد حد نصاب"
-        Me.ClnLess5_BS.Name = "ClnLess5_BS"
+        Me.ClnLess5_BS.Name = "Clnless5_BS"
         Me.ClnLess5_BS.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         '
         'ClnSelect_BS
