@@ -124,7 +124,7 @@ Public Class FrmTelegramManagement
                 For i As Integer = 0 To DGV2.RowCount - 1
                     ReDim Preserve AllSelectKala(AllSelectKala.Length)
                     AllSelectKala(AllSelectKala.Length - 1).Namekala = DGV2.Item("Cln_Section", i).Value
-                    AllSelectKala(AllSelectKala.Length - 1).OneGroup = DGV2.Item("Cln_Type_Activity", i).Value
+                    AllSelectKala(AllSelectKala.Length - 1).OneGroup = DGV2.Item("cln_Type_Activity", i).Value
                     AllSelectKala(AllSelectKala.Length - 1).Id = DGV2.Item("Cln_Id", i).Value
                     AllSelectKala(AllSelectKala.Length - 1).IdKala = DGV2.Item("Cln_IdUser2", i).Value
                     ' The left join gives a null IdUserOwner when there is no second recipient; 0
