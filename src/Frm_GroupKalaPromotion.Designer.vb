@@ -316,7 +316,7 @@ Partial Class Frm_GroupKalaPromotion
         DataGridViewCellStyle14.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         Me.Cln_IdKala.DefaultCellStyle = DataGridViewCellStyle14
         Me.Cln_IdKala.HeaderText = "کد کالا"
-        Me.Cln_IdKala.Name = "Cln_IdKala"
+        Me.Cln_IdKala.Name = "Cln_idKala"
         Me.Cln_IdKala.Visible = False
         '
         'Cln_Group
@@ -359,7 +359,7 @@ Partial Class Frm_GroupKalaPromotion
         DataGridViewCellStyle11.Format = "N0"
         Me.Cln_Az.DefaultCellStyle = DataGridViewCellStyle11
         Me.Cln_Az.HeaderText = "از مبلغ"
-        Me.Cln_Az.Name = "Cln_Az"
+        Me.Cln_Az.Name = "Cln_az"
         Me.Cln_Az.ReadOnly = True
         '
         'Cln_Ta
@@ -369,7 +369,7 @@ Partial Class Frm_GroupKalaPromotion
         DataGridViewCellStyle16.Format = "N0"
         Me.Cln_Ta.DefaultCellStyle = DataGridViewCellStyle16
         Me.Cln_Ta.HeaderText = "تا مبلغ"
-        Me.Cln_Ta.Name = "Cln_Ta"
+        Me.Cln_Ta.Name = "Cln_ta"
         Me.Cln_Ta.ReadOnly = True
         '
         'Cln_Discount

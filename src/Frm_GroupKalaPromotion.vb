@@ -160,7 +160,7 @@ Public Class Frm_GroupKalaPromotion
 
             Dim msg As String = MessageBox.Show("آیا مي خواهيد تخفیف جاري حذف شود؟", "کاربر گرامی", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If msg = vbYes Then
-                If DeleteTakhfif(DGV.Item("Cln_IdGroupOne", DGV.CurrentRow.Index).Value, DGV.Item("Cln_IdGroupTwo", DGV.CurrentRow.Index).Value, DGV.Item("Cln_az", DGV.CurrentRow.Index).Value,
+                If DeleteTakhfif(DGV.Item("Cln_idGroupOne", DGV.CurrentRow.Index).Value, DGV.Item("Cln_IdGroupTwo", DGV.CurrentRow.Index).Value, DGV.Item("Cln_az", DGV.CurrentRow.Index).Value,
                         DGV.Item("Cln_ta", DGV.CurrentRow.Index).Value, DGV.Item("ClnActiveDate", DGV.CurrentRow.Index).Value, DGV.Item("ClnDate1", DGV.CurrentRow.Index).Value, DGV.Item("ClnDate2", DGV.CurrentRow.Index).Value) Then
                     Fill_Dgv()
                 End If
@@ -224,7 +224,7 @@ Public Class Frm_GroupKalaPromotion
             ' dates, not just the selected row, so the dialog edits the whole set. The 1/0 literal
             ' comes from a Boolean cell, not from typed text.
             Using da As New SqlDataAdapter("SELECT S_range,E_range,Discount=REPLACE(Discount, '.', '/'),ActiveDate,isnull(Date1,'') As Date1,isnull(Date2,'') As Date2 FROM GroupKalaPromotion where Id_GroupOne=@IdOne and Id_Grouptwo= @IdTwo And ActiveDate=" & If(DGV.Item("ClnActiveDate", DGV.CurrentRow.Index).Value = True, "1", "0") & Query, DataSource)
-                da.SelectCommand.Parameters.AddWithValue("@IdOne", DGV.Item("Cln_IdGroupOne", DGV.CurrentRow.Index).Value)
+                da.SelectCommand.Parameters.AddWithValue("@IdOne", DGV.Item("Cln_idGroupOne", DGV.CurrentRow.Index).Value)
                 da.SelectCommand.Parameters.AddWithValue("@IdTwo", DGV.Item("Cln_IdGroupTwo", DGV.CurrentRow.Index).Value)
                 If Query <> "" Then
                     da.SelectCommand.Parameters.AddWithValue("@Date1", CStr(DGV.Item("ClnDate1", DGV.CurrentRow.Index).Value))
@@ -236,7 +236,7 @@ Public Class Frm_GroupKalaPromotion
             Using FRM As New Frm_AddGKPromotion
                 FRM.TxtNameGroup.Text = DGV.Item("Cln_nameGroup", DGV.CurrentRow.Index).Value.ToString
                 FRM._Idone = CLng(DGV.Item("Cln_idGroupOne", DGV.CurrentRow.Index).Value.ToString)
-                FRM._IdTwo = CLng(DGV.Item("Cln_idGroupTwo", DGV.CurrentRow.Index).Value.ToString)
+                FRM._IdTwo = CLng(DGV.Item("Cln_IdGroupTwo", DGV.CurrentRow.Index).Value.ToString)
                 FRM.Chk_Active.Checked = DGV.Item("Cln_Active", DGV.CurrentRow.Index).Value
                 FRM._ActivDate = DGV.Item("ClnActiveDate", DGV.CurrentRow.Index).Value
                 FRM._Date1 = DGV.Item("ClnDate1", DGV.CurrentRow.Index).Value
