@@ -217,7 +217,7 @@ Public Class ListRelationVisit_Two
         For i As Integer = 0 To DGV1.RowCount - 1
             Array.Resize(ListKala, ListKala.Length + 1)
             ListKala(ListKala.Length - 1).GroupKala = CStr(DGV1("cln_type", i).Value)
-            ListKala(ListKala.Length - 1).NamKala = CStr(DGV1("Cln_Name", i).Value)
+            ListKala(ListKala.Length - 1).NamKala = CStr(DGV1("cln_name", i).Value)
             ListKala(ListKala.Length - 1).Mon = CStr(CDbl(DGV1("Cln_HightMon", i).Value))
             ListKala(ListKala.Length - 1).Hajm = CStr(DGV1("Cln_HightKala", i).Value)
             ListKala(ListKala.Length - 1).Idkala = CLng(DGV1("Cln_Idkala", i).Value)
