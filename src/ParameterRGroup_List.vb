@@ -563,7 +563,7 @@ Public Class ParameterRGroup_List
             If Not TxtGroup.Enabled Then
                 If DGV.Columns("Cln_Select") IsNot Nothing AndAlso e.ColumnIndex = DGV.Columns("Cln_Select").Index Then
                     If DGV("Cln_Select", DGV.CurrentRow.Index).Value Is DBNull.Value Then
-                        If Chek_ExistenceParametr_In_DefineSalaryPersonnel(DGV("Cln_Idp", DGV.CurrentRow.Index).Value) Then
+                        If Chek_ExistenceParametr_In_DefineSalaryPersonnel(DGV("Cln_IdP", DGV.CurrentRow.Index).Value) Then
                             MessageBox.Show("به دلیل استفاده از پارامتر حقوقی مورد نظر برای پرسنل، امکان حذف  وجود ندارد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                             DGV("Cln_Select", DGV.CurrentRow.Index).Value = True
                         End If
