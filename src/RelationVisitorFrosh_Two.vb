@@ -144,11 +144,11 @@ Public Class RelationVisitorFrosh_Two
                         Me.DGV1.Rows.RemoveAt(Me.DGV1.CurrentRow.Index)
                     Else
                         ' The new row cannot be removed, so its cells are blanked instead.
-                        Me.DGV1.Item("Cln_type", Me.DGV1.CurrentRow.Index).Value = ""
-                        Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value = ""
+                        Me.DGV1.Item("cln_type", Me.DGV1.CurrentRow.Index).Value = ""
+                        Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value = ""
                         Me.DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Value = ""
                         Me.DGV1.Item("Cln_HightKala", Me.DGV1.CurrentRow.Index).Value = ""
-                        Me.DGV1.Item("Cln_code", Me.DGV1.CurrentRow.Index).Value = ""
+                        Me.DGV1.Item("Cln_Code", Me.DGV1.CurrentRow.Index).Value = ""
                         For t As Integer = DGV2.RowCount - 2 To 0 Step -1
                             If Me.DGV2.Item("Cln_Row", t).Value = Me.DGV1.CurrentRow.Index Then
                                 Me.DGV2.Rows.RemoveAt(t)
@@ -183,7 +183,7 @@ Public Class RelationVisitorFrosh_Two
     ''' </summary>
     Private Sub DGV1_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.RowLeave
         If Me.DGV1.CurrentCell.ColumnIndex > 0 Then
-            Me.DGV1.Item("Cln_Name", Me.DGV1.CurrentRow.Index).Selected = True
+            Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Selected = True
         End If
     End Sub
     ''' <summary>
@@ -270,8 +270,8 @@ Public Class RelationVisitorFrosh_Two
                     End Using
                     For thisRow2 As Integer = 0 To dt.Rows.Count - 1
                         DGV2.Rows.Add()
-                        DGV2.Item("cln_Ta", DGV2.RowCount - 1).Value = dt.Rows(thisRow2).Item("Frosh")
-                        DGV2.Item("cln_darsad", DGV2.RowCount - 1).Value = dt.Rows(thisRow2).Item("Darsad")
+                        DGV2.Item("Cln_Ta", DGV2.RowCount - 1).Value = dt.Rows(thisRow2).Item("Frosh")
+                        DGV2.Item("Cln_Darsad", DGV2.RowCount - 1).Value = dt.Rows(thisRow2).Item("Darsad")
                         DGV2.Item("Cln_Group", DGV2.RowCount - 1).Value = dt.Rows(thisRow2).Item("nam")
                         DGV2.Item("Cln_IdGroup", DGV2.RowCount - 1).Value = dt.Rows(thisRow2).Item("IdGroup")
                         DGV2.Item("Cln_Row", DGV2.RowCount - 1).Value = ThisRow
@@ -312,7 +312,7 @@ Public Class RelationVisitorFrosh_Two
                     End If
                 End If
 
-                Me.DGV1.Item("Cln_Name", 0).Selected = True
+                Me.DGV1.Item("cln_name", 0).Selected = True
                 Me.DGV1.Focus()
             Catch ex As Exception
                 If ConectionBank.State <> ConnectionState.Closed Then
@@ -335,7 +335,7 @@ Public Class RelationVisitorFrosh_Two
                     Exit Sub
                 End If
             End If
-            If Trim(Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value) = "" Then
+            If Trim(Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value) = "" Then
                 e.Handled = True
                 For t As Integer = Me.DGV2.RowCount - 2 To 0 Step -1
                     If Me.DGV2.Item("Cln_Row", t).Value = Me.DGV1.CurrentRow.Index Then
@@ -347,11 +347,11 @@ Public Class RelationVisitorFrosh_Two
                         Me.DGV2.Item("Cln_Row", t).Value = CLng(Me.DGV2.Item("Cln_Row", t).Value) - 1
                     End If
                 Next
-                Me.DGV1.Item("Cln_type", Me.DGV1.CurrentRow.Index).Value = ""
-                Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value = ""
+                Me.DGV1.Item("cln_type", Me.DGV1.CurrentRow.Index).Value = ""
+                Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value = ""
                 Me.DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Value = ""
                 Me.DGV1.Item("Cln_HightKala", Me.DGV1.CurrentRow.Index).Value = ""
-                Me.DGV1.Item("Cln_code", Me.DGV1.CurrentRow.Index).Value = ""
+                Me.DGV1.Item("Cln_Code", Me.DGV1.CurrentRow.Index).Value = ""
             End If
         Catch ex As Exception
         End Try
@@ -370,15 +370,15 @@ Public Class RelationVisitorFrosh_Two
                 WorkForm.ShowDialog()
                 Me.DGV1.Focus()
                 If Tmp_Namkala <> "" Then
-                    Me.DGV1.Item("Cln_type", Me.DGV1.CurrentRow.Index).Value = Tmp_OneGroup
-                    Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value = Tmp_TwoGroup
+                    Me.DGV1.Item("cln_type", Me.DGV1.CurrentRow.Index).Value = Tmp_OneGroup
+                    Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value = Tmp_TwoGroup
                     Me.DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Value = 0
                     Me.DGV1.Item("Cln_HightKala", Me.DGV1.CurrentRow.Index).Value = 0
-                    Me.DGV1.Item("Cln_code", Me.DGV1.CurrentRow.Index).Value = IdKala
-                    Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Selected = False
+                    Me.DGV1.Item("Cln_Code", Me.DGV1.CurrentRow.Index).Value = IdKala
+                    Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Selected = False
                     Me.DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Selected = True
                 Else
-                    Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Selected = False
+                    Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Selected = False
                     Me.DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Selected = True
                 End If
                 Exit Sub
@@ -386,7 +386,7 @@ Public Class RelationVisitorFrosh_Two
             ' The amount column accepts only digits, Backspace and Tab, and nothing at all until a
             ' subgroup is chosen.
             If Me.DGV1.CurrentCell.ColumnIndex = 2 Then
-                If Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value = "" Then
+                If Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value = "" Then
                     e.Handled = True
                     Exit Sub
                 End If
@@ -403,7 +403,7 @@ Public Class RelationVisitorFrosh_Two
             ' The volume column also accepts one decimal mark. '.' is turned into '/', and a
             ' second one is refused because InStr already finds a '/'.
             If Me.DGV1.CurrentCell.ColumnIndex = 3 Then
-                If Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value = "" Then
+                If Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value = "" Then
                     e.Handled = True
                     Exit Sub
                 End If
@@ -431,11 +431,11 @@ Public Class RelationVisitorFrosh_Two
     ''' </summary>
     Private Sub txt_dgv_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_dgv.TextChanged
         Try
-            If Me.DGV1.Item("Cln_Name", Me.DGV1.CurrentRow.Index).Value Is DBNull.Value Then
+            If Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value Is DBNull.Value Then
                 txt_dgv.Clear()
                 Exit Sub
             End If
-            If Me.DGV1.Item("Cln_Name", Me.DGV1.CurrentRow.Index).Value = "" Then
+            If Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value = "" Then
                 txt_dgv.Clear()
                 Exit Sub
             End If
@@ -480,16 +480,16 @@ Public Class RelationVisitorFrosh_Two
     Private Sub EmptyGridKala()
         Try
             If Me.DGV1.RowCount > 1 Then
-                Me.DGV1.Item("Cln_Name", 0).Selected = True
+                Me.DGV1.Item("cln_name", 0).Selected = True
                 For t As Integer = Me.DGV1.RowCount - 2 To 0 Step -1
                     Me.DGV1.Rows.RemoveAt(t)
                 Next
             Else
-                Me.DGV1.Item("Cln_type", Me.DGV1.CurrentRow.Index).Value = ""
-                Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value = ""
+                Me.DGV1.Item("cln_type", Me.DGV1.CurrentRow.Index).Value = ""
+                Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value = ""
                 Me.DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Value = ""
                 Me.DGV1.Item("Cln_HightKala", Me.DGV1.CurrentRow.Index).Value = ""
-                Me.DGV1.Item("Cln_code", Me.DGV1.CurrentRow.Index).Value = ""
+                Me.DGV1.Item("Cln_Code", Me.DGV1.CurrentRow.Index).Value = ""
             End If
         Catch ex As Exception
         End Try
@@ -559,7 +559,7 @@ Public Class RelationVisitorFrosh_Two
         ElseIf e.KeyCode = Keys.F7 Then
             ' F7 on DGV1 copies the current row's two targets, but only once a subgroup is chosen.
             If Me.DGV1.RowCount > 1 And DGV1.Focused Then
-                If Trim(Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value) <> "" Then
+                If Trim(Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value) <> "" Then
                     HighMon = Me.DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Value
                     HighKala = Me.DGV1.Item("Cln_HightKala", Me.DGV1.CurrentRow.Index).Value
                 End If
@@ -574,7 +574,7 @@ Public Class RelationVisitorFrosh_Two
                         AllGroup(AllGroup.Length - 1).Group = Me.DGV2.Item("Cln_Group", t).Value
                         AllGroup(AllGroup.Length - 1).IdGroup = Me.DGV2.Item("Cln_IdGroup", t).Value
                         AllGroup(AllGroup.Length - 1).Frosh = Me.DGV2.Item("Cln_Ta", t).Value
-                        AllGroup(AllGroup.Length - 1).Darsad = Me.DGV2.Item("Cln_darsad", t).Value
+                        AllGroup(AllGroup.Length - 1).Darsad = Me.DGV2.Item("Cln_Darsad", t).Value
                     End If
                 Next
             End If
@@ -582,24 +582,24 @@ Public Class RelationVisitorFrosh_Two
             ' F8 on DGV1 pastes the copied targets into the current row, only when both values
             ' were copied and the row has a subgroup.
             If HighMon <> "" And HighKala <> "" And DGV1.Focused Then
-                If Trim(Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value) <> "" Then
+                If Trim(Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value) <> "" Then
                     DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Value = HighMon
                     DGV1.Item("Cln_HightKala", Me.DGV1.CurrentRow.Index).Value = HighKala
-                    If Me.DGV1.Item("Cln_name", DGV1.RowCount - 1).Value <> "" Then
+                    If Me.DGV1.Item("cln_name", DGV1.RowCount - 1).Value <> "" Then
                         Me.DGV1.Item("Cln_HightMon", Me.DGV1.CurrentRow.Index).Selected = True
                         SendKeys.Send(HighMon)
                     End If
                 End If
             End If
             ' F8 on DGV2 appends every copied group and links each one to the current DGV1 row.
-            If DGV2.Focused And Trim(Me.DGV1.Item("Cln_name", Me.DGV1.CurrentRow.Index).Value) <> "" Then
+            If DGV2.Focused And Trim(Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value) <> "" Then
                 DGV2.AllowUserToAddRows = False
                 For t As Integer = 0 To AllGroup.Length - 1
                     DGV2.Rows.Add()
                     DGV2.Item("Cln_Group", Me.DGV2.RowCount - 1).Value = AllGroup(t).Group
                     DGV2.Item("Cln_IdGroup", Me.DGV2.RowCount - 1).Value = AllGroup(t).IdGroup
                     DGV2.Item("Cln_Ta", Me.DGV2.RowCount - 1).Value = AllGroup(t).Frosh
-                    DGV2.Item("Cln_darsad", Me.DGV2.RowCount - 1).Value = AllGroup(t).Darsad
+                    DGV2.Item("Cln_Darsad", Me.DGV2.RowCount - 1).Value = AllGroup(t).Darsad
                     DGV2.Item("Cln_Row", Me.DGV2.RowCount - 1).Value = DGV1.CurrentRow.Index
                 Next
                 DGV2.AllowUserToAddRows = True
@@ -640,7 +640,7 @@ Public Class RelationVisitorFrosh_Two
                         Me.DGV1.Rows.Add()
                         Me.DGV1.Item("cln_type", Me.DGV1.RowCount - 1).Value = AllSelectKala(t).OneGroup
                         Me.DGV1.Item("Cln_Code", Me.DGV1.RowCount - 1).Value = AllSelectKala(t).IdKala
-                        Me.DGV1.Item("Cln_Name", Me.DGV1.RowCount - 1).Value = AllSelectKala(t).TwoGroup
+                        Me.DGV1.Item("cln_name", Me.DGV1.RowCount - 1).Value = AllSelectKala(t).TwoGroup
                         DGV1.Item("Cln_HightMon", Me.DGV1.RowCount - 1).Value = 0
                         DGV1.Item("Cln_HightKala", Me.DGV1.RowCount - 1).Value = 0
                     Next
@@ -695,16 +695,16 @@ Public Class RelationVisitorFrosh_Two
                 Next
                 If RowDarsad <= 0 Then
                     MessageBox.Show(" درصد در ردیف شماره {" & t + 1 & "} را وارد کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-                    Me.DGV1.Item("Cln_Name", t).Selected = True
+                    Me.DGV1.Item("cln_name", t).Selected = True
                     Me.DGV1.Focus()
                     Exit Sub
                 End If
                 RowDarsad = 0
             Next
             'Start Check Null
-            If Me.DGV1.Item("Cln_name", Me.DGV1.RowCount - 1).Value <> "" Then
+            If Me.DGV1.Item("cln_name", Me.DGV1.RowCount - 1).Value <> "" Then
                 MessageBox.Show("وضعیت گروه کالا در ردیف شماره {" & Me.DGV1.RowCount & "}نا مشخص است یا به ان مقدار دهید یا آن را پاک کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-                Me.DGV1.Item("Cln_name", Me.DGV1.RowCount - 1).Selected = True
+                Me.DGV1.Item("cln_name", Me.DGV1.RowCount - 1).Selected = True
                 Me.DGV1.Focus()
                 Exit Sub
             End If
@@ -723,10 +723,10 @@ Public Class RelationVisitorFrosh_Two
             'EndCheck Null
             'Start Check Error
             For t As Integer = 0 To Me.DGV1.RowCount - 2
-                If String.IsNullOrEmpty(Me.DGV1.Item("Cln_name", t).Value) = True Or String.IsNullOrEmpty(Me.DGV1.Item("Cln_code", t).Value) = True Then
+                If String.IsNullOrEmpty(Me.DGV1.Item("cln_name", t).Value) = True Or String.IsNullOrEmpty(Me.DGV1.Item("Cln_Code", t).Value) = True Then
                     MessageBox.Show("نام گروه کالا در ردیف شماره {" & t + 1 & "}  را وارد کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     Me.DGV1.Focus()
-                    Me.DGV1.Item("Cln_name", t).Selected = True
+                    Me.DGV1.Item("cln_name", t).Selected = True
                     Exit Sub
                 End If
                 ' At least one of the two targets must be nonzero. The volume's '/' is turned back
@@ -742,7 +742,7 @@ Public Class RelationVisitorFrosh_Two
                 ' appears twice.
                 Dim CntKala As Long = 0
                 For t2 As Integer = 0 To DGV1.RowCount - 2
-                    If Me.DGV1.Item("Cln_code", t).Value = Me.DGV1.Item("Cln_code", t2).Value Then
+                    If Me.DGV1.Item("Cln_Code", t).Value = Me.DGV1.Item("Cln_Code", t2).Value Then
                         CntKala += 1
                     End If
                 Next
@@ -754,7 +754,7 @@ Public Class RelationVisitorFrosh_Two
             For i As Integer = 0 To Me.DGV2.RowCount - 2
                 If String.IsNullOrEmpty(Me.DGV2.Item("Cln_Group", i).Value) = True Or String.IsNullOrEmpty(Me.DGV2.Item("Cln_IdGroup", i).Value) = True Then
                     MessageBox.Show("نام گروه ویژه در ردیف شماره {" & Me.DGV2.Item("Cln_Row", i).Value + 1 & "}" & "  را وارد کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-                    Me.DGV1.Item("Cln_name", Me.DGV2.Item("Cln_Row", i).Value).Selected = True
+                    Me.DGV1.Item("cln_name", Me.DGV2.Item("Cln_Row", i).Value).Selected = True
                     Me.DGV2.Focus()
                     Exit Sub
                 End If
@@ -768,7 +768,7 @@ Public Class RelationVisitorFrosh_Two
                 Next
                 If Cntc > 1 Then
                     MessageBox.Show("درصد فروش سطر شماره" & Me.DGV2.Item("Cln_Row", i).Value + 1 & " تکراری است ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-                    Me.DGV1.Item("Cln_name", Me.DGV2.Item("Cln_Row", i).Value).Selected = True
+                    Me.DGV1.Item("cln_name", Me.DGV2.Item("Cln_Row", i).Value).Selected = True
                     Me.DGV2.Focus()
                     Exit Sub
                 End If
@@ -1077,7 +1077,7 @@ Public Class RelationVisitorFrosh_Two
                     Exit Sub
                 End If
             End If
-            If Trim(Me.DGV2.Item("Cln_Group", Me.DGV2.CurrentRow.Index).Value) = "" Or Trim(Me.DGV1.Item("Cln_Name", Me.DGV1.CurrentRow.Index).Value) = "" Then
+            If Trim(Me.DGV2.Item("Cln_Group", Me.DGV2.CurrentRow.Index).Value) = "" Or Trim(Me.DGV1.Item("cln_name", Me.DGV1.CurrentRow.Index).Value) = "" Then
                 e.Handled = True
                 Me.DGV2.Item("Cln_Ta", Me.DGV2.CurrentRow.Index).Value = ""
                 Me.DGV2.Item("Cln_Darsad", Me.DGV2.CurrentRow.Index).Value = ""
@@ -1227,7 +1227,7 @@ Public Class RelationVisitorFrosh_Two
                 Me.DGV1.Rows.Add()
                 Me.DGV1.Item("cln_type", Me.DGV1.RowCount - 1).Value = ListKala(t).GroupKala
                 Me.DGV1.Item("Cln_Code", Me.DGV1.RowCount - 1).Value = ListKala(t).Idkala
-                Me.DGV1.Item("Cln_Name", Me.DGV1.RowCount - 1).Value = ListKala(t).NamKala
+                Me.DGV1.Item("cln_name", Me.DGV1.RowCount - 1).Value = ListKala(t).NamKala
                 Me.DGV1.Item("Cln_HightMon", Me.DGV1.RowCount - 1).Value = IIf(ListKala(t).Mon > 0, Format(CDbl(ListKala(t).Mon), "###,###"), 0)
                 Me.DGV1.Item("Cln_HightKala", Me.DGV1.RowCount - 1).Value = ListKala(t).Hajm
             Next
@@ -1237,7 +1237,7 @@ Public Class RelationVisitorFrosh_Two
             Me.DGV2.AllowUserToAddRows = False
             For t As Integer = 0 To ListDarsad.Length - 1
                 Me.DGV2.Rows.Add()
-                Me.DGV2.Item("cln_Ta", Me.DGV2.RowCount - 1).Value = ListDarsad(t).Frosh
+                Me.DGV2.Item("Cln_Ta", Me.DGV2.RowCount - 1).Value = ListDarsad(t).Frosh
                 Me.DGV2.Item("Cln_Darsad", Me.DGV2.RowCount - 1).Value = ListDarsad(t).Darsad
                 Me.DGV2.Item("Cln_Group", Me.DGV2.RowCount - 1).Value = ListDarsad(t).Group
                 Me.DGV2.Item("Cln_IdGroup", Me.DGV2.RowCount - 1).Value = ListDarsad(t).IdGroup
@@ -1255,7 +1255,7 @@ Public Class RelationVisitorFrosh_Two
             Next
             ReDim Preserve ListODarsad(-1)
             Me.DGV3.AllowUserToAddRows = True
-            Me.DGV1.Item("Cln_Name", 0).Selected = True
+            Me.DGV1.Item("cln_name", 0).Selected = True
             Me.DGV1.Focus()
         End Using
     End Sub
