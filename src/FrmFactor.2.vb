@@ -33,7 +33,7 @@ Partial Public Class FrmFactor
                 F.BtnNewKala.Enabled = False
                 F.ShowDialog()
             End Using
-            If Tmp_Namkala <> "" Then AddRow(IdKala, Tmp_Namkala, DK, 1, 0)
+            If Tmp_Namkala <> "" Then AddRow(IdKala, Tmp_Namkala, DK, 1, 0) : PickBatch(DGV.Rows.Count - 1)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "BtnAddKala_Click")
         End Try

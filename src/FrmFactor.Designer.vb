@@ -65,6 +65,9 @@ Partial Class FrmFactor
         Me.Cln_DarsadMon = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_Mon = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_KalaDisc = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Cln_Batch = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Cln_ShamsiExp = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Cln_MiladiExp = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.PnlHead.SuspendLayout()
         Me.PnlFoot.SuspendLayout()
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -117,7 +120,7 @@ Partial Class FrmFactor
         'DGV
         '
         Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_IdKala, Me.Cln_NamKala, Me.Cln_DK, Me.Cln_KolCount, Me.Cln_JozCount, Me.Cln_Fe, Me.Cln_DarsadDiscount, Me.Cln_DarsadMon, Me.Cln_Mon, Me.Cln_KalaDisc})
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cln_IdKala, Me.Cln_NamKala, Me.Cln_DK, Me.Cln_KolCount, Me.Cln_JozCount, Me.Cln_Fe, Me.Cln_DarsadDiscount, Me.Cln_DarsadMon, Me.Cln_Mon, Me.Cln_KalaDisc, Me.Cln_Batch, Me.Cln_ShamsiExp, Me.Cln_MiladiExp})
         Me.DGV.BackgroundColor = System.Drawing.Color.White
         Me.DGV.Name = "DGV"
         Me.DGV.TabIndex = 2
@@ -425,6 +428,24 @@ Partial Class FrmFactor
         Me.Cln_KalaDisc.HeaderText = "توضیحات"
         Me.Cln_KalaDisc.Name = "Cln_KalaDisc"
         '
+        'Cln_Batch
+        '
+        Me.Cln_Batch.HeaderText = "بچ"
+        Me.Cln_Batch.Name = "Cln_Batch"
+        Me.Cln_Batch.Visible = False
+        '
+        'Cln_ShamsiExp
+        '
+        Me.Cln_ShamsiExp.HeaderText = "تاریخ انقضا"
+        Me.Cln_ShamsiExp.Name = "Cln_ShamsiExp"
+        Me.Cln_ShamsiExp.Visible = False
+        '
+        'Cln_MiladiExp
+        '
+        Me.Cln_MiladiExp.HeaderText = "تاریخ انقضا میلادی"
+        Me.Cln_MiladiExp.Name = "Cln_MiladiExp"
+        Me.Cln_MiladiExp.Visible = False
+        '
         'FrmFactor
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -492,4 +513,7 @@ Partial Class FrmFactor
     Friend WithEvents Cln_DarsadMon As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Mon As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_KalaDisc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_Batch As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_ShamsiExp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cln_MiladiExp As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

@@ -158,6 +158,7 @@ Public Class FrmFactor
                 DGV("Cln_Fe", i).Value = R("Fe")
                 DGV("Cln_DarsadDiscount", i).Value = If(Rows.Columns.Contains("DarsadDiscount") AndAlso R("DarsadDiscount") IsNot DBNull.Value, R("DarsadDiscount"), 0)
                 DGV("Cln_KalaDisc", i).Value = If(Rows.Columns.Contains("KalaDisc"), R("KalaDisc"), "")
+                If Rows.Columns.Contains("Batch") Then DGV("Cln_Batch", i).Value = R("Batch") : DGV("Cln_ShamsiExp", i).Value = R("ShamsiExp") : DGV("Cln_MiladiExp", i).Value = R("MiladiExp")
                 CalcRow(i)
             Next
             CalcSum()
@@ -171,7 +172,7 @@ Public Class FrmFactor
     ''' <summary>Adds a row, or one more of an item already in the grid.</summary>
     Protected Sub AddRow(ByVal Id As Object, ByVal Nam As Object, ByVal RowDK As Boolean, ByVal Count As Double, ByVal Fe As Double)
         For Each R As DataGridViewRow In DGV.Rows
-            If CStr(R.Cells("Cln_IdKala").Value) = CStr(Id) Then
+            If CStr(R.Cells("Cln_IdKala").Value) = CStr(Id) AndAlso Not BatchOn() Then
                 R.Cells(If(RowDK, "Cln_JozCount", "Cln_KolCount")).Value = Val(R.Cells(If(RowDK, "Cln_JozCount", "Cln_KolCount")).Value) + Count
                 CalcRow(R.Index) : CalcSum()
                 Exit Sub
@@ -268,7 +269,7 @@ Public Class FrmFactor
                     Cmd.ExecuteNonQuery()
                 End If
             End Using
-            Dim RowCols As String = "IdFactor ," & T.ItemId & " ,KolCount ,Fe ,Mon ,KalaDisc" & If(Kind <> 8, " ,JozCount", "") & If(T.HasAnbar, " ,IdAnbar", "") & If(Kind <> 6, " ,DarsadDiscount ,DarsadMon", "")
+            Dim RowCols As String = "IdFactor ," & T.ItemId & " ,KolCount ,Fe ,Mon ,KalaDisc" & If(Kind <> 8, " ,JozCount", "") & If(T.HasAnbar, " ,IdAnbar", "") & If(Kind <> 6, " ,DarsadDiscount ,DarsadMon", "") & If(BatchOn(), " ,Batch ,ShamsiExp ,MiladiExp", "")
             For Each R As DataGridViewRow In DGV.Rows
                 Using Cmd As New SqlCommand("INSERT INTO " & T.Rows & " (" & RowCols & ") VALUES (@" & RowCols.Replace(" ,", " ,@") & ")", ConectionBank, Tr)
                     Cmd.Parameters.AddWithValue("@IdFactor", Id)
@@ -281,6 +282,7 @@ Public Class FrmFactor
                     Cmd.Parameters.AddWithValue("@IdAnbar", If(CmbAnbar.SelectedValue, 0))
                     Cmd.Parameters.AddWithValue("@DarsadDiscount", Val(R.Cells("Cln_DarsadDiscount").Value))
                     Cmd.Parameters.AddWithValue("@DarsadMon", Val(R.Cells("Cln_DarsadMon").Value))
+                    AddBatchValues(Cmd, R)
                     Cmd.ExecuteNonQuery()
                 End Using
             Next
