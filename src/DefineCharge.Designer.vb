@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class DefineCharge
-    Inherits System.Windows.Forms.Form
+    Inherits DefineGroupedItems
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -291,29 +291,15 @@ Partial Class DefineCharge
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
-    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents LblNamOne As System.Windows.Forms.Label
-    Friend WithEvents TxtNamOne As System.Windows.Forms.TextBox
     Friend WithEvents LblRefrenceOne As System.Windows.Forms.Label
-    Friend WithEvents TxtRefrenceOne As System.Windows.Forms.TextBox
-    Friend WithEvents DGVOne As System.Windows.Forms.DataGridView
     Friend WithEvents Cln_IdOne As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_NamOne As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_refrenceOne As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents LblNam As System.Windows.Forms.Label
-    Friend WithEvents TxtNam As System.Windows.Forms.TextBox
     Friend WithEvents LblOne As System.Windows.Forms.Label
-    Friend WithEvents CmbOne As System.Windows.Forms.ComboBox
     Friend WithEvents LblRefrence As System.Windows.Forms.Label
-    Friend WithEvents TxtRefrence As System.Windows.Forms.TextBox
-    Friend WithEvents DGV As System.Windows.Forms.DataGridView
     Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_refrence As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents BtnNew As System.Windows.Forms.Button
-    Friend WithEvents BtnEdit As System.Windows.Forms.Button
-    Friend WithEvents BtnSave As System.Windows.Forms.Button
-    Friend WithEvents BtnCancel As System.Windows.Forms.Button
 End Class
