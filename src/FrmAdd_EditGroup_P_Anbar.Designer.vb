@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmAdd_EditGroup_P_Anbar
-    Inherits System.Windows.Forms.Form
+    Inherits FrmAddEditHeadLinks
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -146,13 +146,7 @@ Partial Class FrmAdd_EditGroup_P_Anbar
 
     End Sub
     Friend WithEvents LblHead As System.Windows.Forms.Label
-    Friend WithEvents CmbHead As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
-    Friend WithEvents ChkAll As System.Windows.Forms.CheckBox
-    Friend WithEvents DGV As System.Windows.Forms.DataGridView
     Friend WithEvents Cln_Select As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents BtnSave As System.Windows.Forms.Button
-    Friend WithEvents BtnCancel As System.Windows.Forms.Button
 End Class
