@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class DefineBox
-    Inherits System.Windows.Forms.Form
+    Inherits DefineSingleTable
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -170,12 +170,7 @@ Partial Class DefineBox
     Friend WithEvents TxtNam As System.Windows.Forms.TextBox
     Friend WithEvents LblRefrence As System.Windows.Forms.Label
     Friend WithEvents TxtRefrence As System.Windows.Forms.TextBox
-    Friend WithEvents DGV As System.Windows.Forms.DataGridView
     Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_refrence As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents BtnNew As System.Windows.Forms.Button
-    Friend WithEvents BtnEdit As System.Windows.Forms.Button
-    Friend WithEvents BtnSave As System.Windows.Forms.Button
-    Friend WithEvents BtnCancel As System.Windows.Forms.Button
 End Class

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class DefinePeople
-    Inherits System.Windows.Forms.Form
+    Inherits DefineSingleTable
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -485,15 +485,10 @@ Partial Class DefinePeople
     Friend WithEvents ChkSeller As System.Windows.Forms.CheckBox
     Friend WithEvents ChkOther As System.Windows.Forms.CheckBox
     Friend WithEvents ChkActiv As System.Windows.Forms.CheckBox
-    Friend WithEvents DGV As System.Windows.Forms.DataGridView
     Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Tell1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Tell2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_refrence As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents BtnNew As System.Windows.Forms.Button
-    Friend WithEvents BtnEdit As System.Windows.Forms.Button
-    Friend WithEvents BtnSave As System.Windows.Forms.Button
-    Friend WithEvents BtnCancel As System.Windows.Forms.Button
     Friend WithEvents BtnRelation As System.Windows.Forms.Button
 End Class

@@ -4,70 +4,21 @@ Imports System.Data.SqlClient
 ''' A new row gets the defaults FrmAlmasSync gives one (no opening balance, state بی حساب, today's date).
 ''' </summary>
 Public Class DefinePeople
-    ''' <summary>-1 browsing, 0 a new row is being entered, 1 the row EditId is being edited.</summary>
-    Dim State As Integer = -1
-    Dim EditId As Long
-    Dim Loaded As Boolean
+    Inherits DefineSingleTable
 
-    ''' <summary>
-    ''' Opened with Fnew (from a list's new button) the form starts a new row at once and closes after
-    ''' saving it. Opened from FrmShowItemWithoutRefrence (IdShowWithoutRefrence or IdTwoShowWithoutRefrence
-    ''' set) it starts editing that row, so its account code can be given.
-    ''' </summary>
-    Public Sub DefinePeople_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If Loaded Then Exit Sub
-        Loaded = True
-        If Not Access_At("F37", 0) Then
-            MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Me.Close()
-            Exit Sub
-        End If
+    Public Sub New()
+        MyBase.New("F37", "SELECT Id ,Nam ,IdGroup ,Tell1 ,Tell2 ,Fax ,PostalCode ,MelliCode ,EconomicCode ,MCode ,refrence ,IdOstan ,IdCity ,IdPart ,Address ,Buyer ,Seller ,Other ,Activ FROM Define_People ORDER BY Nam", "DefinePeople")
+        InitializeComponent()
+    End Sub
+
+    Protected Overrides Sub FillCombos()
         FillCombo(CmbGroup, "SELECT Id ,nam AS Nam FROM Define_Group_P ORDER BY nam")
         FillCombo(CmbOstan, "SELECT Code AS Id ,NamO AS Nam FROM Define_Ostan ORDER BY NamO")
         FillCombo(CmbCity, "SELECT Code AS Id ,NamCI AS Nam FROM Define_City WHERE 1 = 0")
         FillCombo(CmbPart, "SELECT Code AS Id ,NamP AS Nam FROM Define_Part WHERE 1 = 0")
-        Fill()
-        EnableFields(False)
-        If Fnew Then
-            BtnNew_Click(Nothing, Nothing)
-        ElseIf IdShowWithoutRefrence <> 0 Then
-            EditRow(DGV, IdShowWithoutRefrence)
-        End If
     End Sub
 
-    Private Sub FillCombo(Cmb As ComboBox, Sql As String)
-        Try
-            Dim Dt As New DataTable
-            Using Da As New SqlDataAdapter(Sql, DataSource)
-                Da.Fill(Dt)
-            End Using
-            Cmb.DisplayMember = "Nam"
-            Cmb.ValueMember = "Id"
-            Cmb.DataSource = Dt
-            Cmb.SelectedIndex = -1
-        Catch ex As Exception
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "DefinePeople", "FillCombo")
-        End Try
-    End Sub
-
-    Private Sub Fill()
-        Try
-            Dim Dt As New DataTable
-            Using Da As New SqlDataAdapter("SELECT Id ,Nam ,IdGroup ,Tell1 ,Tell2 ,Fax ,PostalCode ,MelliCode ,EconomicCode ,MCode ,refrence ,IdOstan ,IdCity ,IdPart ,Address ,Buyer ,Seller ,Other ,Activ FROM Define_People ORDER BY Nam", DataSource)
-                Da.Fill(Dt)
-            End Using
-            DGV.AutoGenerateColumns = False
-            DGV.DataSource = Dt
-        Catch ex As Exception
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "DefinePeople", "Fill")
-        End Try
-    End Sub
-
-    ''' <summary>Copies the current row of DGV into the boxes.</summary>
-    Private Sub ShowRow()
-        If DGV.CurrentRow Is Nothing Then Exit Sub
-        Dim Rw As DataRowView = CType(DGV.CurrentRow.DataBoundItem, DataRowView)
-        If Rw Is Nothing Then Exit Sub
+    Protected Overrides Sub ShowFields(Rw As DataRowView)
         TxtNam.Text = If(IsDBNull(Rw("Nam")), "", Rw("Nam").ToString)
         If IsDBNull(Rw("IdGroup")) Then CmbGroup.SelectedIndex = -1 Else CmbGroup.SelectedValue = Rw("IdGroup")
         TxtTell1.Text = If(IsDBNull(Rw("Tell1")), "", Rw("Tell1").ToString)
@@ -88,11 +39,7 @@ Public Class DefinePeople
         ChkActiv.Checked = Not IsDBNull(Rw("Activ")) AndAlso CBool(Rw("Activ"))
     End Sub
 
-    Private Sub DGV_SelectionChanged(sender As Object, e As EventArgs) Handles DGV.SelectionChanged
-        If State = -1 Then ShowRow()
-    End Sub
-
-    Private Function Save() As Boolean
+    Protected Overrides Function Save() As Boolean
         Try
             If TxtNam.Text.Trim = "" Then
                 MessageBox.Show("نام طرف حساب را وارد کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -135,60 +82,7 @@ Public Class DefinePeople
         End Try
     End Function
 
-    ''' <summary>Selects the row Id of Grid and starts editing it.</summary>
-    Private Sub EditRow(Grid As DataGridView, Id As Long)
-        For I As Integer = 0 To Grid.RowCount - 1
-            If CLng(Grid("Cln_Id" & If(Grid.Name = "DGV", "", Grid.Name.Substring(3)), I).Value) = Id Then
-                Grid.CurrentCell = Grid.Rows(I).Cells.Cast(Of DataGridViewCell).First(Function(C) C.Visible)
-                BtnEdit_Click(Nothing, Nothing)
-                Exit Sub
-            End If
-        Next
-    End Sub
-
-    Private Sub EnableFields(Flag As Boolean)
-        TxtNam.Enabled = Flag
-        CmbGroup.Enabled = Flag
-        TxtTell1.Enabled = Flag
-        TxtTell2.Enabled = Flag
-        TxtFax.Enabled = Flag
-        TxtPostalCode.Enabled = Flag
-        TxtMelliCode.Enabled = Flag
-        TxtEconomicCode.Enabled = Flag
-        TxtMCode.Enabled = Flag
-        TxtRefrence.Enabled = Flag
-        CmbOstan.Enabled = Flag
-        CmbCity.Enabled = Flag
-        CmbPart.Enabled = Flag
-        TxtAddress.Enabled = Flag
-        ChkBuyer.Enabled = Flag
-        ChkSeller.Enabled = Flag
-        ChkOther.Enabled = Flag
-        ChkActiv.Enabled = Flag
-        DGV.Enabled = Not Flag
-        BtnNew.Enabled = Not Flag
-        BtnEdit.Enabled = Not Flag
-        BtnSave.Enabled = Flag
-        BtnCancel.Enabled = Flag
-    End Sub
-
-    ''' <summary>
-    ''' The user's access string for a form code (Get_Access_Form): "-1" allows all, otherwise the character
-    ''' at Pos is 1 when allowed (0 open, 1 add, 2 delete, 3 edit).
-    ''' </summary>
-    Private Function Access_At(Code As String, Pos As Integer) As Boolean
-        Access_Form = Get_Access_Form(Code)
-        If Access_Form = "-1" Then Return True
-        Return Access_Form IsNot Nothing AndAlso Access_Form.Length > Pos AndAlso Access_Form.Substring(Pos, 1) = "1"
-    End Function
-
-    Private Sub BtnNew_Click(sender As Object, e As EventArgs) Handles BtnNew.Click
-        If Not Access_At("F37", 1) Then
-            MessageBox.Show("حق دسترسی برای تعریف جدید ندارید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Exit Sub
-        End If
-        State = 0
-        EditId = 0
+    Protected Overrides Sub ClearFields()
         TxtNam.Text = ""
         CmbGroup.SelectedIndex = -1
         TxtTell1.Text = ""
@@ -207,58 +101,31 @@ Public Class DefinePeople
         ChkSeller.Checked = False
         ChkOther.Checked = False
         ChkActiv.Checked = True
-        EnableFields(True)
-        FocusFirst()
     End Sub
 
-    Private Sub BtnEdit_Click(sender As Object, e As EventArgs) Handles BtnEdit.Click
-        If Not Access_At("F37", 3) Then
-            MessageBox.Show("حق دسترسی برای ویرایش ندارید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Exit Sub
-        End If
-        Dim Grid As DataGridView = DGV
-        If Grid.CurrentRow Is Nothing Then
-            MessageBox.Show("سطری برای ویرایش وجود ندارد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Exit Sub
-        End If
-        ShowRow()
-        EditId = CLng(CType(Grid.CurrentRow.DataBoundItem, DataRowView)("Id"))
-        State = 1
-        EnableFields(True)
-        FocusFirst()
+    Protected Overrides Sub EnableOwnFields(Flag As Boolean)
+        TxtNam.Enabled = Flag
+        CmbGroup.Enabled = Flag
+        TxtTell1.Enabled = Flag
+        TxtTell2.Enabled = Flag
+        TxtFax.Enabled = Flag
+        TxtPostalCode.Enabled = Flag
+        TxtMelliCode.Enabled = Flag
+        TxtEconomicCode.Enabled = Flag
+        TxtMCode.Enabled = Flag
+        TxtRefrence.Enabled = Flag
+        CmbOstan.Enabled = Flag
+        CmbCity.Enabled = Flag
+        CmbPart.Enabled = Flag
+        TxtAddress.Enabled = Flag
+        ChkBuyer.Enabled = Flag
+        ChkSeller.Enabled = Flag
+        ChkOther.Enabled = Flag
+        ChkActiv.Enabled = Flag
     End Sub
 
-    Private Sub FocusFirst()
+    Protected Overrides Sub FocusFirst()
         TxtNam.Focus()
-    End Sub
-
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
-        If State = -1 Then Exit Sub
-        Dim Done As Boolean
-        Done = Save()
-        If Done Then Fill()
-        If Not Done Then Exit Sub
-        State = -1
-        EnableFields(False)
-        If Fnew Then Me.Close()
-    End Sub
-
-    Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
-        State = -1
-        EnableFields(False)
-        ShowRow()
-    End Sub
-
-    Private Sub DefinePeople_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Escape Then
-            If State <> -1 Then BtnCancel_Click(Nothing, Nothing) Else Me.Close()
-        ElseIf e.KeyCode = Keys.F2 Then
-            If BtnNew.Enabled Then BtnNew_Click(Nothing, Nothing)
-        ElseIf e.KeyCode = Keys.F3 Then
-            If BtnEdit.Enabled Then BtnEdit_Click(Nothing, Nothing)
-        ElseIf e.KeyCode = Keys.F5 Then
-            If BtnSave.Enabled Then BtnSave_Click(Nothing, Nothing)
-        End If
     End Sub
 
     ''' <summary>The cities of the chosen province (Define_City), then its regions (Define_Part), as FrmTransferPath fills them.</summary>
