@@ -25,13 +25,7 @@ Public Class Factor_List2
     Private Sub GetData()
         Try
             Dt = New DataTable
-            Using Da As New SqlDataAdapter(Str, DataSource)
-                Da.Fill(Dt)
-            End Using
-            Dt.Columns.Add("Sel", GetType(Boolean))
-            For Each R As DataRow In Dt.Rows : R("Sel") = False : Next
-            DGV.AutoGenerateColumns = False
-            DGV.DataSource = Dt.DefaultView
+            PickerFill(Dt, Str, DGV)
             SetFilter()
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Factor_List2", "GetData")
@@ -44,9 +38,8 @@ Public Class Factor_List2
     Private Sub SetFilter()
         Try
             ' Quotes are doubled and the LIKE wildcards bracketed, so the text is matched as typed.
-            Dim S As String = TxtSearch.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            Dim Search As String = ""
-            If S <> "" Then Search = "(Convert(IdFactor, 'System.String') LIKE '%" & S & "%' OR ManualCode LIKE '%" & S & "%' OR D_date LIKE '%" & S & "%' OR Nam LIKE '%" & S & "%' OR visitor LIKE '%" & S & "%')"
+            Dim Search As String = PickerLike(TxtSearch.Text.Trim, "Convert(IdFactor, 'System.String')", "ManualCode", "D_date", "Nam", "visitor")
+            If Search <> "" Then Search = "(" & Search & ")"
             Dt.DefaultView.RowFilter = Search
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Factor_List2", "SetFilter")
@@ -64,22 +57,7 @@ Public Class Factor_List2
         Try
             If DGV.CurrentRow Is Nothing Then Exit Sub
             DGV.EndEdit()
-            If ChkAll.Visible Then
-                Dim Rows() As DataRow = Dt.Select("Sel = True")
-                If Rows.Length = 0 Then Rows = New DataRow() {CType(DGV.CurrentRow.DataBoundItem, DataRowView).Row}
-                ReDim AllSelectKala(Rows.Length - 1)
-                For i As Integer = 0 To Rows.Length - 1
-                    Dim D As DataRow = Rows(i)
-                    With AllSelectKala(i)
-                        .IdKala = D("IdFactor")
-                        .Namekala = D("IdFactor").ToString
-                    End With
-                Next
-            Else
-                Dim D As DataRow = CType(DGV.CurrentRow.DataBoundItem, DataRowView).Row
-                IdKala = D("IdFactor")
-                Tmp_Namkala = D("IdFactor").ToString
-            End If
+            PickerHandBack(Dt, DGV, ChkAll.Visible, "IdFactor", "IdFactor")
             Me.Close()
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Factor_List2", "Choose")
@@ -103,9 +81,7 @@ Public Class Factor_List2
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         ' Ticks or clears every row the search shows.
-        For Each V As DataRowView In Dt.DefaultView
-            V("Sel") = ChkAll.Checked
-        Next
+        PickerTickAll(Dt.DefaultView, ChkAll.Checked)
     End Sub
 
     ''' <summary>
@@ -113,30 +89,7 @@ Public Class Factor_List2
     ''' while the search box has the focus.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        Select Case keyData
-            Case Keys.Enter, Keys.F2
-                Choose()
-                Return True
-            Case Keys.Escape
-                BtnExit_Click(Nothing, Nothing)
-                Return True
-            Case Keys.F5
-                GetData()
-                Return True
-            Case Keys.Up, Keys.Down
-                If TxtSearch.Focused AndAlso DGV.RowCount > 0 Then
-                    Dim i As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index + If(keyData = Keys.Down, 1, -1))
-                    If i >= 0 AndAlso i < DGV.RowCount Then
-                        For Each C As DataGridViewColumn In DGV.Columns
-                            If C.Visible Then
-                                DGV.CurrentCell = DGV(C.Index, i)
-                                Exit For
-                            End If
-                        Next
-                    End If
-                    Return True
-                End If
-        End Select
+        If PickerKeys(keyData, DGV, TxtSearch, AddressOf Choose, Sub() BtnExit_Click(Nothing, Nothing), AddressOf GetData) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class

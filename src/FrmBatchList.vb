@@ -43,9 +43,8 @@ Public Class FrmBatchList
     Private Sub SetFilter()
         Try
             ' Quotes are doubled and the LIKE wildcards bracketed, so the text is matched as typed.
-            Dim S As String = TxtSearch.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            Dim Search As String = ""
-            If S <> "" Then Search = "(Batch LIKE '%" & S & "%' OR ShamsiExp LIKE '%" & S & "%' OR MiladiExp LIKE '%" & S & "%')"
+            Dim Search As String = PickerLike(TxtSearch.Text.Trim, "Batch", "ShamsiExp", "MiladiExp")
+            If Search <> "" Then Search = "(" & Search & ")"
             Dt.DefaultView.RowFilter = Search
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmBatchList", "SetFilter")
@@ -106,9 +105,7 @@ Public Class FrmBatchList
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         ' Ticks or clears every row the search shows.
-        For Each V As DataRowView In Dt.DefaultView
-            V("Sel") = ChkAll.Checked
-        Next
+        PickerTickAll(Dt.DefaultView, ChkAll.Checked)
     End Sub
 
     ''' <summary>
@@ -116,30 +113,7 @@ Public Class FrmBatchList
     ''' while the search box has the focus.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        Select Case keyData
-            Case Keys.Enter, Keys.F2
-                Choose()
-                Return True
-            Case Keys.Escape
-                BtnExit_Click(Nothing, Nothing)
-                Return True
-            Case Keys.F5
-                GetData()
-                Return True
-            Case Keys.Up, Keys.Down
-                If TxtSearch.Focused AndAlso DGV.RowCount > 0 Then
-                    Dim i As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index + If(keyData = Keys.Down, 1, -1))
-                    If i >= 0 AndAlso i < DGV.RowCount Then
-                        For Each C As DataGridViewColumn In DGV.Columns
-                            If C.Visible Then
-                                DGV.CurrentCell = DGV(C.Index, i)
-                                Exit For
-                            End If
-                        Next
-                    End If
-                    Return True
-                End If
-        End Select
+        If PickerKeys(keyData, DGV, TxtSearch, AddressOf Choose, Sub() BtnExit_Click(Nothing, Nothing), AddressOf GetData) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class

@@ -30,13 +30,7 @@ Public Class FrmCatalogListKala
     Private Sub GetData()
         Try
             Dt = New DataTable
-            Using Da As New SqlDataAdapter("SELECT Define_Kala.Id, isnull(Define_Kala.Ex_Date, '') AS IdManual, Define_Kala.Nam, Define_OneGroup.NamOne + '-' + Define_TwoGroup.NamTwo AS GroupKala FROM Define_Kala" & " INNER JOIN Define_OneGroup ON Define_Kala.IdCodeOne = Define_OneGroup.Id INNER JOIN Define_TwoGroup ON Define_Kala.IdCodeTwo = Define_TwoGroup.Id AND Define_OneGroup.Id = Define_TwoGroup.IdOne" & " WHERE Define_Kala.Activ = 0" & If(HasCategory, " AND Define_Kala.Id IN (SELECT IdKala FROM CatalogKalaCategoryR)", "") & " ORDER BY NamOne, NamTwo, Nam", DataSource)
-                Da.Fill(Dt)
-            End Using
-            Dt.Columns.Add("Sel", GetType(Boolean))
-            For Each R As DataRow In Dt.Rows : R("Sel") = False : Next
-            DGV.AutoGenerateColumns = False
-            DGV.DataSource = Dt.DefaultView
+            PickerFill(Dt, "SELECT Define_Kala.Id, isnull(Define_Kala.Ex_Date, '') AS IdManual, Define_Kala.Nam, Define_OneGroup.NamOne + '-' + Define_TwoGroup.NamTwo AS GroupKala FROM Define_Kala" & " INNER JOIN Define_OneGroup ON Define_Kala.IdCodeOne = Define_OneGroup.Id INNER JOIN Define_TwoGroup ON Define_Kala.IdCodeTwo = Define_TwoGroup.Id AND Define_OneGroup.Id = Define_TwoGroup.IdOne" & " WHERE Define_Kala.Activ = 0" & If(HasCategory, " AND Define_Kala.Id IN (SELECT IdKala FROM CatalogKalaCategoryR)", "") & " ORDER BY NamOne, NamTwo, Nam", DGV)
             SetFilter()
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmCatalogListKala", "GetData")
@@ -49,9 +43,8 @@ Public Class FrmCatalogListKala
     Private Sub SetFilter()
         Try
             ' Quotes are doubled and the LIKE wildcards bracketed, so the text is matched as typed.
-            Dim S As String = TxtSearch.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            Dim Search As String = ""
-            If S <> "" Then Search = "(Nam LIKE '%" & S & "%' OR IdManual LIKE '%" & S & "%' OR Convert(Id, 'System.String') LIKE '%" & S & "%' OR GroupKala LIKE '%" & S & "%')"
+            Dim Search As String = PickerLike(TxtSearch.Text.Trim, "Nam", "IdManual", "Convert(Id, 'System.String')", "GroupKala")
+            If Search <> "" Then Search = "(" & Search & ")"
             If CategoryKala <> "" Then Search = If(Search = "", "", Search & " AND ") & "Id IN (" & CategoryKala & ")"
             Dt.DefaultView.RowFilter = Search
         Catch ex As Exception
@@ -108,9 +101,7 @@ Public Class FrmCatalogListKala
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         ' Ticks or clears every row the search shows.
-        For Each V As DataRowView In Dt.DefaultView
-            V("Sel") = ChkAll.Checked
-        Next
+        PickerTickAll(Dt.DefaultView, ChkAll.Checked)
     End Sub
 
     Private Sub RdoCategory_CheckedChanged(sender As Object, e As EventArgs) Handles RdoCategory.CheckedChanged
@@ -157,30 +148,7 @@ Public Class FrmCatalogListKala
     ''' while the search box has the focus.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        Select Case keyData
-            Case Keys.Enter, Keys.F2
-                Choose()
-                Return True
-            Case Keys.Escape
-                BtnExit_Click(Nothing, Nothing)
-                Return True
-            Case Keys.F5
-                GetData()
-                Return True
-            Case Keys.Up, Keys.Down
-                If TxtSearch.Focused AndAlso DGV.RowCount > 0 Then
-                    Dim i As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index + If(keyData = Keys.Down, 1, -1))
-                    If i >= 0 AndAlso i < DGV.RowCount Then
-                        For Each C As DataGridViewColumn In DGV.Columns
-                            If C.Visible Then
-                                DGV.CurrentCell = DGV(C.Index, i)
-                                Exit For
-                            End If
-                        Next
-                    End If
-                    Return True
-                End If
-        End Select
+        If PickerKeys(keyData, DGV, TxtSearch, AddressOf Choose, Sub() BtnExit_Click(Nothing, Nothing), AddressOf GetData) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class

@@ -22,13 +22,7 @@ Public Class Group_List
     Private Sub GetData()
         Try
             Dt = New DataTable
-            Using Da As New SqlDataAdapter("SELECT Id, Nam FROM Define_Group_P ORDER BY Id", DataSource)
-                Da.Fill(Dt)
-            End Using
-            Dt.Columns.Add("Sel", GetType(Boolean))
-            For Each R As DataRow In Dt.Rows : R("Sel") = False : Next
-            DGV.AutoGenerateColumns = False
-            DGV.DataSource = Dt.DefaultView
+            PickerFill(Dt, "SELECT Id, Nam FROM Define_Group_P ORDER BY Id", DGV)
             SetFilter()
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Group_List", "GetData")
@@ -41,9 +35,8 @@ Public Class Group_List
     Private Sub SetFilter()
         Try
             ' Quotes are doubled and the LIKE wildcards bracketed, so the text is matched as typed.
-            Dim S As String = TxtSearch.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            Dim Search As String = ""
-            If S <> "" Then Search = "(Nam LIKE '%" & S & "%' OR Convert(Id, 'System.String') LIKE '%" & S & "%')"
+            Dim Search As String = PickerLike(TxtSearch.Text.Trim, "Nam", "Convert(Id, 'System.String')")
+            If Search <> "" Then Search = "(" & Search & ")"
             Dt.DefaultView.RowFilter = Search
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Group_List", "SetFilter")
@@ -61,22 +54,7 @@ Public Class Group_List
         Try
             If DGV.CurrentRow Is Nothing Then Exit Sub
             DGV.EndEdit()
-            If ChkAll.Visible Then
-                Dim Rows() As DataRow = Dt.Select("Sel = True")
-                If Rows.Length = 0 Then Rows = New DataRow() {CType(DGV.CurrentRow.DataBoundItem, DataRowView).Row}
-                ReDim AllSelectKala(Rows.Length - 1)
-                For i As Integer = 0 To Rows.Length - 1
-                    Dim D As DataRow = Rows(i)
-                    With AllSelectKala(i)
-                        .IdKala = D("Id")
-                        .Namekala = D("Nam").ToString
-                    End With
-                Next
-            Else
-                Dim D As DataRow = CType(DGV.CurrentRow.DataBoundItem, DataRowView).Row
-                IdKala = D("Id")
-                Tmp_Namkala = D("Nam").ToString
-            End If
+            PickerHandBack(Dt, DGV, ChkAll.Visible, "Id", "Nam")
             Me.Close()
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Group_List", "Choose")
@@ -100,9 +78,7 @@ Public Class Group_List
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         ' Ticks or clears every row the search shows.
-        For Each V As DataRowView In Dt.DefaultView
-            V("Sel") = ChkAll.Checked
-        Next
+        PickerTickAll(Dt.DefaultView, ChkAll.Checked)
     End Sub
 
     Private Sub BtnNewP_Click(sender As Object, e As EventArgs) Handles BtnNewP.Click
@@ -123,33 +99,7 @@ Public Class Group_List
     ''' while the search box has the focus.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        Select Case keyData
-            Case Keys.Enter, Keys.F2
-                Choose()
-                Return True
-            Case Keys.Escape
-                BtnExit_Click(Nothing, Nothing)
-                Return True
-            Case Keys.F3
-                If BtnNewP.Enabled Then BtnNewP_Click(Nothing, Nothing)
-                Return True
-            Case Keys.F5
-                GetData()
-                Return True
-            Case Keys.Up, Keys.Down
-                If TxtSearch.Focused AndAlso DGV.RowCount > 0 Then
-                    Dim i As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index + If(keyData = Keys.Down, 1, -1))
-                    If i >= 0 AndAlso i < DGV.RowCount Then
-                        For Each C As DataGridViewColumn In DGV.Columns
-                            If C.Visible Then
-                                DGV.CurrentCell = DGV(C.Index, i)
-                                Exit For
-                            End If
-                        Next
-                    End If
-                    Return True
-                End If
-        End Select
+        If PickerKeys(keyData, DGV, TxtSearch, AddressOf Choose, Sub() BtnExit_Click(Nothing, Nothing), AddressOf GetData, Sub() If BtnNewP.Enabled Then BtnNewP_Click(Nothing, Nothing)) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class

@@ -74,9 +74,8 @@ Public Class Kala_Anbar_List_M
     Private Sub SetFilter()
         Try
             ' Quotes are doubled and the LIKE wildcards bracketed, so the text is matched as typed.
-            Dim S As String = TxtSearch.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            Dim Search As String = ""
-            If S <> "" Then Search = "(Nam LIKE '%" & S & "%' OR IdManual LIKE '%" & S & "%' OR Convert(Id, 'System.String') LIKE '%" & S & "%' OR Barcode LIKE '%" & S & "%' OR NamOne LIKE '%" & S & "%' OR NamTwo LIKE '%" & S & "%' OR Batch LIKE '%" & S & "%')"
+            Dim Search As String = PickerLike(TxtSearch.Text.Trim, "Nam", "IdManual", "Convert(Id, 'System.String')", "Barcode", "NamOne", "NamTwo", "Batch")
+            If Search <> "" Then Search = "(" & Search & ")"
             If TxtStateShowKala.Text <> "0" Then Search = If(Search = "", "", Search & " AND ") & "Qty > 0"
             Dt.DefaultView.RowFilter = Search
         Catch ex As Exception
@@ -174,9 +173,7 @@ Public Class Kala_Anbar_List_M
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         ' Ticks or clears every row the search shows.
-        For Each V As DataRowView In Dt.DefaultView
-            V("Sel") = ChkAll.Checked
-        Next
+        PickerTickAll(Dt.DefaultView, ChkAll.Checked)
     End Sub
 
     ''' <summary>
@@ -269,30 +266,7 @@ Public Class Kala_Anbar_List_M
     ''' while the search box has the focus.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        Select Case keyData
-            Case Keys.Enter, Keys.F2
-                Choose()
-                Return True
-            Case Keys.Escape
-                BtnExit_Click(Nothing, Nothing)
-                Return True
-            Case Keys.F5
-                GetData()
-                Return True
-            Case Keys.Up, Keys.Down
-                If TxtSearch.Focused AndAlso DGV.RowCount > 0 Then
-                    Dim i As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index + If(keyData = Keys.Down, 1, -1))
-                    If i >= 0 AndAlso i < DGV.RowCount Then
-                        For Each C As DataGridViewColumn In DGV.Columns
-                            If C.Visible Then
-                                DGV.CurrentCell = DGV(C.Index, i)
-                                Exit For
-                            End If
-                        Next
-                    End If
-                    Return True
-                End If
-        End Select
+        If PickerKeys(keyData, DGV, TxtSearch, AddressOf Choose, Sub() BtnExit_Click(Nothing, Nothing), AddressOf GetData) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class

@@ -48,13 +48,7 @@ Public Class Kala_List
     Private Sub GetData()
         Try
             Dt = New DataTable
-            Using Da As New SqlDataAdapter("SELECT Define_Kala.Id, isnull(Define_Kala.Ex_Date, '') AS IdManual, Define_Kala.Nam, Define_Kala.IdCodeOne, Define_Kala.IdCodeTwo, Define_OneGroup.NamOne, Define_TwoGroup.NamTwo, isnull(Define_Kala.DK, 0) AS DK, isnull(Define_Kala.DK_KOL, 0) AS DK_KOL, isnull(Define_Kala.DK_JOZ, 0) AS DK_JOZ, isnull(Define_Vahed.Nam, '') AS Vahed, Define_Kala.Cashing FROM Define_Kala INNER JOIN Define_OneGroup ON Define_Kala.IdCodeOne = Define_OneGroup.Id INNER JOIN Define_TwoGroup ON Define_Kala.IdCodeTwo = Define_TwoGroup.Id AND Define_OneGroup.Id = Define_TwoGroup.IdOne LEFT JOIN Define_Vahed ON Define_Vahed.Id = Define_Kala.IdVahed WHERE Define_Kala.Activ = 0" & If(JustStoreProduct, " AND Define_Kala.Id IN (SELECT IdKala FROM StoreDefineProduct)", "") & " ORDER BY NamOne, NamTwo, Nam", DataSource)
-                Da.Fill(Dt)
-            End Using
-            Dt.Columns.Add("Sel", GetType(Boolean))
-            For Each R As DataRow In Dt.Rows : R("Sel") = False : Next
-            DGV.AutoGenerateColumns = False
-            DGV.DataSource = Dt.DefaultView
+            PickerFill(Dt, "SELECT Define_Kala.Id, isnull(Define_Kala.Ex_Date, '') AS IdManual, Define_Kala.Nam, Define_Kala.IdCodeOne, Define_Kala.IdCodeTwo, Define_OneGroup.NamOne, Define_TwoGroup.NamTwo, isnull(Define_Kala.DK, 0) AS DK, isnull(Define_Kala.DK_KOL, 0) AS DK_KOL, isnull(Define_Kala.DK_JOZ, 0) AS DK_JOZ, isnull(Define_Vahed.Nam, '') AS Vahed, Define_Kala.Cashing FROM Define_Kala INNER JOIN Define_OneGroup ON Define_Kala.IdCodeOne = Define_OneGroup.Id INNER JOIN Define_TwoGroup ON Define_Kala.IdCodeTwo = Define_TwoGroup.Id AND Define_OneGroup.Id = Define_TwoGroup.IdOne LEFT JOIN Define_Vahed ON Define_Vahed.Id = Define_Kala.IdVahed WHERE Define_Kala.Activ = 0" & If(JustStoreProduct, " AND Define_Kala.Id IN (SELECT IdKala FROM StoreDefineProduct)", "") & " ORDER BY NamOne, NamTwo, Nam", DGV)
             SetFilter()
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Kala_List", "GetData")
@@ -67,9 +61,8 @@ Public Class Kala_List
     Private Sub SetFilter()
         Try
             ' Quotes are doubled and the LIKE wildcards bracketed, so the text is matched as typed.
-            Dim S As String = TxtSearch.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            Dim Search As String = ""
-            If S <> "" Then Search = "(Nam LIKE '%" & S & "%' OR IdManual LIKE '%" & S & "%' OR Convert(Id, 'System.String') LIKE '%" & S & "%' OR NamOne LIKE '%" & S & "%' OR NamTwo LIKE '%" & S & "%')"
+            Dim Search As String = PickerLike(TxtSearch.Text.Trim, "Nam", "IdManual", "Convert(Id, 'System.String')", "NamOne", "NamTwo")
+            If Search <> "" Then Search = "(" & Search & ")"
             If strone <> "" Then Search = If(Search = "", "", Search & " AND ") & "NamOne = '" & strone.Replace("'", "''") & "'"
             If strtwo <> "" Then Search = If(Search = "", "", Search & " AND ") & "NamTwo = '" & strtwo.Replace("'", "''") & "'"
             If CategoryKala <> "" Then Search = If(Search = "", "", Search & " AND ") & "Id IN (" & CategoryKala & ")"
@@ -149,9 +142,7 @@ Public Class Kala_List
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         ' Ticks or clears every row the search shows.
-        For Each V As DataRowView In Dt.DefaultView
-            V("Sel") = ChkAll.Checked
-        Next
+        PickerTickAll(Dt.DefaultView, ChkAll.Checked)
     End Sub
 
     Private Sub BtnNewKala_Click(sender As Object, e As EventArgs) Handles BtnNewKala.Click
