@@ -42,8 +42,7 @@ Public Class Box_List
     ''' <summary>Shows the rows whose Nam or Id or refrence contain the search text.</summary>
     Private Sub SetFilter()
         Try
-            Dim S As String = TxtSearch.Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            dv.RowFilter = If(S = "", "", "Convert(Nam, 'System.String') LIKE '%" & S & "%'" & " OR " & "Convert(Id, 'System.String') LIKE '%" & S & "%'" & " OR " & "Convert(refrence, 'System.String') LIKE '%" & S & "%'")
+            dv.RowFilter = PickerLike(TxtSearch.Text, "Convert(Nam, 'System.String')", "Convert(Id, 'System.String')", "Convert(refrence, 'System.String')")
         Catch ex As Exception
         End Try
     End Sub
@@ -54,12 +53,7 @@ Public Class Box_List
 
     Private Sub TxtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtSearch.KeyDown
         ' Up and Down move the current row while the focus stays in the search box.
-        If DGV.RowCount > 0 AndAlso (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up) Then
-            Dim I As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index)
-            I = If(e.KeyCode = Keys.Down, (I + 1) Mod DGV.RowCount, (I - 1 + DGV.RowCount) Mod DGV.RowCount)
-            DGV.CurrentCell = DGV("Cln_Nam", I)
-            e.Handled = True
-        End If
+        PickerArrowKeys(DGV, e, "Cln_Nam")
     End Sub
 
     Private Sub Box_List_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -98,19 +92,13 @@ Public Class Box_List
             If ChkAll.Visible = True Then
                 ReDim AllSelectKala(-1)
                 For I As Integer = 0 To DGV.RowCount - 1
-                    If DGV("Cln_select", I).Value IsNot Nothing AndAlso DGV("Cln_select", I).Value IsNot DBNull.Value AndAlso CBool(DGV("Cln_select", I).Value) Then AddSelected(I)
+                    If PickerTicked(DGV, "Cln_select", I) Then AddSelected(I)
                 Next
                 If AllSelectKala.Length = 0 Then AddSelected(R)
             End If
             IdKala = CLng(DGV("Cln_Id", R).Value)
             Tmp_Namkala = DGV("Cln_Nam", R).Value.ToString
-            ' Opened from FrmFloatingCoding, the pick fills its section boxes, which its filter reads.
-            If CallerForm IsNot Nothing AndAlso CallerForm.Name = "FrmFloatingCoding" Then
-                Dim TxtId = CallerForm.Controls.Find("TxtIdSection", True)
-                Dim TxtName = CallerForm.Controls.Find("TxtNameSection", True)
-                If TxtId.Length > 0 Then TxtId(0).Text = IdKala.ToString
-                If TxtName.Length > 0 Then TxtName(0).Text = Tmp_Namkala
-            End If
+            PickerToFloating(CallerForm)
             Me.Close()
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Box_List", "PickRow")
@@ -132,9 +120,7 @@ Public Class Box_List
 
     ''' <summary>Ticks or unticks the rows the current filter shows.</summary>
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
-        For I As Integer = 0 To DGV.RowCount - 1
-            DGV("Cln_select", I).Value = ChkAll.Checked
-        Next
+        PickerTickAll(DGV, "Cln_select", ChkAll.Checked)
     End Sub
 
     ''' <summary>
@@ -142,26 +128,13 @@ Public Class Box_List
     ''' The form is found by name, since it may be missing from the build.
     ''' </summary>
     Private Sub BtnNewP_Click(sender As Object, e As EventArgs) Handles BtnNewP.Click
-        Try
-            Dim T As Type = Me.GetType().Assembly.GetType("CYVOVO.DefineBox")
-            If T Is Nothing Then Exit Sub
-            Fnew = True
-            Using F As Form = CType(Activator.CreateInstance(T), Form)
-                F.ShowDialog()
-            End Using
-            Fnew = False
-            FillList()
-            SetFilter()
-            TxtSearch.Focus()
-        Catch ex As Exception
-            Fnew = False
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Box_List", "BtnNewP_Click")
-        End Try
+        If Not PickerOpenNew("DefineBox", "Box_List") Then Exit Sub
+        FillList()
+        SetFilter()
+        TxtSearch.Focus()
     End Sub
 
     Private Sub DGV_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DGV.RowPostPaint
-        Using b As SolidBrush = New SolidBrush(DGV.RowHeadersDefaultCellStyle.ForeColor)
-            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGV.DefaultCellStyle.Font, b, e.RowBounds.Location.X + DGV.Width - 40, e.RowBounds.Location.Y + 4)
-        End Using
+        PickerRowNumber(DGV, e)
     End Sub
 End Class

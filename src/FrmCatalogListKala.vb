@@ -64,8 +64,7 @@ Public Class FrmCatalogListKala
             If DGV.CurrentRow Is Nothing Then Exit Sub
             DGV.EndEdit()
             If ChkAll.Visible Then
-                Dim Rows() As DataRow = Dt.Select("Sel = True")
-                If Rows.Length = 0 Then Rows = New DataRow() {CType(DGV.CurrentRow.DataBoundItem, DataRowView).Row}
+                Dim Rows() As DataRow = PickerChosen(Dt, DGV)
                 ReDim AllSelectKala(Rows.Length - 1)
                 For i As Integer = 0 To Rows.Length - 1
                     Dim D As DataRow = Rows(i)

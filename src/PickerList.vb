@@ -94,14 +94,20 @@ Module PickerList
         Next
     End Sub
 
+    ''' <summary>The rows ticked in Sel, or the current row when none is.</summary>
+    Function PickerChosen(Dt As DataTable, DGV As DataGridView) As DataRow()
+        Dim Rows() As DataRow = Dt.Select("Sel = True")
+        If Rows.Length = 0 Then Rows = New DataRow() {CType(DGV.CurrentRow.DataBoundItem, DataRowView).Row}
+        Return Rows
+    End Function
+
     ''' <summary>
     ''' Multi-pick: the rows ticked in Sel (or the current row when none is) go to AllSelectKala; otherwise
     ''' the current row goes to IdKala and Tmp_Namkala. IdCol and NameCol name the columns handed back.
     ''' </summary>
     Sub PickerHandBack(Dt As DataTable, DGV As DataGridView, Multi As Boolean, IdCol As String, NameCol As String)
         If Multi Then
-            Dim Rows() As DataRow = Dt.Select("Sel = True")
-            If Rows.Length = 0 Then Rows = New DataRow() {CType(DGV.CurrentRow.DataBoundItem, DataRowView).Row}
+            Dim Rows() As DataRow = PickerChosen(Dt, DGV)
             ReDim AllSelectKala(Rows.Length - 1)
             For i As Integer = 0 To Rows.Length - 1
                 Dim D As DataRow = Rows(i)

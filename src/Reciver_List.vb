@@ -42,8 +42,7 @@ Public Class Reciver_List
     ''' <summary>Shows the rows whose Nam or Id contain the search text.</summary>
     Private Sub SetFilter()
         Try
-            Dim S As String = TxtSearch.Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            dv.RowFilter = If(S = "", "", "Convert(Nam, 'System.String') LIKE '%" & S & "%'" & " OR " & "Convert(Id, 'System.String') LIKE '%" & S & "%'")
+            dv.RowFilter = PickerLike(TxtSearch.Text, "Convert(Nam, 'System.String')", "Convert(Id, 'System.String')")
         Catch ex As Exception
         End Try
     End Sub
@@ -54,12 +53,7 @@ Public Class Reciver_List
 
     Private Sub TxtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtSearch.KeyDown
         ' Up and Down move the current row while the focus stays in the search box.
-        If DGV.RowCount > 0 AndAlso (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up) Then
-            Dim I As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index)
-            I = If(e.KeyCode = Keys.Down, (I + 1) Mod DGV.RowCount, (I - 1 + DGV.RowCount) Mod DGV.RowCount)
-            DGV.CurrentCell = DGV("Cln_Nam", I)
-            e.Handled = True
-        End If
+        PickerArrowKeys(DGV, e, "Cln_Nam")
     End Sub
 
     Private Sub Reciver_List_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -98,7 +92,7 @@ Public Class Reciver_List
             If ChkAll.Visible = True Then
                 ReDim AllSelectKala(-1)
                 For I As Integer = 0 To DGV.RowCount - 1
-                    If DGV("Cln_Select", I).Value IsNot Nothing AndAlso DGV("Cln_Select", I).Value IsNot DBNull.Value AndAlso CBool(DGV("Cln_Select", I).Value) Then AddSelected(I)
+                    If PickerTicked(DGV, "Cln_Select", I) Then AddSelected(I)
                 Next
                 If AllSelectKala.Length = 0 Then AddSelected(R)
             End If
@@ -125,9 +119,7 @@ Public Class Reciver_List
 
     ''' <summary>Ticks or unticks the rows the current filter shows.</summary>
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
-        For I As Integer = 0 To DGV.RowCount - 1
-            DGV("Cln_Select", I).Value = ChkAll.Checked
-        Next
+        PickerTickAll(DGV, "Cln_Select", ChkAll.Checked)
     End Sub
 
     ''' <summary>
@@ -136,8 +128,6 @@ Public Class Reciver_List
     End Sub
 
     Private Sub DGV_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DGV.RowPostPaint
-        Using b As SolidBrush = New SolidBrush(DGV.RowHeadersDefaultCellStyle.ForeColor)
-            e.Graphics.DrawString(CStr(e.RowIndex + 1), DGV.DefaultCellStyle.Font, b, e.RowBounds.Location.X + DGV.Width - 40, e.RowBounds.Location.Y + 4)
-        End Using
+        PickerRowNumber(DGV, e)
     End Sub
 End Class
