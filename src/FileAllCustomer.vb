@@ -38,8 +38,7 @@ Public Class FileAllCustomer
 
     Private Sub SetFilter()
         Try
-            Dim S As String = TxtSearch.Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            dv.RowFilter = If(S = "", "", "Nam LIKE '%" & S & "%' OR Convert(IdFactor, 'System.String') LIKE '%" & S & "%'")
+            dv.RowFilter = PickerLike(TxtSearch.Text, "Nam", "Convert(IdFactor, 'System.String')")
         Catch ex As Exception
         End Try
     End Sub

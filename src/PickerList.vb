@@ -26,6 +26,31 @@ Module PickerList
         End If
     End Sub
 
+    ''' <summary>AllSelectKala gets, through Add, the rows ticked in the tick column Col, or row R when none is.</summary>
+    Sub PickerTickedRows(DGV As DataGridView, Col As String, R As Integer, Add As Action(Of Integer))
+        ReDim AllSelectKala(-1)
+        For I As Integer = 0 To DGV.RowCount - 1
+            If PickerTicked(DGV, Col, I) Then Add(I)
+        Next
+        If AllSelectKala.Length = 0 Then Add(R)
+    End Sub
+
+    ''' <summary>Enter and F2 pick, Escape cancels, F3 adds a row, F5 reads the list again.</summary>
+    Sub PickerKeyDown(e As KeyEventArgs, Pick As Action, Cancel As Action, NewRow As Action, Reload As Action)
+        If e.KeyCode = Keys.Return Then
+            e.Handled = True
+            Pick()
+        ElseIf e.KeyCode = Keys.Escape Then
+            Cancel()
+        ElseIf e.KeyCode = Keys.F2 Then
+            Pick()
+        ElseIf e.KeyCode = Keys.F3 Then
+            NewRow()
+        ElseIf e.KeyCode = Keys.F5 Then
+            Reload()
+        End If
+    End Sub
+
     ''' <summary>Whether row I is ticked in the tick column Col.</summary>
     Function PickerTicked(DGV As DataGridView, Col As String, I As Integer) As Boolean
         Return DGV(Col, I).Value IsNot Nothing AndAlso DGV(Col, I).Value IsNot DBNull.Value AndAlso CBool(DGV(Col, I).Value)

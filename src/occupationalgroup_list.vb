@@ -58,19 +58,12 @@ Public Class occupationalgroup_list
     End Sub
 
     Private Sub occupationalgroup_list_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Return Then
-            e.Handled = True
-            PickRow()
-        ElseIf e.KeyCode = Keys.Escape Then
-            BtnExit_Click(Nothing, Nothing)
-        ElseIf e.KeyCode = Keys.F2 Then
-            PickRow()
-        ElseIf e.KeyCode = Keys.F3 Then
-            If BtnNewP.Enabled Then BtnNewP_Click(Nothing, Nothing)
-        ElseIf e.KeyCode = Keys.F5 Then
-            FillList()
-            SetFilter()
-        End If
+        PickerKeyDown(e, AddressOf PickRow, Sub() BtnExit_Click(Nothing, Nothing), Sub() If BtnNewP.Enabled Then BtnNewP_Click(Nothing, Nothing), AddressOf ReadAgain)
+    End Sub
+
+    Private Sub ReadAgain()
+        FillList()
+        SetFilter()
     End Sub
 
     Private Sub DGV_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellDoubleClick
@@ -91,11 +84,7 @@ Public Class occupationalgroup_list
             DGV.EndEdit()
             Dim R As Integer = DGV.CurrentRow.Index
             If ChkAll.Visible = True Then
-                ReDim AllSelectKala(-1)
-                For I As Integer = 0 To DGV.RowCount - 1
-                    If PickerTicked(DGV, "Cln_select", I) Then AddSelected(I)
-                Next
-                If AllSelectKala.Length = 0 Then AddSelected(R)
+                PickerTickedRows(DGV, "Cln_select", R, AddressOf AddSelected)
             End If
             IdKala = CLng(DGV("Cln_Id", R).Value)
             Tmp_Namkala = DGV("Cln_Nam", R).Value.ToString
