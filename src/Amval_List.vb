@@ -27,14 +27,7 @@ Public Class Amval_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Define_Amval.Id ,Define_Amval.Nam ,isnull(Define_Amval.refrence,'') AS refrence ,isnull(Define_OneAmval.NamOne,'') AS NamOne FROM Define_Amval LEFT JOIN Define_OneAmval ON Define_OneAmval.Id = Define_Amval.IdOne ORDER BY Define_Amval.Nam", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Define_Amval.Id ,Define_Amval.Nam ,isnull(Define_Amval.refrence,'') AS refrence ,isnull(Define_OneAmval.NamOne,'') AS NamOne FROM Define_Amval LEFT JOIN Define_OneAmval ON Define_OneAmval.Id = Define_Amval.IdOne ORDER BY Define_Amval.Nam", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Amval_List", "FillList")
         End Try

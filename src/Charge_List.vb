@@ -27,14 +27,7 @@ Public Class Charge_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Define_Charge.Id ,Define_Charge.Nam ,isnull(Define_Charge.refrence,'') AS refrence ,isnull(Define_OneCharge.NamOne,'') AS NamOne FROM Define_Charge LEFT JOIN Define_OneCharge ON Define_OneCharge.Id = Define_Charge.IdOne ORDER BY Define_Charge.Nam", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Define_Charge.Id ,Define_Charge.Nam ,isnull(Define_Charge.refrence,'') AS refrence ,isnull(Define_OneCharge.NamOne,'') AS NamOne FROM Define_Charge LEFT JOIN Define_OneCharge ON Define_OneCharge.Id = Define_Charge.IdOne ORDER BY Define_Charge.Nam", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Charge_List", "FillList")
         End Try

@@ -27,14 +27,7 @@ Public Class Daramad_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Define_Daramad.Id ,Define_Daramad.Nam ,isnull(Define_Daramad.refrence,'') AS refrence ,isnull(Define_OneDaramad.NamOne,'') AS NamOne FROM Define_Daramad LEFT JOIN Define_OneDaramad ON Define_OneDaramad.Id = Define_Daramad.IdOne ORDER BY Define_Daramad.Nam", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Define_Daramad.Id ,Define_Daramad.Nam ,isnull(Define_Daramad.refrence,'') AS refrence ,isnull(Define_OneDaramad.NamOne,'') AS NamOne FROM Define_Daramad LEFT JOIN Define_OneDaramad ON Define_OneDaramad.Id = Define_Daramad.IdOne ORDER BY Define_Daramad.Nam", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Daramad_List", "FillList")
         End Try

@@ -25,14 +25,7 @@ Public Class FrmNoSellReasonList
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Id ,reason AS Nam FROM NoSellReason WHERE Active = 1 ORDER BY [index]", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Id ,reason AS Nam FROM NoSellReason WHERE Active = 1 ORDER BY [index]", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNoSellReasonList", "FillList")
         End Try

@@ -29,14 +29,7 @@ Public Class Moein_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT refrence ,Nam ,Idgroup ,idKol ,Idmoein FROM Define_Coding WHERE Idmoein <> 0 AND IdTafsil = 0 ORDER BY refrence", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT refrence ,Nam ,Idgroup ,idKol ,Idmoein FROM Define_Coding WHERE Idmoein <> 0 AND IdTafsil = 0 ORDER BY refrence", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Moein_List", "FillList")
         End Try

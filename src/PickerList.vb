@@ -101,6 +101,18 @@ Module PickerList
         End If
     End Sub
 
+    ''' <summary>Reads Sql into Ds's table List and shows it in DGV, through the designer columns only; returns its view.</summary>
+    Function PickerFillView(Ds As DataSet, Sql As String, DGV As DataGridView) As DataView
+        Ds.Clear()
+        Using Da As New SqlDataAdapter(Sql, DataSource)
+            Da.Fill(Ds, "List")
+        End Using
+        DGV.AutoGenerateColumns = False
+        Dim dv As DataView = Ds.Tables("List").DefaultView
+        DGV.DataSource = dv
+        Return dv
+    End Function
+
     ''' <summary>Reads Sql into Dt, adds the unticked Sel column behind the tick column and shows Dt in DGV.</summary>
     Sub PickerFill(Dt As DataTable, Sql As String, DGV As DataGridView)
         Using Da As New SqlDataAdapter(Sql, DataSource)

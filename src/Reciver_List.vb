@@ -26,14 +26,7 @@ Public Class Reciver_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Id ,Nam ,isnull(Tell,'') AS Tell FROM Define_Reciver ORDER BY Nam", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Id ,Nam ,isnull(Tell,'') AS Tell FROM Define_Reciver ORDER BY Nam", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Reciver_List", "FillList")
         End Try

@@ -27,14 +27,7 @@ Public Class Sarmayeh_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Define_Sarmayeh.Id ,Define_Sarmayeh.Nam ,isnull(Define_Sarmayeh.refrence,'') AS refrence ,isnull(Define_OneSarmayeh.NamOne,'') AS NamOne FROM Define_Sarmayeh LEFT JOIN Define_OneSarmayeh ON Define_OneSarmayeh.Id = Define_Sarmayeh.IdOne ORDER BY Define_Sarmayeh.Nam", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Define_Sarmayeh.Id ,Define_Sarmayeh.Nam ,isnull(Define_Sarmayeh.refrence,'') AS refrence ,isnull(Define_OneSarmayeh.NamOne,'') AS NamOne FROM Define_Sarmayeh LEFT JOIN Define_OneSarmayeh ON Define_OneSarmayeh.Id = Define_Sarmayeh.IdOne ORDER BY Define_Sarmayeh.Nam", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Sarmayeh_List", "FillList")
         End Try

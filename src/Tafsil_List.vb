@@ -29,14 +29,7 @@ Public Class Tafsil_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT c.refrence ,c.Nam ,c.Idmoein ,isnull((SELECT TOP 1 m.Nam FROM Define_Coding m WHERE m.Idgroup = c.Idgroup AND m.idKol = c.idKol AND m.Idmoein = c.Idmoein AND m.IdTafsil = 0),'') AS MoeinName FROM Define_Coding c WHERE c.IdTafsil <> 0 ORDER BY c.refrence", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT c.refrence ,c.Nam ,c.Idmoein ,isnull((SELECT TOP 1 m.Nam FROM Define_Coding m WHERE m.Idgroup = c.Idgroup AND m.idKol = c.idKol AND m.Idmoein = c.Idmoein AND m.IdTafsil = 0),'') AS MoeinName FROM Define_Coding c WHERE c.IdTafsil <> 0 ORDER BY c.refrence", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Tafsil_List", "FillList")
         End Try

@@ -30,14 +30,7 @@ Public Class Visitor_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Id ,Nam FROM Define_Visitor WHERE ((DefaultVisitor IS NULL AND Activ = 0) " & AppVisitor & ")" & Conditions_Scientificvisitor & " ORDER BY Nam", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Id ,Nam FROM Define_Visitor WHERE ((DefaultVisitor IS NULL AND Activ = 0) " & AppVisitor & ")" & Conditions_Scientificvisitor & " ORDER BY Nam", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Visitor_List", "FillList")
         End Try

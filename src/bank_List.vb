@@ -27,14 +27,7 @@ Public Class bank_List
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Id ,n_bank AS Nam ,isnull(shobeh,'') AS shobeh ,isnull(number_n,'') AS number_n ,isnull(refrence,'') AS refrence FROM Define_Bank ORDER BY n_bank", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Id ,n_bank AS Nam ,isnull(shobeh,'') AS shobeh ,isnull(number_n,'') AS number_n ,isnull(refrence,'') AS refrence FROM Define_Bank ORDER BY n_bank", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "bank_List", "FillList")
         End Try

@@ -27,14 +27,7 @@ Public Class occupationalgroup_list
 
     Private Sub FillList()
         Try
-            Ds.Clear()
-            Using Da As New SqlDataAdapter("SELECT Id ,GroupName AS Nam FROM DefineOccupationalGroup" & If(condition_State, "", " WHERE Id IN (SELECT GroupId FROM SalaryGroupRParameter)") & " ORDER BY GroupName", DataSource)
-                Da.Fill(Ds, "List")
-            End Using
-            ' Only the designer columns appear, bound through their DataPropertyName.
-            DGV.AutoGenerateColumns = False
-            dv = Ds.Tables("List").DefaultView
-            DGV.DataSource = dv
+            dv = PickerFillView(Ds, "SELECT Id ,GroupName AS Nam FROM DefineOccupationalGroup" & If(condition_State, "", " WHERE Id IN (SELECT GroupId FROM SalaryGroupRParameter)") & " ORDER BY GroupName", DGV)
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "occupationalgroup_list", "FillList")
         End Try
