@@ -15,10 +15,8 @@ Public Class Charge_List
     ''' </summary>
     Private Sub Charge_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CallerForm = Form.ActiveForm
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(ChkAll.Visible)
         Tmp_OneGroup = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
         FillList()
         SetFilter()
         TxtSearch.Focus()
@@ -97,10 +95,8 @@ Public Class Charge_List
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(ChkAll.Visible)
         Tmp_OneGroup = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
         Me.Close()
     End Sub
 

@@ -12,9 +12,7 @@ Public Class GroupAttribute_List
     Private Sub GroupAttribute_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' What the caller reads after the dialog closes starts empty, so closing without a choice
         ' reads as nothing picked.
-        IdKala = 0
-        Tmp_Namkala = ""
-        ReDim AllSelectKala(-1)
+        PickerClear(True)
         GetData()
         TxtSearch.Select(TxtSearch.TextLength, 0)
     End Sub
@@ -66,9 +64,7 @@ Public Class GroupAttribute_List
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
-        ReDim AllSelectKala(-1)
+        PickerClear(True)
         Me.Close()
     End Sub
 

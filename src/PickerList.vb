@@ -6,6 +6,13 @@ Imports System.Data.SqlClient
 ''' and rows, and the names that differ.
 ''' </summary>
 Module PickerList
+    ''' <summary>Empties what the caller reads after the dialog closes, AllSelectKala too when Multi.</summary>
+    Sub PickerClear(Multi As Boolean)
+        IdKala = 0
+        Tmp_Namkala = ""
+        If Multi Then ReDim AllSelectKala(-1)
+    End Sub
+
     ''' <summary>
     ''' The RowFilter that keeps the rows where one of Cols contains Text, matched as typed (quotes doubled,
     ''' LIKE wildcards bracketed); "" when Text is empty.

@@ -15,9 +15,7 @@ Public Class User_List
     ''' </summary>
     Private Sub User_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CallerForm = Form.ActiveForm
-        IdKala = 0
-        Tmp_Namkala = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
+        PickerClear(ChkAll.Visible)
         FillList()
         SetFilter()
         TxtSearch.Focus()
@@ -93,9 +91,7 @@ Public Class User_List
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
+        PickerClear(ChkAll.Visible)
         Me.Close()
     End Sub
 

@@ -16,9 +16,7 @@ Public Class bank_List
     ''' </summary>
     Private Sub bank_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CallerForm = Form.ActiveForm
-        IdKala = 0
-        Tmp_Namkala = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
+        PickerClear(ChkAll.Visible)
         FillList()
         SetFilter()
         TxtSearch.Focus()
@@ -95,9 +93,7 @@ Public Class bank_List
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
+        PickerClear(ChkAll.Visible)
         Me.Close()
     End Sub
 

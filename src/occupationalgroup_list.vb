@@ -16,9 +16,7 @@ Public Class occupationalgroup_list
     ''' </summary>
     Private Sub occupationalgroup_list_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CallerForm = Form.ActiveForm
-        IdKala = 0
-        Tmp_Namkala = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
+        PickerClear(ChkAll.Visible)
         FillList()
         SetFilter()
         TxtSearch.Focus()
@@ -94,9 +92,7 @@ Public Class occupationalgroup_list
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
+        PickerClear(ChkAll.Visible)
         Me.Close()
     End Sub
 
