@@ -13,11 +13,9 @@ Public Class GroupTwo_List
     Private Sub GroupTwo_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' What the caller reads after the dialog closes starts empty, so closing without a choice
         ' reads as nothing picked.
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
-        ReDim AllSelectKala(-1)
         GetData()
         TxtSearch.Select(TxtSearch.TextLength, 0)
     End Sub
@@ -87,11 +85,9 @@ Public Class GroupTwo_List
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
-        ReDim AllSelectKala(-1)
         Me.Close()
     End Sub
 

@@ -16,15 +16,13 @@ Public Class Kala_Anbar_List
     Private Sub Kala_Anbar_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' What the caller reads after the dialog closes starts empty, so closing without a choice
         ' reads as nothing picked.
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
         Manualid = ""
         TmpVahed = ""
         Idanbar = 0
         namAnbar = ""
-        ReDim AllSelectKala(-1)
         ApplySetting()
         ' As the setting forms do: no purchase price when it is not to be shown, and fewer prices in the light version.
         If DoNotShowFeBuy Then DGV.Columns("Cln_LatestBuyFe").Visible = False
@@ -126,15 +124,13 @@ Public Class Kala_Anbar_List
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
         Manualid = ""
         TmpVahed = ""
         Idanbar = 0
         namAnbar = ""
-        ReDim AllSelectKala(-1)
         Me.Close()
     End Sub
 

@@ -18,8 +18,7 @@ Public Class Kala_Anbar_List_M
     Private Sub Kala_Anbar_List_M_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' What the caller reads after the dialog closes starts empty, so closing without a choice
         ' reads as nothing picked.
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
         Manualid = ""
@@ -31,7 +30,6 @@ Public Class Kala_Anbar_List_M
         BatchNumber = ""
         TmpShamsiEXP = ""
         TmpMiladiEXP = ""
-        ReDim AllSelectKala(-1)
         ApplySetting()
         ' As the setting forms do: no purchase price when it is not to be shown, and fewer prices in the light version.
         If DoNotShowFeBuy Then DGV.Columns("Cln_LatestBuyFe").Visible = False
@@ -149,8 +147,7 @@ Public Class Kala_Anbar_List_M
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
         Manualid = ""
@@ -162,7 +159,6 @@ Public Class Kala_Anbar_List_M
         BatchNumber = ""
         TmpShamsiEXP = ""
         TmpMiladiEXP = ""
-        ReDim AllSelectKala(-1)
         Me.Close()
     End Sub
 

@@ -22,13 +22,11 @@ Public Class Kala_List
     Private Sub Kala_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' What the caller reads after the dialog closes starts empty, so closing without a choice
         ' reads as nothing picked.
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
         Manualid = ""
         TmpVahed = ""
-        ReDim AllSelectKala(-1)
         ApplySetting()
         ' Category 0 stands for all goods.
         If DtCategory IsNot Nothing AndAlso DtCategory.Rows.Count > 0 Then
@@ -125,13 +123,11 @@ Public Class Kala_List
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
         Manualid = ""
         TmpVahed = ""
-        ReDim AllSelectKala(-1)
         Me.Close()
     End Sub
 

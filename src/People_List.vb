@@ -25,12 +25,10 @@ Public Class People_List
     ''' </summary>
     Private Sub People_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CallerForm = Form.ActiveForm
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(ChkAll.Visible)
         TmpTell1 = ""
         TmpTell2 = ""
         TmpAddress = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
         FillList()
         SetFilter()
         TxtSearch.Focus()
@@ -132,12 +130,10 @@ Public Class People_List
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(ChkAll.Visible)
         TmpTell1 = ""
         TmpTell2 = ""
         TmpAddress = ""
-        If ChkAll.Visible = True Then ReDim AllSelectKala(-1)
         Me.Close()
     End Sub
 
