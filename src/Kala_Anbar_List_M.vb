@@ -18,8 +18,7 @@ Public Class Kala_Anbar_List_M
     Private Sub Kala_Anbar_List_M_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' What the caller reads after the dialog closes starts empty, so closing without a choice
         ' reads as nothing picked.
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
         Manualid = ""
@@ -31,7 +30,6 @@ Public Class Kala_Anbar_List_M
         BatchNumber = ""
         TmpShamsiEXP = ""
         TmpMiladiEXP = ""
-        ReDim AllSelectKala(-1)
         ApplySetting()
         ' As the setting forms do: no purchase price when it is not to be shown, and fewer prices in the light version.
         If DoNotShowFeBuy Then DGV.Columns("Cln_LatestBuyFe").Visible = False
@@ -74,9 +72,8 @@ Public Class Kala_Anbar_List_M
     Private Sub SetFilter()
         Try
             ' Quotes are doubled and the LIKE wildcards bracketed, so the text is matched as typed.
-            Dim S As String = TxtSearch.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-            Dim Search As String = ""
-            If S <> "" Then Search = "(Nam LIKE '%" & S & "%' OR IdManual LIKE '%" & S & "%' OR Convert(Id, 'System.String') LIKE '%" & S & "%' OR Barcode LIKE '%" & S & "%' OR NamOne LIKE '%" & S & "%' OR NamTwo LIKE '%" & S & "%' OR Batch LIKE '%" & S & "%')"
+            Dim Search As String = PickerLike(TxtSearch.Text.Trim, "Nam", "IdManual", "Convert(Id, 'System.String')", "Barcode", "NamOne", "NamTwo", "Batch")
+            If Search <> "" Then Search = "(" & Search & ")"
             If TxtStateShowKala.Text <> "0" Then Search = If(Search = "", "", Search & " AND ") & "Qty > 0"
             Dt.DefaultView.RowFilter = Search
         Catch ex As Exception
@@ -96,8 +93,7 @@ Public Class Kala_Anbar_List_M
             If DGV.CurrentRow Is Nothing Then Exit Sub
             DGV.EndEdit()
             If ChkAll.Visible Then
-                Dim Rows() As DataRow = Dt.Select("Sel = True")
-                If Rows.Length = 0 Then Rows = New DataRow() {CType(DGV.CurrentRow.DataBoundItem, DataRowView).Row}
+                Dim Rows() As DataRow = PickerChosen(Dt, DGV)
                 ReDim AllSelectKala(Rows.Length - 1)
                 For i As Integer = 0 To Rows.Length - 1
                     Dim D As DataRow = Rows(i)
@@ -151,8 +147,7 @@ Public Class Kala_Anbar_List_M
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        IdKala = 0
-        Tmp_Namkala = ""
+        PickerClear(True)
         Tmp_OneGroup = ""
         Tmp_TwoGroup = ""
         Manualid = ""
@@ -164,7 +159,6 @@ Public Class Kala_Anbar_List_M
         BatchNumber = ""
         TmpShamsiEXP = ""
         TmpMiladiEXP = ""
-        ReDim AllSelectKala(-1)
         Me.Close()
     End Sub
 
@@ -174,9 +168,7 @@ Public Class Kala_Anbar_List_M
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         ' Ticks or clears every row the search shows.
-        For Each V As DataRowView In Dt.DefaultView
-            V("Sel") = ChkAll.Checked
-        Next
+        PickerTickAll(Dt.DefaultView, ChkAll.Checked)
     End Sub
 
     ''' <summary>
@@ -269,30 +261,7 @@ Public Class Kala_Anbar_List_M
     ''' while the search box has the focus.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        Select Case keyData
-            Case Keys.Enter, Keys.F2
-                Choose()
-                Return True
-            Case Keys.Escape
-                BtnExit_Click(Nothing, Nothing)
-                Return True
-            Case Keys.F5
-                GetData()
-                Return True
-            Case Keys.Up, Keys.Down
-                If TxtSearch.Focused AndAlso DGV.RowCount > 0 Then
-                    Dim i As Integer = If(DGV.CurrentRow Is Nothing, 0, DGV.CurrentRow.Index + If(keyData = Keys.Down, 1, -1))
-                    If i >= 0 AndAlso i < DGV.RowCount Then
-                        For Each C As DataGridViewColumn In DGV.Columns
-                            If C.Visible Then
-                                DGV.CurrentCell = DGV(C.Index, i)
-                                Exit For
-                            End If
-                        Next
-                    End If
-                    Return True
-                End If
-        End Select
+        If PickerKeys(keyData, DGV, TxtSearch, AddressOf Choose, Sub() BtnExit_Click(Nothing, Nothing), AddressOf GetData) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class
