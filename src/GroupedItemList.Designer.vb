@@ -1,5 +1,4 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Sarmayeh_List
+Partial Class GroupedItemList
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -21,7 +20,7 @@ Partial Class Sarmayeh_List
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent()
+    Private Sub InitializeComponent(ByVal NamCaption As String, ByVal ListCaption As String)
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TxtSearch = New System.Windows.Forms.TextBox()
         Me.ChkAll = New System.Windows.Forms.CheckBox()
@@ -95,7 +94,7 @@ Partial Class Sarmayeh_List
         'Cln_Nam
         '
         Me.Cln_Nam.DataPropertyName = "Nam"
-        Me.Cln_Nam.HeaderText = "نام سرمایه"
+        Me.Cln_Nam.HeaderText = NamCaption
         Me.Cln_Nam.Name = "Cln_Nam"
         Me.Cln_Nam.ReadOnly = True
         Me.Cln_Nam.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
@@ -147,7 +146,7 @@ Partial Class Sarmayeh_List
         Me.BtnExit.Text = "انصراف (Esc)"
         Me.BtnExit.UseVisualStyleBackColor = True
         '
-        'Sarmayeh_List
+        'GroupedItemList
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -164,12 +163,11 @@ Partial Class Sarmayeh_List
         Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "Sarmayeh_List"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.RightToLeftLayout = True
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "لیست سرمایه"
+        Me.Text = ListCaption
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
