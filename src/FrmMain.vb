@@ -708,12 +708,17 @@ Public Class FrmMain
     End Sub
 
     ''' <summary>Opens the entry's form through the program's dispatcher.</summary>
-    Private Sub MenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    ''' <summary>Opens a form through the program's dispatcher; an error is reported under the handler's name.</summary>
+    Private Sub OpenByName(ByVal FormName As String, ByVal Method As String)
         Try
-            Frm_MainTabs.ShowFormByName(CStr(sender.Name))
+            Frm_MainTabs.ShowFormByName(FormName)
         Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "MenuItem_Click")
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", Method)
         End Try
+    End Sub
+
+    Private Sub MenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        OpenByName(CStr(sender.Name), "MenuItem_Click")
     End Sub
 
     ''' <summary>A new no-sell entry: FrmNewNoSell opens in its new state (TxtState 0).</summary>
@@ -728,71 +733,39 @@ Public Class FrmMain
     End Sub
 
     Public Sub MNU_User_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            Frm_MainTabs.ShowFormByName("FrmUserAccount")
-        Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "MNU_User_Click")
-        End Try
+        OpenByName("FrmUserAccount", "MNU_User_Click")
     End Sub
 
     Public Sub MNU_GetMoney_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            Frm_MainTabs.ShowFormByName("FrmGetPay_0")
-        Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "MNU_GetMoney_Click")
-        End Try
+        OpenByName("FrmGetPay_0", "MNU_GetMoney_Click")
     End Sub
 
     Public Sub MNU_TPepole_P_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            Fnew = False
-            Frm_MainTabs.ShowFormByName("DefinePeople")
-        Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "MNU_TPepole_P_Click")
-        End Try
+        Fnew = False
+        OpenByName("DefinePeople", "MNU_TPepole_P_Click")
     End Sub
 
     Public Sub BtnDefineParameterSalary_Activate(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            Frm_MainTabs.ShowFormByName("FrmDefineSalaryParameter_1")
-        Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "BtnDefineParameterSalary_Activate")
-        End Try
+        OpenByName("FrmDefineSalaryParameter_1", "BtnDefineParameterSalary_Activate")
     End Sub
 
     Public Sub BtnInsertSalary_Activate(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            PublicFunction.SalarySelectedTab = -1
-            Frm_MainTabs.ShowFormByName("FrmPaySalaries")
-        Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "BtnInsertSalary_Activate")
-        End Try
+        PublicFunction.SalarySelectedTab = -1
+        OpenByName("FrmPaySalaries", "BtnInsertSalary_Activate")
     End Sub
 
     Public Sub BtnSalaryManagement_Activate(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            PublicFunction.SalarySelectedTab = -1
-            Frm_MainTabs.ShowFormByName("FrmSalaryManagement")
-        Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "BtnSalaryManagement_Activate")
-        End Try
+        PublicFunction.SalarySelectedTab = -1
+        OpenByName("FrmSalaryManagement", "BtnSalaryManagement_Activate")
     End Sub
 
     Public Sub BtnNewSanad_Activate(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            Frm_MainTabs.ShowFormByName("Frm_add_sanad")
-        Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "BtnNewSanad_Activate")
-        End Try
+        OpenByName("Frm_add_sanad", "BtnNewSanad_Activate")
     End Sub
 
     ''' <summary>The catalog maker (FormSetstartId calls this after saving when Catalog_State is on).</summary>
     Public Sub BtnNewCatalog_Activate(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            Frm_MainTabs.ShowFormByName("FrmCatalogMaker")
-        Catch ex As Exception
-            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "BtnNewCatalog_Activate")
-        End Try
+        OpenByName("FrmCatalogMaker", "BtnNewCatalog_Activate")
     End Sub
 
     ''' <summary>The information bar: user, company, period and date (refreshed after FrmDelayFactor closes).</summary>
