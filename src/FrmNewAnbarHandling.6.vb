@@ -290,9 +290,9 @@ Partial Public Class FrmNewAnbarHandling
 
     ''' <summary>
     ''' The checks both accept buttons make: a saved count, an adjustment not yet recorded, a
-    ''' person chosen and rows to record.
+    ''' person chosen (for the shortage only when it is recorded as a sale) and rows to record.
     ''' </summary>
-    Private Function CanAccept(ByVal g As DataGridView, ByVal IdFactor As String, ByVal IdPeople As String, ByVal People As TextBox) As Boolean
+    Private Function CanAccept(ByVal g As DataGridView, ByVal IdFactor As String, ByVal IdPeople As String, ByVal People As TextBox, Optional ByVal NeedPeople As Boolean = True) As Boolean
         If Not SaveStateAnbarHandling OrElse String.IsNullOrEmpty(IdSanad) Then
             MessageBox.Show("ابتدا انبار گردانی را ذخیره کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return False
@@ -301,7 +301,7 @@ Partial Public Class FrmNewAnbarHandling
             MessageBox.Show("این مغایرت قبلا ثبت شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return False
         End If
-        If Val(IdPeople) <= 0 Then
+        If NeedPeople AndAlso Val(IdPeople) <= 0 Then
             MessageBox.Show("طرف حساب را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             People.Focus()
             Return False
@@ -328,8 +328,8 @@ Partial Public Class FrmNewAnbarHandling
 
     Private Sub btnAcceptKsurat_Click(sender As Object, e As EventArgs) Handles btnAcceptKsurat.Click
         Try
-            If Not CanAccept(DGV2, IdFactorKsurat, TxtIdpeople2.Text, TxtKsuratPeopleName) Then Exit Sub
-            Dim f As Long = SaveAdjustment(DGV2, "2", If(ChkFactorSell.Checked, "Sell", "Damage"), CLng(TxtIdpeople2.Text), "IdFactorKsurat")
+            If Not CanAccept(DGV2, IdFactorKsurat, TxtIdpeople2.Text, TxtKsuratPeopleName, ChkFactorSell.Checked) Then Exit Sub
+            Dim f As Long = SaveAdjustment(DGV2, "2", If(ChkFactorSell.Checked, "Sell", "Damage"), CLng(Val(TxtIdpeople2.Text)), "IdFactorKsurat")
             If f > 0 Then
                 IdFactorKsurat = CStr(f)
                 MessageBox.Show("کسورات با موفقیت ثبت شد", "پیغام", MessageBoxButtons.OK, MessageBoxIcon.Information)
