@@ -134,4 +134,8 @@ Partial Public Class FrmDefineSalaryParameter
             Return False
         End Try
     End Function
+
+    Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label4.Click
+
+    End Sub
 End Class

@@ -13,4 +13,8 @@ Partial Public Class FrmNewAnbarToAnbarShow
         Catch ex As Exception
         End Try
     End Sub
+
+    Private Sub GroupBox3_Enter(sender As Object, e As EventArgs) Handles GroupBox3.Enter
+
+    End Sub
 End Class

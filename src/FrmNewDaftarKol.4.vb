@@ -452,4 +452,7 @@ Partial Public Class FrmNewDaftarKol
     Private Sub ChkOne_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkOne.CheckedChanged
     End Sub
 
+    Private Sub ChkManual_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkManual.CheckedChanged
+    End Sub
+
 End Class

@@ -136,4 +136,8 @@ Partial Public Class Role_Access
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Role_Access", "Button3_Click")
         End Try
     End Sub
+
+    Private Sub TV_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TV.AfterSelect
+        path = e.Node.FullPath
+    End Sub
 End Class
