@@ -2466,6 +2466,7 @@ Partial Class FrmWebSetting
         Me.Name = "FrmWebSetting"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "تنظیمات سفارشگیر ورژن 3"
+        Me.AddHomeStructureTab()
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
         CType(Me.PicProccess, System.ComponentModel.ISupportInitialize).EndInit()
