@@ -150,12 +150,17 @@ Partial Public Class FrmDefineSalaryParameter
     ''' Their charge and income are left for the user to set, as the message after it asks.
     ''' </summary>
     Private Function Insert_DefaultDataToTables_Salary() As Boolean
+        Return InsertDefaults("IF NOT EXISTS ( SELECT ParameterId FROM SalaryParameter ) INSERT INTO SalaryParameter (ParameterName ,SubSystemId ,SubSystemType ,Covered_Bimeh ,Covered_maliat ,Priority ,MainParametr ,Formula ,FormulaTxt ,[Type] ,ActiveParametr ,ActiveDate ,Date1 ,Date2) VALUES " &
+                                        "(N'حقوق پایه' ,0 ,1 ,1 ,1 ,1 ,1 ,0 ,'' ,0 ,1 ,0 ,'' ,'') ,(N'مساعده' ,0 ,0 ,0 ,0 ,2 ,1 ,0 ,'' ,1 ,1 ,0 ,'' ,'') ,(N'مالیات' ,0 ,0 ,0 ,0 ,3 ,1 ,0 ,'' ,2 ,1 ,0 ,'' ,'') ,(N'وام' ,0 ,0 ,0 ,0 ,4 ,1 ,0 ,'' ,3 ,1 ,0 ,'' ,'')", "Insert_DefaultDataToTables_Salary")
+    End Function
+
+    ''' <summary>Runs one default-insert statement in a transaction; a failure goes to GetError under Routine.</summary>
+    Private Function InsertDefaults(ByVal Sql As String, ByVal Routine As String) As Boolean
         Dim SqlTr As New CommittableTransaction
         Try
             If ConectionBank.State = ConnectionState.Closed Then ConectionBank.Open()
             ConectionBank.EnlistTransaction(SqlTr)
-            Using Cmd As New SqlCommand("IF NOT EXISTS ( SELECT ParameterId FROM SalaryParameter ) INSERT INTO SalaryParameter (ParameterName ,SubSystemId ,SubSystemType ,Covered_Bimeh ,Covered_maliat ,Priority ,MainParametr ,Formula ,FormulaTxt ,[Type] ,ActiveParametr ,ActiveDate ,Date1 ,Date2) VALUES " &
-                                        "(N'حقوق پایه' ,0 ,1 ,1 ,1 ,1 ,1 ,0 ,'' ,0 ,1 ,0 ,'' ,'') ,(N'مساعده' ,0 ,0 ,0 ,0 ,2 ,1 ,0 ,'' ,1 ,1 ,0 ,'' ,'') ,(N'مالیات' ,0 ,0 ,0 ,0 ,3 ,1 ,0 ,'' ,2 ,1 ,0 ,'' ,'') ,(N'وام' ,0 ,0 ,0 ,0 ,4 ,1 ,0 ,'' ,3 ,1 ,0 ,'' ,'')", ConectionBank)
+            Using Cmd As New SqlCommand(Sql, ConectionBank)
                 Cmd.ExecuteNonQuery()
             End Using
             SqlTr.Commit()
@@ -166,7 +171,7 @@ Partial Public Class FrmDefineSalaryParameter
             SqlTr.Rollback()
             SqlTr.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineSalaryParameter", "Insert_DefaultDataToTables_Salary")
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineSalaryParameter", Routine)
             Return False
         End Try
     End Function

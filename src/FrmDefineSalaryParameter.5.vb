@@ -89,24 +89,7 @@ Partial Public Class FrmDefineSalaryParameter
     ''' empty DefineOccupationalGroup.
     ''' </summary>
     Private Function Insert_DefaultGroup_Salary() As Boolean
-        Dim SqlTr As New CommittableTransaction
-        Try
-            If ConectionBank.State = ConnectionState.Closed Then ConectionBank.Open()
-            ConectionBank.EnlistTransaction(SqlTr)
-            Using Cmd As New SqlCommand("IF NOT EXISTS ( SELECT Id FROM DefineOccupationalGroup ) INSERT INTO DefineOccupationalGroup (GroupName) VALUES (N'عمومی')", ConectionBank)
-                Cmd.ExecuteNonQuery()
-            End Using
-            SqlTr.Commit()
-            SqlTr.Dispose()
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            Return True
-        Catch ex As Exception
-            SqlTr.Rollback()
-            SqlTr.Dispose()
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineSalaryParameter", "Insert_DefaultGroup_Salary")
-            Return False
-        End Try
+        Return InsertDefaults("IF NOT EXISTS ( SELECT Id FROM DefineOccupationalGroup ) INSERT INTO DefineOccupationalGroup (GroupName) VALUES (N'عمومی')", "Insert_DefaultGroup_Salary")
     End Function
 
     ''' <summary>
@@ -114,25 +97,8 @@ Partial Public Class FrmDefineSalaryParameter
     ''' SalaryGroupRParameter is empty; the amounts are then set through "ویرایش" on that tab.
     ''' </summary>
     Private Function Insert_DefaultRelation_Salary() As Boolean
-        Dim SqlTr As New CommittableTransaction
-        Try
-            If ConectionBank.State = ConnectionState.Closed Then ConectionBank.Open()
-            ConectionBank.EnlistTransaction(SqlTr)
-            Using Cmd As New SqlCommand("IF NOT EXISTS ( SELECT Id FROM SalaryGroupRParameter ) INSERT INTO SalaryGroupRParameter (GroupId ,ParameterId ,DefaultMon) " &
-                                        "SELECT DefineOccupationalGroup.Id ,SalaryParameter.ParameterId ,0 FROM DefineOccupationalGroup CROSS JOIN SalaryParameter", ConectionBank)
-                Cmd.ExecuteNonQuery()
-            End Using
-            SqlTr.Commit()
-            SqlTr.Dispose()
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            Return True
-        Catch ex As Exception
-            SqlTr.Rollback()
-            SqlTr.Dispose()
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineSalaryParameter", "Insert_DefaultRelation_Salary")
-            Return False
-        End Try
+        Return InsertDefaults("IF NOT EXISTS ( SELECT Id FROM SalaryGroupRParameter ) INSERT INTO SalaryGroupRParameter (GroupId ,ParameterId ,DefaultMon) " &
+                              "SELECT DefineOccupationalGroup.Id ,SalaryParameter.ParameterId ,0 FROM DefineOccupationalGroup CROSS JOIN SalaryParameter", "Insert_DefaultRelation_Salary")
     End Function
 
     Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label4.Click
