@@ -36,19 +36,28 @@ Partial Public Class FrmNewAnbarHandling
             DGV.Item("Cln_DK", r).Value = k("DK")
             DGV.Item("Cln_KOL", r).Value = k("DK_KOL")
             DGV.Item("Cln_JOZ", r).Value = k("DK_JOZ")
-            If CBool(k("DK")) AndAlso CDbl(k("DK_JOZ")) > 0 Then
-                Dim Parts As Double = CDbl(k("JozCount")) * CDbl(k("DK_KOL"))
-                Dim Whole As Double = Math.Floor(Parts / CDbl(k("DK_JOZ")))
-                DGV.Item("cln_count", r).Value = Whole
-                DGV.Item("cln_b", r).Value = Math.Round(Parts - Whole * CDbl(k("DK_JOZ")), 2)
-            Else
-                DGV.Item("cln_count", r).Value = k("KolCount")
-                DGV.Item("cln_b", r).Value = 0
-            End If
+            SetSystemCount(r, CBool(k("DK")), CDbl(k("DK_KOL")), CDbl(k("DK_JOZ")), k("KolCount"), CDbl(k("JozCount")))
         Catch ex As Exception
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewAnbarHandling", "CalculateKalaBarcode")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Row r's system count from a stock of KolCount units or JozCount parts: goods of two units
+    ''' show whole units in cln_count and the parts left in cln_b (30 parts of 12 are 2 and 6),
+    ''' others their KolCount.
+    ''' </summary>
+    Private Sub SetSystemCount(ByVal r As Integer, ByVal DK As Boolean, ByVal DK_KOL As Double, ByVal DK_JOZ As Double, ByVal KolCount As Object, ByVal JozCount As Double)
+        If DK AndAlso DK_JOZ > 0 Then
+            Dim Parts As Double = JozCount * DK_KOL
+            Dim Whole As Double = Math.Floor(Parts / DK_JOZ)
+            DGV.Item("cln_count", r).Value = Whole
+            DGV.Item("cln_b", r).Value = Math.Round(Parts - Whole * DK_JOZ, 2)
+        Else
+            DGV.Item("cln_count", r).Value = KolCount
+            DGV.Item("cln_b", r).Value = 0
+        End If
     End Sub
 
 End Class

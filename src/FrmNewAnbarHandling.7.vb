@@ -116,8 +116,7 @@ Partial Public Class FrmNewAnbarHandling
 
     ''' <summary>
     ''' One grid row per picked stock row, with its goods, unit, batch and expiry; its stock is the
-    ''' system count, split as CalculateKalaBarcode splits it: goods of two units show whole units
-    ''' in cln_count and the parts left in cln_b (30 parts of 12 are 2 and 6), others their count.
+    ''' system count, split as CalculateKalaBarcode splits it (SetSystemCount).
     ''' </summary>
     Private Sub AddStockRows(ByVal Picks() As KalaSelect)
         For Each k As KalaSelect In Picks
@@ -132,15 +131,7 @@ Partial Public Class FrmNewAnbarHandling
             DGV.Item("Cln_Batch", i).Value = k.Batch
             DGV.Item("Cln_shamsiExp", i).Value = k.ShamsiExp
             DGV.Item("Cln_MiladiExp", i).Value = k.MiladiExp
-            If k.Dk IsNot Nothing AndAlso k.Dk IsNot DBNull.Value AndAlso CBool(k.Dk) AndAlso k.DK_JOZ > 0 Then
-                Dim Parts As Double = k.JozCount * k.DK_KOL
-                Dim Whole As Double = Math.Floor(Parts / k.DK_JOZ)
-                DGV.Item("cln_count", i).Value = Whole
-                DGV.Item("cln_b", i).Value = Math.Round(Parts - Whole * k.DK_JOZ, 2)
-            Else
-                DGV.Item("cln_count", i).Value = k.KolCount
-                DGV.Item("cln_b", i).Value = 0
-            End If
+            SetSystemCount(i, k.Dk IsNot Nothing AndAlso k.Dk IsNot DBNull.Value AndAlso CBool(k.Dk), k.DK_KOL, k.DK_JOZ, k.KolCount, k.JozCount)
         Next
     End Sub
 
