@@ -100,8 +100,7 @@ Public Class Reciver_List
         PickerTickAll(DGV, "Cln_Select", ChkAll.Checked)
     End Sub
 
-    ''' <summary>
-    ''' </summary>
+    ''' <summary>The new button is disabled in this list; it opens nothing.</summary>
     Private Sub BtnNewP_Click(sender As Object, e As EventArgs) Handles BtnNewP.Click
     End Sub
 

@@ -119,8 +119,7 @@ Public Class Tafsil_List
         PickerTickAll(DGV, "Cln_select", ChkAll.Checked)
     End Sub
 
-    ''' <summary>
-    ''' </summary>
+    ''' <summary>The new button is disabled in this list; it opens nothing.</summary>
     Private Sub BtnNewP_Click(sender As Object, e As EventArgs) Handles BtnNewP.Click
     End Sub
 
