@@ -6,7 +6,7 @@ Public Class DefineAmval
     Inherits DefineGroupedItems
 
     Public Sub New()
-        MyBase.New("Amval", "F27", "F28", "F29")
-        InitializeComponent()
+        MyBase.New("Amval", "F27", "F28", "F29", "اموال", "تعریف اموال")
+        Me.Name = "DefineAmval"
     End Sub
 End Class

@@ -6,7 +6,7 @@ Public Class DefineCharge
     Inherits DefineGroupedItems
 
     Public Sub New()
-        MyBase.New("Charge", "F24", "F25", "F26")
-        InitializeComponent()
+        MyBase.New("Charge", "F24", "F25", "F26", "هزینه", "تعریف هزینه")
+        Me.Name = "DefineCharge"
     End Sub
 End Class

@@ -6,7 +6,7 @@ Public Class DefineDaramad
     Inherits DefineGroupedItems
 
     Public Sub New()
-        MyBase.New("Daramad", "F21", "F22", "F23")
-        InitializeComponent()
+        MyBase.New("Daramad", "F21", "F22", "F23", "درآمد", "تعریف درآمد")
+        Me.Name = "DefineDaramad"
     End Sub
 End Class

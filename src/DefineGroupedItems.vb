@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' The forms DefineAmval, DefineCharge, DefineDaramad and DefineSarmayeh: main groups (Define_One<Kind>, TabPage2)
-''' and items (Define_<Kind>, TabPage3), each with its account code. Each form's designer builds the controls below
-''' and hands in its Kind and access codes. FrmShowItemWithoutRefrence opens it on one tab to give a row its code.
+''' and items (Define_<Kind>, TabPage3), each with its account code. The shared designer builds the controls; each form
+''' hands in its Kind, access codes and captions. FrmShowItemWithoutRefrence opens it on one tab to give a row its code.
 ''' </summary>
 Public Class DefineGroupedItems
     Inherits System.Windows.Forms.Form
@@ -25,11 +25,13 @@ Public Class DefineGroupedItems
     ''' <summary>Kind names the tables Define_One<Kind> and Define_<Kind>; OpenCode, OneCode and ItemCode are the access codes of the form, its groups and its items.</summary>
     Dim Kind, OpenCode, OneCode, ItemCode As String
 
-    Protected Sub New(Kind As String, OpenCode As String, OneCode As String, ItemCode As String)
+    ''' <summary>ItemCaption names the items (their tab and name column), FormCaption the form.</summary>
+    Protected Sub New(Kind As String, OpenCode As String, OneCode As String, ItemCode As String, ItemCaption As String, FormCaption As String)
         Me.Kind = Kind
         Me.OpenCode = OpenCode
         Me.OneCode = OneCode
         Me.ItemCode = ItemCode
+        InitializeComponent(ItemCaption, FormCaption)
     End Sub
 
     ''' <summary>-1 browsing, 0 a new row is being entered, 1 the row EditId is being edited.</summary>

@@ -6,7 +6,7 @@ Public Class DefineSarmayeh
     Inherits DefineGroupedItems
 
     Public Sub New()
-        MyBase.New("Sarmayeh", "F30", "F31", "F32")
-        InitializeComponent()
+        MyBase.New("Sarmayeh", "F30", "F31", "F32", "سرمایه گذار", "تعریف سرمایه")
+        Me.Name = "DefineSarmayeh"
     End Sub
 End Class

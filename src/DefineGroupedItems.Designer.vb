@@ -1,6 +1,4 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class DefineSarmayeh
-    Inherits DefineGroupedItems
+Partial Class DefineGroupedItems
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,7 +19,7 @@ Partial Class DefineSarmayeh
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent()
+    Private Sub InitializeComponent(ByVal ItemCaption As String, ByVal FormCaption As String)
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.TabPage3 = New System.Windows.Forms.TabPage()
@@ -203,7 +201,7 @@ Partial Class DefineSarmayeh
         'Cln_Nam
         '
         Me.Cln_Nam.DataPropertyName = "Nam"
-        Me.Cln_Nam.HeaderText = "سرمایه گذار"
+        Me.Cln_Nam.HeaderText = ItemCaption
         Me.Cln_Nam.Name = "Cln_Nam"
         Me.Cln_Nam.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
         '
@@ -226,7 +224,7 @@ Partial Class DefineSarmayeh
         'TabPage3
         '
         Me.TabPage3.Name = "TabPage3"
-        Me.TabPage3.Text = "سرمایه گذار"
+        Me.TabPage3.Text = ItemCaption
         Me.TabPage3.UseVisualStyleBackColor = True
         Me.Controls.Add(Me.TabControl1)
         '
@@ -270,7 +268,7 @@ Partial Class DefineSarmayeh
         Me.BtnCancel.UseVisualStyleBackColor = True
         Me.Controls.Add(Me.BtnCancel)
         '
-        'DefineSarmayeh
+        'DefineGroupedItems
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -280,11 +278,10 @@ Partial Class DefineSarmayeh
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.KeyPreview = True
         Me.MaximizeBox = False
-        Me.Name = "DefineSarmayeh"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.RightToLeftLayout = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "تعریف سرمایه"
+        Me.Text = FormCaption
         CType(Me.DGVOne, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
