@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' The forms FrmAddEdit_Role_Branch, FrmAdd_EditGroup_P_Anbar and FrmAdd_EditSabadRCity: link one head (CmbHead) to the
-''' ticked items of DGV in LinkTable (HeadCol, ItemCol). Each form's designer builds the controls below and hands in its
-''' queries, table and columns, the word for its head in the messages, and its name for GetError.
+''' ticked items of DGV in LinkTable (HeadCol, ItemCol). The shared designer builds the controls; each form hands in its
+''' queries, table and columns, the word for its head in the label and messages, its name and its captions.
 ''' </summary>
 Public Class FrmAddEditHeadLinks
     Inherits System.Windows.Forms.Form
@@ -16,7 +16,8 @@ Public Class FrmAddEditHeadLinks
 
     Dim HeadSql, ItemSql, LinkTable, HeadCol, ItemCol, HeadWord, FormName As String
 
-    Protected Sub New(HeadSql As String, ItemSql As String, LinkTable As String, HeadCol As String, ItemCol As String, HeadWord As String, FormName As String)
+    ''' <summary>ItemCaption heads the item column, FormCaption is the form's title; FormName is also the form's Name.</summary>
+    Protected Sub New(HeadSql As String, ItemSql As String, LinkTable As String, HeadCol As String, ItemCol As String, HeadWord As String, FormName As String, ItemCaption As String, FormCaption As String)
         Me.HeadSql = HeadSql
         Me.ItemSql = ItemSql
         Me.LinkTable = LinkTable
@@ -24,6 +25,7 @@ Public Class FrmAddEditHeadLinks
         Me.ItemCol = ItemCol
         Me.HeadWord = HeadWord
         Me.FormName = FormName
+        InitializeComponent(ItemCaption, FormCaption)
     End Sub
 
     ''' <summary>The Id of the head in edit mode, or Nothing.</summary>

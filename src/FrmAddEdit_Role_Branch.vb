@@ -5,7 +5,7 @@ Public Class FrmAddEdit_Role_Branch
     Inherits FrmAddEditHeadLinks
 
     Public Sub New()
-        MyBase.New("SELECT Id ,Name AS Nam FROM [DEF].[BranchLines] ORDER BY Name", "SELECT Id ,Name AS Nam FROM Define_Role ORDER BY Name", "[dbo].[Role_Branch_Mapping]", "BranchLineId", "RoleId", "شعبه", "FrmAddEdit_Role_Branch")
+        MyBase.New("SELECT Id ,Name AS Nam FROM [DEF].[BranchLines] ORDER BY Name", "SELECT Id ,Name AS Nam FROM Define_Role ORDER BY Name", "[dbo].[Role_Branch_Mapping]", "BranchLineId", "RoleId", "شعبه", "FrmAddEdit_Role_Branch", "نقش", "رابطه شعبه و نقش")
         InitializeComponent()
     End Sub
 

@@ -1,6 +1,4 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FrmAdd_EditGroup_P_Anbar
-    Inherits FrmAddEditHeadLinks
+Partial Class FrmAddEditHeadLinks
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,7 +19,7 @@ Partial Class FrmAdd_EditGroup_P_Anbar
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent()
+    Private Sub InitializeComponent(ByVal ItemCaption As String, ByVal FormCaption As String)
         Me.LblHead = New System.Windows.Forms.Label()
         Me.CmbHead = New System.Windows.Forms.ComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -40,7 +38,7 @@ Partial Class FrmAdd_EditGroup_P_Anbar
         Me.LblHead.AutoSize = True
         Me.LblHead.Location = New System.Drawing.Point(12, 15)
         Me.LblHead.Name = "LblHead"
-        Me.LblHead.Text = "گروه طرف حساب :"
+        Me.LblHead.Text = HeadWord & " :"
         '
         'CmbHead
         '
@@ -94,7 +92,7 @@ Partial Class FrmAdd_EditGroup_P_Anbar
         '
         Me.Cln_Nam.DataPropertyName = "Nam"
         Me.Cln_Nam.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
-        Me.Cln_Nam.HeaderText = "انبار"
+        Me.Cln_Nam.HeaderText = ItemCaption
         Me.Cln_Nam.Name = "Cln_Nam"
         Me.Cln_Nam.ReadOnly = True
         '
@@ -116,7 +114,7 @@ Partial Class FrmAdd_EditGroup_P_Anbar
         Me.BtnCancel.Text = "انصراف (Esc)"
         Me.BtnCancel.UseVisualStyleBackColor = True
         '
-        'FrmAdd_EditGroup_P_Anbar
+        'FrmAddEditHeadLinks
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -135,11 +133,11 @@ Partial Class FrmAdd_EditGroup_P_Anbar
         Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "FrmAdd_EditGroup_P_Anbar"
+        Me.Name = FormName
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.RightToLeftLayout = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "رابطه گروه طرف حساب و انبار"
+        Me.Text = FormCaption
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
