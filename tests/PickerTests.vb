@@ -141,7 +141,7 @@ Public Class PickerTests
                 Sub(W)
                     Dim L As CYVOVO.bank_List = TryCast(W, CYVOVO.bank_List)
                     If L Is Nothing Then Exit Sub
-                    L.GetType().GetField("CallerForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(L, F)
+                    GetType(CYVOVO.ItemList).GetField("CallerForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(L, F)
                     L.DGV.DataSource = Table("Id Nam shobeh number_n refrence", {4, "ملی", "مرکزی", "111", "10101"}, {6, "ملت", "بازار", "222", "10102"}).DefaultView
                     L.DGV.CurrentCell = L.DGV("Cln_Nam", 1)
                     L.BtnOk.PerformClick()
