@@ -5,7 +5,7 @@ Public Class Anbar_List
     Inherits TableItemList
 
     Public Sub New()
-        MyBase.New("Id", "Nam", "Nam", "Convert(Id, 'System.String')")
+        MyBase.New("Id", "Nam", "", "Nam", "Convert(Id, 'System.String')")
         InitializeComponent()
     End Sub
 

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Driver_List
-    Inherits System.Windows.Forms.Form
+    Inherits TableItemList
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -167,13 +167,7 @@ Partial Class Driver_List
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents TxtSearch As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents ChkAll As System.Windows.Forms.CheckBox
-    Friend WithEvents DGV As System.Windows.Forms.DataGridView
-    Friend WithEvents BtnOk As System.Windows.Forms.Button
-    Friend WithEvents BtnExit As System.Windows.Forms.Button
-    Friend WithEvents BtnNewP As System.Windows.Forms.Button
     Friend WithEvents Cln_Select As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents Cln_Id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_Nam As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -5,7 +5,7 @@ Public Class Exit_List
     Inherits TableItemList
 
     Public Sub New()
-        MyBase.New("Id", "Id", "Convert(Id, 'System.String')", "D_date", "Reciver", "Driver")
+        MyBase.New("Id", "Id", "", "Convert(Id, 'System.String')", "D_date", "Reciver", "Driver")
         InitializeComponent()
     End Sub
 

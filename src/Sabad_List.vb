@@ -8,7 +8,7 @@ Public Class Sabad_List
     Public Condition As String = ""
 
     Public Sub New()
-        MyBase.New("IdSabad", "SabadName", "SabadName", "Convert(IdSabad, 'System.String')")
+        MyBase.New("IdSabad", "SabadName", "", "SabadName", "Convert(IdSabad, 'System.String')")
         InitializeComponent()
     End Sub
 

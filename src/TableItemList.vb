@@ -1,7 +1,8 @@
 ''' <summary>
-''' The pickers Anbar_List, Car_List, Exit_List, Service_List and Sabad_List: the rows of ListSql in DGV with a Sel column
-''' for the ticks. Each picker's designer builds the controls below and hands in the columns handed back (IdCol to IdKala,
-''' NamCol to Tmp_Namkala) and the filter expressions the search looks in. ChkAll.Visible, set by the caller before
+''' The pickers Anbar_List, Attribute_List, Car_List, City_List, Driver_List, Exit_List, Group_List, GroupAttribute_List,
+''' Service_List and Sabad_List: the rows of ListSql in DGV with a Sel column for the ticks. Each picker's designer builds
+''' the controls below (BtnNewP only where the list has a definition form) and hands in the columns handed back (IdCol to
+''' IdKala, NamCol to Tmp_Namkala), its definition form and the filter expressions the search looks in. ChkAll.Visible, set by the caller before
 ''' ShowDialog, lets several rows be ticked; they come back in AllSelectKala. Otherwise Enter, F2 or a double-click hands
 ''' back the current row.
 ''' </summary>
@@ -13,15 +14,17 @@ Public MustInherit Class TableItemList
     Friend WithEvents DGV As System.Windows.Forms.DataGridView
     Friend WithEvents BtnOk As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents BtnNewP As System.Windows.Forms.Button
 
     ''' <summary>The rows read from the database; its Sel column holds the ticks.</summary>
     Dim Dt As New DataTable
-    Dim IdCol, NamCol As String
+    Dim IdCol, NamCol, NewForm As String
     Dim SearchCols() As String
 
-    Protected Sub New(IdCol As String, NamCol As String, ParamArray SearchCols() As String)
+    Protected Sub New(IdCol As String, NamCol As String, NewForm As String, ParamArray SearchCols() As String)
         Me.IdCol = IdCol
         Me.NamCol = NamCol
+        Me.NewForm = NewForm
         Me.SearchCols = SearchCols
     End Sub
 
@@ -96,12 +99,26 @@ Public MustInherit Class TableItemList
         PickerTickAll(Dt.DefaultView, ChkAll.Checked)
     End Sub
 
+    Private Sub BtnNewP_Click(sender As Object, e As EventArgs) Handles BtnNewP.Click
+        Try
+            ' The definition form is found by its name, as the menu opens forms, and the list is read
+            ' again afterwards so a new row shows.
+            Using F As Form = CType(Reflection.Assembly.GetExecutingAssembly().CreateInstance(GetType(TableItemList).Namespace & "." & NewForm), Form)
+                If F IsNot Nothing Then F.ShowDialog()
+            End Using
+            GetData()
+        Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "BtnNewP_Click")
+        End Try
+    End Sub
+
     ''' <summary>
-    ''' Enter and F2 choose, Escape cancels, F5 reads the list again; Up and Down move through the grid
-    ''' while the search box has the focus.
+    ''' Enter and F2 choose, Escape cancels, F3 (where the list has a new button) adds a row, F5 reads the
+    ''' list again; Up and Down move through the grid while the search box has the focus.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        If PickerKeys(keyData, DGV, TxtSearch, AddressOf Choose, Sub() BtnExit_Click(Nothing, Nothing), AddressOf GetData) Then Return True
+        Dim NewRow As Action = If(BtnNewP Is Nothing, Nothing, Sub() If BtnNewP.Enabled Then BtnNewP_Click(Nothing, Nothing))
+        If PickerKeys(keyData, DGV, TxtSearch, AddressOf Choose, Sub() BtnExit_Click(Nothing, Nothing), AddressOf GetData, NewRow) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class
