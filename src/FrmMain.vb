@@ -511,6 +511,7 @@ Public Class FrmMain
                 Case "Frm_add_sanad" : AddHandler Item.Click, AddressOf BtnNewSanad_Activate
                 Case "FrmCatalogMaker" : AddHandler Item.Click, AddressOf BtnNewCatalog_Activate
                 Case "FrmNewNoSell" : AddHandler Item.Click, AddressOf MNU_NoSell_Click
+                Case "FrmLock" : AddHandler Item.Click, AddressOf MNU_Lock_Click
                 Case Else : AddHandler Item.Click, AddressOf MenuItem_Click
             End Select
             Parent.DropDownItems.Add(Item)
@@ -730,6 +731,12 @@ Public Class FrmMain
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMain", "MNU_NoSell_Click")
         End Try
+    End Sub
+
+    ''' <summary>Each lock starts unanswered, so FrmLock asks for the password again.</summary>
+    Private Sub MNU_Lock_Click(ByVal sender As Object, ByVal e As EventArgs)
+        LockStateTruePass = 0
+        OpenByName("FrmLock", "MNU_Lock_Click")
     End Sub
 
     Public Sub MNU_User_Click(ByVal sender As Object, ByVal e As EventArgs)

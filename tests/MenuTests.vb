@@ -22,4 +22,24 @@ Public Class MenuTests
             Assert.ThrowsAny(Of Exception)(Sub() T.ShowFormByName("NoSuchForm"))
         End Using
     End Sub
+    ' The lock screen: every lock from the menu asks for the password, even after an earlier lock
+    ' was opened with it (the right password sets LockStateTruePass, as FrmUserAccount's OK does).
+    <Fact>
+    Public Sub Lock_AsksForThePasswordEveryTime()
+        Dim Closed As New List(Of Boolean)
+        Using M As New CYVOVO.FrmMain
+            For Each RightPassword In {True, False}
+                Dim Asked As New List(Of String)
+                Dim Answer As Action(Of Form) = Sub(W) If RightPassword Then CYVOVO.LockStateTruePass = 1
+                Modal.Run(Sub() Entry(M, "FrmLock").PerformClick(),
+                    Sub(W)
+                        If TypeOf W IsNot CYVOVO.FrmLock Then Exit Sub
+                        Asked.AddRange(Modal.Run(Sub() Modal.Invoke(W, "FrmLock_KeyDown", W, New KeyEventArgs(Keys.A)), Answer))
+                        Closed.Add(Not W.Visible)
+                    End Sub)
+                Assert.Equal({"FrmUserAccount"}, Asked.Select(Function(S) S.Split(":"c)(0)))
+            Next
+        End Using
+        Assert.Equal({True, False}, Closed)
+    End Sub
 End Class
