@@ -222,4 +222,8 @@ Public Class FrmFloatingCodingList
 
         End Try
     End Sub
+
+    Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
+        Me.Close()
+    End Sub
 End Class

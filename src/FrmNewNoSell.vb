@@ -182,4 +182,8 @@ Public Class FrmNewNoSell
     Private Sub FarsiDate4_KeyDowned(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles FarsiDate4.KeyDowned
         If e.KeyCode = Keys.Enter Then Btn_Save.Focus()
     End Sub
+
+    Private Sub Btn_Cancel_Click(sender As Object, e As EventArgs) Handles Btn_Cancel.Click
+        Me.Close()
+    End Sub
 End Class
