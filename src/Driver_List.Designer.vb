@@ -138,6 +138,7 @@ Partial Class Driver_List
         Me.BtnNewP.TabIndex = 3
         Me.BtnNewP.Text = "جدید (F3)"
         Me.BtnNewP.UseVisualStyleBackColor = True
+        Me.BtnNewP.Enabled = False
         '
         'Driver_List
         '

@@ -84,9 +84,8 @@ Partial Public Class FrmNewAnbarHandling
     End Sub
 
     ''' <summary>
-    ''' "انتخاب پیشرفته": the multi-pick stock list of the chosen warehouse (Kala_Anbar_List_M with
-    ''' its tick column, as DefineLevelCostKala opens it); the ticked stock rows become count rows.
-    ''' As CellEndEdit asks, a warehouse must be chosen first.
+    ''' "انتخاب پیشرفته": the ticked stock rows of the chosen warehouse (PickAnbarStock) become count
+    ''' rows. As CellEndEdit asks, a warehouse must be chosen first.
     ''' </summary>
     Private Sub BtnAdvSelect_Click(sender As Object, e As EventArgs) Handles BtnAdvSelect.Click
         Try
@@ -95,21 +94,9 @@ Partial Public Class FrmNewAnbarHandling
                 txtAnbar.Focus()
                 Exit Sub
             End If
-            Using Select_Kala As New Kala_Anbar_List_M
-                SelectAnbarId = CLng(txtAnbarId.Text)
-                Select_Kala.ChkAll.Visible = True
-                Select_Kala.DGV.Columns("Cln_Select").Visible = True
-                Select_Kala.TxtStateShowKala.Text = "0"
-                Select_Kala.ShowDialog()
-            End Using
-            SelectAnbarId = 0
-            AddStockRows(AllSelectKala)
-            ' The shared pick list is emptied so the next list starts with nothing ticked.
-            Array.Resize(AllSelectKala, 0)
+            AddStockRows(PickAnbarStock(CLng(txtAnbarId.Text)))
             DGV.Focus()
         Catch ex As Exception
-            SelectAnbarId = 0
-            Array.Resize(AllSelectKala, 0)
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewAnbarHandling", "BtnAdvSelect_Click")
         End Try
     End Sub

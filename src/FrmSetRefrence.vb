@@ -376,4 +376,7 @@ Public Class FrmSetRefrence
         End If
     End Sub
 
+    Private Sub BtnCacel_Click(sender As Object, e As EventArgs) Handles BtnCacel.Click
+        Me.Close()
+    End Sub
 End Class

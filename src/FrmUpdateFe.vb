@@ -599,11 +599,11 @@ Public Class FrmUpdateFe
 
             If KalaId = 0 Then
                 MessageBox.Show("کالایی جهت بروزرسانی قیمت تمام شده انتخاب نشده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
-
-            End If
-            Dim rslt = Await UpdateFeEfectiveFactorAsync(3, If(ChkTime.Checked And ChkAzDate.Checked And Not String.IsNullOrEmpty(FarsiDate1.ThisText), FarsiDate1.ThisText, ""), If(ChkTime.Checked And ChkTaDate.Checked And Not String.IsNullOrEmpty(FarsiDate2.ThisText), FarsiDate2.ThisText, ""), KalaId)
-            If rslt Then
-                MessageBox.Show("محاسبه و بروزرسانی فی موثر کالای انتخابی با موفقیت انجام شد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                Dim rslt = Await UpdateFeEfectiveFactorAsync(3, If(ChkTime.Checked And ChkAzDate.Checked And Not String.IsNullOrEmpty(FarsiDate1.ThisText), FarsiDate1.ThisText, ""), If(ChkTime.Checked And ChkTaDate.Checked And Not String.IsNullOrEmpty(FarsiDate2.ThisText), FarsiDate2.ThisText, ""), KalaId)
+                If rslt Then
+                    MessageBox.Show("محاسبه و بروزرسانی فی موثر کالای انتخابی با موفقیت انجام شد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
             End If
         End If
         PMKala.Minimum = 0

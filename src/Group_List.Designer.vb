@@ -129,6 +129,7 @@ Partial Class Group_List
         Me.BtnNewP.TabIndex = 3
         Me.BtnNewP.Text = "جدید (F3)"
         Me.BtnNewP.UseVisualStyleBackColor = True
+        Me.BtnNewP.Enabled = False
         '
         'Group_List
         '

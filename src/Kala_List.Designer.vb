@@ -177,6 +177,7 @@ Partial Class Kala_List
         Me.BtnNewKala.TabIndex = 3
         Me.BtnNewKala.Text = "جدید (F3)"
         Me.BtnNewKala.UseVisualStyleBackColor = True
+        Me.BtnNewKala.Enabled = False
         '
         'BtnSetting
         '
