@@ -27,6 +27,7 @@ Partial Class FrmGetPay
         Me.LName = New System.Windows.Forms.Label()
         Me.TxtName = New System.Windows.Forms.TextBox()
         Me.TxtIdName = New System.Windows.Forms.TextBox()
+        Me.ChkFlag = New System.Windows.Forms.CheckBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.TxtBox = New System.Windows.Forms.TextBox()
         Me.TxtIdBox = New System.Windows.Forms.TextBox()
@@ -69,7 +70,7 @@ Partial Class FrmGetPay
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.AddRange(New System.Windows.Forms.Control() {Me.CmbSanad, Me.LCal, Me.LIdSanad, Me.TxtDate, Me.LName, Me.TxtName, Me.TxtIdName, Me.Label2, Me.TxtBox, Me.TxtIdBox, Me.Label3, Me.TxtCash, Me.Label4, Me.TxtMonHavaleh, Me.TxtBankHavaleh, Me.TxtIdBankHavaleh, Me.TxtFollowUpHavaleh, Me.Label5, Me.TxtChk, Me.Label6, Me.TxtDiscount, Me.Label7, Me.TxtDisc, Me.LSum, Me.BtnSave, Me.BtnNew, Me.BtnExit})
+        Me.GroupBox1.Controls.AddRange(New System.Windows.Forms.Control() {Me.CmbSanad, Me.LCal, Me.LIdSanad, Me.TxtDate, Me.LName, Me.TxtName, Me.TxtIdName, Me.ChkFlag, Me.Label2, Me.TxtBox, Me.TxtIdBox, Me.Label3, Me.TxtCash, Me.Label4, Me.TxtMonHavaleh, Me.TxtBankHavaleh, Me.TxtIdBankHavaleh, Me.TxtFollowUpHavaleh, Me.Label5, Me.TxtChk, Me.Label6, Me.TxtDiscount, Me.Label7, Me.TxtDisc, Me.LSum, Me.BtnSave, Me.BtnNew, Me.BtnExit})
         Me.GroupBox1.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(760, 214)
@@ -129,6 +130,14 @@ Partial Class FrmGetPay
         Me.TxtIdName.ReadOnly = True
         Me.TxtIdName.Size = New System.Drawing.Size(60, 21)
         Me.TxtIdName.TabStop = False
+        '
+        'ChkFlag
+        '
+        Me.ChkFlag.Location = New System.Drawing.Point(10, 52)
+        Me.ChkFlag.Name = "ChkFlag"
+        Me.ChkFlag.Size = New System.Drawing.Size(240, 17)
+        Me.ChkFlag.TabIndex = 3
+        Me.ChkFlag.Visible = False
         '
         'Label2
         '
@@ -412,6 +421,7 @@ Partial Class FrmGetPay
     Friend WithEvents LName As System.Windows.Forms.Label
     Friend WithEvents TxtName As System.Windows.Forms.TextBox
     Friend WithEvents TxtIdName As System.Windows.Forms.TextBox
+    Friend WithEvents ChkFlag As System.Windows.Forms.CheckBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents TxtBox As System.Windows.Forms.TextBox
     Friend WithEvents TxtIdBox As System.Windows.Forms.TextBox

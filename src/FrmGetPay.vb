@@ -5,8 +5,10 @@ Imports System.Transactions
 ''' Receipts and payments. CmbSanad picks the kind of document (its items follow the menu's
 ''' FrmGetPay_0..15). A receipt from or a payment to a party is recorded in Get_Pay_Sanad with its
 ''' cash (Moein_Box), bank transfer (Moein_Bank), cheque (Chk_Get_Pay, through Recive_Check) and
-''' discount, each also posted to the party's ledger (Moein_People, Type 12). The lower part finds
-''' documents of the chosen kind by number; callers fill it and call btnShow_Click.
+''' discount, each also posted to the party's ledger (Moein_People, Type 12). The other kinds
+''' (FrmGetPay.2.vb) are written to the tables the tax-period copier reads them from; kinds 14 and
+''' 15 open FrmMultiGetMoney and FrmMultiGetMoneywithoutfactor. The lower part finds documents of
+''' the chosen kind by number; callers fill it and call btnShow_Click.
 ''' </summary>
 Public Class FrmGetPay
 
@@ -26,18 +28,10 @@ Public Class FrmGetPay
                 Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),Mon=isnull(Cash,0)+isnull(MonHavaleh,0)+isnull(MonPayChk,0)+isnull(MonSellChk,0)+isnull(Discount,0),Disc=AllDisc,FactorId FROM Get_Pay_Sanad WHERE Active=1 AND State=0"
             Case 1
                 Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),Mon=isnull(Cash,0)+isnull(MonHavaleh,0)+isnull(MonPayChk,0)+isnull(MonSellChk,0)+isnull(Discount,0),Disc=AllDisc,FactorId FROM Get_Pay_Sanad WHERE Active=1 AND State=1"
-            Case 2
-                Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_People WHERE ID=Sanad_PTP.IdNameBes),Mon,Disc,FactorId=NULL FROM Sanad_PTP WHERE 1=1"
             Case 3
                 Return "SELECT Id,D_date,Nam=NULL,Mon=NULL,Disc,FactorId=IdFactor FROM ListFactorCharge WHERE 1=1"
-            Case 4
-                Return "SELECT Id,D_date,Nam=NULL,Mon=NULL,Disc,FactorId=NULL FROM ListOtherCharge WHERE 1=1"
-            Case 8
-                Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_Box WHERE ID=Sanad_AddDecBox.IdBox),Mon,Disc,FactorId=NULL FROM Sanad_AddDecBox WHERE 1=1"
-            Case 9
-                Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_Box WHERE ID=Sanad_BOXTBOX.IdNameBed),Mon,Disc,FactorId=NULL FROM Sanad_BOXTBOX WHERE 1=1"
-            Case 10
-                Return "SELECT Id,D_date,Nam=(SELECT n_bank FROM Define_Bank WHERE ID=Sanad_AddDecBank.IdBank),Mon,Disc,FactorId=NULL FROM Sanad_AddDecBank WHERE 1=1"
+            Case 2, 4 To 12
+                Return DocList(Kind)
         End Select
         Return Nothing
     End Function
@@ -47,9 +41,13 @@ Public Class FrmGetPay
         Return CmbSanad.Items.IndexOf(CmbSanad.Text)
     End Function
 
-    ''' <summary>Only receipts (0) and payments (1) are recorded here; State is 0 or 1.</summary>
+    ''' <summary>
+    ''' Receipts (0) and payments (1) are recorded in Get_Pay_Sanad (State 0 or 1); kinds 2 and 4..12
+    ''' in their own tables (Doc). Purchase-invoice charges (3) and party corrections (13) are not
+    ''' recorded here; 14 and 15 are FrmMultiGetMoney's and FrmMultiGetMoneywithoutfactor's.
+    ''' </summary>
     Public Shared Function CanSave(ByVal Kind As Integer) As Boolean
-        Return Kind = 0 Or Kind = 1
+        Return Kind = 0 Or Kind = 1 Or Doc(Kind) IsNot Nothing
     End Function
 
     ''' <summary>Party ledger side: a receipt credits the party (T=1), a payment debits it (T=0).</summary>
@@ -67,6 +65,10 @@ Public Class FrmGetPay
     Private Sub FrmGetPay_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             If SanadKind() < 0 Then CmbSanad.SelectedIndex = 0
+            If HandOver(SanadKind()) Then
+                Me.Close()
+                Exit Sub
+            End If
             If LCal.Text = "-11" Then
                 ' Opened on one document by another form: the caller has set the search already.
                 If DGV.Rows.Count = 0 And ChkSanad.Checked Then btnShow_Click(Nothing, Nothing)
@@ -96,10 +98,12 @@ Public Class FrmGetPay
     Private Sub CmbSanad_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbSanad.SelectedIndexChanged
         Dim Kind As Integer = SanadKind()
         LName.Text = If(Kind = 1, "پرداخت به", "دریافت از")
-        ' Cheques paid out are written by the issued-cheque form, not by Recive_Check.
-        TxtChk.Enabled = Kind <> 1
+        ' Cheques paid out are written by the issued-cheque form, not by Recive_Check; the other
+        ' kinds take no cheques here.
+        TxtChk.Enabled = Kind = 0
         BtnSave.Enabled = CanSave(Kind) And Not temp_showSanad
         DGV.DataSource = Nothing
+        ShowKind(Kind)
     End Sub
 
     Private Sub ChkSanad_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSanad.CheckedChanged
@@ -165,8 +169,12 @@ Public Class FrmGetPay
     ''' <summary>Loads a Get_Pay_Sanad document into the upper part.</summary>
     Private Sub ShowSanad(ByVal Id As Long)
         Try
-            ' Only the Get_Pay_Sanad kinds are loaded into the upper part.
+            ' Only the kinds recorded here are loaded into the upper part.
             If Not CanSave(SanadKind()) And SanadKind() < 13 Then Exit Sub
+            If Doc(SanadKind()) IsNot Nothing Then
+                ShowDoc(Id)
+                Exit Sub
+            End If
             Dim Dt As New DataTable
             Using Da As New SqlDataAdapter("SELECT Get_Pay_Sanad.*,NamPeople=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),NamBox=(SELECT Nam FROM Define_Box WHERE ID=Get_Pay_Sanad.IdBox),NamBank=(SELECT n_bank FROM Define_Bank WHERE ID=Get_Pay_Sanad.IdBankHavaleh) FROM Get_Pay_Sanad WHERE Id=@Id", DataSource)
                 Da.SelectCommand.Parameters.AddWithValue("@Id", Id)
@@ -209,6 +217,11 @@ Public Class FrmGetPay
 
     Private Sub TxtName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtName.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
+        If SanadKind() > 2 Then
+            e.Handled = True
+            Pick(NameList(SanadKind()), e.KeyChar, TxtName, TxtIdName)
+            Exit Sub
+        End If
         Using B As New People_List
             B.TxtSearch.Text = e.KeyChar
             B.BtnNewP.Enabled = True
@@ -224,6 +237,10 @@ Public Class FrmGetPay
     Private Sub TxtBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtBox.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
         e.Handled = True
+        If SanadKind() = 2 Or SanadKind() = 11 Then
+            Pick(If(SanadKind() = 2, CType(New People_List, Form), New bank_List), e.KeyChar, TxtBox, TxtIdBox)
+            Exit Sub
+        End If
         Using FrmG As New Box_List
             FrmG.ShowDialog()
         End Using
@@ -301,10 +318,11 @@ Public Class FrmGetPay
                       "@D_date", TxtDate.ThisText, "@disc", Disc, "@mon", Amount, "@T", T, "@Id", IdValue, "@IdUser", If(Id_User = 0, DBNull.Value, CObj(Id_User)))
     End Function
 
-    Private Function PeopleLedger(ByVal Disc As String, ByVal Amount As Decimal, ByVal T As Integer, ByVal TypeSanad As Integer) As Long
-        Return ExecId("INSERT Moein_People (D_date,disc,mon,T,IdPeople,IdUser,Type,Number_Type,Type_Sanad) VALUES(@D_date,@disc,@mon,@T,@IdPeople,@IdUser,12,@Number_Type,@Type_Sanad);SELECT @@IDENTITY",
-                      "@D_date", TxtDate.ThisText, "@disc", Disc, "@mon", Amount, "@T", T, "@IdPeople", CLng(TxtIdName.Text),
-                      "@IdUser", If(Id_User = 0, DBNull.Value, CObj(Id_User)), "@Number_Type", IdSanad, "@Type_Sanad", TypeSanad)
+    ''' <summary>A party ledger row of this document: Type 12 and TxtIdName's party unless given.</summary>
+    Private Function PeopleLedger(ByVal Disc As String, ByVal Amount As Decimal, ByVal T As Integer, ByVal TypeSanad As Integer, Optional ByVal IdPeople As Object = Nothing, Optional ByVal Type As Integer = 12) As Long
+        Return ExecId("INSERT Moein_People (D_date,disc,mon,T,IdPeople,IdUser,Type,Number_Type,Type_Sanad) VALUES(@D_date,@disc,@mon,@T,@IdPeople,@IdUser,@Type,@Number_Type,@Type_Sanad);SELECT @@IDENTITY",
+                      "@D_date", TxtDate.ThisText, "@disc", Disc, "@mon", Amount, "@T", T, "@IdPeople", If(IdPeople, CObj(CLng(TxtIdName.Text))),
+                      "@IdUser", If(Id_User = 0, DBNull.Value, CObj(Id_User)), "@Type", Type, "@Number_Type", IdSanad, "@Type_Sanad", TypeSanad)
     End Function
 
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
@@ -312,16 +330,17 @@ Public Class FrmGetPay
         If Not CanSave(Kind) Or temp_showSanad Then Exit Sub
         Dim Cash As Decimal = Mon(TxtCash.Text), Havaleh As Decimal = Mon(TxtMonHavaleh.Text)
         Dim Chk As Decimal = Mon(TxtChk.Text), Discount As Decimal = Mon(TxtDiscount.Text)
-        If TxtIdName.Text = "" Then
-            MessageBox.Show("طرف حساب را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If NameCaption(Kind) IsNot Nothing And TxtIdName.Text = "" Then
+            MessageBox.Show(NameCaption(Kind) & " را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
         If Cash + Havaleh + Chk + Discount <= 0 Then
             MessageBox.Show("مبلغ سند وارد نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        If Cash > 0 And TxtIdBox.Text = "" Then
-            MessageBox.Show("صندوق را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ' The box is needed for cash, and always where TxtBox is one side of a transfer.
+        If BoxCaption(Kind) IsNot Nothing And TxtIdBox.Text = "" And (Cash > 0 Or Not PaidKind(Kind)) Then
+            MessageBox.Show(BoxCaption(Kind) & " را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
         If Havaleh > 0 And TxtIdBankHavaleh.Text = "" Then
@@ -336,34 +355,38 @@ Public Class FrmGetPay
         Try
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
             ConectionBank.EnlistTransaction(Trans)
-            If IdSanad = 0 Then
-                IdSanad = ExecId("INSERT Get_Pay_Sanad (Active,State,EditFlag,Discount,Cash,MonHavaleh,MonPayChk,MonSellChk) VALUES(0,@State,0,0,0,0,0,0);SELECT @@IDENTITY", "@State", Kind)
+            If Kind > 1 Then
+                SaveDoc(Kind, Cash, Havaleh)
             Else
-                ' An edit writes the ledger rows again; the cheque rows stay as Recive_Check left them.
-                ExecId("DELETE Moein_Box WHERE Id IN (SELECT IdBoxMoein FROM Get_Pay_Sanad WHERE Id=@Id);DELETE Moein_Bank WHERE Id IN (SELECT IdBankMoein FROM Get_Pay_Sanad WHERE Id=@Id);DELETE Moein_People WHERE Type=12 AND Number_Type=@Id", "@Id", IdSanad)
-            End If
-            Dim Desc As String = If(TxtDisc.Text.Trim = "", "", " - " & TxtDisc.Text.Trim)
-            Dim IdBoxMoein As Long = 0, IdBankMoein As Long = 0
-            Dim IdCash As Long = 0, IdHavaleh As Long = 0, IdChk As Long = 0, IdDiscount As Long = 0
-            If Cash > 0 Then
-                IdBoxMoein = Ledger("Moein_Box", "IdBox", CLng(TxtIdBox.Text), Word & " بابت سند " & IdSanad & Desc, Cash, TM)
-                IdCash = PeopleLedger(" " & Word & " نقدی بابت سند" & IdSanad & Desc, Cash, TP, 5)
-            End If
-            If Havaleh > 0 Then
-                IdBankMoein = Ledger("Moein_Bank", "IDBank", CLng(TxtIdBankHavaleh.Text), Word & " بابت سند " & IdSanad & Desc, Havaleh, TM)
-                IdHavaleh = PeopleLedger(" مبلغ حواله بانکی بابت سند" & IdSanad & Desc, Havaleh, TP, 6)
-            End If
-            If Chk > 0 Then IdChk = PeopleLedger(" مبلغ چک بابت سند" & IdSanad & Desc, Chk, TP, 7)
-            If Discount > 0 Then IdDiscount = PeopleLedger(" تخفیف نقدی بابت سند" & IdSanad & Desc, Discount, TP, 4)
+                If IdSanad = 0 Then
+                    IdSanad = ExecId("INSERT Get_Pay_Sanad (Active,State,EditFlag,Discount,Cash,MonHavaleh,MonPayChk,MonSellChk) VALUES(0,@State,0,0,0,0,0,0);SELECT @@IDENTITY", "@State", Kind)
+                Else
+                    ' An edit writes the ledger rows again; the cheque rows stay as Recive_Check left them.
+                    ExecId("DELETE Moein_Box WHERE Id IN (SELECT IdBoxMoein FROM Get_Pay_Sanad WHERE Id=@Id);DELETE Moein_Bank WHERE Id IN (SELECT IdBankMoein FROM Get_Pay_Sanad WHERE Id=@Id);DELETE Moein_People WHERE Type=12 AND Number_Type=@Id", "@Id", IdSanad)
+                End If
+                Dim Desc As String = If(TxtDisc.Text.Trim = "", "", " - " & TxtDisc.Text.Trim)
+                Dim IdBoxMoein As Long = 0, IdBankMoein As Long = 0
+                Dim IdCash As Long = 0, IdHavaleh As Long = 0, IdChk As Long = 0, IdDiscount As Long = 0
+                If Cash > 0 Then
+                    IdBoxMoein = Ledger("Moein_Box", "IdBox", CLng(TxtIdBox.Text), Word & " بابت سند " & IdSanad & Desc, Cash, TM)
+                    IdCash = PeopleLedger(" " & Word & " نقدی بابت سند" & IdSanad & Desc, Cash, TP, 5)
+                End If
+                If Havaleh > 0 Then
+                    IdBankMoein = Ledger("Moein_Bank", "IDBank", CLng(TxtIdBankHavaleh.Text), Word & " بابت سند " & IdSanad & Desc, Havaleh, TM)
+                    IdHavaleh = PeopleLedger(" مبلغ حواله بانکی بابت سند" & IdSanad & Desc, Havaleh, TP, 6)
+                End If
+                If Chk > 0 Then IdChk = PeopleLedger(" مبلغ چک بابت سند" & IdSanad & Desc, Chk, TP, 7)
+                If Discount > 0 Then IdDiscount = PeopleLedger(" تخفیف نقدی بابت سند" & IdSanad & Desc, Discount, TP, 4)
 
-            ExecId("UPDATE Get_Pay_Sanad SET D_date=@D_date,Idname=@Idname,IdUser=@IdUser,Active=1,State=@State,EditFlag=1,Discount=@Discount,IdSanadDiscount=@IdSanadDiscount,Cash=@Cash,IdSanadCash=@IdSanadCash,MonHavaleh=@MonHavaleh,IdBankHavaleh=@IdBankHavaleh,IdSanadHavaleh=@IdSanadHavaleh,MonPayChk=@MonPayChk,MonSellChk=0,IdSanadChk=@IdSanadChk,IdBoxMoein=@IdBoxMoein,IdBox=@IdBox,IdBankMoein=@IdBankMoein,AllDisc=@AllDisc,FollowUpIdHavale=@FollowUpIdHavale WHERE Id=@Id",
-                   "@D_date", TxtDate.ThisText, "@Idname", CLng(TxtIdName.Text), "@IdUser", If(Id_User = 0, DBNull.Value, CObj(Id_User)), "@State", Kind,
-                   "@Discount", Discount, "@IdSanadDiscount", NullIfZero(IdDiscount), "@Cash", Cash, "@IdSanadCash", NullIfZero(IdCash),
-                   "@MonHavaleh", Havaleh, "@IdBankHavaleh", If(Havaleh > 0, CObj(CLng(TxtIdBankHavaleh.Text)), DBNull.Value), "@IdSanadHavaleh", NullIfZero(IdHavaleh),
-                   "@MonPayChk", Chk, "@IdSanadChk", NullIfZero(IdChk), "@IdBoxMoein", NullIfZero(IdBoxMoein),
-                   "@IdBox", If(TxtIdBox.Text = "", DBNull.Value, CObj(CLng(TxtIdBox.Text))), "@IdBankMoein", NullIfZero(IdBankMoein),
-                   "@AllDisc", If(TxtDisc.Text.Trim = "", TxtName.Text, TxtName.Text & " - " & TxtDisc.Text.Trim),
-                   "@FollowUpIdHavale", If(Havaleh > 0 And TxtFollowUpHavaleh.Text.Trim <> "", CObj(TxtFollowUpHavaleh.Text.Trim), DBNull.Value), "@Id", IdSanad)
+                ExecId("UPDATE Get_Pay_Sanad SET D_date=@D_date,Idname=@Idname,IdUser=@IdUser,Active=1,State=@State,EditFlag=1,Discount=@Discount,IdSanadDiscount=@IdSanadDiscount,Cash=@Cash,IdSanadCash=@IdSanadCash,MonHavaleh=@MonHavaleh,IdBankHavaleh=@IdBankHavaleh,IdSanadHavaleh=@IdSanadHavaleh,MonPayChk=@MonPayChk,MonSellChk=0,IdSanadChk=@IdSanadChk,IdBoxMoein=@IdBoxMoein,IdBox=@IdBox,IdBankMoein=@IdBankMoein,AllDisc=@AllDisc,FollowUpIdHavale=@FollowUpIdHavale WHERE Id=@Id",
+                       "@D_date", TxtDate.ThisText, "@Idname", CLng(TxtIdName.Text), "@IdUser", If(Id_User = 0, DBNull.Value, CObj(Id_User)), "@State", Kind,
+                       "@Discount", Discount, "@IdSanadDiscount", NullIfZero(IdDiscount), "@Cash", Cash, "@IdSanadCash", NullIfZero(IdCash),
+                       "@MonHavaleh", Havaleh, "@IdBankHavaleh", If(Havaleh > 0, CObj(CLng(TxtIdBankHavaleh.Text)), DBNull.Value), "@IdSanadHavaleh", NullIfZero(IdHavaleh),
+                       "@MonPayChk", Chk, "@IdSanadChk", NullIfZero(IdChk), "@IdBoxMoein", NullIfZero(IdBoxMoein),
+                       "@IdBox", If(TxtIdBox.Text = "", DBNull.Value, CObj(CLng(TxtIdBox.Text))), "@IdBankMoein", NullIfZero(IdBankMoein),
+                       "@AllDisc", If(TxtDisc.Text.Trim = "", TxtName.Text, TxtName.Text & " - " & TxtDisc.Text.Trim),
+                       "@FollowUpIdHavale", If(Havaleh > 0 And TxtFollowUpHavaleh.Text.Trim <> "", CObj(TxtFollowUpHavaleh.Text.Trim), DBNull.Value), "@Id", IdSanad)
+            End If
             Trans.Commit()
             Trans.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()

@@ -8,7 +8,7 @@ Public Class OperationTests
 
     ' Runs a menu entry and hands its form (not the boxes its Load may show first) to Use. Forms
     ' ShowFormByName creates by name are not disposed by it, so they are disposed here.
-    Private Shared Function OpenFromMenu(Of T As Form)(ByVal Name As String, ByVal Use As Action(Of T)) As List(Of String)
+    Friend Shared Function OpenFromMenu(Of T As Form)(ByVal Name As String, ByVal Use As Action(Of T)) As List(Of String)
         CYVOVO.STParallelForm = False
         Dim Opened As New List(Of Form)
         Using M As New CYVOVO.FrmMain
@@ -27,7 +27,7 @@ Public Class OperationTests
 
     ' Receipts and payments: "payment to a party" (FrmGetPay_1) opens on its kind, names the party
     ' side and leaves received cheques off; saving is refused without a party, an amount, the box
-    ' for cash or the bank for a transfer; a kind recorded elsewhere (party to party) is not saved.
+    ' for cash or the bank for a transfer; party to party then names its credited party, with Save on.
     <Fact>
     Public Sub GetPay_KindAndRefusals()
         Dim State As New List(Of String), Refused As New List(Of String)
@@ -47,7 +47,7 @@ Public Class OperationTests
                 F.CmbSanad.SelectedIndex = 2
                 State.Add(String.Join("|", F.CmbSanad.Text, F.LName.Text, F.TxtChk.Enabled, F.BtnSave.Enabled))
             End Sub)
-        Assert.Equal({"پرداخت به طرف حساب|پرداخت به|False|True", "طرف حساب به طرف حساب|دریافت از|True|False"}, State)
+        Assert.Equal({"پرداخت به طرف حساب|پرداخت به|False|True", "طرف حساب به طرف حساب|طرف حساب بستانکار|False|True"}, State)
         Assert.Equal({"MessageBoxForm:هشدار:طرف حساب را انتخاب کنید", "MessageBoxForm:هشدار:مبلغ سند وارد نشده است",
                       "MessageBoxForm:هشدار:صندوق را انتخاب کنید", "MessageBoxForm:هشدار:بانک حواله را انتخاب کنید"}, Refused)
     End Sub
