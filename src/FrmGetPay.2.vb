@@ -5,12 +5,12 @@ Partial Class FrmGetPay
     ''' is off), what TxtBox picks, and ChkFlag's caption (Nothing hides it). Kinds 2, 9 and 11 move
     ''' an amount from TxtName's account (credited) to TxtBox's (debited).
     ''' </summary>
-    Private Shared ReadOnly NameCaption() As String = {"طرف حساب", "طرف حساب", "طرف حساب بستانکار", Nothing, "هزینه", "درآمد", "اموال", "سرمایه", Nothing, "صندوق مبدا", "بانک", "بانک مبدا", "بانک", Nothing, Nothing, Nothing}
-    Private Shared ReadOnly BoxCaption() As String = {"صندوق", "صندوق", "طرف حساب بدهکار", Nothing, "صندوق", "صندوق", "صندوق", "صندوق", "صندوق", "صندوق مقصد", Nothing, "بانک مقصد", "صندوق", Nothing, Nothing, Nothing}
-    Private Shared ReadOnly FlagCaption() As String = {Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, "دریافت اموال", "دریافت سرمایه", "کسورات صندوق", Nothing, "کسورات بانک", Nothing, "انتقال از بانک به صندوق", Nothing, Nothing, Nothing}
+    Private Shared ReadOnly NameCaption() As String = {"طرف حساب", "طرف حساب", "طرف حساب بستانکار", Nothing, "هزینه", "درآمد", "اموال", "سرمایه", Nothing, "صندوق مبدا", "بانک", "بانک مبدا", "بانک", "طرف حساب", Nothing, Nothing}
+    Private Shared ReadOnly BoxCaption() As String = {"صندوق", "صندوق", "طرف حساب بدهکار", Nothing, "صندوق", "صندوق", "صندوق", "صندوق", "صندوق", "صندوق مقصد", Nothing, "بانک مقصد", "صندوق", "هزینه / درآمد", Nothing, Nothing}
+    Private Shared ReadOnly FlagCaption() As String = {Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, "دریافت اموال", "دریافت سرمایه", "کسورات صندوق", Nothing, "کسورات بانک", Nothing, "انتقال از بانک به صندوق", "درآمد", Nothing, Nothing}
 
     ''' <summary>
-    ''' Table and column expressions of kinds 2 and 4..12, as InsertSanadToTaxPeriod copies them:
+    ''' Table and column expressions of kinds 2 and 4..13, as InsertSanadToTaxPeriod copies them:
     ''' header table, TxtName's account and its definition table, TxtBox's account and its
     ''' definition table, amount, ChkFlag and description. Nothing for the kinds not recorded here.
     ''' </summary>
@@ -26,6 +26,7 @@ Partial Class FrmGetPay
             Case 10 : Return {"Sanad_AddDecBank", "IdBank", "Define_Bank", "NULL", Nothing, "Mon", "Flag", "Disc"}
             Case 11 : Return {"Sanad_BankTBank_Bes", "IdBankBes", "Define_Bank", "(SELECT TOP 1 IdBankBed FROM Sanad_BankTBank_Bed WHERE Id=Sanad_BankTBank_Bes.Id)", "Define_Bank", "Mon", "0", "Disc"}
             Case 12 : Return {"Sanad_Translate_BoxBank", "IdBank", "Define_Bank", "IdBox", "Define_Box", "Mon", "Stat", "Disc"}
+            Case 13 : Return {"ListEditMoein", "(SELECT TOP 1 IdP FROM ListEditPMoein WHERE IdLink=ListEditMoein.Id)", "Define_People", "isnull(IdCharge,IdDaramad)", Nothing, "mon", "CASE WHEN IdDaramad IS NULL THEN 0 ELSE 1 END", "Disc"}
         End Select
         Return Nothing
     End Function
@@ -41,7 +42,7 @@ Partial Class FrmGetPay
         Return "(SELECT " & If(Def = "Define_Bank", "n_bank", "Nam") & " FROM " & Def & " WHERE ID=" & Expr & ")"
     End Function
 
-    ''' <summary>The search list of kinds 2 and 4..12 (see SanadTable).</summary>
+    ''' <summary>The search list of kinds 2 and 4..13 (see SanadTable).</summary>
     Private Shared Function DocList(ByVal Kind As Integer) As String
         Dim D() As String = Doc(Kind)
         Return "SELECT Id,D_date,Nam=" & If(D(2) Is Nothing, AccountName(D(4), D(3)), AccountName(D(2), D(1))) & ",Mon=isnull(" & D(5) & ",0)" & If(PaidKind(Kind), "+isnull(MonHavaleh,0)", "") &
@@ -78,7 +79,7 @@ Partial Class FrmGetPay
         If Me.Visible AndAlso HandOver(Kind) Then Me.Close()
     End Sub
 
-    ''' <summary>The picker TxtName opens for kinds 4..12.</summary>
+    ''' <summary>The picker TxtName opens for kinds 4..13.</summary>
     Private Shared Function NameList(ByVal Kind As Integer) As Form
         Select Case Kind
             Case 4 : Return New Charge_List
@@ -86,9 +87,25 @@ Partial Class FrmGetPay
             Case 6 : Return New Amval_List
             Case 7 : Return New Sarmayeh_List
             Case 9 : Return New Box_List
+            Case 13 : Return New People_List
         End Select
         Return New bank_List
     End Function
+
+    ''' <summary>The picker TxtBox opens for kinds 2, 11 and 13; Nothing for a box.</summary>
+    Private Function BoxList(ByVal Kind As Integer) As Form
+        Select Case Kind
+            Case 2 : Return New People_List
+            Case 11 : Return New bank_List
+            Case 13 : Return If(ChkFlag.Checked, CType(New Daramad_List, Form), New Charge_List)
+        End Select
+        Return Nothing
+    End Function
+
+    ''' <summary>A correction's account is a charge or an income as ChkFlag says.</summary>
+    Private Sub ChkFlag_CheckedChanged(sender As Object, e As EventArgs) Handles ChkFlag.CheckedChanged
+        If SanadKind() = 13 Then TxtBox.Text = "" : TxtIdBox.Text = ""
+    End Sub
 
     ''' <summary>Shows List (searching for the key typed) and puts its pick into Name and Id.</summary>
     Private Shared Sub Pick(ByVal List As Form, ByVal Key As Char, ByVal Name As TextBox, ByVal Id As TextBox)
@@ -111,11 +128,11 @@ Partial Class FrmGetPay
     End Class
 
     ''' <summary>
-    ''' Writes kinds 2 and 4..12 inside BtnSave_Click's transaction, with the tables, columns and
+    ''' Writes kinds 2 and 4..13 inside BtnSave_Click's transaction, with the tables, columns and
     ''' ledger rows InsertSanadToTaxPeriod copies for each (Sanad_PTP with Moein_People Type 13;
     ''' ListOtherCharge and KalaOtherCharge; Get_Daramad, Get_Pay_Amval, Get_Pay_sarmayeh;
     ''' Sanad_AddDecBox, Sanad_BOXTBOX, Sanad_AddDecBank, Sanad_BankTBank_Bes/_Bed and
-    ''' Sanad_Translate_BoxBank with their Moein_Box and Moein_Bank rows).
+    ''' Sanad_Translate_BoxBank with their Moein_Box and Moein_Bank rows; ListEditMoein).
     ''' </summary>
     Private Sub SaveDoc(ByVal Kind As Integer, ByVal Cash As Decimal, ByVal Havaleh As Decimal)
         Dim D() As String = Doc(Kind)
@@ -161,6 +178,21 @@ Partial Class FrmGetPay
                 ' Stat 0 moves cash from the box into the bank, Stat 1 from the bank into the box.
                 WriteDoc(D(0), If(Flag = 0, "انتقال از صندوق به بانک بابت سند", "انتقال از بانک به صندوق بابت سند"), Common.Concat({"IdBox", IdB, "IdBank", IdA, "Mon", Cash, "Stat", Flag}),
                          New Leg("IdBankMoein", "Moein_Bank", IdA, Cash, Flag), New Leg("IdBoxMoein", "Moein_Box", IdB, Cash, 1 - Flag))
+            Case 13
+                ' A party's correction against a charge (the party credited, Type 16) or an income
+                ' (debited, Type 15): a charge or income document carries the amount as credit
+                ' (Lend), and ListEditMoein and its line ListEditPMoein link it to the party's row.
+                If IdSanad <> 0 Then ExecId("DELETE Moein_People WHERE Id IN (SELECT IdMoein FROM ListEditPMoein WHERE IdLink=@Id);DELETE ListEditPMoein WHERE IdLink=@Id;" &
+                                            "DELETE KalaOtherCharge WHERE IdSanad IN (SELECT IdSCharge FROM ListEditMoein WHERE Id=@Id);DELETE ListOtherCharge WHERE Id IN (SELECT IdSCharge FROM ListEditMoein WHERE Id=@Id);" &
+                                            "DELETE Get_Daramad WHERE Id IN (SELECT IdSDaramad FROM ListEditMoein WHERE Id=@Id)", "@Id", IdSanad)
+                Dim IdS As Long = ExecId(If(Flag = 1, "INSERT Get_Daramad (D_date,IdUser,Active,EditFlag,Cash,MonHavaleh,MonPayChk,Lend,AllDisc,IdDaramad) VALUES(@D_date,@IdUser,1,1,0,0,0,@Lend,@Disc,@IdAccount);SELECT @@IDENTITY",
+                                            "INSERT ListOtherCharge (D_date,IdUser,Disc,Activ,Discount,Cash,MonHavaleh,MonSellChk,MonPayChk,Lend,EditFlag,Sanad) VALUES(@D_date,@IdUser,@Disc,1,0,0,0,0,0,@Lend,1,'');DECLARE @IdS bigint=@@IDENTITY;" &
+                                            "INSERT KalaOtherCharge (IdSanad,IdCharge,Mon,CDisc) VALUES(@IdS,@IdAccount,@Lend,@Disc);SELECT @IdS"),
+                                         "@D_date", TxtDate.ThisText, "@IdUser", Common(3), "@Lend", Cash, "@Disc", "اصلاحیه" & If(Desc = "", "", "-" & Desc), "@IdAccount", IdB)
+                WriteDoc(D(0), "", Common.Concat({"IdCharge", If(Flag = 0, IdB, DBNull.Value), "IdDaramad", If(Flag = 1, IdB, DBNull.Value), "mon", Cash,
+                                                  "IdSCharge", If(Flag = 0, CObj(IdS), DBNull.Value), "IdSDaramad", If(Flag = 1, CObj(IdS), DBNull.Value), "EditFlag", 1}))
+                ExecId("INSERT ListEditPMoein (IdP,EMon,IdMoein,IdLink) VALUES(@IdP,@EMon,@IdMoein,@IdLink)", "@IdP", IdA, "@EMon", Cash,
+                       "@IdMoein", PeopleLedger("اصلاحیه شماره  " & IdSanad, Cash, 1 - Flag, 8, IdA, If(Flag = 1, 15, 16)), "@IdLink", IdSanad)
         End Select
     End Sub
 
@@ -196,12 +228,14 @@ Partial Class FrmGetPay
         Return Title
     End Function
 
-    ''' <summary>Loads a saved document of kinds 2 and 4..12 into the upper part.</summary>
+    ''' <summary>Loads a saved document of kinds 2 and 4..13 into the upper part.</summary>
     Private Sub ShowDoc(ByVal Id As Long)
         Dim Kind As Integer = SanadKind()
         Dim D() As String = Doc(Kind)
         Dim Dt As New DataTable
-        Using Da As New SqlClient.SqlDataAdapter("SELECT D_date,IdA=" & D(1) & ",NamA=" & AccountName(D(2), D(1)) & ",IdB=" & D(3) & ",NamB=" & AccountName(D(4), D(3)) &
+        ' A correction's account is a charge or an income.
+        Dim NamB As String = If(Kind = 13, "isnull((SELECT Nam FROM Define_Charge WHERE ID=IdCharge),(SELECT Nam FROM Define_Daramad WHERE ID=IdDaramad))", AccountName(D(4), D(3)))
+        Using Da As New SqlClient.SqlDataAdapter("SELECT D_date,IdA=" & D(1) & ",NamA=" & AccountName(D(2), D(1)) & ",IdB=" & D(3) & ",NamB=" & NamB &
                                                  ",Mon=" & D(5) & ",Flag=" & D(6) & ",Disc=" & D(7) &
                                                  If(PaidKind(Kind), ",MonHavaleh,IdBankHavaleh,NamBank=(SELECT n_bank FROM Define_Bank WHERE ID=IdBankHavaleh)", ",MonHavaleh=0,IdBankHavaleh=NULL,NamBank=NULL") &
                                                  " FROM " & D(0) & " WHERE Id=@Id", DataSource)
@@ -213,10 +247,10 @@ Partial Class FrmGetPay
         IdSanad = Id
         LIdSanad.Text = "شماره سند : " & Id
         TxtDate.ThisText = R("D_date").ToString
+        ChkFlag.Checked = Val(R("Flag").ToString) = 1
         TxtIdName.Text = R("IdA").ToString : TxtName.Text = R("NamA").ToString
         TxtIdBox.Text = R("IdB").ToString : TxtBox.Text = R("NamB").ToString
         TxtCash.Text = Val(R("Mon").ToString)
-        ChkFlag.Checked = Val(R("Flag").ToString) = 1
         TxtMonHavaleh.Text = Val(R("MonHavaleh").ToString)
         TxtIdBankHavaleh.Text = R("IdBankHavaleh").ToString : TxtBankHavaleh.Text = R("NamBank").ToString
         TxtDisc.Text = R("Disc").ToString

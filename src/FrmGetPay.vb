@@ -24,13 +24,13 @@ Public Class FrmGetPay
     ''' </summary>
     Private Shared Function SanadTable(ByVal Kind As Integer) As String
         Select Case Kind
-            Case 0, 13, 14, 15
+            Case 0, 14, 15
                 Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),Mon=isnull(Cash,0)+isnull(MonHavaleh,0)+isnull(MonPayChk,0)+isnull(MonSellChk,0)+isnull(Discount,0),Disc=AllDisc,FactorId FROM Get_Pay_Sanad WHERE Active=1 AND State=0"
             Case 1
                 Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),Mon=isnull(Cash,0)+isnull(MonHavaleh,0)+isnull(MonPayChk,0)+isnull(MonSellChk,0)+isnull(Discount,0),Disc=AllDisc,FactorId FROM Get_Pay_Sanad WHERE Active=1 AND State=1"
             Case 3
                 Return "SELECT Id,D_date,Nam=NULL,Mon=NULL,Disc,FactorId=IdFactor FROM ListFactorCharge WHERE 1=1"
-            Case 2, 4 To 12
+            Case 2, 4 To 13
                 Return DocList(Kind)
         End Select
         Return Nothing
@@ -42,9 +42,9 @@ Public Class FrmGetPay
     End Function
 
     ''' <summary>
-    ''' Receipts (0) and payments (1) are recorded in Get_Pay_Sanad (State 0 or 1); kinds 2 and 4..12
-    ''' in their own tables (Doc). Purchase-invoice charges (3) and party corrections (13) are not
-    ''' recorded here; 14 and 15 are FrmMultiGetMoney's and FrmMultiGetMoneywithoutfactor's.
+    ''' Receipts (0) and payments (1) are recorded in Get_Pay_Sanad (State 0 or 1); kinds 2 and 4..13
+    ''' in their own tables (Doc). Purchase-invoice charges (3) are not recorded here; 14 and 15 are
+    ''' FrmMultiGetMoney's and FrmMultiGetMoneywithoutfactor's.
     ''' </summary>
     Public Shared Function CanSave(ByVal Kind As Integer) As Boolean
         Return Kind = 0 Or Kind = 1 Or Doc(Kind) IsNot Nothing
@@ -237,8 +237,9 @@ Public Class FrmGetPay
     Private Sub TxtBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtBox.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
         e.Handled = True
-        If SanadKind() = 2 Or SanadKind() = 11 Then
-            Pick(If(SanadKind() = 2, CType(New People_List, Form), New bank_List), e.KeyChar, TxtBox, TxtIdBox)
+        Dim List As Form = BoxList(SanadKind())
+        If List IsNot Nothing Then
+            Pick(List, e.KeyChar, TxtBox, TxtIdBox)
             Exit Sub
         End If
         Using FrmG As New Box_List
