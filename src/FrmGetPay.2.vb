@@ -5,18 +5,19 @@ Partial Class FrmGetPay
     ''' is off), what TxtBox picks, and ChkFlag's caption (Nothing hides it). Kinds 2, 9 and 11 move
     ''' an amount from TxtName's account (credited) to TxtBox's (debited).
     ''' </summary>
-    Private Shared ReadOnly NameCaption() As String = {"طرف حساب", "طرف حساب", "طرف حساب بستانکار", Nothing, "هزینه", "درآمد", "اموال", "سرمایه", Nothing, "صندوق مبدا", "بانک", "بانک مبدا", "بانک", "طرف حساب", Nothing, Nothing}
-    Private Shared ReadOnly BoxCaption() As String = {"صندوق", "صندوق", "طرف حساب بدهکار", Nothing, "صندوق", "صندوق", "صندوق", "صندوق", "صندوق", "صندوق مقصد", Nothing, "بانک مقصد", "صندوق", "هزینه / درآمد", Nothing, Nothing}
+    Private Shared ReadOnly NameCaption() As String = {"طرف حساب", "طرف حساب", "طرف حساب بستانکار", "هزینه", "هزینه", "درآمد", "اموال", "سرمایه", Nothing, "صندوق مبدا", "بانک", "بانک مبدا", "بانک", "طرف حساب", Nothing, Nothing}
+    Private Shared ReadOnly BoxCaption() As String = {"صندوق", "صندوق", "طرف حساب بدهکار", "صندوق", "صندوق", "صندوق", "صندوق", "صندوق", "صندوق", "صندوق مقصد", Nothing, "بانک مقصد", "صندوق", "هزینه / درآمد", Nothing, Nothing}
     Private Shared ReadOnly FlagCaption() As String = {Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, "دریافت اموال", "دریافت سرمایه", "کسورات صندوق", Nothing, "کسورات بانک", Nothing, "انتقال از بانک به صندوق", "درآمد", Nothing, Nothing}
 
     ''' <summary>
-    ''' Table and column expressions of kinds 2 and 4..13, as InsertSanadToTaxPeriod copies them:
+    ''' Table and column expressions of kinds 2..13, as InsertSanadToTaxPeriod copies them:
     ''' header table, TxtName's account and its definition table, TxtBox's account and its
     ''' definition table, amount, ChkFlag and description. Nothing for the kinds not recorded here.
     ''' </summary>
     Private Shared Function Doc(ByVal Kind As Integer) As String()
         Select Case Kind
             Case 2 : Return {"Sanad_PTP", "IdNameBes", "Define_People", "IdNameBed", "Define_People", "Mon", "0", "Disc"}
+            Case 3 : Return {"ListFactorCharge", "(SELECT TOP 1 IdCharge FROM KalaFactorCharge WHERE IdSanad=ListFactorCharge.Id)", "Define_Charge", "IdBox", "Define_Box", "Cash", "0", "Disc"}
             Case 4 : Return {"ListOtherCharge", "(SELECT TOP 1 IdCharge FROM KalaOtherCharge WHERE IdSanad=ListOtherCharge.Id)", "Define_Charge", "IdBox", "Define_Box", "Cash", "0", "Disc"}
             Case 5 : Return {"Get_Daramad", "IdDaramad", "Define_Daramad", "IdBox", "Define_Box", "Cash", "0", "AllDisc"}
             Case 6 : Return {"Get_Pay_Amval", "IdAmval", "Define_Amval", "IdBox", "Define_Box", "Cash", "State", "AllDisc"}
@@ -33,7 +34,7 @@ Partial Class FrmGetPay
 
     ''' <summary>Kinds paid or received in cash and by bank transfer, like receipts and payments.</summary>
     Private Shared Function PaidKind(ByVal Kind As Integer) As Boolean
-        Return Kind <= 1 Or (Kind >= 4 And Kind <= 7)
+        Return Kind <= 1 Or (Kind >= 3 And Kind <= 7)
     End Function
 
     ''' <summary>The name of the account Expr holds, from its definition table Def.</summary>
@@ -42,11 +43,11 @@ Partial Class FrmGetPay
         Return "(SELECT " & If(Def = "Define_Bank", "n_bank", "Nam") & " FROM " & Def & " WHERE ID=" & Expr & ")"
     End Function
 
-    ''' <summary>The search list of kinds 2 and 4..13 (see SanadTable).</summary>
+    ''' <summary>The search list of kinds 2..13 (see SanadTable); a purchase-invoice charge names its invoice.</summary>
     Private Shared Function DocList(ByVal Kind As Integer) As String
         Dim D() As String = Doc(Kind)
         Return "SELECT Id,D_date,Nam=" & If(D(2) Is Nothing, AccountName(D(4), D(3)), AccountName(D(2), D(1))) & ",Mon=isnull(" & D(5) & ",0)" & If(PaidKind(Kind), "+isnull(MonHavaleh,0)", "") &
-               ",Disc=" & D(7) & ",FactorId=NULL FROM " & D(0) & " WHERE 1=1"
+               ",Disc=" & D(7) & ",FactorId=" & If(Kind = 3, "IdFactor", "NULL") & " FROM " & D(0) & " WHERE 1=1"
     End Function
 
     ''' <summary>
@@ -74,15 +75,17 @@ Partial Class FrmGetPay
         ChkFlag.Visible = FlagCaption(Kind) IsNot Nothing
         ChkFlag.Text = If(FlagCaption(Kind), "")
         ChkFlag.Checked = False
+        LFactor.Visible = Kind = 3
+        TxtIdFactor.Visible = Kind = 3
         TxtBox.Text = "" : TxtIdBox.Text = ""
         NewSanad()
         If Me.Visible AndAlso HandOver(Kind) Then Me.Close()
     End Sub
 
-    ''' <summary>The picker TxtName opens for kinds 4..13.</summary>
+    ''' <summary>The picker TxtName opens for kinds 3..13.</summary>
     Private Shared Function NameList(ByVal Kind As Integer) As Form
         Select Case Kind
-            Case 4 : Return New Charge_List
+            Case 3, 4 : Return New Charge_List
             Case 5 : Return New Daramad_List
             Case 6 : Return New Amval_List
             Case 7 : Return New Sarmayeh_List
@@ -107,6 +110,15 @@ Partial Class FrmGetPay
         If SanadKind() = 13 Then TxtBox.Text = "" : TxtIdBox.Text = ""
     End Sub
 
+    ''' <summary>A purchase-invoice charge is picked against an active purchase invoice.</summary>
+    Private Sub TxtIdFactor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtIdFactor.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
+        e.Handled = True
+        Dim List As New Factor_List2
+        List.Str = "SELECT IdFactor,ManualCode=isnull(Sanad,''),D_date,visitor='',Nam=(SELECT Nam FROM Define_People WHERE ID=ListFactorBuy.IdName) FROM ListFactorBuy WHERE Activ=1 ORDER BY IdFactor"
+        Pick(List, e.KeyChar, TxtIdFactor, TxtIdFactor)
+    End Sub
+
     ''' <summary>Shows List (searching for the key typed) and puts its pick into Name and Id.</summary>
     Private Shared Sub Pick(ByVal List As Form, ByVal Key As Char, ByVal Name As TextBox, ByVal Id As TextBox)
         Using List
@@ -128,9 +140,9 @@ Partial Class FrmGetPay
     End Class
 
     ''' <summary>
-    ''' Writes kinds 2 and 4..13 inside BtnSave_Click's transaction, with the tables, columns and
+    ''' Writes kinds 2..13 inside BtnSave_Click's transaction, with the tables, columns and
     ''' ledger rows InsertSanadToTaxPeriod copies for each (Sanad_PTP with Moein_People Type 13;
-    ''' ListOtherCharge and KalaOtherCharge; Get_Daramad, Get_Pay_Amval, Get_Pay_sarmayeh;
+    ''' ListFactorCharge and KalaFactorCharge; ListOtherCharge and KalaOtherCharge; Get_Daramad, Get_Pay_Amval, Get_Pay_sarmayeh;
     ''' Sanad_AddDecBox, Sanad_BOXTBOX, Sanad_AddDecBank, Sanad_BankTBank_Bes/_Bed and
     ''' Sanad_Translate_BoxBank with their Moein_Box and Moein_Bank rows; ListEditMoein).
     ''' </summary>
@@ -145,20 +157,22 @@ Partial Class FrmGetPay
             Case 2
                 WriteDoc(D(0), " انتقال حساب بابت سند", Common.Concat({"IdNameBed", IdB, "IdNameBes", IdA, "Mon", Cash}),
                          New Leg("IdSanadBed", "Moein_People", IdB, Cash, 0), New Leg("IdSanadBes", "Moein_People", IdA, Cash, 1))
-            Case 4 To 7
+            Case 3 To 7
                 ' A charge is paid (T 1), an income received (T 0); assets and capital either way.
-                Dim T As Integer = If(Kind = 4, 1, If(Kind = 5, 0, 1 - Flag))
-                Dim Word As String = If(T = 1, "پرداخت ", "دریافت ") & "هزینه درآمد اموال سرمایه".Split(" "c)(Kind - 4) & " بابت سند "
-                Dim Values As IEnumerable(Of Object) = Common.Concat({If(Kind = 4, "Activ", "Active"), 1, "EditFlag", 1, "Cash", Cash, "IdBox", If(Cash > 0, IdB, DBNull.Value),
+                Dim T As Integer = If(Kind <= 4, 1, If(Kind = 5, 0, 1 - Flag))
+                Dim Word As String = If(T = 1, "پرداخت ", "دریافت ") & "هزینه هزینه درآمد اموال سرمایه".Split(" "c)(Kind - 3) & " بابت سند "
+                Dim Values As IEnumerable(Of Object) = Common.Concat({If(Kind <= 4, "Activ", "Active"), 1, "EditFlag", 1, "Cash", Cash, "IdBox", If(Cash > 0, IdB, DBNull.Value),
                     "MonHavaleh", Havaleh, "IdBankHavaleh", If(Havaleh > 0, CObj(CLng(TxtIdBankHavaleh.Text)), DBNull.Value), "MonPayChk", 0, "Lend", 0, "DiscCash", Desc, "DiscHavaleh", Desc})
-                If Kind = 4 Then Values = Values.Concat({"Discount", 0, "MonSellChk", 0, "Sanad", ""})
+                If Kind <= 4 Then Values = Values.Concat({"Discount", 0, "MonSellChk", 0, "Sanad", ""})
+                If Kind = 3 Then Values = Values.Concat({"IdFactor", CLng(TxtIdFactor.Text)})
                 If Kind > 4 Then Values = Values.Concat({D(1), IdA})
                 If Kind > 5 Then Values = Values.Concat({"State", Flag, "MonSellChk", 0})
                 WriteDoc(D(0), Word, Values, New Leg("IdBoxMoein", "Moein_Box", IdB, Cash, T),
                          New Leg("IdBankMoein", "Moein_Bank", If(Havaleh > 0, CObj(CLng(TxtIdBankHavaleh.Text)), DBNull.Value), Havaleh, T))
                 ' The charge account and amount are the document's one line.
-                If Kind = 4 Then ExecId("DELETE KalaOtherCharge WHERE IdSanad=@Id;INSERT KalaOtherCharge (IdSanad,IdCharge,Mon,CDisc) VALUES(@Id,@IdCharge,@Mon,@CDisc)",
-                                        "@Id", IdSanad, "@IdCharge", IdA, "@Mon", Cash + Havaleh, "@CDisc", Desc)
+                Dim Lines As String = If(Kind = 3, "KalaFactorCharge", "KalaOtherCharge")
+                If Kind <= 4 Then ExecId("DELETE " & Lines & " WHERE IdSanad=@Id;INSERT " & Lines & " (IdSanad,IdCharge,Mon,CDisc) VALUES(@Id,@IdCharge,@Mon,@CDisc)",
+                                         "@Id", IdSanad, "@IdCharge", IdA, "@Mon", Cash + Havaleh, "@CDisc", Desc)
             Case 8, 10
                 ' Additions (Flag 0) debit the box or bank, deductions (Flag 1) credit it.
                 Dim Box As Boolean = Kind = 8
@@ -228,7 +242,7 @@ Partial Class FrmGetPay
         Return Title
     End Function
 
-    ''' <summary>Loads a saved document of kinds 2 and 4..13 into the upper part.</summary>
+    ''' <summary>Loads a saved document of kinds 2..13 into the upper part.</summary>
     Private Sub ShowDoc(ByVal Id As Long)
         Dim Kind As Integer = SanadKind()
         Dim D() As String = Doc(Kind)
@@ -238,6 +252,7 @@ Partial Class FrmGetPay
         Using Da As New SqlClient.SqlDataAdapter("SELECT D_date,IdA=" & D(1) & ",NamA=" & AccountName(D(2), D(1)) & ",IdB=" & D(3) & ",NamB=" & NamB &
                                                  ",Mon=" & D(5) & ",Flag=" & D(6) & ",Disc=" & D(7) &
                                                  If(PaidKind(Kind), ",MonHavaleh,IdBankHavaleh,NamBank=(SELECT n_bank FROM Define_Bank WHERE ID=IdBankHavaleh)", ",MonHavaleh=0,IdBankHavaleh=NULL,NamBank=NULL") &
+                                                 ",IdFactor=" & If(Kind = 3, "IdFactor", "NULL") &
                                                  " FROM " & D(0) & " WHERE Id=@Id", DataSource)
             Da.SelectCommand.Parameters.AddWithValue("@Id", Id)
             Da.Fill(Dt)
@@ -254,6 +269,7 @@ Partial Class FrmGetPay
         TxtMonHavaleh.Text = Val(R("MonHavaleh").ToString)
         TxtIdBankHavaleh.Text = R("IdBankHavaleh").ToString : TxtBankHavaleh.Text = R("NamBank").ToString
         TxtDisc.Text = R("Disc").ToString
+        TxtIdFactor.Text = R("IdFactor").ToString
         CalcSum()
     End Sub
 End Class

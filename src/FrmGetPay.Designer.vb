@@ -28,6 +28,8 @@ Partial Class FrmGetPay
         Me.TxtName = New System.Windows.Forms.TextBox()
         Me.TxtIdName = New System.Windows.Forms.TextBox()
         Me.ChkFlag = New System.Windows.Forms.CheckBox()
+        Me.LFactor = New System.Windows.Forms.Label()
+        Me.TxtIdFactor = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.TxtBox = New System.Windows.Forms.TextBox()
         Me.TxtIdBox = New System.Windows.Forms.TextBox()
@@ -70,7 +72,7 @@ Partial Class FrmGetPay
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.AddRange(New System.Windows.Forms.Control() {Me.CmbSanad, Me.LCal, Me.LIdSanad, Me.TxtDate, Me.LName, Me.TxtName, Me.TxtIdName, Me.ChkFlag, Me.Label2, Me.TxtBox, Me.TxtIdBox, Me.Label3, Me.TxtCash, Me.Label4, Me.TxtMonHavaleh, Me.TxtBankHavaleh, Me.TxtIdBankHavaleh, Me.TxtFollowUpHavaleh, Me.Label5, Me.TxtChk, Me.Label6, Me.TxtDiscount, Me.Label7, Me.TxtDisc, Me.LSum, Me.BtnSave, Me.BtnNew, Me.BtnExit})
+        Me.GroupBox1.Controls.AddRange(New System.Windows.Forms.Control() {Me.CmbSanad, Me.LCal, Me.LIdSanad, Me.TxtDate, Me.LName, Me.TxtName, Me.TxtIdName, Me.ChkFlag, Me.LFactor, Me.TxtIdFactor, Me.Label2, Me.TxtBox, Me.TxtIdBox, Me.Label3, Me.TxtCash, Me.Label4, Me.TxtMonHavaleh, Me.TxtBankHavaleh, Me.TxtIdBankHavaleh, Me.TxtFollowUpHavaleh, Me.Label5, Me.TxtChk, Me.Label6, Me.TxtDiscount, Me.Label7, Me.TxtDisc, Me.LSum, Me.BtnSave, Me.BtnNew, Me.BtnExit})
         Me.GroupBox1.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(760, 214)
@@ -138,6 +140,23 @@ Partial Class FrmGetPay
         Me.ChkFlag.Size = New System.Drawing.Size(240, 17)
         Me.ChkFlag.TabIndex = 3
         Me.ChkFlag.Visible = False
+        '
+        'LFactor
+        '
+        Me.LFactor.Location = New System.Drawing.Point(170, 53)
+        Me.LFactor.Name = "LFactor"
+        Me.LFactor.Size = New System.Drawing.Size(80, 13)
+        Me.LFactor.Text = "فاکتور خرید"
+        Me.LFactor.Visible = False
+        '
+        'TxtIdFactor
+        '
+        Me.TxtIdFactor.Location = New System.Drawing.Point(10, 50)
+        Me.TxtIdFactor.Name = "TxtIdFactor"
+        Me.TxtIdFactor.ReadOnly = True
+        Me.TxtIdFactor.Size = New System.Drawing.Size(150, 21)
+        Me.TxtIdFactor.TabIndex = 3
+        Me.TxtIdFactor.Visible = False
         '
         'Label2
         '
@@ -422,6 +441,8 @@ Partial Class FrmGetPay
     Friend WithEvents TxtName As System.Windows.Forms.TextBox
     Friend WithEvents TxtIdName As System.Windows.Forms.TextBox
     Friend WithEvents ChkFlag As System.Windows.Forms.CheckBox
+    Friend WithEvents LFactor As System.Windows.Forms.Label
+    Friend WithEvents TxtIdFactor As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents TxtBox As System.Windows.Forms.TextBox
     Friend WithEvents TxtIdBox As System.Windows.Forms.TextBox

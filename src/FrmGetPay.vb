@@ -28,9 +28,7 @@ Public Class FrmGetPay
                 Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),Mon=isnull(Cash,0)+isnull(MonHavaleh,0)+isnull(MonPayChk,0)+isnull(MonSellChk,0)+isnull(Discount,0),Disc=AllDisc,FactorId FROM Get_Pay_Sanad WHERE Active=1 AND State=0"
             Case 1
                 Return "SELECT Id,D_date,Nam=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),Mon=isnull(Cash,0)+isnull(MonHavaleh,0)+isnull(MonPayChk,0)+isnull(MonSellChk,0)+isnull(Discount,0),Disc=AllDisc,FactorId FROM Get_Pay_Sanad WHERE Active=1 AND State=1"
-            Case 3
-                Return "SELECT Id,D_date,Nam=NULL,Mon=NULL,Disc,FactorId=IdFactor FROM ListFactorCharge WHERE 1=1"
-            Case 2, 4 To 13
+            Case 2 To 13
                 Return DocList(Kind)
         End Select
         Return Nothing
@@ -42,9 +40,8 @@ Public Class FrmGetPay
     End Function
 
     ''' <summary>
-    ''' Receipts (0) and payments (1) are recorded in Get_Pay_Sanad (State 0 or 1); kinds 2 and 4..13
-    ''' in their own tables (Doc). Purchase-invoice charges (3) are not recorded here; 14 and 15 are
-    ''' FrmMultiGetMoney's and FrmMultiGetMoneywithoutfactor's.
+    ''' Receipts (0) and payments (1) are recorded in Get_Pay_Sanad (State 0 or 1); kinds 2..13 in
+    ''' their own tables (Doc); 14 and 15 are FrmMultiGetMoney's and FrmMultiGetMoneywithoutfactor's.
     ''' </summary>
     Public Shared Function CanSave(ByVal Kind As Integer) As Boolean
         Return Kind = 0 Or Kind = 1 Or Doc(Kind) IsNot Nothing
@@ -162,7 +159,7 @@ Public Class FrmGetPay
         TxtName.Text = "" : TxtIdName.Text = ""
         TxtCash.Text = "0" : TxtMonHavaleh.Text = "0" : TxtChk.Text = "0" : TxtDiscount.Text = "0"
         TxtBankHavaleh.Text = "" : TxtIdBankHavaleh.Text = "" : TxtFollowUpHavaleh.Text = ""
-        TxtDisc.Text = ""
+        TxtDisc.Text = "" : TxtIdFactor.Text = ""
         CalcSum()
     End Sub
 
@@ -346,6 +343,10 @@ Public Class FrmGetPay
         End If
         If Havaleh > 0 And TxtIdBankHavaleh.Text = "" Then
             MessageBox.Show("بانک حواله را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        If Kind = 3 And TxtIdFactor.Text = "" Then
+            MessageBox.Show("فاکتور خرید را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
 
