@@ -140,11 +140,12 @@ Partial Class FrmGetPay
     End Class
 
     ''' <summary>
-    ''' Writes kinds 2..13 inside BtnSave_Click's transaction, with the tables, columns and
-    ''' ledger rows InsertSanadToTaxPeriod copies for each (Sanad_PTP with Moein_People Type 13;
-    ''' ListFactorCharge and KalaFactorCharge; ListOtherCharge and KalaOtherCharge; Get_Daramad, Get_Pay_Amval, Get_Pay_sarmayeh;
-    ''' Sanad_AddDecBox, Sanad_BOXTBOX, Sanad_AddDecBank, Sanad_BankTBank_Bes/_Bed and
-    ''' Sanad_Translate_BoxBank with their Moein_Box and Moein_Bank rows; ListEditMoein).
+    ''' Writes kinds 2..13 inside BtnSave_Click's transaction, with the tables, columns and ledger
+    ''' rows InsertSanadToTaxPeriod copies for each (Sanad_PTP with Moein_People Type 13;
+    ''' ListFactorCharge and KalaFactorCharge; ListOtherCharge and KalaOtherCharge; Get_Daramad,
+    ''' Get_Pay_Amval, Get_Pay_sarmayeh; Sanad_AddDecBox, Sanad_BOXTBOX, Sanad_AddDecBank,
+    ''' Sanad_BankTBank_Bes/_Bed and Sanad_Translate_BoxBank with their Moein_Box and Moein_Bank
+    ''' rows; ListEditMoein with ListEditPMoein).
     ''' </summary>
     Private Sub SaveDoc(ByVal Kind As Integer, ByVal Cash As Decimal, ByVal Havaleh As Decimal)
         Dim D() As String = Doc(Kind)
