@@ -163,11 +163,11 @@ Public Class FrmGetPay
         CalcSum()
     End Sub
 
-    ''' <summary>Loads a Get_Pay_Sanad document into the upper part.</summary>
+    ''' <summary>Loads a Get_Pay_Sanad document (kinds 2..13: ShowDoc) into the upper part.</summary>
     Private Sub ShowSanad(ByVal Id As Long)
         Try
             ' Only the kinds recorded here are loaded into the upper part.
-            If Not CanSave(SanadKind()) And SanadKind() < 13 Then Exit Sub
+            If Not CanSave(SanadKind()) Then Exit Sub
             If Doc(SanadKind()) IsNot Nothing Then
                 ShowDoc(Id)
                 Exit Sub
