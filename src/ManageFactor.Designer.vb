@@ -33,6 +33,8 @@ Partial Class ManageFactor
         Me.BtnEdit = New System.Windows.Forms.Button()
         Me.BtnPrint = New System.Windows.Forms.Button()
         Me.BtnSetting = New System.Windows.Forms.Button()
+        Me.BtnConvert = New System.Windows.Forms.Button()
+        Me.BtnDelete = New System.Windows.Forms.Button()
         Me.Cln_IdFactor = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_D_date = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Cln_PeopleName = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -54,8 +56,10 @@ Partial Class ManageFactor
         Me.PnlHead.Controls.Add(Me.BtnEdit)
         Me.PnlHead.Controls.Add(Me.BtnPrint)
         Me.PnlHead.Controls.Add(Me.BtnSetting)
+        Me.PnlHead.Controls.Add(Me.BtnConvert)
+        Me.PnlHead.Controls.Add(Me.BtnDelete)
         Me.PnlHead.Name = "PnlHead"
-        Me.PnlHead.Size = New System.Drawing.Size(850, 40)
+        Me.PnlHead.Size = New System.Drawing.Size(1010, 40)
         Me.PnlHead.TabIndex = 0
         Me.PnlHead.Dock = System.Windows.Forms.DockStyle.Top
         '
@@ -150,6 +154,24 @@ Partial Class ManageFactor
         Me.BtnSetting.Text = "تنظیمات"
         Me.BtnSetting.UseVisualStyleBackColor = True
         '
+        'BtnConvert
+        '
+        Me.BtnConvert.Location = New System.Drawing.Point(835, 6)
+        Me.BtnConvert.Name = "BtnConvert"
+        Me.BtnConvert.Size = New System.Drawing.Size(75, 26)
+        Me.BtnConvert.TabIndex = 11
+        Me.BtnConvert.Text = "تبدیل"
+        Me.BtnConvert.UseVisualStyleBackColor = True
+        '
+        'BtnDelete
+        '
+        Me.BtnDelete.Location = New System.Drawing.Point(915, 6)
+        Me.BtnDelete.Name = "BtnDelete"
+        Me.BtnDelete.Size = New System.Drawing.Size(75, 26)
+        Me.BtnDelete.TabIndex = 12
+        Me.BtnDelete.Text = "حذف"
+        Me.BtnDelete.UseVisualStyleBackColor = True
+        '
         'Cln_IdFactor
         '
         Me.Cln_IdFactor.HeaderText = "شماره"
@@ -190,7 +212,7 @@ Partial Class ManageFactor
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(850, 520)
+        Me.ClientSize = New System.Drawing.Size(1010, 520)
         Me.Controls.Add(Me.DGV)
         Me.Controls.Add(Me.PnlHead)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
@@ -218,6 +240,8 @@ Partial Class ManageFactor
     Friend WithEvents BtnEdit As System.Windows.Forms.Button
     Friend WithEvents BtnPrint As System.Windows.Forms.Button
     Friend WithEvents BtnSetting As System.Windows.Forms.Button
+    Friend WithEvents BtnConvert As System.Windows.Forms.Button
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
     Friend WithEvents Cln_IdFactor As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_D_date As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Cln_PeopleName As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -5,6 +5,7 @@ Imports System.Data.SqlClient
 ''' invoice whose IdFactor is in TxtIdFac is listed. Callers that open a document from another
 ''' list set fromConvert, which keeps the kind they chose. A row opens in FrmFactor for editing or
 ''' in ShowFactor for viewing. The grid columns follow the user's FrmManageFactorSetting choices.
+''' A row can also be deleted, and a pre-purchase invoice converted (ManageFactor.2.vb).
 ''' </summary>
 Public Class ManageFactor
 
@@ -12,7 +13,7 @@ Public Class ManageFactor
 
     Private Sub ManageFactor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            ' F40: ManageFactor, Del, Show, Edit, PrintFac, ...; "-1" is every right.
+            ' F40: ManageFactor, Del, Show, Edit, PrintFac, PrintAnbar, PrintFish, AllPrint, SMS, Convert, PrintList; "-1" is every right.
             Access_Form = Get_Access_Form("F40")
             If Access_Form <> "-1" Then
                 If String.IsNullOrEmpty(Access_Form) Then
@@ -25,6 +26,8 @@ Public Class ManageFactor
                 BtnShowFactor.Enabled = Access_Form.Length > 2 AndAlso Access_Form.Substring(2, 1) = "1"
                 BtnEdit.Enabled = Access_Form.Length > 3 AndAlso Access_Form.Substring(3, 1) = "1"
                 BtnPrint.Enabled = Access_Form.Length > 4 AndAlso Access_Form.Substring(4, 1) = "1"
+                BtnDelete.Enabled = Access_Form.Length > 1 AndAlso Access_Form.Substring(1, 1) = "1"
+                BtnConvert.Enabled = Access_Form.Length > 9 AndAlso Access_Form.Substring(9, 1) = "1"
             End If
             If CmbFac.SelectedIndex < 0 Then CmbFac.SelectedIndex = 3
             CmbFac.Enabled = Not fromConvert

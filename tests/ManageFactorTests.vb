@@ -1,0 +1,54 @@
+' Invoice management: ManageFactor opened from the main menu converts a pre-purchase invoice
+' through ConvertStatePreFactorBuy and deletes an invoice only after asking. No server: the list is
+' handed its rows, and the boxes of the failed queries in Load are closed.
+Public Class ManageFactorTests
+    ' The convert button shows for the pre-purchase kind only and opens the dialog for the picked
+    ' row (its cancel writes nothing); delete asks first, and an answer other than yes deletes nothing.
+    <Fact>
+    Public Sub ManageFactor_ConvertOpensDialogAndDeleteAsks()
+        Dim Before As String = CYVOVO.NamUser
+        CYVOVO.NamUser = "admin"
+        CYVOVO.STParallelForm = False
+        Dim Opened As New List(Of Form), Shown As New List(Of Boolean), Convert As New List(Of String), Delete As New List(Of String)
+        Try
+            Using M As New CYVOVO.FrmMain
+                Modal.Run(Sub() M.MenuEntries().Single(Function(I) I.Name = "ManageFactor").PerformClick(),
+                    Sub(W)
+                        Opened.Add(W)
+                        Dim F As CYVOVO.ManageFactor = TryCast(W, CYVOVO.ManageFactor)
+                        If F Is Nothing Then Exit Sub
+                        Shown.Add(F.BtnConvert.Visible)
+                        F.CmbFac.SelectedIndex = 10
+                        Shown.Add(F.BtnConvert.Visible)
+                        Dim Dt As New DataTable
+                        For Each C As String In "IdFactor D_date PeopleName UserName AllMon Disc".Split(" "c)
+                            Dt.Columns.Add(C)
+                        Next
+                        Dt.Rows.Add(5, "1405/01/10", "علی", "admin", 1000, "")
+                        F.DGV.AutoGenerateColumns = False
+                        F.DGV.DataSource = Dt
+                        Convert = Modal.Run(Sub() F.BtnConvert.PerformClick())
+                        Delete = Modal.Run(Sub() F.BtnDelete.PerformClick())
+                    End Sub)
+            End Using
+        Finally
+            Opened.ForEach(Sub(W) W.Dispose())
+            CYVOVO.NamUser = Before
+        End Try
+        Assert.Equal({False, True}, Shown)
+        Assert.Equal({"ConvertStatePreFactorBuy:تبدیل پیش فاکتور خرید"}, Convert)
+        Assert.Equal({"MessageBoxForm:سئوال:آيا براي حذف فاکتور شماره 5 مطمئن هستيد؟"}, Delete)
+    End Sub
+
+    ' The conversion's one command: a supply receipt (2) is written into the purchase tables as
+    ' FrmFactor's kind 9 (Stat 0, TypeFactor 1) and marks the pre-invoice ConfirmState 2.
+    <Fact>
+    Public Sub ConvertCommand_SupplyReceiptIsKind9()
+        Using Cmd = CYVOVO.ManageFactor.ConvertCommand(5, 2, "تبدیل به رسید تامین ")
+            Assert.Contains("INSERT INTO ListFactorBuy", Cmd.CommandText)
+            Assert.Contains("INSERT INTO KalaFactorBuy", Cmd.CommandText)
+            Assert.Equal({"@IdPre=5", "@Stat=0", "@TypeFactor=1", "@ConfirmState=2"},
+                         Cmd.Parameters.Cast(Of SqlClient.SqlParameter).Where(Function(P) P.ParameterName <> "@IdUser" AndAlso P.ParameterName <> "@Disc").Select(Function(P) P.ParameterName & "=" & CStr(P.Value)))
+        End Using
+    End Sub
+End Class
