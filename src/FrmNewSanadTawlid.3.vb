@@ -38,6 +38,13 @@ Partial Public Class FrmNewSanadTawlid
             ' commit or roll back together.
             ConectionBank.EnlistTransaction(trans)
 
+            ' A new document takes the next free number, inside the transaction.
+            If LIdFac.Text = "" Then
+                Using sc As New SqlClient.SqlCommand("SELECT ISNULL(MAX(IdBalanceTawlid),0)+1 FROM Tranlate_Anbar", ConectionBank)
+                    LIdFac.Text = CStr(sc.ExecuteScalar())
+                End Using
+            End If
+
             ' Cleared on every save so that index i lines up with grid row i.
             ReDim ListDelayPrintArray(-1)
 
@@ -72,8 +79,7 @@ Partial Public Class FrmNewSanadTawlid
 
             Using sc As New SqlClient.SqlCommand("INSERT INTO Tranlate_Anbar (IdOneAnbar,IdTwoAnbar,IdKala,Kol,Joz,Disc,D_date,IdUser,Fe,Mon " & ad1 & ",IdBalanceTawlid) VALUES(@IdOneAnbar,@IdTwoAnbar,@IdKala,@Kol,@Joz,@Disc,@D_date,@IdUser,@Fe,@Mon " & ad2 & ",@IdBalanceTawlid);SELECT @@IDENTITY ",
                                                  ConectionBank)
-                ' The loop stops one row short of the grid's last row.
-                For i = 0 To DGV1.Rows.Count - 2
+                For i = 0 To DGV1.Rows.Count - 1
                     ReDim Preserve ListDelayPrintArray(ListDelayPrintArray.Length)
                     sc.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = txtIdAnbar.Text
                     sc.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = 0
@@ -188,7 +194,7 @@ Partial Public Class FrmNewSanadTawlid
             trans.Rollback()
             trans.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewAnbarToAnbar", "SaveKala")
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewSanadTawlid", "balancProductionAnbar")
             Return False
 
         End Try
