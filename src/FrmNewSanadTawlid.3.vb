@@ -266,5 +266,6 @@ Partial Public Class FrmNewSanadTawlid
 
     Private Sub FrmNewSanadTawlid_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then Me.Close()
+        If e.KeyCode = Keys.F2 Then BtnSave_Click(Nothing, Nothing)
     End Sub
 End Class
