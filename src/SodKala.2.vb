@@ -2,6 +2,14 @@ Partial Public Class SodKala
     Inherits Form
 
     ''' <summary>
+    ''' Shows the invoice its opener put in LFactor (its number) and LState (its kind, as
+    ''' ShowKalafactor reads it); opened without them the grid stays empty.
+    ''' </summary>
+    Private Sub SodKala_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        If LFactor.Text <> "" And LState.Text <> "" Then ShowKalafactor()
+    End Sub
+
+    ''' <summary>
     ''' Adds up the factor's sale amount, cost and profit over the rows ShowKalafactor filled and
     ''' shows them in the caption of the goods box.
     ''' </summary>

@@ -497,49 +497,14 @@ Partial Public Class SodKala
             ds.Tables(0).Columns.Add("DarsadSodBuy", Type.GetType("System.Double"))
             ds.Tables(0).Columns.Add("DarsadSodSell", Type.GetType("System.Double"))
 
-            ' With AutoGenerateColumns off, the grid shows only its designer columns. It is bound
-            ' before the loop because the loop reads cells by grid column name and writes results
-            ' to the same index in ds.Tables(0). Grid row r4 must therefore stay table row r4,
-            ' with no sorting or filtering between binding and the loop.
+            ' With AutoGenerateColumns off, the grid shows only its designer columns; the loop
+            ' fills the bound table's rows, and the grid shows the values as they are set.
             DGV1.AutoGenerateColumns = False
             DGV1.DataSource = ds.Tables(0)
 
-            Dim CostKala As Double = 0
-
-            ' One pass per grid row, each making one cost lookup.
-            For r4 As Integer = 0 To DGV1.Rows.Count - 1
-
-                If PublicFunction.ExpState = 1 Or PublicFunction.PartNumber = 1 Then
-                    ' The cost lookup gets the item, the quantity and its unit word ("JOZ" when
-                    ' JozCount is above zero, else "KOL"), the date from TxtDate, the invoice
-                    ' number and the store. When either flag is 1 the row's batch goes along as
-                    ' well, with a DBNull batch sent as an empty string.
-                    CostKala = GetCostKalaWithDiscountForSodkala(DGV1("Cln_code", r4).Value, CDbl(IIf(DGV1("Cln_JozCount", r4).Value <= 0, DGV1("Cln_KolCount", r4).Value, DGV1("Cln_JozCount", r4).Value)), CStr(IIf(DGV1("Cln_JozCount", r4).Value <= 0, "KOL", "JOZ")), "", TxtDate.ThisText, True, True, CStr(IIf(PublicFunction.ExpState = 1 Or PublicFunction.PartNumber = 1, IIf(DGV1("Cln_Batch", r4).Value Is DBNull.Value, "", DGV1("Cln_Batch", r4).Value), "")), LFactor.Text, "1", 0, DGV1("Cln_IdAnbar", r4).Value)
-                Else
-                    ' With neither flag set the batch argument is always an empty string.
-                    CostKala = GetCostKalaWithDiscountForSodkala(DGV1("Cln_code", r4).Value, CDbl(IIf(DGV1("Cln_JozCount", r4).Value <= 0, DGV1("Cln_KolCount", r4).Value, DGV1("Cln_JozCount", r4).Value)), CStr(IIf(DGV1("Cln_JozCount", r4).Value <= 0, "KOL", "JOZ")), "", TxtDate.ThisText, True, True, "", LFactor.Text, "1", 0, DGV1("Cln_IdAnbar", r4).Value)
-                End If
-                ' Profit for the row is (sale price − unit cost) × quantity. The quantity is
-                ' JozCount when it is above zero and KolCount otherwise, the same choice that
-                ' picked the unit word for the cost lookup. A row whose Cln_Darsad is 100 is
-                ' priced at 0, so its profit is minus its full cost. Example: Fe 1200, cost 1000
-                ' and JozCount 3 give 600; at 100 percent discount the same row gives −3000.
-                ds.Tables(0).Rows(r4).Item("Sodkala") = ((IIf(DGV1("Cln_Darsad", r4).Value = 100, 0, DGV1("Cln_Fe", r4).Value)) - CostKala) * (If(DGV1("Cln_JozCount", r4).Value <= 0, DGV1("Cln_KolCount", r4).Value, DGV1("Cln_JozCount", r4).Value))
-
-                ' Total cost is the unit cost times the same quantity used for profit, e.g. 1000 ×
-                ' 3 = 3000.
-                ds.Tables(0).Rows(r4).Item("EndMon") = CostKala * (If(DGV1("Cln_JozCount", r4).Value <= 0, DGV1("Cln_KolCount", r4).Value, DGV1("Cln_JozCount", r4).Value))
-                ' Percent profit over cost is Sodkala × 100 / EndMon, rounded to 2 places. Zero
-                ' profit shows 0, and a nonzero profit over zero cost shows 100 instead of a
-                ' division by zero. Example: 600 over 3000 gives 20. IIf evaluates every arm, so
-                ' the division still runs when EndMon is 0. With Double values that yields
-                ' Infinity or NaN instead of throwing, and the result is discarded.
-                ds.Tables(0).Rows(r4).Item("DarsadSodBuy") = IIf(ds.Tables(0).Rows(r4).Item("Sodkala") = 0, 0, IIf(ds.Tables(0).Rows(r4).Item("EndMon") = 0, 100, Math.Round(((ds.Tables(0).Rows(r4).Item("Sodkala") * 100) / ds.Tables(0).Rows(r4).Item("EndMon")), 2)))
-                ' Percent profit over sale amount uses the same 0 and 100 rules but divides by
-                ' MonSell. Any row whose MonSell is 0, such as a service row in the sale queries,
-                ' shows 100 whenever it has a profit. Example: profit 600 on MonSell 3600 gives
-                ' 16.67.
-                ds.Tables(0).Rows(r4).Item("DarsadSodSell") = IIf(ds.Tables(0).Rows(r4).Item("Sodkala") = 0, 0, IIf(ds.Tables(0).Rows(r4).Item("MonSell") = 0, 100, Math.Round(((ds.Tables(0).Rows(r4).Item("Sodkala") * 100) / ds.Tables(0).Rows(r4).Item("MonSell")), 2)))
+            ' One pass per table row, each making one cost lookup at the invoice's date and number.
+            For r4 As Integer = 0 To ds.Tables(0).Rows.Count - 1
+                SodOfLine(ds.Tables(0).Rows(r4), TxtDate.ThisText, LFactor.Text)
             Next
             ' Called once, after every row has its four computed values.
             CalculateMon()
@@ -552,5 +517,48 @@ Partial Public Class SodKala
             PublicFunction.GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "ShowFactor", "ShowKalaFactor")
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Fills one invoice line's Sodkala, EndMon, DarsadSodBuy and DarsadSodSell (columns the row's
+    ''' table must have) from its IdKala, KolCount, JozCount, Fe, DarsadDiscount, Batch, IdAnbar and
+    ''' MonSell, with the unit cost of the goods sold on invoice IdFactor up to D_date.
+    ''' ShowKalafactor calls it for each line of its invoice and AllKalaSod for each listed sale line.
+    ''' </summary>
+    Friend Shared Sub SodOfLine(ByVal Row As DataRow, ByVal D_date As Object, ByVal IdFactor As Object)
+        ' A column the row's table lacks reads as Nothing, as an unbound grid cell does.
+        Dim Cell = Function(Name As String) If(Row.Table.Columns.Contains(Name), Row(Name), Nothing)
+        Dim CostKala As Double = 0
+        If PublicFunction.ExpState = 1 Or PublicFunction.PartNumber = 1 Then
+            ' The cost lookup gets the item, the quantity and its unit word ("JOZ" when
+            ' JozCount is above zero, else "KOL"), the date D_date, the invoice
+            ' number and the store. When either flag is 1 the row's batch goes along as
+            ' well, with a DBNull batch sent as an empty string.
+            CostKala = GetCostKalaWithDiscountForSodkala(Cell("IdKala"), CDbl(IIf(Cell("JozCount") <= 0, Cell("KolCount"), Cell("JozCount"))), CStr(IIf(Cell("JozCount") <= 0, "KOL", "JOZ")), "", D_date, True, True, CStr(IIf(PublicFunction.ExpState = 1 Or PublicFunction.PartNumber = 1, IIf(Cell("Batch") Is DBNull.Value, "", Cell("Batch")), "")), IdFactor, "1", 0, Cell("IdAnbar"))
+        Else
+            ' With neither flag set the batch argument is always an empty string.
+            CostKala = GetCostKalaWithDiscountForSodkala(Cell("IdKala"), CDbl(IIf(Cell("JozCount") <= 0, Cell("KolCount"), Cell("JozCount"))), CStr(IIf(Cell("JozCount") <= 0, "KOL", "JOZ")), "", D_date, True, True, "", IdFactor, "1", 0, Cell("IdAnbar"))
+        End If
+        ' Profit for the row is (sale price − unit cost) × quantity. The quantity is
+        ' JozCount when it is above zero and KolCount otherwise, the same choice that
+        ' picked the unit word for the cost lookup. A row whose DarsadDiscount is 100 is
+        ' priced at 0, so its profit is minus its full cost. Example: Fe 1200, cost 1000
+        ' and JozCount 3 give 600; at 100 percent discount the same row gives −3000.
+        Row.Item("Sodkala") = ((IIf(Cell("DarsadDiscount") = 100, 0, Cell("Fe"))) - CostKala) * (If(Cell("JozCount") <= 0, Cell("KolCount"), Cell("JozCount")))
+
+        ' Total cost is the unit cost times the same quantity used for profit, e.g. 1000 ×
+        ' 3 = 3000.
+        Row.Item("EndMon") = CostKala * (If(Cell("JozCount") <= 0, Cell("KolCount"), Cell("JozCount")))
+        ' Percent profit over cost is Sodkala × 100 / EndMon, rounded to 2 places. Zero
+        ' profit shows 0, and a nonzero profit over zero cost shows 100 instead of a
+        ' division by zero. Example: 600 over 3000 gives 20. IIf evaluates every arm, so
+        ' the division still runs when EndMon is 0. With Double values that yields
+        ' Infinity or NaN instead of throwing, and the result is discarded.
+        Row.Item("DarsadSodBuy") = IIf(Row.Item("Sodkala") = 0, 0, IIf(Row.Item("EndMon") = 0, 100, Math.Round(((Row.Item("Sodkala") * 100) / Row.Item("EndMon")), 2)))
+        ' Percent profit over sale amount uses the same 0 and 100 rules but divides by
+        ' MonSell. Any row whose MonSell is 0, such as a service row in the sale queries,
+        ' shows 100 whenever it has a profit. Example: profit 600 on MonSell 3600 gives
+        ' 16.67.
+        Row.Item("DarsadSodSell") = IIf(Row.Item("Sodkala") = 0, 0, IIf(Row.Item("MonSell") = 0, 100, Math.Round(((Row.Item("Sodkala") * 100) / Row.Item("MonSell")), 2)))
     End Sub
 End Class
