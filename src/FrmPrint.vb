@@ -66,6 +66,7 @@ Public Class FrmPrint
             Case "REPORTRECIVER", "REPORTRECIVER2" : Return New CRP_FactorDeliveryStatus
             Case "DARSADSARMAYE" : Return New CRP_Report_Sarmayeh_Darsad
             Case "SODPART" : Return New CRP_SODPART
+            Case "KALASOD" : Return New CrpKalaSod
         End Select
         Return Nothing
     End Function
@@ -125,7 +126,7 @@ Public Class FrmPrint
                 Dim Ds As New DataSetFroshAllUser
                 FillTable(Ds.DtReportReciver)
                 Rpt.SetDataSource(Ds)
-            Case "DARSADSARMAYE"
+            Case "DARSADSARMAYE", "KALASOD"
                 Rpt.SetDataSource(DtTraz)
             Case Else
                 Dim Dt As New DataTable(CHoose)
