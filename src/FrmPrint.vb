@@ -4,7 +4,7 @@ Imports CrystalDecisions.Shared
 
 ''' <summary>
 ''' Report window. The caller sets CHoose (which report), and the data: PrintSQl (a query run
-''' here), or a ready table (DtPeopleList, DtMoeinKardex, DtTraz, DtsSetFactor), or IdFactor and
+''' here), or a ready table (DtPeopleList, DtMoeinKardex, DtTraz, DtsSetFactor, DtCompareSell), or IdFactor and
 ''' State for one invoice; Str1..Str7, str9 and State carry the titles and bounds printed on it.
 ''' With CHoose empty the caller has already given CRV its ReportSource.
 ''' </summary>
@@ -26,6 +26,7 @@ Public Class FrmPrint
     Public DtMoeinKardex As DataTable = Nothing
     Public DtTraz As New DataTable("DtTraz")
     Public DtsSetFactor As DataSetFactor = Nothing
+    Public DtCompareSell As DataTable = Nothing
 
     ' Built each time the window is shown: callers that use the default instance (FrmPrint.CHoose
     ' = ... : FrmPrint.ShowDialog()) show the same form again with new values.
@@ -66,6 +67,7 @@ Public Class FrmPrint
             Case "REPORTRECIVER", "REPORTRECIVER2" : Return New CRP_FactorDeliveryStatus
             Case "DARSADSARMAYE" : Return New CRP_Report_Sarmayeh_Darsad
             Case "SODPART" : Return New CRP_SODPART
+            Case "COMPARESELL" : Return New Crp_ReportCompareSell2
         End Select
         Return Nothing
     End Function
@@ -127,6 +129,13 @@ Public Class FrmPrint
                 Rpt.SetDataSource(Ds)
             Case "DARSADSARMAYE"
                 Rpt.SetDataSource(DtTraz)
+            Case "COMPARESELL"
+                ' Str1..Str7 are the people, the grouping, the dates, the print date and the net, sale and return invoice counts.
+                Rpt.SetDataSource(DtCompareSell)
+                For Each P In {"StrPerson", "StrType", "StrDate", "PrintDate", "CountFactorNet", "CountNKhalesFactor", "countbackFactor"}.Zip({Str1, Str2, Str3, Str4, Str5, Str6, Str7}, Function(N, V) New With {N, V})
+                    Rpt.SetParameterValue(P.N, P.V)
+                Next
+                Return Rpt
             Case Else
                 Dim Dt As New DataTable(CHoose)
                 FillTable(Dt)
