@@ -10,9 +10,6 @@ Imports System.Data.SqlClient
 ''' Str is "KOL" or "JOZ", the unit Co is counted in. Dat1/Dat2 bound the period ("" for none).
 ''' </summary>
 Partial Public Module PublicFunction
-    ''' <summary>The unit cost the user picked in FrmFeEffective for the factor line; 0 when cancelled.</summary>
-    Public EndCost As Double
-
     ''' <summary>
     ''' Runs a cost query on ConectionBank, so that a caller's enlisted transaction sees it, and
     ''' leaves the connection as it found it. A missing or NULL result is 0.
