@@ -154,6 +154,89 @@ Partial Public Class FrmMultiGetMoney
         End Try
     End Sub
 
+    Private Sub GetAllFactorOfThisExitFactor()
+        Try
+            DGV.DataSource = Nothing
+            dsK.Clear()
+
+            ' Loads the invoices of delivery list @IdList that are not yet any FactorId in
+            ' Get_Pay_Sanad. It keeps only those whose remaining amount, from Wanted_Frosh or
+            ' FirstWantedFrosh after all recorded payments, is above zero. SellKhales is the
+            ' invoice total less what was paid on the invoice itself, less the net of its return
+            ' invoices. ReciverName and DriverName are '' when the list has no receiver or driver.
+            strK = "select *,BtnText=N'ارتباط با وعده',(SELECT sum(SellKhales) AS Khales " &
+                   "FROM ( " &
+                   "SELECT (ISNULL(SUM(KalaFactorSell.Mon), 0)-max(cash)-max(MonHavaleh)-max(monpaychk) + max(ListFactorSell.MonAdd) " &
+                   "- max(ListFactorSell.MonDec) + isnull(max(MonAddedValue), 0) - sum(DarsadMon) " &
+                   "- max(Discount) - ISNULL(max(MonSpecialDisc), 0)) AS SellKhales " &
+                   "FROM ListFactorSell INNER JOIN KalaFactorSell ON KalaFactorSell.IdFactor = ListFactorSell.IdFactor " &
+                   "WHERE ListFactorSell.idfactor = d.IdFactor UNION ALL SELECT (((ISNULL(SUM(KalaFactorbackSell.Mon), 0)-max(cash)-max(MonHavaleh)" &
+                   "-max(monpaychk) + max(ListFactorbackSell.MonAdd) - max(ListFactorbackSell.MonDec) + isnull(max(MonAddedValue), 0) " &
+                   "- sum(DarsadMon) - max(Discount) - ISNULL(max(MonSpecialDisc), 0))) * (- 1)) AS SellKhales " &
+                   "FROM ListFactorbackSell INNER JOIN KalaFactorbackSell ON KalaFactorbackSell.IdFactor = ListFactorbackSell.IdFactor " &
+                   "WHERE ListFactorbackSell.IdFacSell = d.IdFactor " &
+                   ") AS d) as SellKhales,isnull((select Top 1 Nam from ExitFactor inner join ListExitFactor on ListExitFactor.idlist=ExitFactor.id" &
+                   " inner join Define_Reciver on Define_Reciver.Id=ExitFactor.IdRecive where ExitFactor.id=@IdList" &
+                   "),'')as ReciverName,isnull((select Top 1 Nam from ExitFactor inner join ListExitFactor on ListExitFactor.idlist=ExitFactor.id inner join Define_Driver on " &
+                   "Define_Driver.Id=ExitFactor.IdDriver where ExitFactor.id=@IdList),'') as DriverName " &
+                   "from(SELECT ListExitFactor.idfactor ,IdName ,Nam as PeopleNam " &
+                   "FROM ListExitFactor " &
+                   "INNER JOIN ListFactorSell ON ListFactorSell.IdFactor = ListExitFactor.IdFactor " &
+                   "INNER JOIN define_people ON define_people.id = listfactorsell.IdName " &
+                   "WHERE idlist = @IdList" &
+                   " and listfactorsell.idfactor not in ( SELECT isnull(FactorId,0) " & vbTab & "from Get_Pay_Sanad  )) as d " &
+                   "where d.idfactor in (select isnull(idfactor,0) from (SELECT IdFactor ,(MonFac - Pay) AS Remain FROM ( " &
+                   "SELECT IdFactor ,Rate ,d_date ,( SELECT ( ( SELECT ISNULL(SUM(Mon) - SUM(DarsadMon), 0) FROM KalaFactorSell " &
+                   "WHERE IdFactor = AllTime.IdFactor ) + MonAdd - MonDec + isnull(MonAddedValue, 0) ) AS MonFac " &
+                   "FROM ListFactorSell WHERE ListFactorSell.IdFactor = AllTime.IdFactor ) " &
+                   "- ( SELECT ISNULL(SUM(Mon) - SUM(DarsadMon), 0) AS Kasri FROM KalaKasriFactor " &
+                   "WHERE KalaKasriFactor.IdFactor = AllTime.IdFactor ) - ( SELECT ISNULL(SUM(KalaFactorBackSell.Mon) - SUM(KalaFactorBackSell.DarsadMon) - SUM(ListFactorBackSell.Discount) - " &
+                   "SUM(ListFactorBackSell.MonDec) + SUM(ListFactorBackSell.MonAdd), 0) AS Back " &
+                   "FROM KalaFactorBackSell INNER JOIN ListFactorBackSell ON KalaFactorBackSell.IdFactor = ListFactorBackSell.IdFactor " &
+                   "WHERE ListFactorBackSell.Activ = 1 AND IdFacSell = AllTime.IdFactor ) AS MonFac " &
+                   ",( SELECT ISNULL(SUM(pay + Discount), 0) FROM PayLimitFrosh WHERE IdFactor = AllTime.IdFactor ) + ( SELECT ISNULL(SUM(pay), 0) " &
+                   "FROM AddPayLimitFrosh WHERE IdFactor = AllTime.IdFactor ) + ( SELECT ISNULL((Discount + Cash + MonHavaleh + MonPayChk), 0) " &
+                   "FROM ListFactorSell WHERE IdFactor = AllTime.IdFactor ) AS Pay FROM ( SELECT Wanted_Frosh.IdFactor ,Wanted_Frosh.Rate ,d_date " &
+                   "FROM Wanted_Frosh INNER JOIN ListFactorSell ON Wanted_Frosh.IdFactor = ListFactorSell.IdFactor ) AS AllTime ) AS EndData " &
+                   "UNION ALL SELECT IdFactor ,Remain - ISNULL(( SELECT Sum(pay + Discount) AS pay1 FROM PayFirstWantedFrosh " &
+                   "WHERE PayFirstWantedFrosh.IdFactor = FirstWantedFrosh.IdFactor ), 0) AS Remain FROM FirstWantedFrosh ) as dFirst where dFirst.Remain>0)"
+
+            If dtaK IsNot Nothing Then dtaK.Dispose()
+            dtaK = New SqlDataAdapter(strK, DataSource)
+            ' The exit document's number is passed as a parameter, as trimmed text.
+            dtaK.SelectCommand.Parameters.AddWithValue("@IdList", Trim(TxtExitFactor.Text))
+            dtaK.Fill(dsK, "ListGet")
+            ShowExitFactorInvoices()
+        Catch ex As Exception
+            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmMultiGetMoney", "GetAllFactorOfThisExitFactor")
+            Me.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the invoices GetAllFactorOfThisExitFactor loaded into dsK's "ListGet" in the grid, where
+    ''' they take their receipt amounts.
+    ''' </summary>
+    Private Sub ShowExitFactorInvoices()
+        DGV.AutoGenerateColumns = False
+        bsK.DataSource = dsK
+        bsK.DataMember = "ListGet"
+        DGV.DataSource = bsK
+
+        TxtDriverName.Enabled = True
+        TxtReciverName.Enabled = True
+
+        ' Only the first row supplies the driver and receiver names. With no rows the boxes
+        ' keep their earlier text.
+        If dsK.Tables("ListGet").Rows.Count > 0 Then
+            TxtDriverName.Text = dsK.Tables("ListGet").Rows(0)("DriverName")
+            TxtReciverName.Text = dsK.Tables("ListGet").Rows(0)("ReciverName")
+        End If
+        TxtDriverName.Enabled = False
+        TxtReciverName.Enabled = False
+    End Sub
+
     Private Sub DGV_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DGV.EditingControlShowing
         ' Only text columns are captured here. The Cln_TypeResid column's editor is not a text
         ' box, so the cast would fail there.

@@ -177,4 +177,11 @@ Partial Public Class FrmMultiGetMoney
         If e.KeyChar = ChrW(Keys.Tab) Then : e.Handled = False : End If
     End Sub
 
+    ''' <summary>
+    ''' Enter loads the invoices of the exit document typed in the box, ready for their receipts.
+    ''' </summary>
+    Private Sub TxtExitFactor_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtExitFactor.KeyDown
+        If e.KeyCode = Keys.Enter Then GetAllFactorOfThisExitFactor()
+    End Sub
+
 End Class
