@@ -167,7 +167,6 @@ Public Class FrmMain
         {"عملیات حسابداری", "Tab_Factor", "پیش فاکتور فروش", "FrmFactor_7"},
         {"عملیات حسابداری", "Tab_Factor", "فاکتور خدمات", "FrmFactor_8"},
         {"عملیات حسابداری", "Tab_Factor", "مدیریت فاکتور های سیستم", "ManageFactor"},
-        {"عملیات حسابداری", "Tab_Factor", "تبدیل پیش فاکتور خرید", "ConvertStatePreFactorBuy"},
         {"عملیات حسابداری", "Tab_Factor", "شماره شروع فاکتور", "FormSetstartId"},
         {"عملیات حسابداری", "Tab_Factor", "شماره شروع فاکتور از", "SetStartIdFactorFrom"},
         {"عملیات حسابداری", "Tab_Factor", "لیست فاکتورهای سفارشی", "frmReportDataList"},
@@ -230,7 +229,6 @@ Public Class FrmMain
         {"عملیات حسابداری", "Tab_FinancialAccounting", "معین های سند اتوماتیک", "FrmSelectMoeinForAutoDocument"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "گزارش دفاتر شناور", "FrmFloatingDaftarKol"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "مرور حساب جدید", "frmNewReviewAccount"},
-        {"عملیات حسابداری", "Tab_FinancialAccounting", "بهای تمام شده موثر", "FrmFeEffective"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "سرفصل جدید", "DefineOtherSarFasl"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "اعمال سرفصل", "FrmSetRefrence"},
         {"عملیات حسابداری", "Tab_FinancialAccounting", "لیست بخش های فاقد کدینگ", "FrmShowItemWithoutRefrence"},
@@ -304,7 +302,6 @@ Public Class FrmMain
         {"مدیریت مالی", "Tab_ReportsodKhales", "ترازنامهT", "TrazTwo"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "ترازنامه دو ستونی", "Traz2Column"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "ترازنامه چهار ستونی", "Traz4Column"},
-        {"مدیریت مالی", "Tab_ReportsodKhales", "سود کالای فاکتور", "SodKala"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "شیوه محاسبه سود و زیان ناویژه", "FrmInfoFrmNewSodKhales"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "صورت سود و زیان", "S_SodoZian"},
         {"مدیریت مالی", "Tab_ReportsodKhales", "گزارش هیبریدی", "FrmShowReportHybrid"},
@@ -478,11 +475,11 @@ Public Class FrmMain
 
     ''' <summary>The entries of MenuTable that the menu data does not list (forms nothing else opens); only their tab's flag applies.</summary>
     Private Shared ReadOnly FormsOutsideMenuData As String() = {
-        "FrmAccountingListOne", "FrmPrimarysanadList", "FrmSelectMoeinForAutoDocument", "FrmFloatingDaftarKol", "frmNewReviewAccount", "FrmFeEffective", "DefineOtherSarFasl", "FrmSetRefrence",
-        "FrmShowItemWithoutRefrence", "FrmSetStartDate", "ConvertStatePreFactorBuy", "FormSetstartId", "SetStartIdFactorFrom", "frmReportDataList", "FrmShowGetPaySanadR", "FrmMultiGetMoney",
+        "FrmAccountingListOne", "FrmPrimarysanadList", "FrmSelectMoeinForAutoDocument", "FrmFloatingDaftarKol", "frmNewReviewAccount", "DefineOtherSarFasl", "FrmSetRefrence",
+        "FrmShowItemWithoutRefrence", "FrmSetStartDate", "FormSetstartId", "SetStartIdFactorFrom", "frmReportDataList", "FrmShowGetPaySanadR", "FrmMultiGetMoney",
         "FrmMultiGetMoneywithoutfactor", "FrmShowTodayChk", "FrmChequeTimeline", "FrmNewAnbarHandling", "FrmNewAnbar2AnbarTow", "FrmNewAnbarToAnbarShow", "FrmEditAllkala", "FrmShowNegativeStock",
         "CRRpt_Tarakom", "DefineLevelCostKala", "FrmDarsadCostKala", "FrmCostKala_LOG", "Frm_DefineSpecialKalaDisc", "FrmDiscountSabad", "FrmAddEditSabadRowRAward", "FrmDefineSabadRCity",
-        "FrmTransferGroupP", "FrmTransferPath", "FrmAddVisitCycle", "FrmWorkDay", "RelationVisitorFrosh_Two", "SodKala", "FrmInfoFrmNewSodKhales", "S_SodoZian",
+        "FrmTransferGroupP", "FrmTransferPath", "FrmAddVisitCycle", "FrmWorkDay", "RelationVisitorFrosh_Two", "FrmInfoFrmNewSodKhales", "S_SodoZian",
         "FrmShowReportHybrid", "FrmStoreCategory", "FrmStoreBank", "FrmStoreMoreConfig", "FrmStoreWebProduct", "FrmCatalogCategory", "FrmCatalogSuggestKala", "Frmmobile_HeaderAndFooter", "Frm_Mobile_setting_IMEI",
         "FrmMobileFactorAutoSaveError", "FrmTelegramManagement", "FrmWhatsappSetting", "FrmManageFollowing_CRM", "FrmShivePeygiri", "FrmDefine_OlaviatCrm", "FrmNewNoSell",
         "AttributePeople_list", "ListMaliat", "FrmAdd_EditeBimehManagement", "FrmBackupBimeh", "FrmFixConflict_ChrgeSalaryItem", "FrmNewFormulProduction", "FrmNewTranslateProduction", "FrmNewSanadTawlid",
