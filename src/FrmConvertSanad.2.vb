@@ -472,5 +472,7 @@ Partial Public Class FrmConvertSanad
     End Sub
     Private Sub FrmConvertSanad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then Me.Close()
+        If e.KeyCode = Keys.F2 Then btnSave_Click(Nothing, Nothing)
+        If e.KeyCode = Keys.F5 Then btnShow_Click(Nothing, Nothing)
     End Sub
 End Class

@@ -6,8 +6,8 @@ Partial Public Class FrmConvertSanad
     ''' Lists the automatic documents already issued from the sub-systems (ListsanadDouble rows with
     ''' Insert_type 1, as ManualSanad.SaveManualsanad writes them): the source record (Turning) is
     ''' the grid's AutoId, its kind (SanadType) the IdTypeSanad that DGV_CellDoubleClick opens it
-    ''' by, and the document number (IdManualSanad) the IdSanad that Frm_ShowSanad shows. Records
-    ''' not yet issued are not listed: the form's code has no query for them.
+    ''' by, and the document number (IdManualSanad) the IdSanad that Frm_ShowSanad shows. btnShow
+    ''' (FrmConvertSanad.4.vb) lists by the filters, records not yet issued included.
     ''' </summary>
     Private Sub FrmConvertSanad_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try

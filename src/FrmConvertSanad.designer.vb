@@ -576,6 +576,7 @@ Partial Class FrmConvertSanad
         Me.Controls.Add(Me.GroupBox1)
         Me.Font = New System.Drawing.Font("B Traffic", 8.25!, System.Drawing.FontStyle.Bold)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
         Me.Margin = New System.Windows.Forms.Padding(4)
         Me.Name = "FrmConvertSanad"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
