@@ -1,0 +1,38 @@
+Imports System.Data.SqlClient
+
+' Automatic documents (FrmConvertSanad, opened from its menu entry as OperationTests does): the
+' chosen filters reach the listing query as parameters, "select all" ticks the rows it is given,
+' and issuing refuses an empty selection and a kind no GetSanadInfo routine issues (a converted row
+' is left alone).
+Public Class ConvertSanadTests
+    <Fact>
+    Public Sub ConvertSanad_FiltersTicksAndRefusals()
+        Dim Params As New List(Of String), Ticks As New List(Of Object), Refused As New List(Of String)
+        Dim Use As Action(Of CYVOVO.FrmConvertSanad) =
+            Sub(F)
+                F.ChkDate.Checked = True : F.ChkAzDate.Checked = True : F.FarsiDate1.ThisText = "1403/01/01"
+                F.RdoAutoId.Checked = True : F.txtSearch.Text = "42"
+                Modal.Run(Sub() F.btnShow.PerformClick())
+                Dim Cmd As SqlCommand = CType(F.GetType().GetField("dta", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), SqlDataAdapter).SelectCommand
+                Params.Add(Cmd.CommandText.Substring(Cmd.CommandText.LastIndexOf(" WHERE ")))
+                For Each P As SqlParameter In Cmd.Parameters
+                    Params.Add(P.ParameterName & "=" & P.Value.ToString)
+                Next
+                Dim T As New DataTable
+                T.Columns.Add("AutoId") : T.Columns.Add("IdTypeSanad") : T.Columns.Add("TypeSanad") : T.Columns.Add("IdSanad")
+                T.Rows.Add(1, 2, "خرید امانی", DBNull.Value) : T.Rows.Add(2, 3, "فروش", 9)
+                F.DGV.DataSource = T
+                F.ChkAllSanad.Checked = True
+                Ticks.AddRange(F.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Cln_Select").Value))
+                F.ChkAllSanad.Checked = False
+                Refused = Modal.Run(Sub() F.btnSave.PerformClick())
+                F.ChkAllSanad.Checked = True
+                Refused.AddRange(Modal.Run(Sub() F.btnSave.PerformClick()))
+            End Sub
+        GetType(OperationTests).GetMethod("OpenFromMenu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static) _
+            .MakeGenericMethod(GetType(CYVOVO.FrmConvertSanad)).Invoke(Nothing, {"FrmConvertSanad", Use})
+        Assert.Equal({" WHERE D_date >= @AzDate AND AutoId = @Search ORDER BY IdTypeSanad, AutoId", "@AzDate=1403/01/01", "@Search=42"}, Params)
+        Assert.Equal(New Object() {True, True}, Ticks)
+        Assert.Equal({"MessageBoxForm:هشدار:سند تبدیل نشده ای انتخاب نشده است", "MessageBoxForm:هشدار:برای این نوع سند، سند اتوماتیک صادر نمی شود: خرید امانی"}, Refused)
+    End Sub
+End Class
