@@ -29,8 +29,7 @@ Public Class ConvertSanadTests
                 F.ChkAllSanad.Checked = True
                 Refused.AddRange(Modal.Run(Sub() F.btnSave.PerformClick()))
             End Sub
-        GetType(OperationTests).GetMethod("OpenFromMenu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static) _
-            .MakeGenericMethod(GetType(CYVOVO.FrmConvertSanad)).Invoke(Nothing, {"FrmConvertSanad", Use})
+        OperationTests.OpenFromMenu("FrmConvertSanad", Use)
         Assert.Equal({" WHERE D_date >= @AzDate AND AutoId = @Search ORDER BY IdTypeSanad, AutoId", "@AzDate=1403/01/01", "@Search=42"}, Params)
         Assert.Equal(New Object() {True, True}, Ticks)
         Assert.Equal({"MessageBoxForm:هشدار:سند تبدیل نشده ای انتخاب نشده است", "MessageBoxForm:هشدار:برای این نوع سند، سند اتوماتیک صادر نمی شود: خرید امانی"}, Refused)
