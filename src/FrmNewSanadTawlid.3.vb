@@ -194,7 +194,7 @@ Partial Public Class FrmNewSanadTawlid
             trans.Rollback()
             trans.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewSanadTawlid", "balancProductionAnbar")
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewAnbarToAnbar", "SaveKala")
             Return False
 
         End Try

@@ -77,6 +77,6 @@ Public Class SanadTawlidTests
         Assert.Equal({"میز|5|3|میز چوبی|4|" & FormatNumber(2000, 0), FormatNumber(2300, 0)}, Costs)
         Assert.Equal(2, Saved.Count)
         Assert.Equal("MessageBoxForm:هشدار:تعداد مورد نظر را وارد کنید", Saved(0))
-        Assert.Contains("متد: balancProductionAnbar", Saved(1))
+        Assert.Contains("متد: SaveKala", Saved(1))
     End Sub
 End Class
