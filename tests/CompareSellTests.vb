@@ -6,49 +6,32 @@ Imports System.Data.SqlClient
 Public Class CompareSellTests
     <Fact>
     Public Sub CompareSell_FromMenu_RefusesEmptyAndShowsTheComparedLines()
-        Dim Before As String = CYVOVO.NamUser
-        CYVOVO.NamUser = "admin"
-        CYVOVO.STParallelForm = False
         Dim Refused As New List(Of String), Failed As New List(Of String), Params As New List(Of String), Shown As List(Of String) = Nothing
         Dim Text As String = "", Report As Object = Nothing
-        Dim Opened As New List(Of Form)
-        Try
-            Using M As New CYVOVO.FrmMain
-                Modal.Run(Sub() M.MenuEntries().Single(Function(I) I.Name = "ReportCompareSell").PerformClick(),
-                    Sub(W)
-                        Opened.Add(W)
-                        Dim F As CYVOVO.ReportCompareSell = TryCast(W, CYVOVO.ReportCompareSell)
-                        If F Is Nothing Then Exit Sub
-                        F.DGV.Rows.Add("قند", 11, False) : F.DGV.Rows.Add("چای", 12, False) : F.DGV.Rows.Add("برنج", 13, False)
-                        F.DGV2.Rows.Add("علی", 7, True) : F.DGV2.Rows.Add("رضا", 8, False)
-                        Refused = Modal.Run(Sub() F.BtnPrint.PerformClick())
-                        F.DGV("Cln_Select", 0).Value = True : F.DGV("Cln_Select", 2).Value = True
-                        F.ChkTime.Checked = True
-                        F.FarsiDate1.ThisText = "1403/01/01" : F.FarsiDate2.ThisText = "1403/12/29"
-                        F.ChkUser.Checked = True : F.TxtIdUser.Text = "3,8"
-                        Failed = Modal.Run(Sub() F.BtnPrint.PerformClick())
-                        Using Cmd As SqlCommand = Modal.Invoke(F, "CompareSellCommand")
-                            Text = Cmd.CommandText
-                            Params = Cmd.Parameters.Cast(Of SqlParameter).Select(Function(P) P.ParameterName & "=" & CStr(P.Value)).ToList()
-                        End Using
-                        Dim Lines As New DataTable
-                        For Each C In "Kind IdFactor IdKala KalaNam NamOne GroupName SabadName PeopleNam VisitorNam KolCount JozCount Mon DarsadMon AddedValue Porsant".Split(" "c)
-                            Lines.Columns.Add(C)
-                        Next
-                        Lines.Rows.Add(0, 1, 11, "قند", "خوراکی", "خوراکی-قند", "", "علی", "", 3, 0, 3000, 300, 270, 30)
-                        Lines.Rows.Add(0, 1, 13, "برنج", "خوراکی", "خوراکی-غلات", "", "علی", "", 1, 0, 1000, 0, 90, 0)
-                        Lines.Rows.Add(0, 2, 11, "قند", "خوراکی", "خوراکی-قند", "", "علی", "", 1, 0, 1000, 0, 90, 10)
-                        Lines.Rows.Add(1, 9, 11, "قند", "خوراکی", "خوراکی-قند", "", "علی", "", 1, 0, 1000, 0, 90, 10)
-                        Modal.Run(Sub() Modal.Invoke(F, "ShowCompareSell", Lines),
-                            Sub(P)
-                                If TypeOf P Is CYVOVO.FrmPrint Then Report = CType(P, CYVOVO.FrmPrint).CRV.ReportSource : Shown = Modal.Shown(CType(P, CYVOVO.FrmPrint).CRV)
-                            End Sub)
+        OperationTests.OpenFromMenu(Of CYVOVO.ReportCompareSell)("ReportCompareSell",
+            Sub(F)
+                F.DGV.Rows.Add("قند", 11, False) : F.DGV.Rows.Add("چای", 12, False) : F.DGV.Rows.Add("برنج", 13, False)
+                F.DGV2.Rows.Add("علی", 7, True) : F.DGV2.Rows.Add("رضا", 8, False)
+                Refused = Modal.Run(Sub() F.BtnPrint.PerformClick())
+                F.DGV("Cln_Select", 0).Value = True : F.DGV("Cln_Select", 2).Value = True
+                F.ChkTime.Checked = True
+                F.FarsiDate1.ThisText = "1403/01/01" : F.FarsiDate2.ThisText = "1403/12/29"
+                F.ChkUser.Checked = True : F.TxtIdUser.Text = "3,8"
+                Failed = Modal.Run(Sub() F.BtnPrint.PerformClick())
+                Using Cmd As SqlCommand = Modal.Invoke(F, "CompareSellCommand")
+                    Text = Cmd.CommandText
+                    Params = Cmd.Parameters.Cast(Of SqlParameter).Select(Function(P) P.ParameterName & "=" & CStr(P.Value)).ToList()
+                End Using
+                Dim Lines = PickerTests.Table("Kind IdFactor IdKala KalaNam NamOne GroupName SabadName PeopleNam VisitorNam KolCount JozCount Mon DarsadMon AddedValue Porsant",
+                    {0, 1, 11, "قند", "خوراکی", "خوراکی-قند", "", "علی", "", 3, 0, 3000, 300, 270, 30},
+                    {0, 1, 13, "برنج", "خوراکی", "خوراکی-غلات", "", "علی", "", 1, 0, 1000, 0, 90, 0},
+                    {0, 2, 11, "قند", "خوراکی", "خوراکی-قند", "", "علی", "", 1, 0, 1000, 0, 90, 10},
+                    {1, 9, 11, "قند", "خوراکی", "خوراکی-قند", "", "علی", "", 1, 0, 1000, 0, 90, 10})
+                Modal.Run(Sub() Modal.Invoke(F, "ShowCompareSell", Lines),
+                    Sub(P)
+                        If TypeOf P Is CYVOVO.FrmPrint Then Report = CType(P, CYVOVO.FrmPrint).CRV.ReportSource : Shown = Modal.Shown(CType(P, CYVOVO.FrmPrint).CRV)
                     End Sub)
-            End Using
-        Finally
-            Opened.ForEach(Sub(W) W.Dispose())
-            CYVOVO.NamUser = Before
-        End Try
+            End Sub, "admin")
         Assert.Equal({"MessageBoxForm:هشدار:کالایی انتخاب نشده است"}, Refused)
         Assert.StartsWith("MessageBoxForm:خطا", Assert.Single(Failed))
         Assert.Equal({"@K0=11", "@K1=13", "@P0=7", "@U0=3", "@U1=8", "@AzDate=1403/01/01", "@TaDate=1403/12/29"}, Params)

@@ -4,12 +4,8 @@
 Public Class FeEffectiveTests
     <Fact>
     Public Sub SaleRow_TakesTheChosenEffectiveCost()
-        CYVOVO.STParallelForm = True
-        Try
-            Using M As New CYVOVO.FrmMain
-                Modal.Run(Sub() M.MenuEntries().Single(Function(I) I.Name = "FrmFactor_3").PerformClick())
-            End Using
-            Using F As CYVOVO.FrmFactor = Application.OpenForms.OfType(Of CYVOVO.FrmFactor)().Single()
+        InvoiceTests.OpenSaleInvoice(
+            Sub(F)
                 Modal.Invoke(F, "AddRow", 12, "چای", False, 3.0, 1000.0)
                 F.TxtIdPeople.Text = "7"
                 F.DGV.CurrentCell = F.DGV("Cln_NamKala", 0)
@@ -34,10 +30,6 @@ Public Class FeEffectiveTests
                 Assert.Equal({(3750).ToString("N0"), (3750).ToString("N0")}, {F.TxtSumMon.Text, F.TxtAllMon.Text})
                 Modal.Run(Sub() Modal.Invoke(F, "DGV_KeyDown", F.DGV, New KeyEventArgs(Keys.F9)))
                 Assert.Equal(1250.0, CDbl(F.DGV("Cln_Fe", 0).Value))
-                F.Close()
-            End Using
-        Finally
-            CYVOVO.STParallelForm = False
-        End Try
+            End Sub)
     End Sub
 End Class

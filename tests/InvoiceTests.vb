@@ -2,15 +2,27 @@
 ' each row's amount and the invoice total follow RowMon and FactorSum, and an invoice without a
 ' customer is refused by CheckFactor before anything is written.
 Public Class InvoiceTests
-    <Fact>
-    Public Sub Factor_RowsTotalsAndSaveCheck()
+    ' Opens "فاکتور فروش" (FrmFactor_3) from the main menu as a parallel window, hands it to Use and
+    ' closes it. No server: the store list's query fails in Load and its error box is closed.
+    Friend Shared Sub OpenSaleInvoice(ByVal Use As Action(Of CYVOVO.FrmFactor))
         CYVOVO.STParallelForm = True
         Try
             Using M As New CYVOVO.FrmMain
-                ' No server: the store list's query fails in Load and its error box is closed.
                 Modal.Run(Sub() M.MenuEntries().Single(Function(I) I.Name = "FrmFactor_3").PerformClick())
             End Using
             Using F As CYVOVO.FrmFactor = Application.OpenForms.OfType(Of CYVOVO.FrmFactor)().Single()
+                Use(F)
+                F.Close()
+            End Using
+        Finally
+            CYVOVO.STParallelForm = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Factor_RowsTotalsAndSaveCheck()
+        OpenSaleInvoice(
+            Sub(F)
                 Assert.Equal({"فروش", "True"}, {F.CmbFac.Text, F.TxtPeople.Enabled.ToString})
                 For N As Integer = 1 To 2
                     Modal.Run(Sub() F.BtnAddKala.PerformClick(),
@@ -41,10 +53,6 @@ Public Class InvoiceTests
                 Assert.Equal({(2700).ToString("N0"), (2520).ToString("N0")}, {F.TxtSumMon.Text, F.TxtAllMon.Text})
                 Dim Seen = Modal.Run(Sub() F.BtnSave.PerformClick())
                 Assert.Equal({"MessageBoxForm:هشدار:طرف حساب را انتخاب کنید"}, Seen)
-                F.Close()
-            End Using
-        Finally
-            CYVOVO.STParallelForm = False
-        End Try
+            End Sub)
     End Sub
 End Class

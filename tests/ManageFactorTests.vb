@@ -6,35 +6,22 @@ Public Class ManageFactorTests
     ' row (its cancel writes nothing); delete asks first, and an answer other than yes deletes nothing.
     <Fact>
     Public Sub ManageFactor_ConvertOpensDialogAndDeleteAsks()
-        Dim Before As String = CYVOVO.NamUser
-        CYVOVO.NamUser = "admin"
-        CYVOVO.STParallelForm = False
-        Dim Opened As New List(Of Form), Shown As New List(Of Boolean), Convert As New List(Of String), Delete As New List(Of String)
-        Try
-            Using M As New CYVOVO.FrmMain
-                Modal.Run(Sub() M.MenuEntries().Single(Function(I) I.Name = "ManageFactor").PerformClick(),
-                    Sub(W)
-                        Opened.Add(W)
-                        Dim F As CYVOVO.ManageFactor = TryCast(W, CYVOVO.ManageFactor)
-                        If F Is Nothing Then Exit Sub
-                        Shown.Add(F.BtnConvert.Visible)
-                        F.CmbFac.SelectedIndex = 10
-                        Shown.Add(F.BtnConvert.Visible)
-                        Dim Dt As New DataTable
-                        For Each C As String In "IdFactor D_date PeopleName UserName AllMon Disc".Split(" "c)
-                            Dt.Columns.Add(C)
-                        Next
-                        Dt.Rows.Add(5, "1405/01/10", "علی", "admin", 1000, "")
-                        F.DGV.AutoGenerateColumns = False
-                        F.DGV.DataSource = Dt
-                        Convert = Modal.Run(Sub() F.BtnConvert.PerformClick())
-                        Delete = Modal.Run(Sub() F.BtnDelete.PerformClick())
-                    End Sub)
-            End Using
-        Finally
-            Opened.ForEach(Sub(W) W.Dispose())
-            CYVOVO.NamUser = Before
-        End Try
+        Dim Shown As New List(Of Boolean), Convert As New List(Of String), Delete As New List(Of String)
+        OperationTests.OpenFromMenu(Of CYVOVO.ManageFactor)("ManageFactor",
+            Sub(F)
+                Shown.Add(F.BtnConvert.Visible)
+                F.CmbFac.SelectedIndex = 10
+                Shown.Add(F.BtnConvert.Visible)
+                Dim Dt As New DataTable
+                For Each C As String In "IdFactor D_date PeopleName UserName AllMon Disc".Split(" "c)
+                    Dt.Columns.Add(C)
+                Next
+                Dt.Rows.Add(5, "1405/01/10", "علی", "admin", 1000, "")
+                F.DGV.AutoGenerateColumns = False
+                F.DGV.DataSource = Dt
+                Convert = Modal.Run(Sub() F.BtnConvert.PerformClick())
+                Delete = Modal.Run(Sub() F.BtnDelete.PerformClick())
+            End Sub, "admin")
         Assert.Equal({False, True}, Shown)
         Assert.Equal({"ConvertStatePreFactorBuy:تبدیل پیش فاکتور خرید"}, Convert)
         Assert.Equal({"MessageBoxForm:سئوال:آيا براي حذف فاکتور شماره 5 مطمئن هستيد؟"}, Delete)

@@ -6,11 +6,13 @@ Public Class OperationTests
         Return M.MenuEntries().Single(Function(I) I.Name = Name)
     End Function
 
-    ' Runs a menu entry and hands its form (not the boxes its Load may show first) to Use. Forms
-    ' ShowFormByName creates by name are not disposed by it, so they are disposed here.
-    Friend Shared Function OpenFromMenu(Of T As Form)(ByVal Name As String, ByVal Use As Action(Of T)) As List(Of String)
+    ' Runs a menu entry and hands its form (not the boxes its Load may show first) to Use, as the
+    ' logged-in user User when one is given. Forms ShowFormByName creates by name are not disposed
+    ' by it, so they are disposed here.
+    Friend Shared Function OpenFromMenu(Of T As Form)(ByVal Name As String, ByVal Use As Action(Of T), Optional ByVal User As String = Nothing) As List(Of String)
         CYVOVO.STParallelForm = False
-        Dim Opened As New List(Of Form)
+        Dim Opened As New List(Of Form), Before As String = CYVOVO.NamUser
+        If User IsNot Nothing Then CYVOVO.NamUser = User
         Using M As New CYVOVO.FrmMain
             Try
                 Return Modal.Run(Sub() Entry(M, Name).PerformClick(),
@@ -21,6 +23,7 @@ Public Class OperationTests
                     End Sub)
             Finally
                 Opened.ForEach(Sub(W) W.Dispose())
+                CYVOVO.NamUser = Before
             End Try
         End Using
     End Function
@@ -106,24 +109,18 @@ Public Class OperationTests
     ' an id above zero, and FrmValue names the balance's side.
     <Fact>
     Public Sub CustomerInquiry_OpensFrmValueForAParty()
-        Dim Before As String = CYVOVO.NamUser
-        CYVOVO.NamUser = "admin"
-        Try
-            Dim Refused As New List(Of String), Opened As New List(Of String)
-            OpenFromMenu(Of CYVOVO.FrmCustomerFinancialStatus)("FrmCustomerFinancialStatus",
-                Sub(F)
-                    Refused = Modal.Run(Sub() F.BtnShow.PerformClick())
-                    F.Txtname.Text = "علی" : F.TxtIdname.Text = "0"
-                    Opened.AddRange(Modal.Run(Sub() F.BtnShow.PerformClick()))
-                    F.TxtIdname.Text = "7"
-                    Opened.AddRange(Modal.Run(Sub() F.BtnShow.PerformClick(), Sub(W) If TypeOf W Is CYVOVO.FrmValue Then Opened.Add("LCode=" & CType(W, CYVOVO.FrmValue).LCode.Text)))
-                End Sub)
-            Assert.Equal({"MessageBoxForm:هشدار:طرف حساب را انتخاب کنید"}, Refused)
-            Assert.Contains("LCode=7", Opened)
-            Assert.Single(Opened.Where(Function(S) S.StartsWith("FrmValue:")))
-            Assert.Equal({"بدهکار", "بستانکار", "بی حساب"}, {CYVOVO.FrmValue.BalanceState(250), CYVOVO.FrmValue.BalanceState(-1), CYVOVO.FrmValue.BalanceState(0)})
-        Finally
-            CYVOVO.NamUser = Before
-        End Try
+        Dim Refused As New List(Of String), Opened As New List(Of String)
+        OpenFromMenu(Of CYVOVO.FrmCustomerFinancialStatus)("FrmCustomerFinancialStatus",
+            Sub(F)
+                Refused = Modal.Run(Sub() F.BtnShow.PerformClick())
+                F.Txtname.Text = "علی" : F.TxtIdname.Text = "0"
+                Opened.AddRange(Modal.Run(Sub() F.BtnShow.PerformClick()))
+                F.TxtIdname.Text = "7"
+                Opened.AddRange(Modal.Run(Sub() F.BtnShow.PerformClick(), Sub(W) If TypeOf W Is CYVOVO.FrmValue Then Opened.Add("LCode=" & CType(W, CYVOVO.FrmValue).LCode.Text)))
+            End Sub, "admin")
+        Assert.Equal({"MessageBoxForm:هشدار:طرف حساب را انتخاب کنید"}, Refused)
+        Assert.Contains("LCode=7", Opened)
+        Assert.Single(Opened.Where(Function(S) S.StartsWith("FrmValue:")))
+        Assert.Equal({"بدهکار", "بستانکار", "بی حساب"}, {CYVOVO.FrmValue.BalanceState(250), CYVOVO.FrmValue.BalanceState(-1), CYVOVO.FrmValue.BalanceState(0)})
     End Sub
 End Class

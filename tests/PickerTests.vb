@@ -2,7 +2,7 @@
 ' from the shared IdKala/Tmp_Namkala. There is no server, so each list is given its rows here (the
 ' error box of its failed query is closed) and its OK button hands the current row back.
 Public Class PickerTests
-    Private Shared Function Table(ByVal Columns As String, ParamArray Rows()() As Object) As DataTable
+    Friend Shared Function Table(ByVal Columns As String, ParamArray Rows()() As Object) As DataTable
         Dim T As New DataTable("List")
         For Each C As String In Columns.Split(" "c)
             T.Columns.Add(C)
