@@ -65,7 +65,8 @@ Public Class DeleteSanadEndAccounting
         Dim state As Integer = TypeSanad
         ' Callers pass codes 27, 28 and 29 for kinds stored internally as 10, 11 and 9. Every
         ' later check and table lookup uses the mapped state; for example, TypeSanad 28 becomes
-        ' state 11.
+        ' state 11. The automatic document keeps the caller's code, as 9, 10 and 11 are there the
+        ' purchase-charge, charge and receipt documents.
         If TypeSanad = 27 Then state = 10
         If TypeSanad = 28 Then state = 11
         If TypeSanad = 29 Then state = 9
@@ -93,7 +94,7 @@ Public Class DeleteSanadEndAccounting
             ' (hasNewFloatingCoding And state <> 11). With Double_State = 1, a state-11 factor
             ' still has its automatic document checked and deleted.
             If Double_State = 1 Or hasNewFloatingCoding = True And state <> 11 Then
-                Dim ST As Integer = ActionOnAutomaticSanad.GetStateSanadDouble(IdSanad, CStr(state))
+                Dim ST As Integer = ActionOnAutomaticSanad.GetStateSanadDouble(IdSanad, CStr(TypeSanad))
                 ' ST = 2 means the linked ledger document is permanent, so deletion is refused.
                 If ST = 2 Then
                     Transaction.Success = False
@@ -102,7 +103,7 @@ Public Class DeleteSanadEndAccounting
                 End If
                 ' The automatic document is removed here. This happens before the exit, return and
                 ' charge checks below, and outside the transaction that Del_Factor opens.
-                ActionOnAutomaticSanad.DelAutomaticSanad(IdSanad, state)
+                ActionOnAutomaticSanad.DelAutomaticSanad(IdSanad, TypeSanad)
             End If
             ' Kinds 6, 7, 9, 10 and 11 get no exclusion list. Del_Factor skips its cheque section
             ' for the same five states, so the two lists must stay in step.
