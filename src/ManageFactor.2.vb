@@ -5,7 +5,8 @@ Imports System.Data.SqlClient
 ''' opens ConvertStatePreFactorBuy for the picked invoice: state_convert 1 writes it as a purchase
 ''' (FrmFactor kind 0), 2 as a supply receipt (kind 9), and marks the pre-invoice with ConfirmState
 ''' 1 or 2 and IdFactorBuy, the link Del_Factor clears when that invoice is deleted. BtnDelete asks,
-''' then deletes through DeleteSanadEndAccounting.DeleteFactor.
+''' then deletes through DeleteSanadEndAccounting.DeleteFactor, with its codes (29 the supply
+''' receipt, 27 the pre-purchase; the other kinds their index).
 ''' </summary>
 Partial Public Class ManageFactor
 
@@ -72,7 +73,7 @@ Partial Public Class ManageFactor
             If CurrentId() = 0 Then Exit Sub
             If MessageBox.Show("آيا براي حذف فاکتور شماره " & CurrentId() & " مطمئن هستيد؟", "سئوال", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
             Dim R As DataGridViewRow = DGV.CurrentRow
-            Dim Result As TransferResult = New DeleteSanadEndAccounting().DeleteFactor(CurrentId(), CmbFac.SelectedIndex, "", Convert.ToString(R.Cells("Cln_PeopleName").Value), Convert.ToString(R.Cells("Cln_D_date").Value))
+            Dim Result As TransferResult = New DeleteSanadEndAccounting().DeleteFactor(CurrentId(), If(CmbFac.SelectedIndex = 9, 29, If(CmbFac.SelectedIndex = 10, 27, CmbFac.SelectedIndex)), "", Convert.ToString(R.Cells("Cln_PeopleName").Value), Convert.ToString(R.Cells("Cln_D_date").Value))
             If Not String.IsNullOrEmpty(Result.ErrorMessage) Then MessageBox.Show(Result.ErrorMessage, "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             FillDGV()
         Catch ex As Exception

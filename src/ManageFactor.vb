@@ -13,7 +13,7 @@ Public Class ManageFactor
 
     Private Sub ManageFactor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            ' F40: ManageFactor, Del, Show, Edit, PrintFac, PrintAnbar, PrintFish, AllPrint, SMS, Convert, PrintList; "-1" is every right.
+            ' F40: ManageFactor, Del, Show, Edit, PrintFac, PrintAnbar, AllPrint, PrintFish, SMS, Convert, PrintList; "-1" is every right.
             Access_Form = Get_Access_Form("F40")
             If Access_Form <> "-1" Then
                 If String.IsNullOrEmpty(Access_Form) Then
