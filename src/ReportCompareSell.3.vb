@@ -55,9 +55,10 @@ Partial Public Class ReportCompareSell
     End Function
 
     ''' <summary>
-    ''' The sale lines (Kind 0) and sale-return lines (Kind 1) of the ticked goods and people, within
-    ''' the chosen dates, users and visitors. A grid with every row ticked sets no limit. The return
-    ''' lines are dated by the return, or by its sale invoice when CmbBackType says so.
+    ''' The sale lines (Kind 0, of sale invoices: Stat 3) and sale-return lines (Kind 1) of the ticked
+    ''' goods and people, within the chosen dates, users and visitors. A grid with every row ticked
+    ''' sets no limit. The return lines are dated by the return, or by its sale invoice when
+    ''' CmbBackType says so (a return without one then falls outside any date bound).
     ''' </summary>
     Private Function CompareSellCommand() As SqlCommand
         Dim Cmd As New SqlCommand
@@ -73,16 +74,16 @@ Partial Public Class ReportCompareSell
         If ChkTime.Checked AndAlso ChkTaDate.Checked Then Dates &= " AND {0}.D_date <= @TaDate" : Cmd.Parameters.AddWithValue("@TaDate", FarsiDate2.ThisText)
         Dim Part = Function(Kind As Integer, List As String, Rows As String, Join As String, Dated As String) _
             "SELECT " & Kind & " AS Kind ,L.IdFactor ,R.IdKala ,K.Nam AS KalaNam ,G1.NamOne ,G1.NamOne + '-' + G2.NamTwo AS GroupName" &
-            " ,( SELECT TOP 1 SabadName FROM Define_Sabad INNER JOIN DefineSabadKalaR ON DefineSabadKalaR.IdSabad = Define_Sabad.IdSabad WHERE DefineSabadKalaR.IdKala = R.IdKala ) AS SabadName" &
+            " ,ISNULL(( SELECT TOP 1 SabadName FROM Define_Sabad INNER JOIN DefineSabadKalaR ON DefineSabadKalaR.IdSabad = Define_Sabad.IdSabad WHERE DefineSabadKalaR.IdKala = R.IdKala ), '') AS SabadName" &
             " ,P.Nam AS PeopleNam ,ISNULL(V.Nam, '') AS VisitorNam ,R.KolCount ,R.JozCount ,R.Mon ,R.DarsadMon" &
-            " ,R.Mon * ISNULL(R.Darsad_AddedValue, 0) / 100 AS AddedValue ,R.Mon * ISNULL(Pr.Rate_lineporsant, 0) / 100 AS Porsant" &
+            " ,(R.Mon - R.DarsadMon) * ISNULL(R.Darsad_AddedValue, 0) / 100 AS AddedValue ,R.Mon * ISNULL(Pr.Rate_lineporsant, 0) / 100 AS Porsant" &
             " FROM " & List & " AS L INNER JOIN " & Rows & " AS R ON R.IdFactor = L.IdFactor" & Join &
             " INNER JOIN Define_Kala AS K ON K.Id = R.IdKala INNER JOIN Define_OneGroup AS G1 ON G1.Id = K.IdCodeOne INNER JOIN Define_TwoGroup AS G2 ON G2.Id = K.IdCodeTwo" &
             " INNER JOIN Define_People AS P ON P.ID = L.IdName LEFT JOIN Define_Visitor AS V ON V.Id = L.IdVisitor LEFT JOIN Define_Porsant AS Pr ON Pr.IdKala = R.IdKala" &
-            Where & String.Format(Dates, Dated)
+            Where & If(Kind = 0, " AND L.Stat = 3", "") & String.Format(Dates, Dated)
         Cmd.CommandText = Part(0, "ListFactorSell", "KalaFactorSell", "", "L") & " UNION ALL " &
             If(CmbBackType.SelectedIndex = 1,
-               Part(1, "ListFactorBackSell", "KalaFactorBackSell", " INNER JOIN ListFactorSell AS S ON S.IdFactor = L.IdFacSell", "S"),
+               Part(1, "ListFactorBackSell", "KalaFactorBackSell", " LEFT JOIN ListFactorSell AS S ON S.IdFactor = L.IdFacSell", "S"),
                Part(1, "ListFactorBackSell", "KalaFactorBackSell", "", "L"))
         Return Cmd
     End Function
