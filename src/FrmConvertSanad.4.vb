@@ -5,10 +5,12 @@ Partial Public Class FrmConvertSanad
     ''' <summary>
     ''' The source record of each document kind (FrmTypeSanad_List's ids 0-25, GetSanadInfo's
     ''' SanadType): its name and a query giving AutoId (the record, ListsanadDouble.Turning),
-    ''' IdName (the party, 0 where the record has none), D_date, IdUser and AllDesc.
+    ''' IdName (the party, 0 where the record has none), D_date, IdUser and AllDesc. The conditions
+    ''' are FrmTransferSanadToTaxPeriod's: a purchase is not a supply receipt (TypeFactor 1), and a
+    ''' charge or income made by a party correction (ListEditMoein) goes with that correction's document.
     ''' </summary>
     Private Shared ReadOnly KindSource As New Dictionary(Of Integer, String()) From {
-        {0, {"خرید", Src("ListFactorBuy", "IdFactor", "IdName", "Disc", "Stat = 0")}},
+        {0, {"خرید", Src("ListFactorBuy", "IdFactor", "IdName", "Disc", "Stat = 0 AND TypeFactor = 0")}},
         {1, {"برگشت از خرید", Src("ListFactorBackBuy", "IdFactor", "IdName", "Disc")}},
         {2, {"خرید امانی", Src("ListFactorBuy", "IdFactor", "IdName", "Disc", "Stat = 2")}},
         {3, {"فروش", Src("ListFactorSell", "IdFactor", "IdName", "Disc", "Stat = 3")}},
@@ -17,13 +19,13 @@ Partial Public Class FrmConvertSanad
         {6, {"ضایعات", Src("ListFactorDamage", "IdFactor", "0", "Disc")}},
         {7, {"پیش فاکتور فروش", Src("ListPreFactorSell", "IdFactor", "IdName", "Disc")}},
         {8, {"خدمات", Src("ListFactorService", "IdFactor", "IdName", "Disc")}},
-        {9, {"هزینه فاکتور خرید", Src("ListFactorCharge", "Id", "0", "Disc")}},
-        {10, {"سایر هزینه ها", Src("ListOtherCharge", "Id", "0", "Disc")}},
+        {9, {"هزینه فاکتور خرید", Src("ListFactorCharge", "Id", "ISNULL(IdName, 0)", "Disc")}},
+        {10, {"سایر هزینه ها", Src("ListOtherCharge", "Id", "0", "Disc", "Id NOT IN (SELECT ISNULL(IdsCharge, 0) FROM ListEditMoein)")}},
         {11, {"دریافت از طرف حساب", Src("Get_Pay_Sanad", "Id", "IdName", "AllDisc", "State = 0")}},
         {12, {"پرداخت به طرف حساب", Src("Get_Pay_Sanad", "Id", "IdName", "AllDisc", "State = 1")}},
         {13, {"سرمایه", Src("Get_Pay_Sarmayeh", "Id", "lendp", "AllDisc")}},
         {14, {"اموال", Src("Get_Pay_Amval", "Id", "lendp", "AllDisc")}},
-        {15, {"درآمد", Src("Get_Daramad", "Id", "IdName", "AllDisc")}},
+        {15, {"درآمد", Src("Get_Daramad", "Id", "IdName", "AllDisc", "Id NOT IN (SELECT ISNULL(IdsDaramad, 0) FROM ListEditMoein)")}},
         {16, {"صندوق به صندوق", Src("Sanad_BOXTBOX", "Id", "0", "Disc")}},
         {17, {"بانک به بانک", Src("Sanad_BankTBank_Bes INNER JOIN Moein_Bank ON Sanad_BankTBank_Bes.IdSanadBes = Moein_Bank.Id", "Sanad_BankTBank_Bes.Id", "0", "Sanad_BankTBank_Bes.Disc", "", "Moein_Bank.")}},
         {18, {"صندوق به بانک", Src("Sanad_Translate_BoxBank", "Id", "0", "Disc", "Stat = 0")}},

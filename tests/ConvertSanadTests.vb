@@ -7,14 +7,14 @@ Imports System.Data.SqlClient
 Public Class ConvertSanadTests
     <Fact>
     Public Sub ConvertSanad_FiltersTicksAndRefusals()
-        Dim Params As New List(Of String), Ticks As New List(Of Object), Refused As New List(Of String)
+        Dim Params As New List(Of String), Ticks As New List(Of Object), Refused As New List(Of String), Text As String = ""
         Dim Use As Action(Of CYVOVO.FrmConvertSanad) =
             Sub(F)
                 F.ChkDate.Checked = True : F.ChkAzDate.Checked = True : F.FarsiDate1.ThisText = "1403/01/01"
                 F.RdoAutoId.Checked = True : F.txtSearch.Text = "42"
                 Modal.Run(Sub() F.btnShow.PerformClick())
                 Dim Cmd As SqlCommand = CType(F.GetType().GetField("dta", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), SqlDataAdapter).SelectCommand
-                Params.Add(Cmd.CommandText.Substring(Cmd.CommandText.LastIndexOf(" WHERE ")))
+                Text = Cmd.CommandText : Params.Add(Text.Substring(Text.LastIndexOf(" WHERE ")))
                 For Each P As SqlParameter In Cmd.Parameters
                     Params.Add(P.ParameterName & "=" & P.Value.ToString)
                 Next
@@ -31,6 +31,9 @@ Public Class ConvertSanadTests
             End Sub
         OperationTests.OpenFromMenu("FrmConvertSanad", Use)
         Assert.Equal({" WHERE D_date >= @AzDate AND AutoId = @Search ORDER BY IdTypeSanad, AutoId", "@AzDate=1403/01/01", "@Search=42"}, Params)
+        ' Supply receipts are not purchases, and a party correction's income or charge is issued with the correction (FrmTransferSanadToTaxPeriod's conditions).
+        Assert.True({"FROM ListFactorBuy WHERE Stat = 0 AND TypeFactor = 0)", "FROM ListOtherCharge WHERE Id NOT IN (SELECT ISNULL(IdsCharge, 0) FROM ListEditMoein))",
+                     "FROM Get_Daramad WHERE Id NOT IN (SELECT ISNULL(IdsDaramad, 0) FROM ListEditMoein))"}.All(Function(S) Text.Contains(S)), Text)
         Assert.Equal(New Object() {True, True}, Ticks)
         Assert.Equal({"MessageBoxForm:هشدار:سند تبدیل نشده ای انتخاب نشده است", "MessageBoxForm:هشدار:برای این نوع سند، سند اتوماتیک صادر نمی شود: خرید امانی"}, Refused)
     End Sub
