@@ -127,19 +127,9 @@ Partial Public Class FrmMultiGetMoney
             ' document's own date.
             If dsK.Tables("ListExitFactor").Rows.Count > 0 Then
                 FarsiDate1.ThisText = dsK.Tables("ListExitFactor").Rows(0).Item("D_date")
-                TxtDriverName.Text = dsK.Tables("ListExitFactor").Rows(0).Item("DriverName")
-                TxtReciverName.Text = dsK.Tables("ListExitFactor").Rows(0).Item("ReciverName")
                 ExitDateFactor = dsK.Tables("ListExitFactor").Rows(0).Item("ExitDateFactor")
             End If
-            ' Only the grid's own columns are shown, not one per query field.
-            DGV.AutoGenerateColumns = False
-            bsK.DataSource = dsK
-            bsK.DataMember = "ListExitFactor"
-            DGV.DataSource = bsK
-            TxtDriverName.Enabled = True
-            TxtReciverName.Enabled = True
-            TxtDriverName.Enabled = False
-            TxtReciverName.Enabled = False
+            ShowExitFactorRows("ListExitFactor")
             TxtExitFactor.Enabled = False
             DGV.AllowUserToDeleteRows = False
             If ConectionBank.State = ConnectionState.Open Then
@@ -206,7 +196,7 @@ Partial Public Class FrmMultiGetMoney
             ' The exit document's number is passed as a parameter, as trimmed text.
             dtaK.SelectCommand.Parameters.AddWithValue("@IdList", Trim(TxtExitFactor.Text))
             dtaK.Fill(dsK, "ListGet")
-            ShowExitFactorInvoices()
+            ShowExitFactorRows("ListGet")
         Catch ex As Exception
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmMultiGetMoney", "GetAllFactorOfThisExitFactor")
@@ -215,13 +205,15 @@ Partial Public Class FrmMultiGetMoney
     End Sub
 
     ''' <summary>
-    ''' Shows the invoices GetAllFactorOfThisExitFactor loaded into dsK's "ListGet" in the grid, where
-    ''' they take their receipt amounts.
+    ''' Shows dsK's Table in the grid (GetInfo's saved receipts "ListExitFactor", or the invoices
+    ''' GetAllFactorOfThisExitFactor loaded into "ListGet", where they take their receipt amounts),
+    ''' and the exit document's driver and receiver from its first row.
     ''' </summary>
-    Private Sub ShowExitFactorInvoices()
+    Private Sub ShowExitFactorRows(ByVal Table As String)
+        ' Only the grid's own columns are shown, not one per query field.
         DGV.AutoGenerateColumns = False
         bsK.DataSource = dsK
-        bsK.DataMember = "ListGet"
+        bsK.DataMember = Table
         DGV.DataSource = bsK
 
         TxtDriverName.Enabled = True
@@ -229,9 +221,9 @@ Partial Public Class FrmMultiGetMoney
 
         ' Only the first row supplies the driver and receiver names. With no rows the boxes
         ' keep their earlier text.
-        If dsK.Tables("ListGet").Rows.Count > 0 Then
-            TxtDriverName.Text = dsK.Tables("ListGet").Rows(0)("DriverName")
-            TxtReciverName.Text = dsK.Tables("ListGet").Rows(0)("ReciverName")
+        If dsK.Tables(Table).Rows.Count > 0 Then
+            TxtDriverName.Text = dsK.Tables(Table).Rows(0)("DriverName")
+            TxtReciverName.Text = dsK.Tables(Table).Rows(0)("ReciverName")
         End If
         TxtDriverName.Enabled = False
         TxtReciverName.Enabled = False

@@ -22,7 +22,7 @@ Public Class MultiGetMoneyTests
                     T.Rows.Add(101, 7, "علی", "ارتباط با وعده", 500000, "رضا", "حسین")
                     T.Rows.Add(102, 8, "حسن", "ارتباط با وعده", 300000, "رضا", "حسین")
                     CType(F.GetType().GetField("dsK", Flags).GetValue(F), DataSet).Tables.Add(T)
-                    Modal.Invoke(F, "ShowExitFactorInvoices")
+                    Modal.Invoke(F, "ShowExitFactorRows", "ListGet")
                     Shown.Add(F.TxtDriverName.Text & "|" & F.TxtReciverName.Text)
                     For Each R As DataGridViewRow In F.DGV.Rows
                         Shown.Add(String.Join("|", R.Cells("Cln_IdFactor").Value, R.Cells("Cln_PeopleName").Value, R.Cells("Cln_SellKhales").Value, R.Cells("Cln_IdPeople").Value))
