@@ -7,34 +7,24 @@ Public Class MultiGetMoneyTests
     Public Sub ExitNumber_LoadsItsInvoicesForReceipt()
         Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim Shown As New List(Of String), Refused As New List(Of String), Loaded As New List(Of String)
-        Dim Query As SqlClient.SqlCommand = Nothing, Opened As Form = Nothing
-        CYVOVO.STParallelForm = False
-        Using M As New CYVOVO.FrmMain
-            Modal.Run(Sub() M.MenuEntries().Single(Function(I) I.Name = "FrmMultiGetMoney").PerformClick(),
-                Sub(W)
-                    Dim F = TryCast(W, CYVOVO.FrmMultiGetMoney)
-                    If F Is Nothing Then Exit Sub
-                    Opened = F
-                    Dim T As New DataTable("ListGet")
-                    For Each C As String In "idfactor IdName PeopleNam BtnText SellKhales ReciverName DriverName".Split(" "c)
-                        T.Columns.Add(C)
-                    Next
-                    T.Rows.Add(101, 7, "علی", "ارتباط با وعده", 500000, "رضا", "حسین")
-                    T.Rows.Add(102, 8, "حسن", "ارتباط با وعده", 300000, "رضا", "حسین")
-                    CType(F.GetType().GetField("dsK", Flags).GetValue(F), DataSet).Tables.Add(T)
-                    Modal.Invoke(F, "ShowExitFactorRows", "ListGet")
-                    Shown.Add(F.TxtDriverName.Text & "|" & F.TxtReciverName.Text)
-                    For Each R As DataGridViewRow In F.DGV.Rows
-                        Shown.Add(String.Join("|", R.Cells("Cln_IdFactor").Value, R.Cells("Cln_PeopleName").Value, R.Cells("Cln_SellKhales").Value, R.Cells("Cln_IdPeople").Value))
-                    Next
-                    F.DGV("Cln_MonCash", 1).Value = "200000"
-                    Refused = Modal.Run(Sub() F.BtnSave.PerformClick())
-                    F.TxtExitFactor.Text = "57"
-                    Loaded = Modal.Run(Sub() Modal.Invoke(F, "TxtExitFactor_KeyDown", F.TxtExitFactor, New KeyEventArgs(Keys.Enter)))
-                    Query = CType(F.GetType().GetField("dtaK", Flags).GetValue(F), SqlClient.SqlDataAdapter).SelectCommand
-                End Sub)
-        End Using
-        Opened.Dispose()
+        Dim Query As SqlClient.SqlCommand = Nothing
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmMultiGetMoney)("FrmMultiGetMoney",
+            Sub(F)
+                Dim T = PickerTests.Table("idfactor IdName PeopleNam BtnText SellKhales ReciverName DriverName",
+                    {101, 7, "علی", "ارتباط با وعده", 500000, "رضا", "حسین"}, {102, 8, "حسن", "ارتباط با وعده", 300000, "رضا", "حسین"})
+                T.TableName = "ListGet"
+                CType(F.GetType().GetField("dsK", Flags).GetValue(F), DataSet).Tables.Add(T)
+                Modal.Invoke(F, "ShowExitFactorRows", "ListGet")
+                Shown.Add(F.TxtDriverName.Text & "|" & F.TxtReciverName.Text)
+                For Each R As DataGridViewRow In F.DGV.Rows
+                    Shown.Add(String.Join("|", R.Cells("Cln_IdFactor").Value, R.Cells("Cln_PeopleName").Value, R.Cells("Cln_SellKhales").Value, R.Cells("Cln_IdPeople").Value))
+                Next
+                F.DGV("Cln_MonCash", 1).Value = "200000"
+                Refused = Modal.Run(Sub() F.BtnSave.PerformClick())
+                F.TxtExitFactor.Text = "57"
+                Loaded = Modal.Run(Sub() Modal.Invoke(F, "TxtExitFactor_KeyDown", F.TxtExitFactor, New KeyEventArgs(Keys.Enter)))
+                Query = CType(F.GetType().GetField("dtaK", Flags).GetValue(F), SqlClient.SqlDataAdapter).SelectCommand
+            End Sub)
         Assert.Equal({"حسین|رضا", "101|علی|500000|7", "102|حسن|300000|8"}, Shown)
         Assert.Equal({"MessageBoxForm:هشدار:صندوق را انتخاب کنید (حسن)"}, Refused)
         Assert.Contains(Loaded, Function(S) S.StartsWith("MessageBoxForm:خطا:") AndAlso S.Contains("GetAllFactorOfThisExitFactor"))
