@@ -247,22 +247,14 @@ Partial Class FrmGetPay
     Private Sub ShowDoc(ByVal Id As Long)
         Dim Kind As Integer = SanadKind()
         Dim D() As String = Doc(Kind)
-        Dim Dt As New DataTable
         ' A correction's account is a charge or an income.
         Dim NamB As String = If(Kind = 13, "isnull((SELECT Nam FROM Define_Charge WHERE ID=IdCharge),(SELECT Nam FROM Define_Daramad WHERE ID=IdDaramad))", AccountName(D(4), D(3)))
-        Using Da As New SqlClient.SqlDataAdapter("SELECT D_date,IdA=" & D(1) & ",NamA=" & AccountName(D(2), D(1)) & ",IdB=" & D(3) & ",NamB=" & NamB &
-                                                 ",Mon=" & D(5) & ",Flag=" & D(6) & ",Disc=" & D(7) &
-                                                 If(PaidKind(Kind), ",MonHavaleh,IdBankHavaleh,NamBank=(SELECT n_bank FROM Define_Bank WHERE ID=IdBankHavaleh)", ",MonHavaleh=0,IdBankHavaleh=NULL,NamBank=NULL") &
-                                                 ",IdFactor=" & If(Kind = 3, "IdFactor", "NULL") &
-                                                 " FROM " & D(0) & " WHERE Id=@Id", DataSource)
-            Da.SelectCommand.Parameters.AddWithValue("@Id", Id)
-            Da.Fill(Dt)
-        End Using
-        If Dt.Rows.Count = 0 Then Exit Sub
-        Dim R As DataRow = Dt.Rows(0)
-        IdSanad = Id
-        LIdSanad.Text = "شماره سند : " & Id
-        TxtDate.ThisText = R("D_date").ToString
+        Dim R As DataRow = LoadSanad("SELECT D_date,IdA=" & D(1) & ",NamA=" & AccountName(D(2), D(1)) & ",IdB=" & D(3) & ",NamB=" & NamB &
+                                     ",Mon=" & D(5) & ",Flag=" & D(6) & ",Disc=" & D(7) &
+                                     If(PaidKind(Kind), ",MonHavaleh,IdBankHavaleh,NamBank=(SELECT n_bank FROM Define_Bank WHERE ID=IdBankHavaleh)", ",MonHavaleh=0,IdBankHavaleh=NULL,NamBank=NULL") &
+                                     ",IdFactor=" & If(Kind = 3, "IdFactor", "NULL") &
+                                     " FROM " & D(0) & " WHERE Id=@Id", Id)
+        If R Is Nothing Then Exit Sub
         ChkFlag.Checked = Val(R("Flag").ToString) = 1
         TxtIdName.Text = R("IdA").ToString : TxtName.Text = R("NamA").ToString
         TxtIdBox.Text = R("IdB").ToString : TxtBox.Text = R("NamB").ToString

@@ -172,16 +172,8 @@ Public Class FrmGetPay
                 ShowDoc(Id)
                 Exit Sub
             End If
-            Dim Dt As New DataTable
-            Using Da As New SqlDataAdapter("SELECT Get_Pay_Sanad.*,NamPeople=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),NamBox=(SELECT Nam FROM Define_Box WHERE ID=Get_Pay_Sanad.IdBox),NamBank=(SELECT n_bank FROM Define_Bank WHERE ID=Get_Pay_Sanad.IdBankHavaleh) FROM Get_Pay_Sanad WHERE Id=@Id", DataSource)
-                Da.SelectCommand.Parameters.AddWithValue("@Id", Id)
-                Da.Fill(Dt)
-            End Using
-            If Dt.Rows.Count = 0 Then Exit Sub
-            Dim R As DataRow = Dt.Rows(0)
-            IdSanad = Id
-            LIdSanad.Text = "شماره سند : " & Id
-            TxtDate.ThisText = R("D_date").ToString
+            Dim R As DataRow = LoadSanad("SELECT Get_Pay_Sanad.*,NamPeople=(SELECT Nam FROM Define_People WHERE ID=Get_Pay_Sanad.Idname),NamBox=(SELECT Nam FROM Define_Box WHERE ID=Get_Pay_Sanad.IdBox),NamBank=(SELECT n_bank FROM Define_Bank WHERE ID=Get_Pay_Sanad.IdBankHavaleh) FROM Get_Pay_Sanad WHERE Id=@Id", Id)
+            If R Is Nothing Then Exit Sub
             TxtIdName.Text = R("Idname").ToString
             TxtName.Text = R("NamPeople").ToString
             TxtIdBox.Text = R("IdBox").ToString
@@ -199,6 +191,23 @@ Public Class FrmGetPay
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmGetPay", "ShowSanad")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Reads document Id with Sql (its @Id) and makes it the document of the upper part, with its
+    ''' number and date (ShowSanad, ShowDoc); Nothing when there is no such document.
+    ''' </summary>
+    Private Function LoadSanad(ByVal Sql As String, ByVal Id As Long) As DataRow
+        Dim Dt As New DataTable
+        Using Da As New SqlDataAdapter(Sql, DataSource)
+            Da.SelectCommand.Parameters.AddWithValue("@Id", Id)
+            Da.Fill(Dt)
+        End Using
+        If Dt.Rows.Count = 0 Then Return Nothing
+        IdSanad = Id
+        LIdSanad.Text = "شماره سند : " & Id
+        TxtDate.ThisText = Dt.Rows(0)("D_date").ToString
+        Return Dt.Rows(0)
+    End Function
 
     Private Sub CalcSum()
         LSum.Text = "جمع سند : " & FormatNumber(Mon(TxtCash.Text) + Mon(TxtMonHavaleh.Text) + Mon(TxtChk.Text) + Mon(TxtDiscount.Text), 0)
