@@ -43,11 +43,15 @@ Partial Class FrmGetPay
         Return "(SELECT " & If(Def = "Define_Bank", "n_bank", "Nam") & " FROM " & Def & " WHERE ID=" & Expr & ")"
     End Function
 
-    ''' <summary>The search list of kinds 2..13 (see SanadTable); a purchase-invoice charge names its invoice.</summary>
+    ''' <summary>
+    ''' The search list of kinds 2..13 (see SanadTable); a purchase-invoice charge names its invoice.
+    ''' The charge and income documents of party corrections belong to their ListEditMoein (13) and
+    ''' are left out of kinds 4 and 5, as the tax-period transfer list leaves them out.
+    ''' </summary>
     Private Shared Function DocList(ByVal Kind As Integer) As String
         Dim D() As String = Doc(Kind)
         Return "SELECT Id,D_date,Nam=" & If(D(2) Is Nothing, AccountName(D(4), D(3)), AccountName(D(2), D(1))) & ",Mon=isnull(" & D(5) & ",0)" & If(PaidKind(Kind), "+isnull(MonHavaleh,0)", "") &
-               ",Disc=" & D(7) & ",FactorId=" & If(Kind = 3, "IdFactor", "NULL") & " FROM " & D(0) & " WHERE 1=1"
+               ",Disc=" & D(7) & ",FactorId=" & If(Kind = 3, "IdFactor", "NULL") & " FROM " & D(0) & " WHERE " & If(Kind = 4 Or Kind = 5, "Id NOT IN (SELECT isnull(" & If(Kind = 4, "IdSCharge", "IdSDaramad") & ",0) FROM ListEditMoein)", "1=1")
     End Function
 
     ''' <summary>
@@ -72,6 +76,8 @@ Partial Class FrmGetPay
         TxtBox.Enabled = BoxCaption(Kind) IsNot Nothing
         TxtMonHavaleh.Enabled = PaidKind(Kind)
         TxtDiscount.Enabled = Kind <= 1
+        ' FrmShowGetPaySanadR reads a sale invoice's receipts; only receipts and payments take its discount.
+        BtnFactorRel.Enabled = Kind <= 1
         ChkFlag.Visible = FlagCaption(Kind) IsNot Nothing
         ChkFlag.Text = If(FlagCaption(Kind), "")
         ChkFlag.Checked = False
@@ -164,7 +170,7 @@ Partial Class FrmGetPay
                 Dim Word As String = If(T = 1, "پرداخت ", "دریافت ") & "هزینه هزینه درآمد اموال سرمایه".Split(" "c)(Kind - 3) & " بابت سند "
                 Dim Values As IEnumerable(Of Object) = Common.Concat({If(Kind <= 4, "Activ", "Active"), 1, "EditFlag", 1, "Cash", Cash, "IdBox", If(Cash > 0, IdB, DBNull.Value),
                     "MonHavaleh", Havaleh, "IdBankHavaleh", If(Havaleh > 0, CObj(CLng(TxtIdBankHavaleh.Text)), DBNull.Value), "MonPayChk", 0, "Lend", 0, "DiscCash", Desc, "DiscHavaleh", Desc})
-                If Kind <= 4 Then Values = Values.Concat({"Discount", 0, "MonSellChk", 0, "Sanad", ""})
+                If Kind <= 4 Then Values = Values.Concat({"Discount", 0, "MonSellChk", 0, "Sanad", "", "FollowUpIdHavale", If(Havaleh > 0 And TxtFollowUpHavaleh.Text.Trim <> "", CObj(TxtFollowUpHavaleh.Text.Trim), DBNull.Value)})
                 If Kind = 3 Then Values = Values.Concat({"IdFactor", CLng(TxtIdFactor.Text)})
                 If Kind > 4 Then Values = Values.Concat({D(1), IdA})
                 If Kind > 5 Then Values = Values.Concat({"State", Flag, "MonSellChk", 0})
@@ -252,7 +258,7 @@ Partial Class FrmGetPay
         Dim R As DataRow = LoadSanad("SELECT D_date,IdA=" & D(1) & ",NamA=" & AccountName(D(2), D(1)) & ",IdB=" & D(3) & ",NamB=" & NamB &
                                      ",Mon=" & D(5) & ",Flag=" & D(6) & ",Disc=" & D(7) &
                                      If(PaidKind(Kind), ",MonHavaleh,IdBankHavaleh,NamBank=(SELECT n_bank FROM Define_Bank WHERE ID=IdBankHavaleh)", ",MonHavaleh=0,IdBankHavaleh=NULL,NamBank=NULL") &
-                                     ",IdFactor=" & If(Kind = 3, "IdFactor", "NULL") &
+                                     ",IdFactor=" & If(Kind = 3, "IdFactor", "NULL") & ",FollowUp=" & If(Kind = 3 Or Kind = 4, "FollowUpIdHavale", "NULL") &
                                      " FROM " & D(0) & " WHERE Id=@Id", Id)
         If R Is Nothing Then Exit Sub
         ChkFlag.Checked = Val(R("Flag").ToString) = 1
@@ -260,7 +266,7 @@ Partial Class FrmGetPay
         TxtIdBox.Text = R("IdB").ToString : TxtBox.Text = R("NamB").ToString
         TxtCash.Text = Val(R("Mon").ToString)
         TxtMonHavaleh.Text = Val(R("MonHavaleh").ToString)
-        TxtIdBankHavaleh.Text = R("IdBankHavaleh").ToString : TxtBankHavaleh.Text = R("NamBank").ToString
+        TxtIdBankHavaleh.Text = R("IdBankHavaleh").ToString : TxtBankHavaleh.Text = R("NamBank").ToString : TxtFollowUpHavaleh.Text = R("FollowUp").ToString
         TxtDisc.Text = R("Disc").ToString
         TxtIdFactor.Text = R("IdFactor").ToString
         CalcSum()

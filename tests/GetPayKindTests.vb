@@ -1,7 +1,8 @@
 ' Receipts and payments, the kinds beyond receipt and payment: box to box (FrmGetPay_9) and party
-' to party (FrmGetPay_2) open from the menu with their own two accounts, the amount and Save on;
-' saving is refused without the credited account, an amount or the debited account, and a complete
-' document goes on to the save's transaction (with no server, into its error box).
+' to party (FrmGetPay_2) open from the menu with their own two accounts, the amount and Save on (the
+' sale-invoice discount button off); saving is refused without the credited account, an amount or
+' the debited account, and a complete document goes on to the save's transaction (with no server,
+' into its error box).
 Public Class GetPayKindTests
     <Fact>
     Public Sub BoxToBoxAndPartyToParty_RefuseThenSave()
@@ -9,7 +10,7 @@ Public Class GetPayKindTests
         For Each Name As String In {"FrmGetPay_9", "FrmGetPay_2"}
             OperationTests.OpenFromMenu(Of CYVOVO.FrmGetPay)(Name,
                 Sub(F)
-                    Seen.Add(String.Join("|", F.CmbSanad.Text, F.LName.Text, F.Label2.Text, F.TxtMonHavaleh.Enabled, F.BtnSave.Enabled))
+                    Seen.Add(String.Join("|", F.CmbSanad.Text, F.LName.Text, F.Label2.Text, F.TxtMonHavaleh.Enabled, F.BtnFactorRel.Enabled, F.BtnSave.Enabled))
                     Seen.AddRange(Modal.Run(
                         Sub()
                             F.BtnSave.PerformClick()
@@ -22,10 +23,10 @@ Public Class GetPayKindTests
                         End Sub).Select(Function(T) If(T.StartsWith("MessageBoxForm:خطا:"), "خطا:" & T.Substring(T.LastIndexOf(":") + 1).Trim, T)))
                 End Sub)
         Next
-        Assert.Equal({"صندوق به صندوق|صندوق مبدا|صندوق مقصد|False|True",
+        Assert.Equal({"صندوق به صندوق|صندوق مبدا|صندوق مقصد|False|False|True",
                       "MessageBoxForm:هشدار:صندوق مبدا را انتخاب کنید", "MessageBoxForm:هشدار:مبلغ سند وارد نشده است",
                       "MessageBoxForm:هشدار:صندوق مقصد را انتخاب کنید", "خطا:BtnSave_Click",
-                      "طرف حساب به طرف حساب|طرف حساب بستانکار|طرف حساب بدهکار|False|True",
+                      "طرف حساب به طرف حساب|طرف حساب بستانکار|طرف حساب بدهکار|False|False|True",
                       "MessageBoxForm:هشدار:طرف حساب بستانکار را انتخاب کنید", "MessageBoxForm:هشدار:مبلغ سند وارد نشده است",
                       "MessageBoxForm:هشدار:طرف حساب بدهکار را انتخاب کنید", "خطا:BtnSave_Click"}, Seen)
     End Sub
