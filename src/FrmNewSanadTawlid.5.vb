@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Partial Public Class FrmNewSanadTawlid
     Inherits System.Windows.Forms.Form
 
@@ -52,22 +51,13 @@ Partial Public Class FrmNewSanadTawlid
     End Sub
 
     ''' <summary>
-    ''' Reads formula IdFormul as FrmNewFormulProduction saves it (tbl_FormulSakhtNew with its
-    ''' Sarbar and Dastmozd, one tbl_FormulSakhtPrimKalaNew line per material or product) and
-    ''' fills the grid from it.
+    ''' Reads formula IdFormul as FrmNewTranslateProduction reads it (FormulLines: its material
+    ''' and product lines with the formula's Sarbar and Dastmozd) and fills the grid from it.
     ''' </summary>
     Private Sub GetInfoFromFormul(ByVal IdFormul As Long)
         Try
-            If ConectionBank.State = ConnectionState.Closed Then ConectionBank.Open()
-            Dim dt As New DataTable
-            Using cmd As New SqlCommand("SELECT f.IdKala ,f.CountKol ,f.CountJoz ,f.Disc ,f.isPrimKala ,Define_Kala.Nam AS NamKala ,Define_OneGroup.NamOne ,Define_Kala.DK ,Define_Kala.DK_KOL ,Define_Kala.DK_JOZ ,Define_Vahed.Nam AS Vahed ,isnull(h.Sarbar,0) AS Sarbar ,isnull(h.Dastmozd,0) AS Dastmozd FROM tbl_FormulSakhtPrimKalaNew AS f INNER JOIN tbl_FormulSakhtNew AS h ON h.Id = f.IdFormul INNER JOIN Define_Kala ON f.IdKala = Define_Kala.Id INNER JOIN Define_OneGroup ON Define_Kala.IdCodeOne = Define_OneGroup.Id INNER JOIN Define_Vahed ON Define_Vahed.Id = Define_Kala.IdVahed WHERE f.IdFormul = @IdFormul ORDER BY f.Id", ConectionBank)
-                cmd.Parameters.AddWithValue("@IdFormul", IdFormul)
-                dt.Load(cmd.ExecuteReader)
-            End Using
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            FillFromFormul(dt)
+            FillFromFormul(FrmNewTranslateProduction.FormulLines(IdFormul))
         Catch ex As Exception
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewSanadTawlid", "GetInfoFromFormul")
         End Try
     End Sub

@@ -69,13 +69,7 @@ Partial Public Class FrmNewTranslateProduction
     ''' </summary>
     Private Sub GetInfoFromFormul(ByVal IdFormul As Long)
         Try
-            If ConectionBank.State = ConnectionState.Closed Then ConectionBank.Open()
-            Dim dt As New DataTable
-            Using cmd As New SqlCommand("SELECT f.IdKala ,f.CountKol ,f.CountJoz ,f.Disc ,isnull(f.Fe,0) AS Fe ,f.isPrimKala ,isnull(f.Darsad,0) AS Darsad ,Define_Kala.Nam AS NamKala ,Define_Kala.DK ,Define_Kala.DK_KOL ,Define_Kala.DK_JOZ ,Define_Vahed.Nam AS Vahed FROM tbl_FormulSakhtPrimKalaNew AS f INNER JOIN Define_Kala ON f.IdKala = Define_Kala.Id INNER JOIN Define_Vahed ON Define_Vahed.Id = Define_Kala.IdVahed WHERE f.IdFormul = @IdFormul ORDER BY f.Id", ConectionBank)
-                cmd.Parameters.AddWithValue("@IdFormul", IdFormul)
-                dt.Load(cmd.ExecuteReader)
-            End Using
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            Dim dt As DataTable = FormulLines(IdFormul)
             Dim ProductAll As Decimal = 0
             For Each r As DataRow In dt.Rows
                 If Not CBool(r("isPrimKala")) Then ProductAll = CDec(If(r("DK"), r("CountJoz"), r("CountKol"))) : Exit For
@@ -129,10 +123,28 @@ Partial Public Class FrmNewTranslateProduction
             DGV2.AllowUserToAddRows = True
             calcMon()
         Catch ex As Exception
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewTranslateProduction", "GetInfoFromFormul")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The lines of formula IdFormul as FrmNewFormulProduction saves them (tbl_FormulSakhtPrimKalaNew),
+    ''' with their goods' unit and group and the formula's Sarbar and Dastmozd (tbl_FormulSakhtNew);
+    ''' read by GetInfoFromFormul here and in FrmNewSanadTawlid.
+    ''' </summary>
+    Friend Shared Function FormulLines(ByVal IdFormul As Long) As DataTable
+        Dim dt As New DataTable
+        If ConectionBank.State = ConnectionState.Closed Then ConectionBank.Open()
+        Try
+            Using cmd As New SqlCommand("SELECT f.IdKala ,f.CountKol ,f.CountJoz ,f.Disc ,isnull(f.Fe,0) AS Fe ,f.isPrimKala ,isnull(f.Darsad,0) AS Darsad ,Define_Kala.Nam AS NamKala ,Define_OneGroup.NamOne ,Define_Kala.DK ,Define_Kala.DK_KOL ,Define_Kala.DK_JOZ ,Define_Vahed.Nam AS Vahed ,isnull(h.Sarbar,0) AS Sarbar ,isnull(h.Dastmozd,0) AS Dastmozd FROM tbl_FormulSakhtPrimKalaNew AS f INNER JOIN tbl_FormulSakhtNew AS h ON h.Id = f.IdFormul INNER JOIN Define_Kala ON f.IdKala = Define_Kala.Id INNER JOIN Define_OneGroup ON Define_Kala.IdCodeOne = Define_OneGroup.Id INNER JOIN Define_Vahed ON Define_Vahed.Id = Define_Kala.IdVahed WHERE f.IdFormul = @IdFormul ORDER BY f.Id", ConectionBank)
+                cmd.Parameters.AddWithValue("@IdFormul", IdFormul)
+                dt.Load(cmd.ExecuteReader)
+            End Using
+        Finally
+            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+        End Try
+        Return dt
+    End Function
 
     ''' <summary>FileAllCustomer1 for the product grid DGV2: the purchase history of its current item.</summary>
     Private Sub FileAllCustomer2()
