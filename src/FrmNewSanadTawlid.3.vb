@@ -95,6 +95,9 @@ Partial Public Class FrmNewSanadTawlid
                     ' Cln_DK checked gives 90000.
                     sc.Parameters.AddWithValue("@Mon", SqlDbType.Money).Value = CDbl(DGV1("Cln_Fe", i).Value) * If(CBool(DGV1("Cln_DK", i).Value), CDbl(DGV1("Cln_JozCount", i).Value), CDbl(DGV1("Cln_KolCount", i).Value))
                     sc.Parameters.AddWithValue("@IdBalanceTawlid", SqlDbType.BigInt).Value = LIdFac.Text
+                    ' The batch and expiry columns that ad1 adds take the row's cells.
+                    If ad1 <> "" Then sc.Parameters.AddWithValue("@batch", If(DGV1("Cln_Batch", i).Value, ""))
+                    If ad1.Contains("EXP") Then sc.Parameters.AddWithValue("@ShamsiEXP", If(DGV1("Cln_ShamsiExp", i).Value, "")) : sc.Parameters.AddWithValue("@miladiEXP", If(DGV1("Cln_MiladiExp", i).Value, ""))
                     ListDelayPrintArray(i).IdFactor = CLng(sc.ExecuteScalar())
                     ListDelayPrintArray(i).D_Date = txtIdAnbar.Text
                     ListDelayPrintArray(i).Darsad = CStr(0)
@@ -150,6 +153,9 @@ Partial Public Class FrmNewSanadTawlid
                 ' txtDK is set.
                 sc.Parameters.AddWithValue("@Mon", SqlDbType.Money).Value = CDbl(txtEndCost.Text) * CDbl(txtCount.Text)
                 sc.Parameters.AddWithValue("@IdBalanceTawlid", SqlDbType.BigInt).Value = LIdFac.Text
+                ' The form has no batch or expiry box for the product: they stay empty.
+                If ad1 <> "" Then sc.Parameters.AddWithValue("@batch", "")
+                If ad1.Contains("EXP") Then sc.Parameters.AddWithValue("@ShamsiEXP", "") : sc.Parameters.AddWithValue("@miladiEXP", "")
                 ListDelayPrintArray(ListDelayPrintArray.Length - 1).IdFactor = CLng(sc.ExecuteScalar())
                 ' For the log, D_Date carries the source warehouse and Darsad the destination. The
                 ' receipt has source 0, and the withdrawal rows above have destination 0.

@@ -40,6 +40,8 @@ Partial Public Class FrmNewSanadTawlid
         txtIdProductionCenter.Text = IdKala
         txtNameAnbar.Text = Tmp_Namkala
         txtIdAnbar.Text = IdKala
+        ' A formula picked before it (its box comes first) is priced again from this warehouse.
+        If DGV1.Rows.Count > 0 Then ScaleRows()
     End Sub
 
     Private Sub txtNameFormul_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNameFormul.KeyPress
@@ -158,6 +160,8 @@ Partial Public Class FrmNewSanadTawlid
     End Sub
 
     Private Sub DGV1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DGV1.CellEndEdit
+        ' An edited count is kept as a number (an emptied cell as 0), as the costs and balancProductionAnbar read it.
+        If e.ColumnIndex = Cln_KolCount.Index Or e.ColumnIndex = Cln_JozCount.Index Then DGV1(e.ColumnIndex, e.RowIndex).Value = Val(If(DGV1(e.ColumnIndex, e.RowIndex).Value, "").ToString.Replace("/", "."))
         CalcEndCost()
     End Sub
 
@@ -179,6 +183,8 @@ Partial Public Class FrmNewSanadTawlid
                 txtCount.Focus()
                 Exit Sub
             End If
+            ' F2 in the count box saves before its Leave works the rows out for the new count.
+            If Val(txtCountAll.Text.Replace("/", ".")) <> Val(txtCount.Text.Replace("/", ".")) Then txtCount_Leave(txtCount, EventArgs.Empty)
             If txtIdAnbar.Text.Trim = "" Then
                 MessageBox.Show("مرکز تولید را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtProductionCenter.Focus()

@@ -15,12 +15,13 @@ Public Class SanadTawlidTests
 
     ' A formula for 2 tables (6 boards, and 40 screws sold in boxes of 100; overhead 3000, wage
     ' 1000) made 10 times: 30 boards, 200 screws (2 boxes), each priced by the program's cost
-    ' routine (0 without a server); the end cost is (materials + 15000 + 5000) / 10. Save refuses an
-    ' empty count; F2 with a count saves, which without a server ends in balancProductionAnbar's
-    ' error report.
+    ' routine (0 without a server), again when the production center is picked after the formula, as
+    ' the boxes' order has it; the end cost is (materials + 15000 + 5000) / 10; an emptied count
+    ' cell counts 0. Save refuses an empty count; F2 straight after typing count 20 works the rows out
+    ' for 20 and saves, which without a server ends in balancProductionAnbar's error report.
     <Fact>
     Public Sub SanadTawlid_FormulaFillsScaledRowsEndCostAndSave()
-        Dim Boxes As New List(Of String), Rows As New List(Of String), Costs As New List(Of String), Saved As New List(Of String)
+        Dim Boxes As New List(Of String), Rows As New List(Of String), Costs As New List(Of String), Saved As New List(Of String), Rows20 As New List(Of String)
         Dim Formula = Table("IdKala CountKol CountJoz Disc isPrimKala NamKala NamOne DK DK_KOL DK_JOZ Vahed Sarbar Dastmozd",
                             {5, 2, 0, "", False, "میز", "مبلمان", False, 0, 0, "عدد", 3000, 1000},
                             {7, 6, 0, "", True, "تخته", "چوب", False, 0, 0, "عدد", 3000, 1000},
@@ -37,10 +38,10 @@ Public Class SanadTawlidTests
                         Boxes = Modal.Run(
                             Sub()
                                 Modal.Invoke(F, "TxtNameKala_KeyPress", F.TxtNameKala, New KeyPressEventArgs("م"c))
-                                Modal.Invoke(F, "txtProductionCenter_KeyPress", F.txtProductionCenter, New KeyPressEventArgs("ک"c))
                                 F.txtCount.Text = "10"
                                 Modal.Invoke(F, "txtNameFormul_KeyPress", F.txtNameFormul, New KeyPressEventArgs("م"c))
                                 Modal.Invoke(F, "FillFromFormul", Formula)
+                                Modal.Invoke(F, "txtProductionCenter_KeyPress", F.txtProductionCenter, New KeyPressEventArgs("ک"c))
                             End Sub,
                             Sub(L)
                                 Dim Picks As DataTable = Nothing
@@ -60,23 +61,29 @@ Public Class SanadTawlidTests
                         F.DGV1("Cln_Fe", 0).Value = 100
                         Modal.Invoke(F, "CalcEndCost")
                         Costs.Add(F.txtEndCost.Text)
+                        F.DGV1("Cln_KolCount", 0).Value = ""
+                        Modal.Invoke(F, "DGV1_CellEndEdit", F.DGV1, New DataGridViewCellEventArgs(F.Cln_KolCount.Index, 0))
+                        Costs.Add(F.DGV1("Cln_KolCount", 0).Value & "|" & F.txtEndCost.Text)
                         F.txtCount.Text = ""
                         Saved = Modal.Run(
                             Sub()
                                 F.BtnSave.PerformClick()
-                                F.txtCount.Text = "10"
+                                F.txtCount.Text = "20"
                                 Modal.Invoke(F, "FrmNewSanadTawlid_KeyDown", F, New KeyEventArgs(Keys.F2))
                             End Sub)
+                        For i As Integer = 0 To F.DGV1.RowCount - 1
+                            Rows20.Add(String.Join("|", {"cln_name", "Cln_KolCount", "Cln_JozCount"}.Select(Function(C) CStr(F.DGV1(C, i).Value))))
+                        Next
                     End Sub)
             Finally
                 Opened.ForEach(Sub(W) W.Dispose())
             End Try
         End Using
-        Assert.Equal(2, Boxes.Where(Function(B) B.Contains("متد: GetCostKalaWithDiscount")).Count)
+        Assert.Equal(4, Boxes.Where(Function(B) B.Contains("متد: GetCostKalaWithDiscount")).Count)
         Assert.Equal({"تخته|30|0|0", "پیچ|2|200|0"}, Rows)
-        Assert.Equal({"میز|5|3|میز چوبی|4|" & FormatNumber(2000, 0), FormatNumber(2300, 0)}, Costs)
-        Assert.Equal(2, Saved.Count)
+        Assert.Equal({"میز|5|3|میز چوبی|4|" & FormatNumber(2000, 0), FormatNumber(2300, 0), "0|" & FormatNumber(2000, 0)}, Costs)
         Assert.Equal("MessageBoxForm:هشدار:تعداد مورد نظر را وارد کنید", Saved(0))
-        Assert.Contains("متد: SaveKala", Saved(1))
+        Assert.Equal({"تخته|60|0", "پیچ|4|400"}, Rows20)
+        Assert.Contains("متد: SaveKala", Saved.Last())
     End Sub
 End Class
