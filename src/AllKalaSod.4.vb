@@ -20,14 +20,15 @@ Partial Public Class AllKalaSod
     End Sub
 
     ''' <summary>
-    ''' The goods lines of the active sale invoices (ListFactorSell/KalaFactorSell) that the filters
-    ''' select: the dates when ChkTime is ticked, and each box that holds a pick (invoice number,
-    ''' user, city, exit document, goods, party, visitor, receiver, batch). Mon is also the line's
-    ''' sale amount (MonSell) for SodKala.SodOfLine.
+    ''' The goods lines of the sale invoices (ListFactorSell Stat 3, invoice and line Activ 1, as
+    ''' the other sale reports read them) that the filters select: the dates when ChkTime is
+    ''' ticked, and each box that holds a pick (invoice number, user, city, exit document, goods,
+    ''' party, visitor, receiver, batch). Mon is also the line's sale amount (MonSell) for
+    ''' SodKala.SodOfLine.
     ''' </summary>
     Private Function SellLinesCommand() As SqlCommand
         Dim Cmd As New SqlCommand
-        Dim Where As String = " WHERE ListFactorSell.Activ = 1"
+        Dim Where As String = " WHERE ListFactorSell.Activ = 1 AND ListFactorSell.Stat = 3 AND KalaFactorSell.Activ = 1"
         Dim Filter = Sub(Condition As String, Name As String, Value As Object)
                          Where &= " AND " & Condition
                          Cmd.Parameters.AddWithValue(Name, Value)

@@ -50,7 +50,7 @@ Public Class SodTests
             CYVOVO.NamUser = Before
         End Try
         Dim Today As String = CYVOVO.GetDate(0)
-        Assert.Contains(" WHERE ListFactorSell.Activ = 1 AND ListFactorSell.D_date >= @AzDate AND ListFactorSell.D_date <= @TaDate AND ListFactorSell.IdName = @IdName AND KalaFactorSell.IdKala IN (@IdKala0,@IdKala1) ", Query.CommandText)
+        Assert.Contains(" WHERE ListFactorSell.Activ = 1 AND ListFactorSell.Stat = 3 AND KalaFactorSell.Activ = 1 AND ListFactorSell.D_date >= @AzDate AND ListFactorSell.D_date <= @TaDate AND ListFactorSell.IdName = @IdName AND KalaFactorSell.IdKala IN (@IdKala0,@IdKala1) ", Query.CommandText)
         Assert.Equal({"@AzDate=" & Today, "@TaDate=" & Today, "@IdName=7", "@IdKala0=12", "@IdKala1=40"},
                      Query.Parameters.Cast(Of SqlClient.SqlParameter)().Select(Function(P) P.ParameterName & "=" & CStr(P.Value)))
         ' Line 101: 2 packs at 1200 over no cost; line 102: 3 pieces at a 100 percent discount.
