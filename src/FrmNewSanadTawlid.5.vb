@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Partial Public Class FrmNewSanadTawlid
     Inherits System.Windows.Forms.Form
 
@@ -41,6 +40,8 @@ Partial Public Class FrmNewSanadTawlid
         txtIdProductionCenter.Text = IdKala
         txtNameAnbar.Text = Tmp_Namkala
         txtIdAnbar.Text = IdKala
+        ' A formula picked before it (its box comes first) is priced again from this warehouse.
+        If DGV1.Rows.Count > 0 Then ScaleRows()
     End Sub
 
     Private Sub txtNameFormul_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNameFormul.KeyPress
@@ -52,22 +53,13 @@ Partial Public Class FrmNewSanadTawlid
     End Sub
 
     ''' <summary>
-    ''' Reads formula IdFormul as FrmNewFormulProduction saves it (tbl_FormulSakhtNew with its
-    ''' Sarbar and Dastmozd, one tbl_FormulSakhtPrimKalaNew line per material or product) and
-    ''' fills the grid from it.
+    ''' Reads formula IdFormul as FrmNewTranslateProduction reads it (FormulLines: its material
+    ''' and product lines with the formula's Sarbar and Dastmozd) and fills the grid from it.
     ''' </summary>
     Private Sub GetInfoFromFormul(ByVal IdFormul As Long)
         Try
-            If ConectionBank.State = ConnectionState.Closed Then ConectionBank.Open()
-            Dim dt As New DataTable
-            Using cmd As New SqlCommand("SELECT f.IdKala ,f.CountKol ,f.CountJoz ,f.Disc ,f.isPrimKala ,Define_Kala.Nam AS NamKala ,Define_OneGroup.NamOne ,Define_Kala.DK ,Define_Kala.DK_KOL ,Define_Kala.DK_JOZ ,Define_Vahed.Nam AS Vahed ,isnull(h.Sarbar,0) AS Sarbar ,isnull(h.Dastmozd,0) AS Dastmozd FROM tbl_FormulSakhtPrimKalaNew AS f INNER JOIN tbl_FormulSakhtNew AS h ON h.Id = f.IdFormul INNER JOIN Define_Kala ON f.IdKala = Define_Kala.Id INNER JOIN Define_OneGroup ON Define_Kala.IdCodeOne = Define_OneGroup.Id INNER JOIN Define_Vahed ON Define_Vahed.Id = Define_Kala.IdVahed WHERE f.IdFormul = @IdFormul ORDER BY f.Id", ConectionBank)
-                cmd.Parameters.AddWithValue("@IdFormul", IdFormul)
-                dt.Load(cmd.ExecuteReader)
-            End Using
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            FillFromFormul(dt)
+            FillFromFormul(FrmNewTranslateProduction.FormulLines(IdFormul))
         Catch ex As Exception
-            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewSanadTawlid", "GetInfoFromFormul")
         End Try
     End Sub
@@ -168,6 +160,8 @@ Partial Public Class FrmNewSanadTawlid
     End Sub
 
     Private Sub DGV1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DGV1.CellEndEdit
+        ' An edited count is kept as a number (an emptied cell as 0), as the costs and balancProductionAnbar read it.
+        If e.ColumnIndex = Cln_KolCount.Index Or e.ColumnIndex = Cln_JozCount.Index Then DGV1(e.ColumnIndex, e.RowIndex).Value = Val(If(DGV1(e.ColumnIndex, e.RowIndex).Value, "").ToString.Replace("/", "."))
         CalcEndCost()
     End Sub
 
@@ -189,6 +183,8 @@ Partial Public Class FrmNewSanadTawlid
                 txtCount.Focus()
                 Exit Sub
             End If
+            ' F2 in the count box saves before its Leave works the rows out for the new count.
+            If Val(txtCountAll.Text.Replace("/", ".")) <> Val(txtCount.Text.Replace("/", ".")) Then txtCount_Leave(txtCount, EventArgs.Empty)
             If txtIdAnbar.Text.Trim = "" Then
                 MessageBox.Show("مرکز تولید را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtProductionCenter.Focus()
