@@ -6,49 +6,36 @@ Public Class SodTests
     ' (and refuses an empty box); "چاپ لیست" hands the lines to FrmPrint's KALASOD report.
     <Fact>
     Public Sub AllKalaSod_ProfitOfTwoSaleLines_FactorSodAndPrint()
-        CYVOVO.STParallelForm = False
-        Dim Before As String = CYVOVO.NamUser
-        CYVOVO.NamUser = "admin"
         Dim Query As SqlClient.SqlCommand = Nothing, Lines As New List(Of String), Totals As String = "", Refused As New List(Of String)
-        Dim Opened As String = "", Report As Object = Nothing, Shown As List(Of String) = Nothing, Listing As Form = Nothing
-        Try
-            Using M As New CYVOVO.FrmMain
-                Modal.Run(Sub() M.MenuEntries().Single(Function(I) I.Name = "AllKalaSod").PerformClick(),
-                    Sub(W)
-                        Dim F As CYVOVO.AllKalaSod = TryCast(W, CYVOVO.AllKalaSod)
-                        If F Is Nothing Then Exit Sub
-                        Listing = F
-                        F.TxtIdName.Text = "7" : F.TxtIdKala.Text = "12,40"
-                        Query = Modal.Invoke(F, "SellLinesCommand")
-                        Dim T As New DataTable
-                        For Each C In {"IdFactor", "D_date", "IdKala", "KalaName", "KolCount", "JozCount", "Fe", "DarsadDiscount", "DarsadMon", "Mon", "MonSell", "IdAnbar"}
-                            T.Columns.Add(C, If(C = "D_date" Or C = "KalaName", GetType(String), GetType(Double)))
-                        Next
-                        T.Rows.Add(101, "1403/05/01", 12, "چای", 2, 0, 1200, 0, 0, 2400, 2400, 1)
-                        T.Rows.Add(102, "1403/05/02", 40, "قند", 1, 3, 500, 100, 1500, 0, 0, 1)
-                        Modal.Run(Sub() Modal.Invoke(F, "CalculateSod", T))
-                        For Each R As DataGridViewRow In F.DGV1.Rows
-                            Lines.Add(String.Join("|", {"Cln_IdFactorSell", "Cln_SodKala", "Cln_EndMon", "Cln_DarsadSodBuy", "Cln_DarsadSodSell"}.Select(Function(C) R.Cells(C).Value)))
-                        Next
-                        Totals = String.Join("|", F.TxtMonFac.Text, F.TxtSumEndMon.Text, F.TxtAllSod.Text, F.Txtallmoney.Text, F.TxtAvgSod.Text)
-                        Refused = Modal.Run(Sub() F.Btn_FactorSod.PerformClick())
-                        F.TxtIdFac.Text = "102"
-                        Modal.Run(Sub() F.Btn_FactorSod.PerformClick(),
-                            Sub(S)
-                                Dim K As CYVOVO.SodKala = TryCast(S, CYVOVO.SodKala)
-                                If K IsNot Nothing Then Opened = String.Join("|", K.LFactor.Text, K.LState.Text, K.TxtDate.ThisText)
-                            End Sub)
-                        Modal.Run(Sub() F.BtnPrint.PerformClick(),
-                            Sub(S)
-                                Dim P As CYVOVO.FrmPrint = TryCast(S, CYVOVO.FrmPrint)
-                                If P IsNot Nothing Then Report = P.CRV.ReportSource : Shown = Modal.Shown(P.CRV)
-                            End Sub)
+        Dim Opened As String = "", Report As Object = Nothing, Shown As List(Of String) = Nothing
+        OperationTests.OpenFromMenu(Of CYVOVO.AllKalaSod)("AllKalaSod",
+            Sub(F)
+                F.TxtIdName.Text = "7" : F.TxtIdKala.Text = "12,40"
+                Query = Modal.Invoke(F, "SellLinesCommand")
+                Dim T As New DataTable
+                For Each C In {"IdFactor", "D_date", "IdKala", "KalaName", "KolCount", "JozCount", "Fe", "DarsadDiscount", "DarsadMon", "Mon", "MonSell", "IdAnbar"}
+                    T.Columns.Add(C, If(C = "D_date" Or C = "KalaName", GetType(String), GetType(Double)))
+                Next
+                T.Rows.Add(101, "1403/05/01", 12, "چای", 2, 0, 1200, 0, 0, 2400, 2400, 1)
+                T.Rows.Add(102, "1403/05/02", 40, "قند", 1, 3, 500, 100, 1500, 0, 0, 1)
+                Modal.Run(Sub() Modal.Invoke(F, "CalculateSod", T))
+                For Each R As DataGridViewRow In F.DGV1.Rows
+                    Lines.Add(String.Join("|", {"Cln_IdFactorSell", "Cln_SodKala", "Cln_EndMon", "Cln_DarsadSodBuy", "Cln_DarsadSodSell"}.Select(Function(C) R.Cells(C).Value)))
+                Next
+                Totals = String.Join("|", F.TxtMonFac.Text, F.TxtSumEndMon.Text, F.TxtAllSod.Text, F.Txtallmoney.Text, F.TxtAvgSod.Text)
+                Refused = Modal.Run(Sub() F.Btn_FactorSod.PerformClick())
+                F.TxtIdFac.Text = "102"
+                Modal.Run(Sub() F.Btn_FactorSod.PerformClick(),
+                    Sub(S)
+                        Dim K As CYVOVO.SodKala = TryCast(S, CYVOVO.SodKala)
+                        If K IsNot Nothing Then Opened = String.Join("|", K.LFactor.Text, K.LState.Text, K.TxtDate.ThisText)
                     End Sub)
-            End Using
-        Finally
-            If Listing IsNot Nothing Then Listing.Dispose()
-            CYVOVO.NamUser = Before
-        End Try
+                Modal.Run(Sub() F.BtnPrint.PerformClick(),
+                    Sub(S)
+                        Dim P As CYVOVO.FrmPrint = TryCast(S, CYVOVO.FrmPrint)
+                        If P IsNot Nothing Then Report = P.CRV.ReportSource : Shown = Modal.Shown(P.CRV)
+                    End Sub)
+            End Sub, "admin")
         Dim Today As String = CYVOVO.GetDate(0)
         Assert.Contains(" WHERE ListFactorSell.Activ = 1 AND ListFactorSell.Stat = 3 AND KalaFactorSell.Activ = 1 AND ListFactorSell.D_date >= @AzDate AND ListFactorSell.D_date <= @TaDate AND ListFactorSell.IdName = @IdName AND KalaFactorSell.IdKala IN (@IdKala0,@IdKala1) ", Query.CommandText)
         Assert.Equal({"@AzDate=" & Today, "@TaDate=" & Today, "@IdName=7", "@IdKala0=12", "@IdKala1=40"},
