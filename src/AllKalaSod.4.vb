@@ -44,13 +44,7 @@ Partial Public Class AllKalaSod
         If TxtIdReciver.Text <> "" Then Filter("ListFactorSell.IdFactor IN (SELECT ListExitFactor.IdFactor FROM ListExitFactor INNER JOIN ExitFactor ON ExitFactor.Id = ListExitFactor.IdList WHERE ExitFactor.IdRecive = @IdReciver)", "@IdReciver", CLng(Val(TxtIdReciver.Text)))
         If TxtIdBatch.Text <> "" Then Filter("KalaFactorSell.Batch = @Batch", "@Batch", TxtIdBatch.Text)
         ' The goods picker leaves its picks as "12,40": one parameter each.
-        If TxtIdKala.Text <> "" Then
-            Dim Ids() As String = TxtIdKala.Text.Split(","c)
-            Where &= " AND KalaFactorSell.IdKala IN (" & String.Join(",", Ids.Select(Function(Id, I) "@IdKala" & I)) & ")"
-            For I As Integer = 0 To Ids.Length - 1
-                Cmd.Parameters.AddWithValue("@IdKala" & I, CLng(Val(Ids(I))))
-            Next
-        End If
+        If TxtIdKala.Text <> "" Then Where &= " AND KalaFactorSell.IdKala IN (" & InParams(Cmd, "@IdKala", TxtIdKala.Text.Split(","c).Select(Function(Id) CLng(Val(Id)))) & ")"
         Cmd.CommandText = "SELECT ListFactorSell.IdFactor ,ListFactorSell.D_date ,KalaFactorSell.IdKala ,Define_Kala.Nam AS KalaName ,KalaFactorSell.KolCount ,KalaFactorSell.JozCount" &
             " ,KalaFactorSell.Fe ,KalaFactorSell.DarsadDiscount ,KalaFactorSell.DarsadMon ,Define_Anbar.Nam AS AnbarName ,KalaFactorSell.Mon ,KalaFactorSell.Mon AS MonSell" &
             If(ExpState = 1 Or PartNumber = 1, " ,KalaFactorSell.Batch", "") & If(ExpState = 1, " ,KalaFactorSell.ShamsiExp ,KalaFactorSell.MiladiExp", "") &

@@ -88,12 +88,7 @@ Partial Public Class FrmConvertSanad
                       Conds.Add(Condition)
                       Cmd.Parameters.AddWithValue(Name, Value)
                   End Sub
-        If ChkSanad.Checked And listIdType.Count > 0 Then
-            For i As Integer = 0 To listIdType.Count - 1
-                Cmd.Parameters.AddWithValue("@Kind" & i, CInt(listIdType(i)))
-            Next
-            Conds.Add("IdTypeSanad IN (" & String.Join(",", listIdType.Select(Function(K, i) "@Kind" & i)) & ")")
-        End If
+        If ChkSanad.Checked And listIdType.Count > 0 Then Conds.Add("IdTypeSanad IN (" & InParams(Cmd, "@Kind", listIdType.Select(Function(K) CInt(K))) & ")")
         If ChkDate.Checked Then
             If ChkAzDate.Checked Then AddCond("D_date >= @AzDate", "@AzDate", FarsiDate1.ThisText)
             If ChkTaDate.Checked Then AddCond("D_date <= @TaDate", "@TaDate", FarsiDate2.ThisText)

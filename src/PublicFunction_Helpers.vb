@@ -35,6 +35,21 @@ Partial Public Module PublicFunction
     End Function
 #End Region
 
+#Region "Queries"
+    ''' <summary>
+    ''' The parameter list "@P0,@P1,..." of an IN (...) filter: one parameter of Cmd per value, named
+    ''' Prefix and its index.
+    ''' </summary>
+    Public Function InParams(ByVal Cmd As SqlCommand, ByVal Prefix As String, ByVal Values As IEnumerable) As String
+        Dim Names As New List(Of String)
+        For Each Value As Object In Values
+            Names.Add(Prefix & Names.Count)
+            Cmd.Parameters.AddWithValue(Names.Last, Value)
+        Next
+        Return String.Join(",", Names)
+    End Function
+#End Region
+
 #Region "Server"
     ''' <summary>Connection string of database Period on Server, as LoginForm builds it.</summary>
     Public Function SetDataSource(ByVal Server As String, ByVal Period As String) As String

@@ -46,12 +46,7 @@ Partial Public Class ReportCompareSell
     ''' </summary>
     Private Shared Function InList(Cmd As SqlCommand, Column As String, Prefix As String, Ids As IList(Of Object)) As String
         If Ids Is Nothing Then Return ""
-        Dim Names As New List(Of String)
-        For i As Integer = 0 To Ids.Count - 1
-            Names.Add(Prefix & i)
-            Cmd.Parameters.AddWithValue(Prefix & i, Ids(i))
-        Next
-        Return " AND " & Column & " IN (" & String.Join(",", Names) & ")"
+        Return " AND " & Column & " IN (" & InParams(Cmd, Prefix, Ids) & ")"
     End Function
 
     ''' <summary>
