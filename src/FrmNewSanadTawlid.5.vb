@@ -96,13 +96,18 @@ Partial Public Class FrmNewSanadTawlid
         ScaleRows()
     End Sub
 
+    ''' <summary>A count as the count boxes and cells hold it, "/" being the decimal point; "" is 0.</summary>
+    Private Shared Function CountOf(ByVal Text As String) As Double
+        Return Val(Text.Replace("/", "."))
+    End Function
+
     ''' <summary>
     ''' Each material's amount for txtCount, kept as FrmNewFormulProduction keeps it (two-unit goods
     ''' in parts, their whole count worked out from DK_KOL/DK_JOZ), priced by GetCostKalaWithDiscount
     ''' as FrmNewTranslateProduction prices its rows; then the end cost.
     ''' </summary>
     Private Sub ScaleRows()
-        Dim Count As Double = Val(txtCount.Text.Replace("/", "."))
+        Dim Count As Double = CountOf(txtCount.Text)
         For i As Integer = 0 To DGV1.Rows.Count - 1
             Dim Amount As Double = Valid2CurrencyNumber(CDbl(DGV1("Cln_Rate", i).Value) * Count, 7)
             Dim TwoUnit As Boolean = CBool(DGV1("Cln_DK", i).Value)
@@ -119,7 +124,7 @@ Partial Public Class FrmNewSanadTawlid
     ''' unit of product, which balancProductionAnbar gives the product's receipt.
     ''' </summary>
     Private Sub CalcEndCost()
-        Dim Count As Double = Val(txtCount.Text.Replace("/", "."))
+        Dim Count As Double = CountOf(txtCount.Text)
         Dim Prim As Double = 0
         For i As Integer = 0 To DGV1.Rows.Count - 1
             Prim += CDbl(DGV1("Cln_Fe", i).Value) * If(CBool(DGV1("Cln_DK", i).Value), CDbl(DGV1("Cln_JozCount", i).Value), CDbl(DGV1("Cln_KolCount", i).Value))
@@ -161,7 +166,7 @@ Partial Public Class FrmNewSanadTawlid
 
     Private Sub DGV1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DGV1.CellEndEdit
         ' An edited count is kept as a number (an emptied cell as 0), as the costs and balancProductionAnbar read it.
-        If e.ColumnIndex = Cln_KolCount.Index Or e.ColumnIndex = Cln_JozCount.Index Then DGV1(e.ColumnIndex, e.RowIndex).Value = Val(If(DGV1(e.ColumnIndex, e.RowIndex).Value, "").ToString.Replace("/", "."))
+        If e.ColumnIndex = Cln_KolCount.Index Or e.ColumnIndex = Cln_JozCount.Index Then DGV1(e.ColumnIndex, e.RowIndex).Value = CountOf(If(DGV1(e.ColumnIndex, e.RowIndex).Value, "").ToString)
         CalcEndCost()
     End Sub
 
@@ -178,13 +183,13 @@ Partial Public Class FrmNewSanadTawlid
                 TxtNameKala.Focus()
                 Exit Sub
             End If
-            If Val(txtCount.Text.Replace("/", ".")) <= 0 Then
+            If CountOf(txtCount.Text) <= 0 Then
                 MessageBox.Show("تعداد مورد نظر را وارد کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtCount.Focus()
                 Exit Sub
             End If
             ' F2 in the count box saves before its Leave works the rows out for the new count.
-            If Val(txtCountAll.Text.Replace("/", ".")) <> Val(txtCount.Text.Replace("/", ".")) Then txtCount_Leave(txtCount, EventArgs.Empty)
+            If CountOf(txtCountAll.Text) <> CountOf(txtCount.Text) Then txtCount_Leave(txtCount, EventArgs.Empty)
             If txtIdAnbar.Text.Trim = "" Then
                 MessageBox.Show("مرکز تولید را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtProductionCenter.Focus()
