@@ -206,10 +206,7 @@ Partial Public Class FrmConvertSanad
     ''' <summary>The party is picked in People_List, which hands it back in Tmp_Namkala and IdKala.</summary>
     Private Sub TxtIdName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtIdName.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then Exit Sub
-        Using f As New People_List
-            f.TxtSearch.Text = e.KeyChar
-            f.ShowDialog()
-        End Using
+        PickerShow(New People_List, e.KeyChar)
         e.Handled = True
         TxtIdName.Text = Tmp_Namkala
         IdName = If(Tmp_Namkala = "", 0, CInt(IdKala))

@@ -127,14 +127,9 @@ Partial Class FrmGetPay
 
     ''' <summary>Shows List (searching for the key typed) and puts its pick into Name and Id.</summary>
     Private Shared Sub Pick(ByVal List As Form, ByVal Key As Char, ByVal Name As TextBox, ByVal Id As TextBox)
-        Using List
-            CObj(List).TxtSearch.Text = Key
-            List.ShowDialog()
-        End Using
-        If Tmp_Namkala <> "" Then
-            Name.Text = Tmp_Namkala
-            Id.Text = IdKala
-        End If
+        If Not PickerShow(List, Key) Then Exit Sub
+        Name.Text = Tmp_Namkala
+        Id.Text = IdKala
     End Sub
 
     ''' <summary>One ledger row of a document, and the header column that keeps its id.</summary>

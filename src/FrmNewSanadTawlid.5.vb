@@ -2,24 +2,19 @@ Partial Public Class FrmNewSanadTawlid
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Opens a picker with the typed key as its search text, as FrmNewTranslateProduction opens
-    ''' Formul_ListNew. True when a row was picked (IdKala and Tmp_Namkala hold it); Enter opens
+    ''' Opens a picker with the typed key as its search text (PickerShow), as FrmNewTranslateProduction
+    ''' opens Formul_ListNew. True when a row was picked (IdKala and Tmp_Namkala hold it); Enter opens
     ''' nothing.
     ''' </summary>
-    Private Function Picked(ByVal List As Form, ByVal Search As TextBox, ByVal e As KeyPressEventArgs) As Boolean
-        Using List
-            If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then Return False
-            e.Handled = True
-            Search.Text = e.KeyChar
-            List.ShowDialog()
-        End Using
-        Return Tmp_Namkala.Length > 0
+    Private Function Picked(ByVal List As Form, ByVal e As KeyPressEventArgs) As Boolean
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then List.Dispose() : Return False
+        e.Handled = True
+        Return PickerShow(List, e.KeyChar)
     End Function
 
     ''' <summary>The product; a formula already chosen is read again for it.</summary>
     Private Sub TxtNameKala_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtNameKala.KeyPress
-        Dim L As New Kala_List
-        If Not Picked(L, L.TxtSearch, e) Then Exit Sub
+        If Not Picked(New Kala_List, e) Then Exit Sub
         TxtNameKala.Text = Tmp_Namkala
         TxtIdKala.Text = IdKala
         TxtVahed.Text = TmpVahed
@@ -34,8 +29,7 @@ Partial Public Class FrmNewSanadTawlid
     ''' puts the product into (txtIdAnbar and txtNameAnbar lie hidden under its box).
     ''' </summary>
     Private Sub txtProductionCenter_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtProductionCenter.KeyPress
-        Dim L As New Anbar_List
-        If Not Picked(L, L.TxtSearch, e) Then Exit Sub
+        If Not Picked(New Anbar_List, e) Then Exit Sub
         txtProductionCenter.Text = Tmp_Namkala
         txtIdProductionCenter.Text = IdKala
         txtNameAnbar.Text = Tmp_Namkala
@@ -45,8 +39,7 @@ Partial Public Class FrmNewSanadTawlid
     End Sub
 
     Private Sub txtNameFormul_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNameFormul.KeyPress
-        Dim L As New Formul_ListNew
-        If Not Picked(L, L.TxtSearch, e) Then Exit Sub
+        If Not Picked(New Formul_ListNew, e) Then Exit Sub
         txtNameFormul.Text = Tmp_Namkala
         txtIdFormul.Text = IdKala
         GetInfoFromFormul(IdKala)

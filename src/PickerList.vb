@@ -138,6 +138,19 @@ Module PickerList
         Next
     End Sub
 
+    ''' <summary>
+    ''' A caller's side: shows the picker List searching for the key typed, and disposes it; True when
+    ''' a row was picked (IdKala and Tmp_Namkala hold it). The search box is found by its name, as the
+    ''' lists declare it Friend, which late binding cannot reach.
+    ''' </summary>
+    Function PickerShow(List As Form, Key As Char) As Boolean
+        Using List
+            List.Controls.Find("TxtSearch", True)(0).Text = Key
+            List.ShowDialog()
+        End Using
+        Return Tmp_Namkala <> ""
+    End Function
+
     ''' <summary>The rows ticked in Sel, or the current row when none is.</summary>
     Function PickerChosen(Dt As DataTable, DGV As DataGridView) As DataRow()
         Dim Rows() As DataRow = Dt.Select("Sel = True")
