@@ -76,11 +76,12 @@ Partial Public Class AllKalaSod
                           Dim O As Object = Dt.Compute("SUM(" & C & ")", "")
                           Return If(O Is DBNull.Value, 0, CDbl(O))
                       End Function
+            Dim AllSod As Double = Sum("Sodkala"), AllSell As Double = Sum("MonSell")
             TxtMonFac.Text = Format(Sum("DarsadMon"), "#,##0")
             TxtSumEndMon.Text = Format(Sum("EndMon"), "#,##0")
-            TxtAllSod.Text = Format(Sum("Sodkala"), "#,##0")
-            Txtallmoney.Text = Format(Sum("MonSell"), "#,##0")
-            TxtAvgSod.Text = If(Sum("Sodkala") = 0, 0, If(Sum("MonSell") = 0, 100, Math.Round(Sum("Sodkala") * 100 / Sum("MonSell"), 2)))
+            TxtAllSod.Text = Format(AllSod, "#,##0")
+            Txtallmoney.Text = Format(AllSell, "#,##0")
+            TxtAvgSod.Text = If(AllSod = 0, 0, If(AllSell = 0, 100, Math.Round(AllSod * 100 / AllSell, 2)))
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "AllKalaSod", "CalculateSod")
         End Try
