@@ -103,12 +103,15 @@ Partial Public Class ReportCompareSell
                                  "DarsadMon", "ResultMon", "BackSellDarsadMon", "ResultKol", "ResultJoz", "AddedSell", "AddedBack", "SellPorsant", "BackSellPorsant", "DiscountSell", "DiscountBackSell"}
             Sums.Columns.Add(C, GetType(Double))
         Next
+        ' The totals over all lines that every row's shares divide by.
+        Dim SellKol As Double = Sum(All, 0, "KolCount"), BackKol As Double = Sum(All, 1, "KolCount")
+        Dim SellMon As Double = Sum(All, 0, "Mon"), BackMon As Double = Sum(All, 1, "Mon")
         For Each G In All.GroupBy(Function(R) R(Key) & "")
             Dim First As DataRow = G.First()
             Sums.Rows.Add(First(RowNames(Math.Max(Combo1.SelectedIndex, 0))), If(ByKala, First("GroupName"), ""), If(ByKala, Val(First("IdKala") & ""), 0),
-                          Sum(G, 0, "Mon"), Sum(G, 0, "KolCount"), Sum(G, 0, "JozCount"), Factors(G, 0), Share(Sum(G, 0, "KolCount"), Sum(All, 0, "KolCount")),
-                          Sum(G, 1, "Mon"), Sum(G, 1, "KolCount"), Sum(G, 1, "JozCount"), Factors(G, 1), Share(Sum(G, 1, "KolCount"), Sum(All, 1, "KolCount")),
-                          Share(Sum(G, 0, "Mon"), Sum(All, 0, "Mon")), Sum(G, 0, "Mon") - Sum(G, 1, "Mon"), Share(Sum(G, 1, "Mon"), Sum(All, 1, "Mon")),
+                          Sum(G, 0, "Mon"), Sum(G, 0, "KolCount"), Sum(G, 0, "JozCount"), Factors(G, 0), Share(Sum(G, 0, "KolCount"), SellKol),
+                          Sum(G, 1, "Mon"), Sum(G, 1, "KolCount"), Sum(G, 1, "JozCount"), Factors(G, 1), Share(Sum(G, 1, "KolCount"), BackKol),
+                          Share(Sum(G, 0, "Mon"), SellMon), Sum(G, 0, "Mon") - Sum(G, 1, "Mon"), Share(Sum(G, 1, "Mon"), BackMon),
                           Sum(G, 0, "KolCount") - Sum(G, 1, "KolCount"), Sum(G, 0, "JozCount") - Sum(G, 1, "JozCount"),
                           Sum(G, 0, "AddedValue"), Sum(G, 1, "AddedValue"), Sum(G, 0, "Porsant"), Sum(G, 1, "Porsant"), Sum(G, 0, "DarsadMon"), Sum(G, 1, "DarsadMon"))
         Next
