@@ -269,20 +269,9 @@ Public Class FrmFactor
                     Cmd.ExecuteNonQuery()
                 End If
             End Using
-            Dim RowCols As String = "IdFactor ," & T.ItemId & " ,KolCount ,Fe ,Mon ,KalaDisc" & If(Kind <> 8, " ,JozCount", "") & If(T.HasAnbar, " ,IdAnbar", "") & If(Kind <> 6, " ,DarsadDiscount ,DarsadMon", "") & If(BatchOn(), " ,Batch ,ShamsiExp ,MiladiExp", "")
             For Each R As DataGridViewRow In DGV.Rows
-                Using Cmd As New SqlCommand("INSERT INTO " & T.Rows & " (" & RowCols & ") VALUES (@" & RowCols.Replace(" ,", " ,@") & ")", ConectionBank, Tr)
-                    Cmd.Parameters.AddWithValue("@IdFactor", Id)
-                    Cmd.Parameters.AddWithValue("@" & T.ItemId, R.Cells("Cln_IdKala").Value)
-                    Cmd.Parameters.AddWithValue("@KolCount", Val(R.Cells("Cln_KolCount").Value))
-                    Cmd.Parameters.AddWithValue("@JozCount", Val(R.Cells("Cln_JozCount").Value))
-                    Cmd.Parameters.AddWithValue("@Fe", Val(R.Cells("Cln_Fe").Value))
-                    Cmd.Parameters.AddWithValue("@Mon", Val(R.Cells("Cln_Mon").Value))
-                    Cmd.Parameters.AddWithValue("@KalaDisc", CStr(If(R.Cells("Cln_KalaDisc").Value, "")))
-                    Cmd.Parameters.AddWithValue("@IdAnbar", If(CmbAnbar.SelectedValue, 0))
-                    Cmd.Parameters.AddWithValue("@DarsadDiscount", Val(R.Cells("Cln_DarsadDiscount").Value))
-                    Cmd.Parameters.AddWithValue("@DarsadMon", Val(R.Cells("Cln_DarsadMon").Value))
-                    AddBatchValues(Cmd, R)
+                Using Cmd As SqlCommand = RowCommand(Id, R)
+                    Cmd.Connection = ConectionBank : Cmd.Transaction = Tr
                     Cmd.ExecuteNonQuery()
                 End Using
             Next
@@ -302,6 +291,29 @@ Public Class FrmFactor
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "SaveFactor")
             Return 0
         End Try
+    End Function
+
+    ''' <summary>
+    ''' The INSERT of goods row R of invoice Id. The lines that the stock, kardex and sale reports
+    ''' filter on their Activ (all kinds but pre-invoices and services) take Activ 1, as the header does.
+    ''' </summary>
+    Protected Function RowCommand(ByVal Id As Long, ByVal R As DataGridViewRow) As SqlCommand
+        Dim T As FactorTables = TablesOf(Kind)
+        Dim RowCols As String = "IdFactor ," & T.ItemId & " ,KolCount ,Fe ,Mon ,KalaDisc" & If(Kind <> 8, " ,JozCount", "") & If(T.HasAnbar, " ,IdAnbar", "") & If(Kind <> 6, " ,DarsadDiscount ,DarsadMon", "") & If(BatchOn(), " ,Batch ,ShamsiExp ,MiladiExp", "") & If(Kind <> 7 AndAlso Kind <> 8 AndAlso Kind <> 10, " ,Activ", "")
+        Dim Cmd As New SqlCommand("INSERT INTO " & T.Rows & " (" & RowCols & ") VALUES (@" & RowCols.Replace(" ,", " ,@") & ")")
+        Cmd.Parameters.AddWithValue("@IdFactor", Id)
+        Cmd.Parameters.AddWithValue("@" & T.ItemId, R.Cells("Cln_IdKala").Value)
+        Cmd.Parameters.AddWithValue("@KolCount", Val(R.Cells("Cln_KolCount").Value))
+        Cmd.Parameters.AddWithValue("@JozCount", Val(R.Cells("Cln_JozCount").Value))
+        Cmd.Parameters.AddWithValue("@Fe", Val(R.Cells("Cln_Fe").Value))
+        Cmd.Parameters.AddWithValue("@Mon", Val(R.Cells("Cln_Mon").Value))
+        Cmd.Parameters.AddWithValue("@KalaDisc", CStr(If(R.Cells("Cln_KalaDisc").Value, "")))
+        Cmd.Parameters.AddWithValue("@IdAnbar", If(CmbAnbar.SelectedValue, 0))
+        Cmd.Parameters.AddWithValue("@DarsadDiscount", Val(R.Cells("Cln_DarsadDiscount").Value))
+        Cmd.Parameters.AddWithValue("@DarsadMon", Val(R.Cells("Cln_DarsadMon").Value))
+        Cmd.Parameters.AddWithValue("@Activ", 1)
+        AddBatchValues(Cmd, R)
+        Return Cmd
     End Function
 
     Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSave.Click

@@ -27,8 +27,8 @@ Partial Public Class ManageFactor
             " INSERT INTO " & T.List & " (D_date ,IdUser ,Disc ,Activ ,IdName ,Discount ,MonAdd ,MonDec ,Stat ,TypeFactor)" &
             " SELECT D_date ,@IdUser ,Disc ,1 ,IdName ,0 ,0 ,0 ,@Stat ,@TypeFactor FROM " & P.List & " WHERE IdFactor = @IdPre AND ISNULL(ConfirmState, 0) = 0;" &
             " IF @@ROWCOUNT = 1 BEGIN SET @IdFactor = SCOPE_IDENTITY();" &
-            " INSERT INTO " & T.Rows & " (IdFactor ,IdKala ,KolCount ,Fe ,Mon ,KalaDisc ,JozCount ,IdAnbar ,DarsadDiscount ,DarsadMon)" &
-            " SELECT @IdFactor ,IdKala ,KolCount ,Fe ,Mon ,KalaDisc ,JozCount ,IdAnbar ,DarsadDiscount ,DarsadMon FROM " & P.Rows & " WHERE IdFactor = @IdPre;" &
+            " INSERT INTO " & T.Rows & " (IdFactor ,IdKala ,KolCount ,Fe ,Mon ,KalaDisc ,JozCount ,IdAnbar ,DarsadDiscount ,DarsadMon ,Activ)" &
+            " SELECT @IdFactor ,IdKala ,KolCount ,Fe ,Mon ,KalaDisc ,JozCount ,IdAnbar ,DarsadDiscount ,DarsadMon ,1 FROM " & P.Rows & " WHERE IdFactor = @IdPre;" &
             " UPDATE " & P.List & " SET ConfirmState = @ConfirmState ,IdFactorBuy = @IdFactor ,Disc = @Disc WHERE IdFactor = @IdPre; END;" &
             " COMMIT; SELECT @IdFactor")
         Cmd.Parameters.AddWithValue("@IdPre", IdPre)

@@ -50,7 +50,7 @@ Partial Public Class ReportCompareSell
     End Function
 
     ''' <summary>
-    ''' The sale lines (Kind 0, of sale invoices: Stat 3) and sale-return lines (Kind 1) of the ticked
+    ''' The active sale lines (Kind 0, of sale invoices: Stat 3) and sale-return lines (Kind 1) of the ticked
     ''' goods and people, within the chosen dates, users and visitors. A grid with every row ticked
     ''' sets no limit. The return lines are dated by the return, or by its sale invoice when
     ''' CmbBackType says so (a return without one then falls outside any date bound).
@@ -59,7 +59,7 @@ Partial Public Class ReportCompareSell
         Dim Cmd As New SqlCommand
         Dim Kala As List(Of Object) = TickedIds(DGV, "Cln_Id", "Cln_Select")
         Dim People As List(Of Object) = TickedIds(DGV2, "Cln_IdP", "Cln_SelectP")
-        Dim Where As String = " WHERE L.Activ = 1" &
+        Dim Where As String = " WHERE L.Activ = 1 AND R.Activ = 1" &
             InList(Cmd, "R.IdKala", "@K", If(Kala.Count = DGV.RowCount, Nothing, Kala)) &
             InList(Cmd, "L.IdName", "@P", If(People.Count = DGV2.RowCount, Nothing, People)) &
             InList(Cmd, "L.IdUser", "@U", If(ChkUser.Checked AndAlso TxtIdUser.Text <> "", TxtIdUser.Text.Split(","c), Nothing)) &

@@ -35,7 +35,7 @@ Public Class CompareSellTests
         Assert.Equal({"MessageBoxForm:هشدار:کالایی انتخاب نشده است"}, Refused)
         Assert.StartsWith("MessageBoxForm:خطا", Assert.Single(Failed))
         Assert.Equal({"@K0=11", "@K1=13", "@P0=7", "@U0=3", "@U1=8", "@AzDate=1403/01/01", "@TaDate=1403/12/29"}, Params)
-        Assert.Contains(" WHERE L.Activ = 1 AND R.IdKala IN (@K0,@K1) AND L.IdName IN (@P0) AND L.IdUser IN (@U0,@U1) AND L.Stat = 3 AND L.D_date >= @AzDate AND L.D_date <= @TaDate UNION ALL ", Text)
+        Assert.Contains(" WHERE L.Activ = 1 AND R.Activ = 1 AND R.IdKala IN (@K0,@K1) AND L.IdName IN (@P0) AND L.IdUser IN (@U0,@U1) AND L.Stat = 3 AND L.D_date >= @AzDate AND L.D_date <= @TaDate UNION ALL ", Text)
         ' Added value on the line's net (as FrmUpdateFe and GetSanadInfo work it), a basket-less goods named ''.
         Assert.True(Text.Contains(" ,(R.Mon - R.DarsadMon) * ISNULL(R.Darsad_AddedValue, 0) / 100 AS AddedValue") AndAlso Text.Contains(" ,ISNULL(( SELECT TOP 1 SabadName"), Text)
         Assert.IsType(Of CYVOVO.Crp_ReportCompareSell2)(Report)

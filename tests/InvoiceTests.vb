@@ -1,6 +1,6 @@
 ' Invoices: FrmFactor opened from the main menu as a parallel window; goods come from Kala_List,
-' each row's amount and the invoice total follow RowMon and FactorSum, and an invoice without a
-' customer is refused by CheckFactor before anything is written.
+' each row's amount and the invoice total follow RowMon and FactorSum, an invoice without a
+' customer is refused by CheckFactor before anything is written, and its lines are written active.
 Public Class InvoiceTests
     ' Opens "فاکتور فروش" (FrmFactor_3) from the main menu as a parallel window, hands it to Use and
     ' closes it. No server: the store list's query fails in Load and its error box is closed.
@@ -53,6 +53,11 @@ Public Class InvoiceTests
                 Assert.Equal({(2700).ToString("N0"), (2520).ToString("N0")}, {F.TxtSumMon.Text, F.TxtAllMon.Text})
                 Dim Seen = Modal.Run(Sub() F.BtnSave.PerformClick())
                 Assert.Equal({"MessageBoxForm:هشدار:طرف حساب را انتخاب کنید"}, Seen)
+                ' The save writes the line with Activ 1, the flag the stock, kardex and sale reports read.
+                Using Cmd As SqlClient.SqlCommand = Modal.Invoke(F, "RowCommand", 0L, F.DGV.Rows(0))
+                    Assert.StartsWith("INSERT INTO KalaFactorSell (IdFactor ,IdKala ,KolCount ,Fe ,Mon ,KalaDisc ,JozCount ,IdAnbar ,DarsadDiscount ,DarsadMon ,Activ) VALUES (", Cmd.CommandText)
+                    Assert.Equal(1, Cmd.Parameters("@Activ").Value)
+                End Using
             End Sub)
     End Sub
 End Class

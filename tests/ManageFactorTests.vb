@@ -28,12 +28,12 @@ Public Class ManageFactorTests
     End Sub
 
     ' The conversion's one command: a supply receipt (2) is written into the purchase tables as
-    ' FrmFactor's kind 9 (Stat 0, TypeFactor 1) and marks the pre-invoice ConfirmState 2.
+    ' FrmFactor's kind 9 (Stat 0, TypeFactor 1), its lines active, and marks the pre-invoice ConfirmState 2.
     <Fact>
     Public Sub ConvertCommand_SupplyReceiptIsKind9()
         Using Cmd = CYVOVO.ManageFactor.ConvertCommand(5, 2, "تبدیل به رسید تامین ")
             Assert.Contains("INSERT INTO ListFactorBuy", Cmd.CommandText)
-            Assert.Contains("INSERT INTO KalaFactorBuy", Cmd.CommandText)
+            Assert.Contains("INSERT INTO KalaFactorBuy (IdFactor ,IdKala ,KolCount ,Fe ,Mon ,KalaDisc ,JozCount ,IdAnbar ,DarsadDiscount ,DarsadMon ,Activ) SELECT @IdFactor ,IdKala ,KolCount ,Fe ,Mon ,KalaDisc ,JozCount ,IdAnbar ,DarsadDiscount ,DarsadMon ,1 FROM KalaPreFactorBuy", Cmd.CommandText)
             Assert.Equal({"@IdPre=5", "@Stat=0", "@TypeFactor=1", "@ConfirmState=2"},
                          Cmd.Parameters.Cast(Of SqlClient.SqlParameter).Where(Function(P) P.ParameterName <> "@IdUser" AndAlso P.ParameterName <> "@Disc").Select(Function(P) P.ParameterName & "=" & CStr(P.Value)))
         End Using
