@@ -363,6 +363,8 @@ Public Class FrmGetPay
         Dim TM As Integer = 1 - TP
         Dim Word As String = If(Kind = 1, "پرداخت", "دریافت")
         Dim Trans As New CommittableTransaction
+        ' A save that fails is rolled back whole: a new document stays new, so saving again inserts it.
+        Dim Before As Long = IdSanad
         Try
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
             ConectionBank.EnlistTransaction(Trans)
@@ -407,6 +409,7 @@ Public Class FrmGetPay
         Catch ex As Exception
             Trans.Rollback()
             Trans.Dispose()
+            IdSanad = Before
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmGetPay", "BtnSave_Click")
         End Try

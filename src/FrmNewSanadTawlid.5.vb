@@ -89,7 +89,7 @@ Partial Public Class FrmNewSanadTawlid
         ScaleRows()
     End Sub
 
-    ''' <summary>A count as the count boxes and cells hold it, "/" being the decimal point; "" is 0.</summary>
+    ''' <summary>A count or rate as the boxes and cells hold it, "/" being the decimal point; "" or a word is 0.</summary>
     Private Shared Function CountOf(ByVal Text As String) As Double
         Return Val(Text.Replace("/", "."))
     End Function
@@ -122,15 +122,15 @@ Partial Public Class FrmNewSanadTawlid
         For i As Integer = 0 To DGV1.Rows.Count - 1
             Prim += CDbl(DGV1("Cln_Fe", i).Value) * If(CBool(DGV1("Cln_DK", i).Value), CDbl(DGV1("Cln_JozCount", i).Value), CDbl(DGV1("Cln_KolCount", i).Value))
         Next
-        Dim Sarbar As Double = CDbl(txtSarbarRate.Text) * Count
-        Dim Dastmozd As Double = CDbl(txtDastmozdRate.Text) * Count
+        Dim Sarbar As Double = CountOf(txtSarbarRate.Text) * Count
+        Dim Dastmozd As Double = CountOf(txtDastmozdRate.Text) * Count
         Dim All As Double = Prim + Sarbar + Dastmozd
         txtSumCostPrimKala.Text = FormatNumber(Prim, 0)
         txtSumCostSarbar.Text = FormatNumber(Sarbar, 0)
         txtSumCostDastmozd.Text = FormatNumber(Dastmozd, 0)
         txtCostPrimKalaPerOne.Text = FormatNumber(If(Count > 0, Prim / Count, 0), 0)
-        txtCostSarbarPerOne.Text = FormatNumber(CDbl(txtSarbarRate.Text), 0)
-        txtCostDastmozdPerOne.Text = FormatNumber(CDbl(txtDastmozdRate.Text), 0)
+        txtCostSarbarPerOne.Text = FormatNumber(CountOf(txtSarbarRate.Text), 0)
+        txtCostDastmozdPerOne.Text = FormatNumber(CountOf(txtDastmozdRate.Text), 0)
         txtPercentCostPrimKala.Text = FormatNumber(If(All > 0, Prim * 100 / All, 0), 2)
         txtPercentCostSarbar.Text = FormatNumber(If(All > 0, Sarbar * 100 / All, 0), 2)
         txtPercentCostDastmozd.Text = FormatNumber(If(All > 0, Dastmozd * 100 / All, 0), 2)

@@ -6,7 +6,7 @@ Public Class SanadTawlidTests
     ' 1000) made 10 times: 30 boards, 200 screws (2 boxes), each priced by the program's cost
     ' routine (0 without a server), again when the production center is picked after the formula, as
     ' the boxes' order has it; the end cost is (materials + 15000 + 5000) / 10; an emptied count
-    ' cell counts 0. Save refuses an empty count; F2 straight after typing count 20 works the rows out
+    ' cell, or overhead rate box, counts 0. Save refuses an empty count; F2 straight after typing count 20 works the rows out
     ' for 20 and goes on to balancProductionAnbar, which without a server ends in its error report.
     <Fact>
     Public Sub SanadTawlid_FormulaFillsScaledRowsEndCostAndSave()
@@ -46,6 +46,14 @@ Public Class SanadTawlidTests
                 F.DGV1("Cln_KolCount", 0).Value = ""
                 Modal.Invoke(F, "DGV1_CellEndEdit", F.DGV1, New DataGridViewCellEventArgs(F.Cln_KolCount.Index, 0))
                 Costs.Add(F.DGV1("Cln_KolCount", 0).Value & "|" & F.txtEndCost.Text)
+                ' Leaving the count box with the overhead box emptied (an exception here would close the program).
+                F.txtSarbarRate.Text = ""
+                Try
+                    Modal.Run(Sub() Modal.Invoke(F, "txtCount_Leave", F.txtCount, EventArgs.Empty))
+                Catch ex As Reflection.TargetInvocationException
+                    Costs.Add(ex.InnerException.GetType().Name)
+                End Try
+                Costs.Add(F.txtSumCostSarbar.Text & "|" & F.txtEndCost.Text)
                 F.txtCount.Text = ""
                 Saved = Modal.Run(
                     Sub()
@@ -59,7 +67,7 @@ Public Class SanadTawlidTests
             End Sub)
         Assert.Equal(4, Boxes.Where(Function(B) B.Contains("متد: GetCostKalaWithDiscount")).Count)
         Assert.Equal({"تخته|30|0|0", "پیچ|2|200|0"}, Rows)
-        Assert.Equal({"میز|5|3|میز چوبی|4|" & FormatNumber(2000, 0), FormatNumber(2300, 0), "0|" & FormatNumber(2000, 0)}, Costs)
+        Assert.Equal({"میز|5|3|میز چوبی|4|" & FormatNumber(2000, 0), FormatNumber(2300, 0), "0|" & FormatNumber(2000, 0), "0|" & FormatNumber(500, 0)}, Costs)
         Assert.Equal("MessageBoxForm:هشدار:تعداد مورد نظر را وارد کنید", Saved(0))
         Assert.Equal({"تخته|60|0", "پیچ|4|400"}, Rows20)
         Assert.Contains("متد: SaveKala", Saved.Last())
