@@ -45,10 +45,15 @@ Partial Public Class AllKalaSod
         If TxtIdBatch.Text <> "" Then Filter("KalaFactorSell.Batch = @Batch", "@Batch", TxtIdBatch.Text)
         ' The goods picker leaves its picks as "12,40": one parameter each.
         If TxtIdKala.Text <> "" Then Where &= " AND KalaFactorSell.IdKala IN (" & InParams(Cmd, "@IdKala", TxtIdKala.Text.Split(","c).Select(Function(Id) CLng(Val(Id)))) & ")"
+        ' The price SodKala's invoice query gives a line: raw in the batch and expiry modes, else net of
+        ' the line discount (a 100 percent line keeps its Fe); the warehouse only with EndFeWithAnbar.
+        Dim Count As String = "CASE WHEN Define_Kala.DK = 1 THEN KalaFactorSell.JozCount ELSE KalaFactorSell.KolCount END"
+        Dim Fe As String = If(ExpState = 1 Or PartNumber = 1, "KalaFactorSell.Fe",
+            "CASE WHEN KalaFactorSell.DarsadDiscount = 100 THEN KalaFactorSell.Fe ELSE ROUND((KalaFactorSell.Fe * " & Count & " - KalaFactorSell.DarsadMon) / CASE WHEN " & Count & " = 0 THEN 1 ELSE " & Count & " END, 2) END")
         Cmd.CommandText = "SELECT ListFactorSell.IdFactor ,ListFactorSell.D_date ,KalaFactorSell.IdKala ,Define_Kala.Nam AS KalaName ,KalaFactorSell.KolCount ,KalaFactorSell.JozCount" &
-            " ,KalaFactorSell.Fe ,KalaFactorSell.DarsadDiscount ,KalaFactorSell.DarsadMon ,Define_Anbar.Nam AS AnbarName ,KalaFactorSell.Mon ,KalaFactorSell.Mon AS MonSell" &
+            " ," & Fe & " AS Fe ,KalaFactorSell.DarsadDiscount ,KalaFactorSell.DarsadMon ,Define_Anbar.Nam AS AnbarName ,KalaFactorSell.Mon ,KalaFactorSell.Mon AS MonSell" &
             If(ExpState = 1 Or PartNumber = 1, " ,KalaFactorSell.Batch", "") & If(ExpState = 1, " ,KalaFactorSell.ShamsiExp ,KalaFactorSell.MiladiExp", "") &
-            " ,KalaFactorSell.IdAnbar ,Define_Vahed.Nam AS Vahed FROM ListFactorSell INNER JOIN KalaFactorSell ON ListFactorSell.IdFactor = KalaFactorSell.IdFactor" &
+            If(EndFeWithAnbar, " ,KalaFactorSell.IdAnbar", "") & " ,Define_Vahed.Nam AS Vahed FROM ListFactorSell INNER JOIN KalaFactorSell ON ListFactorSell.IdFactor = KalaFactorSell.IdFactor" &
             " INNER JOIN Define_Kala ON KalaFactorSell.IdKala = Define_Kala.Id INNER JOIN Define_Anbar ON KalaFactorSell.IdAnbar = Define_Anbar.ID" &
             " LEFT JOIN Define_Vahed ON Define_Kala.IdVahed = Define_Vahed.Id LEFT JOIN Define_People ON ListFactorSell.IdName = Define_People.ID" &
             Where & " ORDER BY ListFactorSell.D_date ,ListFactorSell.IdFactor ,KalaFactorSell.Id"

@@ -38,6 +38,9 @@ Public Class SodTests
             End Sub, "admin")
         Dim Today As String = CYVOVO.GetDate(0)
         Assert.Contains(" WHERE ListFactorSell.Activ = 1 AND ListFactorSell.Stat = 3 AND KalaFactorSell.Activ = 1 AND ListFactorSell.D_date >= @AzDate AND ListFactorSell.D_date <= @TaDate AND ListFactorSell.IdName = @IdName AND KalaFactorSell.IdKala IN (@IdKala0,@IdKala1) ", Query.CommandText)
+        ' Each line priced as SodKala's invoice query prices it: net of its line discount, no warehouse.
+        Assert.Contains(" ,CASE WHEN KalaFactorSell.DarsadDiscount = 100 THEN KalaFactorSell.Fe ELSE ROUND((KalaFactorSell.Fe * CASE WHEN Define_Kala.DK = 1 THEN KalaFactorSell.JozCount ELSE KalaFactorSell.KolCount END - KalaFactorSell.DarsadMon) / ", Query.CommandText)
+        Assert.DoesNotContain(" ,KalaFactorSell.IdAnbar ,", Query.CommandText)
         Assert.Equal({"@AzDate=" & Today, "@TaDate=" & Today, "@IdName=7", "@IdKala0=12", "@IdKala1=40"},
                      Query.Parameters.Cast(Of SqlClient.SqlParameter)().Select(Function(P) P.ParameterName & "=" & CStr(P.Value)))
         ' Line 101: 2 packs at 1200 over no cost; line 102: 3 pieces at a 100 percent discount.
