@@ -5,10 +5,10 @@ Module ActionOnAutomaticSanad
 
     Sub DelAutomaticSanad(ByVal DelIDTurning As Long, ByVal DelSanadType As Integer)
         Dim objTrans As New System.Transactions.CommittableTransaction()
-        If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-        If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
-        ConectionBank.EnlistTransaction(objTrans)
         Try
+            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
+            ConectionBank.EnlistTransaction(objTrans)
             ' Removes lines of type-26 vouchers that share a FollowUpId with this transaction's
             ' vouchers. It runs first because the FollowUpId lookup goes through this
             ' transaction's own lines, which the third command deletes.
@@ -33,14 +33,15 @@ Module ActionOnAutomaticSanad
             objTrans.Rollback()
             objTrans.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            Throw
         End Try
     End Sub
 
     Sub DelAutomaticSanadMultiGet(ByVal DelIDTurning As Long, ByVal DelSanadType As Integer, ByVal ColName As String)
         Dim objTrans As New System.Transactions.CommittableTransaction()
-        If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
-        ConectionBank.EnlistTransaction(objTrans)
         Try
+            If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
+            ConectionBank.EnlistTransaction(objTrans)
             ' Wrapping the name in brackets and doubling "]" keeps it a single column name.
             Dim quotedColName As String = "[" & If(ColName, "").Replace("]", "]]") & "]"
             ' "=" allows at most one matching voucher. More raise an error, and the whole call is
@@ -55,6 +56,7 @@ Module ActionOnAutomaticSanad
             objTrans.Rollback()
             objTrans.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            Throw
         End Try
     End Sub
 

@@ -13,10 +13,10 @@ Public Class DeleteSanadEndAccounting
         Dim Transact As New TransferResult
         Dim TransactionScope As New CommittableTransaction
 
-        If ConectionBank.State = ConnectionState.Open Then Else ConectionBank.Open()
-        ' Enlisting before any command puts both deletes into one transaction.
-        ConectionBank.EnlistTransaction(TransactionScope)
         Try
+            If ConectionBank.State = ConnectionState.Open Then Else ConectionBank.Open()
+            ' Enlisting before any command puts both deletes into one transaction.
+            ConectionBank.EnlistTransaction(TransactionScope)
 
             ' Items are deleted through a join on the header, so this must run before the header
             ' is deleted.
