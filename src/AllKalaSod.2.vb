@@ -32,7 +32,7 @@ Partial Public Class AllKalaSod
             DGV1.Columns("cln_ShamsiExp").Visible = False
             DGV1.Columns("cln_MiladiExp").Visible = False
         End If
-        If EndFeWithAnbar Then DGV1.Columns("Cln_Anbar").Visible = False Else Me.DGV1.Columns("Cln_Anbar").Visible = False
+        If EndFeWithAnbar Then DGV1.Columns("Cln_Anbar").Visible = True Else Me.DGV1.Columns("Cln_Anbar").Visible = False
 
         Me.ChkTime.Checked = True
         Me.ChkAzDate.Checked = True
