@@ -111,11 +111,11 @@ Partial Public Class AllKalaSod
         If Tmp_Namkala <> "" Then
             TxtCity.Text = Tmp_Namkala
             TxtIdCity.Text = IdKala
-            TxtIdCity.ForeColor = Color.Black
+            TxtCity.ForeColor = Color.Black
         Else
             TxtCity.Text = ""
             TxtIdCity.Text = ""
-            TxtIdCity.ForeColor = Color.Gray
+            TxtCity.ForeColor = Color.Gray
 
         End If
     End Sub
