@@ -109,19 +109,19 @@ Public Class AttributePeople_list
         ' last row to the first and back. Handled keeps the caret from moving.
         If e.KeyCode = Keys.Down And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = DGV.Rows.Count - 1 Then
-                DGV(0, 0).Selected = True
+                DGV.CurrentCell = DGV(0, 0)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index + 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index + 1)
                 e.Handled = True
             End If
         End If
         If e.KeyCode = Keys.Up And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = 0 Then
-                DGV(0, DGV.Rows.Count - 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.Rows.Count - 1)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index - 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index - 1)
                 e.Handled = True
             End If
         End If
@@ -407,6 +407,7 @@ Public Class AttributePeople_list
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             Return strResult
         Catch ex As Exception
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             Return ""
         End Try
     End Function
@@ -415,10 +416,10 @@ Public Class AttributePeople_list
         If e.KeyCode = Keys.Return Then
             TxtNamA.Focus()
         End If
-        ' Delete clears the box. setfilter checks the text first, so the stale strAttribute is
-        ' ignored.
+        ' Delete clears the box and the group ids, so no group condition remains.
         If e.KeyCode = Keys.Delete Then
             TxtGroup.Text = ""
+            strAttribute = ""
             setfilter()
         End If
     End Sub
@@ -533,7 +534,7 @@ Public Class AttributePeople_list
                 ts = DGV(0, i).Value.ToString
                 sts = (TxtSearch.Text)
                 If (ts.Contains(TxtSearch.Text.Trim)) And (ts.Chars(0).ToString = sts.Chars(0).ToString) Then
-                    Me.DGV(0, i).Selected = True
+                    Me.DGV.CurrentCell = Me.DGV(0, i)
                     Exit Sub
                 End If
             Next

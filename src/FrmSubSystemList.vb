@@ -55,19 +55,19 @@ Public Class FrmSubSystemList
         ' Handled keeps the caret in the text box from moving.
         If e.KeyCode = Keys.Down And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = DGV.Rows.Count - 1 Then
-                DGV(0, 0).Selected = True
+                DGV.CurrentCell = DGV(0, 0)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index + 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index + 1)
                 e.Handled = True
             End If
         End If
         If e.KeyCode = Keys.Up And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = 0 Then
-                DGV(0, DGV.Rows.Count - 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.Rows.Count - 1)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index - 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index - 1)
                 e.Handled = True
             End If
         End If
@@ -96,7 +96,7 @@ Public Class FrmSubSystemList
                 ' first character. For example, with "Pay" typed and rows "Cash Pay" then "Pay
                 ' out", "Pay out" is chosen.
                 If Tmp1.Contains(TxtSearch.Text.Trim) And Tmp1.Chars(0).ToString = Tmp2.Chars(0).ToString Then
-                    DGV(0, i).Selected = True
+                    DGV.CurrentCell = DGV(0, i)
                     Exit Sub
                 End If
             Next

@@ -178,20 +178,20 @@ Public Class FrmTypeSanad_List
     Private Sub TxtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtSearch.KeyDown
         If e.KeyCode = Keys.Down And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = DGV.Rows.Count - 1 Then
-                DGV(0, 0).Selected = True
+                DGV.CurrentCell = DGV(0, 0)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index + 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index + 1)
                 e.Handled = True
             End If
         End If
 
         If e.KeyCode = Keys.Up And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = 0 Then
-                DGV(0, DGV.Rows.Count - 1).Selected = True 'Move cursor to last row.
+                DGV.CurrentCell = DGV(0, DGV.Rows.Count - 1) 'Move cursor to last row.
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index - 1).Selected = True 'Move cursor to previous row.
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index - 1) 'Move cursor to previous row.
                 e.Handled = True
             End If
         End If
@@ -229,7 +229,7 @@ Public Class FrmTypeSanad_List
                     ' same first character as the raw text. This runs only when more than one row
                     ' remains.
                     If res.Contains(TxtSearch.Text.Trim) And res(0).ToString = str(0).ToString Then
-                        DGV(0, i).Selected = True
+                        DGV.CurrentCell = DGV(0, i)
                         Exit Sub
                     End If
 

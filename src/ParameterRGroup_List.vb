@@ -83,19 +83,19 @@ Public Class ParameterRGroup_List
         ' Down on the last row goes to the first, and Up on the first row goes to the last.
         If e.KeyCode = Keys.Down And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = DGV.Rows.Count - 1 Then
-                DGV(0, 0).Selected = True
+                DGV.CurrentCell = DGV(0, 0)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index + 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index + 1)
                 e.Handled = True
             End If
         End If
         If e.KeyCode = Keys.Up And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = 0 Then
-                DGV(0, DGV.Rows.Count - 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.Rows.Count - 1)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index - 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index - 1)
                 e.Handled = True
             End If
         End If
@@ -126,7 +126,7 @@ Public Class ParameterRGroup_List
                 TargetText = DGV(0, i).Value.ToString
                 SourceText = TxtSearch.Text
                 If TargetText.Contains(TxtSearch.Text.Trim) And TargetText.Chars(0).ToString = SourceText.Chars(0).ToString Then
-                    DGV(0, i).Selected = True
+                    DGV.CurrentCell = DGV(0, i)
                     Exit Sub
                 End If
             Next

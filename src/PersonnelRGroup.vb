@@ -107,19 +107,19 @@ Public Class PersonnelRGroup
     Private Sub TxtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtSearch.KeyDown
         If e.KeyCode = Keys.Down And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = DGV.Rows.Count - 1 Then
-                DGV(0, 0).Selected = True
+                DGV.CurrentCell = DGV(0, 0)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index + 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index + 1)
                 e.Handled = True
             End If
         End If
         If e.KeyCode = Keys.Up And DGV.RowCount > 0 Then
             If DGV.CurrentRow.Index = 0 Then
-                DGV(0, DGV.Rows.Count - 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.Rows.Count - 1)
                 e.Handled = True
             Else
-                DGV(0, DGV.CurrentRow.Index - 1).Selected = True
+                DGV.CurrentCell = DGV(0, DGV.CurrentRow.Index - 1)
                 e.Handled = True
             End If
         End If
@@ -151,7 +151,7 @@ Public Class PersonnelRGroup
                 ' the same first character as the typed text. For example, "حق" picks a name
                 ' starting with "حق", not one that merely contains it.
                 If A.Contains(TxtSearch.Text.Trim) And A(0).ToString = str(0).ToString Then
-                    DGV(0, i).Selected = True
+                    DGV.CurrentCell = DGV(0, i)
                     Exit Sub
                 End If
             Next
