@@ -56,7 +56,7 @@ Partial Public Class StoreObjectProperties
 
 
     ''' <summary>
-    ''' True only means the tools endpoint answered with a success status and a list that parses.
+    ''' True only means the clear-transients tool answered with a success status and reported success.
     ''' Any exception, network errors included, gives False.
     ''' </summary>
     Public Shared Async Function clear_transients() As Task(Of Boolean)
@@ -69,13 +69,13 @@ Partial Public Class StoreObjectProperties
                 ServicePointManager.DefaultConnectionLimit = 9999
             End If
             Using client As New HttpClient()
-                Using response As HttpResponseMessage = Await client.GetAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/system_status/tools/" & "?consumer_key=" & WoUser & "&consumer_secret=" & WoPass))
+                Using response As HttpResponseMessage = Await client.PutAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/system_status/tools/clear_transients" & "?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), New StringContent(String.Empty))
                     If response.IsSuccessStatusCode Then
                         Dim json As String = Await response.Content.ReadAsStringAsync
-                        ' Parsing runs before True is returned, so a body that is not a JSON list
-                        ' of tools throws and ends in False.
-                        Dim data = JsonConvert.DeserializeObject(Of List(Of Systemstatustoolproperties))(json)
-                        Return True
+                        ' Parsing runs before the result is returned, so a body that is not a JSON
+                        ' tool reply throws and ends in False.
+                        Dim data = JsonConvert.DeserializeObject(Of Systemstatustoolproperties)(json)
+                        Return data IsNot Nothing AndAlso data.success
                     Else
                         Return False
                     End If
