@@ -65,9 +65,8 @@ Partial Public Class StoreObjectProperties
                 Using content = New StringContent(_JsonObject.ToString(Formatting.None))
                     content.Headers.ContentType = New System.Net.Http.Headers.MediaTypeHeaderValue("application/json")
 
-                    ' .Result blocks the calling thread until the response headers arrive. Only
-                    ' the body read is awaited.
-                    Using result = client.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content).Result
+                    ' Both the response headers and the body read are awaited.
+                    Using result = Await client.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content)
                         If result.IsSuccessStatusCode Then
                             Dim resultString = Await result.Content.ReadAsStringAsync()
                             Return JsonConvert.DeserializeObject(Of ProductBatch)(resultString)
@@ -95,7 +94,7 @@ Partial Public Class StoreObjectProperties
 
             Using client As New HttpClient()
 
-                Using result = client.GetAsync(New Uri(SiteName & "/wp-json/CYVOVO/v1/delete_rolebased_transient")).Result
+                Using result = Await client.GetAsync(New Uri(SiteName & "/wp-json/CYVOVO/v1/delete_rolebased_transient"))
                     If result.IsSuccessStatusCode Then
                         Dim resultString = Await result.Content.ReadAsStringAsync()
                         ' CBool accepts only text such as "True" or "False". Any other reply
