@@ -108,7 +108,7 @@ Partial Public Class StoreObjectProperties
                 Using content As HttpContent = New StringContent(_var)
 
                     content.Headers.ContentType = New MediaTypeHeaderValue("application/json")
-                    Using response = httpClient.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/" & _ProductId & "/variations/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content).Result
+                    Using response = Await httpClient.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/" & _ProductId & "/variations/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content)
                         If response.IsSuccessStatusCode Then
                             Dim _varResult As String = Await response.Content.ReadAsStringAsync()
                             ' A success status can still carry per-item errors. They come back
@@ -147,7 +147,7 @@ Partial Public Class StoreObjectProperties
                 Using content As HttpContent = New StringContent(_var)
 
                     content.Headers.ContentType = New MediaTypeHeaderValue("application/json")
-                    Using response = httpClient.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/" & _ProductId & "/variations/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content).Result
+                    Using response = Await httpClient.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/" & _ProductId & "/variations/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content)
                         If response.IsSuccessStatusCode Then
                             Dim _varResult As String = Await response.Content.ReadAsStringAsync()
                             If _varResult.Contains("error") Then
