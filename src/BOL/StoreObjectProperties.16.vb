@@ -38,7 +38,7 @@ Partial Public Class StoreObjectProperties
                 End Using
             End Using
         Catch ex As Exception
-            Return True
+            Return False
         End Try
     End Function
     ''' <summary>
