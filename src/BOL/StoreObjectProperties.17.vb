@@ -45,14 +45,23 @@ Partial Public Class StoreObjectProperties
                 ServicePointManager.DefaultConnectionLimit = 9999
             End If
             Using client As New HttpClient()
-                ' No paging parameters are sent, so the list holds only the single page the API
-                ' returns by default.
-                Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/customers/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass)
-                    If Response.IsSuccessStatusCode Then
+                ' Pages are requested one after another until the API returns an empty page.
+                Dim allCustomers As New List(Of CustomerProperties)
+                Dim page As Integer = 1
+                Do
+                    Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/customers/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass & "&page=" & page)
+                        If Not Response.IsSuccessStatusCode Then
+                            Return Nothing
+                        End If
                         Dim responseContent = Await Response.Content.ReadAsStringAsync()
-                        Return JsonConvert.DeserializeObject(Of List(Of CustomerProperties))(responseContent)
-                    End If
-                End Using
+                        Dim pageItems = JsonConvert.DeserializeObject(Of List(Of CustomerProperties))(responseContent)
+                        If pageItems Is Nothing OrElse pageItems.Count = 0 Then
+                            Return allCustomers
+                        End If
+                        allCustomers.AddRange(pageItems)
+                    End Using
+                    page += 1
+                Loop
             End Using
         Catch ex As Exception
             Return Nothing
@@ -88,12 +97,22 @@ Partial Public Class StoreObjectProperties
                 ServicePointManager.DefaultConnectionLimit = 9999
             End If
             Using client As New HttpClient()
-                Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/products/" & _Pr & "/variations/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass)
-                    If Response.IsSuccessStatusCode Then
+                Dim allVariations As New List(Of ProductVariationPropertiesUpdate)
+                Dim page As Integer = 1
+                Do
+                    Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/products/" & _Pr & "/variations/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass & "&page=" & page)
+                        If Not Response.IsSuccessStatusCode Then
+                            Return Nothing
+                        End If
                         Dim responseContent = Await Response.Content.ReadAsStringAsync()
-                        Return JsonConvert.DeserializeObject(Of List(Of ProductVariationPropertiesUpdate))(responseContent)
-                    End If
-                End Using
+                        Dim pageItems = JsonConvert.DeserializeObject(Of List(Of ProductVariationPropertiesUpdate))(responseContent)
+                        If pageItems Is Nothing OrElse pageItems.Count = 0 Then
+                            Return allVariations
+                        End If
+                        allVariations.AddRange(pageItems)
+                    End Using
+                    page += 1
+                Loop
             End Using
         Catch ex As Exception
             Return Nothing
