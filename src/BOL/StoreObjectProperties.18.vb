@@ -134,8 +134,8 @@ Partial Public Class StoreObjectProperties
             ServicePointManager.DefaultConnectionLimit = 9999
         End If
         Try
-            ' Paging stops only at the first empty page. A non-success status counts as empty, so
-            ' a failure partway through returns the pages already gathered.
+            ' Paging stops only at the first empty page. A non-success status throws and is handled
+            ' as an exception below, so no partial list is returned.
             Do Until loop1 = False
                 Using client As New HttpClient()
 
@@ -144,7 +144,7 @@ Partial Public Class StoreObjectProperties
                             Dim responseContent = Await _response.Content.ReadAsStringAsync
                             _page = (JsonConvert.DeserializeObject(Of List(Of OrderProperties))(responseContent))
                         Else
-                            _page = New List(Of OrderProperties)
+                            _response.EnsureSuccessStatusCode()
                         End If
                     End Using
                 End Using
