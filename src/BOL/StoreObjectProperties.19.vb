@@ -35,6 +35,7 @@ Partial Public Class StoreObjectProperties
             End Using
 
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "StoreObjectProperties", "SyncDeleteOrder")
             Return False
         End Try
 
@@ -67,6 +68,7 @@ Partial Public Class StoreObjectProperties
             End Using
 
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "StoreObjectProperties", "SyncUpdateOrder")
             Return False
         End Try
 
