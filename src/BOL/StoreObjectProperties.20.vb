@@ -77,6 +77,8 @@ Partial Public Class StoreObjectProperties
                         If getResponse.IsSuccessStatusCode Then
                             Dim Contentstring As String = Await getResponse.Content.ReadAsStringAsync()
                             result = JsonConvert.DeserializeObject(Of List(Of Product))(Contentstring)
+                        Else
+                            Return Nothing
                         End If
                     End Using
                 End Using
