@@ -153,6 +153,8 @@ Partial Public Class StoreObjectProperties
                 PublicFunction.StoreJustSync = False
                 PublicFunction.StoreAutoUpdatePeriod = 0
                 PublicFunction.StoreAutoUpdateAll = False
+                PublicFunction.StoreDraftProduct = False
+                StoreObjectProperties.StoreManageStock = True
                 StoreObjectProperties.NotUpdateCategory = False
                 StoreObjectProperties.NotUpdateAttribute = False
             End If
@@ -165,6 +167,8 @@ Partial Public Class StoreObjectProperties
             PublicFunction.StoreJustSync = False
             PublicFunction.StoreAutoUpdatePeriod = 0
             PublicFunction.StoreAutoUpdateAll = False
+            PublicFunction.StoreDraftProduct = False
+            StoreObjectProperties.StoreManageStock = True
             StoreObjectProperties.NotUpdateCategory = False
             StoreObjectProperties.NotUpdateAttribute = False
         End Try
@@ -180,7 +184,7 @@ Partial Public Class StoreObjectProperties
                 Da.Fill(StoreObjectProperties.DtKalaRTag)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 #End Region
