@@ -132,7 +132,7 @@ Public Class LoginForm
             Dim ipaddresses As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName())
             Dim myIPAddress As Integer
             For myIPAddress = 0 To ipaddresses.AddressList.Length - 1
-                If UCase(ServerName) = ipaddresses.AddressList.GetValue(myIPAddress).ToString Then
+                If UCase(ServerName) = UCase(ipaddresses.AddressList.GetValue(myIPAddress).ToString) Then
                     Return True
                 End If
             Next

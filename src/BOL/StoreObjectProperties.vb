@@ -25,14 +25,21 @@ Partial Public Class StoreObjectProperties
     Public Shared NotUpdateAttribute As Boolean = False
 
 
+    Private Shared AutoUpdateTimer As Timers.Timer
+
     Public Shared Sub StoreSetAutoUpdate()
         Try
+            If AutoUpdateTimer IsNot Nothing Then
+                AutoUpdateTimer.Dispose()
+                AutoUpdateTimer = Nothing
+            End If
             ' The period is in hours: 2 gives 7,200,000 ms. A period of 0 makes the Timer
             ' constructor throw, the empty catch swallows it, and no automatic update is
             ' scheduled.
             Dim tmr As New Timers.Timer(StoreAutoUpdatePeriod * 3600000)
             AddHandler tmr.Elapsed, AddressOf AutoUpdateStore
             tmr.Enabled = True
+            AutoUpdateTimer = tmr
 
         Catch
         End Try
@@ -55,7 +62,7 @@ Partial Public Class StoreObjectProperties
                 For i As Integer = 0 To Host.AddressList.Length - 1
                     ' Otherwise each local address is compared as text with the configured server
                     ' name.
-                    If UCase(ServerIP) = Host.AddressList.GetValue(i).ToString Then
+                    If UCase(ServerIP) = UCase(Host.AddressList.GetValue(i).ToString) Then
                         Return True
                     End If
                 Next
@@ -140,9 +147,9 @@ Partial Public Class StoreObjectProperties
             End Using
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
         Catch ex As Exception
-            ' Any schema error ends up here. The connection is closed and nothing is reported, so
-            ' a partial upgrade goes unnoticed.
+            ' Any schema error ends up here. The connection is closed and the error is reported.
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "StoreObjectProperties", "Alter_And_Create_Store_Table")
         End Try
     End Sub
 
