@@ -147,9 +147,11 @@ Public Class CustomReportData
     End Function
     Public Shared Function Remove(ByVal ID As Integer) As Boolean
         CYVOVO.ReportDataList.Delete(ID)
+        Return True
     End Function
     Public Shared Function ChangeDefault(ByVal ID As Integer, ByVal ReportType As CustomReportType, ByVal IsDefault As Boolean) As Boolean
         CYVOVO.ReportDataList.ChangeDefault(ID, ReportType, IsDefault)
+        Return True
     End Function
     ''' <summary>
     ''' WriteAllBytes creates or overwrites FileName. A relative name such as the one FillList
