@@ -944,7 +944,7 @@ Partial Public Class DataSetMojodyKala
             MyBase.Columns.Add(Me.columncostlevel4)
             Me.columncostlevel5 = New Global.System.Data.DataColumn("costlevel5", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columncostlevel5)
-            Me.columnJozCountWithExit.Caption = "KolCountWithExit"
+            Me.columnJozCountWithExit.Caption = "JozCountWithExit"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
