@@ -70,7 +70,7 @@ Public Module DatabaseAction
         ' adds it back as 15; the count stays at 14, nothing is trimmed, and the orders become 1-4
         ' and 6-15 with a gap. Ordering only relies on the relative size of ItemOrder, so gaps do
         ' not change GetTRecentVisit's result.
-        Using com As New SqlCommand("Delete ZarinRecentVisit WHERE UserId = " & UserId & " AND ItemId = " & ItemId & "; INSERT INTO ZarinRecentVisit (ItemId,UserId,ItemOrder) VALUES (" & ItemId & "," & UserId & ",isnull((SELECT max(ItemOrder) FROM ZarinRecentVisit WHERE UserId = " & UserId & "), 0) + 1) IF (SELECT Count(Id) FROM ZarinRecentVisit WHERE UserId = " & UserId & ") > 14 BEGIN DELETE ZarinRecentVisit WHERE ItemOrder = ( SELECT min(ItemOrder) FROM ZarinRecentVisit WHERE UserId = " & UserId & " ); UPDATE ZarinRecentVisit SET ItemOrder = ItemOrder - 1 WHERE UserId = " & UserId & " END", ConectionBank)
+        Using com As New SqlCommand("Delete ZarinRecentVisit WHERE UserId = " & UserId & " AND ItemId = " & ItemId & "; INSERT INTO ZarinRecentVisit (ItemId,UserId,ItemOrder) VALUES (" & ItemId & "," & UserId & ",isnull((SELECT max(ItemOrder) FROM ZarinRecentVisit WHERE UserId = " & UserId & "), 0) + 1) IF (SELECT Count(Id) FROM ZarinRecentVisit WHERE UserId = " & UserId & ") > 14 BEGIN DELETE ZarinRecentVisit WHERE UserId = " & UserId & " AND ItemOrder = ( SELECT min(ItemOrder) FROM ZarinRecentVisit WHERE UserId = " & UserId & " ); UPDATE ZarinRecentVisit SET ItemOrder = ItemOrder - 1 WHERE UserId = " & UserId & " END", ConectionBank)
             com.ExecuteNonQuery()
         End Using
         If Not ConectionBank.State = ConnectionState.Closed Then ConectionBank.Close()
