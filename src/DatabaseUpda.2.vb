@@ -364,6 +364,7 @@ Partial Module DatabaseUpda
                 state = state & "(" & Id_Account.ToString & ",CAST('DayWork_EditMoein' AS VARBINARY(MAX)),CAST('DayWork_EditMoein_Add' AS VARBINARY(MAX)),CAST(N'جدید' AS VARBINARY(MAX)),N'" & S & "','02051401'),"
                 state = state & "(" & Id_Account.ToString & ",CAST('DayWork_EditMoein' AS VARBINARY(MAX)),CAST('DayWork_EditMoein_Del' AS VARBINARY(MAX)),CAST(N'حذف' AS VARBINARY(MAX)),N'" & S & "','02051402'),"
                 state = state & "(" & Id_Account.ToString & ",CAST('DayWork_EditMoein' AS VARBINARY(MAX)),CAST('DayWork_EditMoein_Edit' AS VARBINARY(MAX)),CAST(N'ویرایش' AS VARBINARY(MAX)),N'" & S & "','02051403'),"
+                state = state & "(" & Id_Account.ToString & ",CAST('DayWork' AS VARBINARY(MAX)),CAST('DayWork_Qst' AS VARBINARY(MAX)),CAST(N' اقساط' AS VARBINARY(MAX)),N'" & S & "','020515'),"
                 state = state & "(" & Id_Account.ToString & ",CAST('DayWork_Qst' AS VARBINARY(MAX)),CAST('DayWork_Qst_Add' AS VARBINARY(MAX)),CAST(N'جدید' AS VARBINARY(MAX)),N'" & S & "','02051501'),"
                 state = state & "(" & Id_Account.ToString & ",CAST('DayWork_Qst' AS VARBINARY(MAX)),CAST('DayWork_Qst_Del' AS VARBINARY(MAX)),CAST(N'حذف' AS VARBINARY(MAX)),N'" & S & "','02051502'),"
                 state = state & "(" & Id_Account.ToString & ",CAST('DayWork_Qst' AS VARBINARY(MAX)),CAST('DayWork_Qst_Edit' AS VARBINARY(MAX)),CAST(N'ویرایش' AS VARBINARY(MAX)),N'" & S & "','02051503'),"
@@ -726,6 +727,9 @@ Partial Module DatabaseUpda
         Catch ex As Exception
             If ManageCyvovoConectionBank.State <> ConnectionState.Closed Then
                 ManageCyvovoConectionBank.Close()
+            End If
+            If ConectionBank.State <> ConnectionState.Closed Then
+                ConectionBank.Close()
             End If
         End Try
     End Sub
