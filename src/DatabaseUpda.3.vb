@@ -297,6 +297,9 @@ Partial Module DatabaseUpda
             End If
 
         Catch ex As Exception
+            If ConectionBank.State <> ConnectionState.Closed Then
+                ConectionBank.Close()
+            End If
         End Try
     End Sub
 
