@@ -8,9 +8,9 @@ Partial Module DatabaseUpda
             If ConectionBank.State = ConnectionState.Open = False Then
                 ConectionBank.Open()
             End If
-            ' This CREATE has no existence check. If the table is already there it throws, the
-            ' catch closes the connection, and the second table is never attempted.
-            Using com As New SqlClient.SqlCommand("CREATE TABLE [dbo].[Define_DirectVisitorR]( [IdVisitor] [bigint] NOT NULL, CONSTRAINT [PK_Define_DirectVisitorPTF] PRIMARY KEY CLUSTERED ( [IdVisitor] ASC )WITH (PAD_INDEX = OFF, STATISTICS_NORECOMPUTE = OFF, IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS = ON, ALLOW_PAGE_LOCKS = ON) ON [PRIMARY] ) ON [PRIMARY]", ConectionBank)
+            ' The guard skips this CREATE when the table is already there, so the second table
+            ' is still attempted on a later run.
+            Using com As New SqlClient.SqlCommand("IF Not EXISTS(SELECT 1 FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Define_DirectVisitorR') begin CREATE TABLE [dbo].[Define_DirectVisitorR]( [IdVisitor] [bigint] NOT NULL, CONSTRAINT [PK_Define_DirectVisitorPTF] PRIMARY KEY CLUSTERED ( [IdVisitor] ASC )WITH (PAD_INDEX = OFF, STATISTICS_NORECOMPUTE = OFF, IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS = ON, ALLOW_PAGE_LOCKS = ON) ON [PRIMARY] ) ON [PRIMARY] end", ConectionBank)
                 com.ExecuteNonQuery()
             End Using
 
