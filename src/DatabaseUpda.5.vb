@@ -268,7 +268,7 @@ Partial Module DatabaseUpda
                 ConectionBank.Open()
             End If
 
-            Using command As New SqlCommand("UPDATE " & tbaleName & " SET F307=@F307,F308=@F308,F309=@F309,F310=@F310,F311=@F311,F312=@F312  where F300 is null  ", ConectionBank)
+            Using command As New SqlCommand("UPDATE " & tbaleName & " SET F307=@F307,F308=@F308,F309=@F309,F310=@F310,F311=@F311,F312=@F312  where F307 is null  ", ConectionBank)
                 command.Parameters.AddWithValue("@F307", SqlDbType.VarBinary).Value = _Security.StringEncrypt("1", sha1.CreateEncryptor)
                 command.Parameters.AddWithValue("@F308", SqlDbType.VarBinary).Value = _Security.StringEncrypt("1", sha1.CreateEncryptor)
                 command.Parameters.AddWithValue("@F309", SqlDbType.VarBinary).Value = _Security.StringEncrypt("1111", sha1.CreateEncryptor)
