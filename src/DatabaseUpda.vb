@@ -1640,8 +1640,9 @@ SELECT
                 SET 
 
                     BranchID = CAST(SOURCE.Item AS INT)
+                   ,ISDELETED = 0
 
-		WHEN NOT MATCHED BY SOURCE
+		WHEN NOT MATCHED BY SOURCE AND TARGET.UserID = @UserId
             THEN
 
                 UPDATE
