@@ -61,7 +61,7 @@ Partial Module DatabaseUpda
                                            "BEGIN SET @Value = LTRIM(RTRIM(LEFT(@StrList, @Pos - 1))) " +
                                            "IF @Value <> ''" +
                                            " BEGIN " +
-                                           "INSERT INTO @ParsedList (value) VALUES (CAST(@Value AS nvarchar))" +
+                                           "INSERT INTO @ParsedList (value) VALUES (CAST(@Value AS nvarchar(500)))" +
                                            " END " +
                                            "SET @StrList = RIGHT(@StrList, LEN(@StrList) - @Pos) " +
                                            "SET @Pos = CHARINDEX(',', @StrList, 1) " +
@@ -107,14 +107,14 @@ Partial Module DatabaseUpda
                                            " IF dbo.isLeapYearShamsi(@Year) = 1 AND dbo.isLeapYear(YEAR(@Date))" +
                                            " = 0 SET @Elapsed = @Elapsed + 1 END ELSE SET @Elapsed = DATEPART(dy,@Date) - @ToEid" +
                                            " IF dbo.isLeapYearShamsi(@Year) = 1 BEGIN" +
-                                           " SELECT TOP 1 @counter = ID FROM @NonLeapSumOfDays" +
+                                           " SELECT TOP 1 @counter = ID FROM @LeapSumOfDays" +
                                            " WHERE val >= @Elapsed " +
                                            " SET @Month = @counter - 1 SELECT @Day = @Elapsed - val" +
-                                           " FROM @NonLeapSumOfDays WHERE ID = @counter - 1 END" +
+                                           " FROM @LeapSumOfDays WHERE ID = @counter - 1 END" +
                                            " ELSE BEGIN  " +
-                                           "SELECT TOP 1 @counter = ID FROM @LeapSumOfDays" +
+                                           "SELECT TOP 1 @counter = ID FROM @NonLeapSumOfDays" +
                                            " WHERE val >= @Elapsed SET @Month = @counter - 1" +
-                                           " SELECT @Day = @Elapsed - val FROM @LeapSumOfDays" +
+                                           " SELECT @Day = @Elapsed - val FROM @NonLeapSumOfDays" +
                                            " WHERE ID = @counter - 1 END" +
                                            " IF LEN(@Day) = 1 SET @nDay = '0' + CAST(@Day AS nvarchar(2))" +
                                            " ELSE SET @nDay = CAST(@Day AS nvarchar(2))" +
