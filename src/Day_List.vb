@@ -41,7 +41,7 @@ Public Class Day_List
     End Sub
     Private Sub GetKey(ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Escape Then
-            System.Array.Resize(AllSelectpath, 0)
+            System.Array.Resize(WeekDaySelect, 0)
             Me.Close()
         ElseIf e.KeyCode = Keys.F1 Then
         ElseIf e.KeyCode = Keys.Return Then
