@@ -127,7 +127,7 @@ Public Class DefineLevelCostKala
             End If
             CmbExcelSelect.Text = CmbExcelSelect.Items(0)
             ' A holding branch that is not the center under centralized holding gets a read-only
-            ' screen. BtnDelKalaAll and Btn_Advanced_Search stay enabled.
+            ' screen. Btn_Advanced_Search stays enabled.
             If HoldingState = True And HoldingIsCentralized = True And HoldingIsCenter = False Then
                 cmdadd.Enabled = False
                 cmdedit.Enabled = False
@@ -136,6 +136,8 @@ Public Class DefineLevelCostKala
                 BtnEditCost.Enabled = False
                 BtnImportExcel.Enabled = False
             End If
+            BtnDelKalaAll.Enabled = BtnDelKala.Enabled
+            btnImportCityCostKala.Enabled = cmdadd.Enabled
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "DefineLevelCostKala", "DefineLevelCostKala_Load")
         End Try
@@ -241,7 +243,7 @@ Public Class DefineLevelCostKala
                 DtKala2.Clear()
                 RefreshBank()
                 ' Reselects only if the index still exists after the refresh.
-                If ROW <= DGV.RowCount - 1 Then DGV.Item(0, ROW).Selected = True
+                If ROW <= DGV.RowCount - 1 Then DGV.CurrentCell = DGV.Item("Cln_Level", ROW)
             Catch ex As Exception
                 GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "DefineLevelCostKala", "cmdedit_Click")
             End Try
@@ -337,9 +339,9 @@ Public Class DefineLevelCostKala
                     DtKalaMojody.Clear()
                     DtKala2.Clear()
                     RefreshBank()
+                    ' The trace is written only when DeleteKala returned True.
+                    TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString, "رابطه کالا و سطوح قیمت", "حذف قیمت", "حذف قیمت کالای :" & NamKala & " در سطح :" & NamSotoh, "")
                 End If
-                ' The trace is written even when DeleteKala returned False.
-                TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString, "رابطه کالا و سطوح قیمت", "حذف قیمت", "حذف قیمت کالای :" & NamKala & " در سطح :" & NamSotoh, "")
             End If
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "DefineLevelCostKala", "BtnDelKala_Click")
@@ -644,6 +646,7 @@ Public Class DefineLevelCostKala
             DisableOREnable_BTN(True)
         Catch ex As Exception
             DisableOREnable_BTN(True)
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "DefineLevelCostKala", "ExportDTToExcelTow")
         End Try
     End Sub
     Private Sub releaseObject(ByVal obj As Object)
