@@ -7,19 +7,21 @@ Imports System.Data.SqlClient
 Public Class DefineOtherSarFasl
 
     ''' <summary>
-    ''' 0 means the pending save is an add and 1 means an edit. The value is shared by both tabs, so
-    ''' it holds whatever the last Add or Edit click on either tab set.
+    ''' 0 means the pending save is an add and 1 means an edit. edt serves the first tab and edtTwo
+    ''' the second, so each holds what the last Add or Edit click on its own tab set.
     ''' </summary>
     Dim edt As Integer
+    Dim edtTwo As Integer
     Dim Id_Country As Integer
     Dim Id_Ostan As Integer
     Dim Id_City As Integer
     Dim id_part As Integer
     ''' <summary>
     ''' This is the name the record had when Edit was pressed. The edit duplicate checks use it to
-    ''' let a record keep its own name.
+    ''' let a record keep its own name. str_name serves the first tab and str_nameTwo the second.
     ''' </summary>
     Dim str_name As String
+    Dim str_nameTwo As String
     Dim str_fam As String
     Private Sub set_txtbindTwo()
 
@@ -257,6 +259,7 @@ Public Class DefineOtherSarFasl
         ' ds_O, and before the bindings attach to bs_O and bs_C.
         Fill_OneGroup()
         Fill_TwoGroup()
+        If bs_O.DataSource Is Nothing OrElse bs_C.DataSource Is Nothing Then Exit Sub
         FillOneGroup()
         set_txtbindOne()
         set_txtbindTwo()
@@ -546,7 +549,7 @@ Public Class DefineOtherSarFasl
         Try
             RefreshBank()
             bs_C.AddNew()
-            edt = 0
+            edtTwo = 0
             CmbOneId.Focus()
             ' The combo is cleared for the new row. GetIdOne("") then normally yields -1, so the
             ' save is refused until a group is picked.
@@ -608,8 +611,8 @@ Public Class DefineOtherSarFasl
             Exit Sub
         End If
         disableTwoGroup(False)
-        edt = 1
-        str_name = Trim(TxtNamTwo.Text)
+        edtTwo = 1
+        str_nameTwo = Trim(TxtNamTwo.Text)
         ' The group the record had before editing. AreYouEditTwo uses it to recognise the record
         ' itself. Text that does not convert to a number throws here.
         Id_City = Trim(TxtOneId.Text)
@@ -639,13 +642,13 @@ Public Class DefineOtherSarFasl
                 Exit Sub
             End If
 
-            If edt = 0 Then
+            If edtTwo = 0 Then
                 If AreYouAddTwo(TxtNamTwo.Text, TxtOneId.Text) = False Then
                     MessageBox.Show("  نام سرفصل مورد نظر تکراری است لطفا جهت تغيير از ويرايش استفاده كنيد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
             End If
-            If edt = 1 Then
+            If edtTwo = 1 Then
                 If AreYouEditTwo(TxtNamTwo.Text, TxtOneId.Text) = False Then
                     MessageBox.Show("نام سرفصل مورد نظر تکراری است ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
@@ -690,7 +693,7 @@ Public Class DefineOtherSarFasl
 
     End Function
     ''' <summary>
-    ''' A match passes when it is the edited record itself, with the same original name (str_name)
+    ''' A match passes when it is the edited record itself, with the same original name (str_nameTwo)
     ''' and original group (Id_City). With no match, the check also passes.
     ''' </summary>
     Private Function AreYouEditTwo(ByVal nam As String, ByVal idone As Long) As Boolean
@@ -704,7 +707,7 @@ Public Class DefineOtherSarFasl
         da.Fill(ds, "Define_SarFasl")
 
         If ds.Tables("Define_SarFasl").Rows.Count >= 1 Then
-            If (ds.Tables("Define_SarFasl").Rows(0).Item("Nam") <> TxtNamTwo.Text) Or (ds.Tables("Define_SarFasl").Rows(0).Item("Nam") = str_name And ((ds.Tables("Define_SarFasl").Rows(0).Item("IdOne") <> TxtOneId.Text) Or (ds.Tables("Define_SarFasl").Rows(0).Item("IdOne") = Id_City))) Then Return True Else Return False
+            If (ds.Tables("Define_SarFasl").Rows(0).Item("Nam") <> TxtNamTwo.Text) Or (ds.Tables("Define_SarFasl").Rows(0).Item("Nam") = str_nameTwo And ((ds.Tables("Define_SarFasl").Rows(0).Item("IdOne") <> TxtOneId.Text) Or (ds.Tables("Define_SarFasl").Rows(0).Item("IdOne") = Id_City))) Then Return True Else Return False
         Else : Return True
 
         End If
