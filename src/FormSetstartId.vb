@@ -92,6 +92,18 @@ Public Class FormSetstartId
         End If
     End Sub
 
+    Private Function ToAsciiDigits(value As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In value
+            If Char.IsDigit(c) Then
+                sb.Append(CInt(Char.GetNumericValue(c)).ToString())
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
+
     Private Sub Save_Id_factor()
         Try
             valid()
@@ -106,10 +118,10 @@ Public Class FormSetstartId
                 ConectionBank.Open()
             End If
 
-            Dim SellId As Long = Long.Parse(TxtSell.Text)
-            Dim BackSellId As Long = Long.Parse(TxtBackSell.Text)
-            Dim BuyId As Long = Long.Parse(TxtBuy.Text)
-            Dim BackBuyId As Long = Long.Parse(TxtBackBuy.Text)
+            Dim SellId As Long = Long.Parse(ToAsciiDigits(TxtSell.Text))
+            Dim BackSellId As Long = Long.Parse(ToAsciiDigits(TxtBackSell.Text))
+            Dim BuyId As Long = Long.Parse(ToAsciiDigits(TxtBuy.Text))
+            Dim BackBuyId As Long = Long.Parse(ToAsciiDigits(TxtBackBuy.Text))
 
             Using cm_Update As New SqlClient.SqlCommand("update DB_Info set StateReseed=1;DBCC CHECKIDENT('[" + Databasename + "].[dbo].[ListFactorSell]', RESEED," + SellId.ToString + " );DBCC CHECKIDENT('[" + Databasename + "].[dbo].[ListFactorBackSell]', RESEED," + BackSellId.ToString + " );DBCC CHECKIDENT('[" + Databasename + "].[dbo].[ListFactorBuy]', RESEED," + BuyId.ToString + " );DBCC CHECKIDENT('[" + Databasename + "].[dbo].[ListFactorBackBuy]', RESEED," + BackBuyId.ToString + " )", ConectionBank)
                 cm_Update.ExecuteNonQuery()
@@ -121,6 +133,9 @@ Public Class FormSetstartId
 
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmSetStartIdFactorFrom", "SaveIdfactor")
+            If ConectionBank.State = ConnectionState.Open Then
+                ConectionBank.Close()
+            End If
         End Try
     End Sub
 
@@ -170,7 +185,7 @@ Public Class FormSetstartId
         Try
             If (Double_State = 1 Or hasNewFloatingCoding = True) Then
                 ExistsPrim = 0
-                AreYouEditPrim()
+                If Not AreYouEditPrim() Then Exit Sub
                 If ExistsPrim = 0 Then
                     MessageBox.Show("ابتدا سند افتتاحیه را صادر فرمایید", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Using Ms = New FrmSodorPrimaryAndEnd

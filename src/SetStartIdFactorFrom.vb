@@ -53,6 +53,10 @@ Public Class SetStartIdFactorFrom
     ''' This must run before the values are read in BtnSave_Click.
     ''' </summary>
     Private Sub valid()
+        ' Digits typed on a Persian layout pass the key filter; they are turned into Latin digits.
+        For Each Txt As TextBox In {TxtSell, TxtBackSell, TxtBuy, TxtBackBuy}
+            Txt.Text = New String(Txt.Text.Select(Function(c) If(Char.IsDigit(c), ChrW(AscW("0"c) + CInt(Char.GetNumericValue(c))), c)).ToArray())
+        Next
         ' An empty field falls back to 1, so the conversions below never get an empty string.
         If TxtSell.Text = "" Then TxtSell.Text = "1"
         If TxtBackSell.Text = "" Then TxtBackSell.Text = "1"
