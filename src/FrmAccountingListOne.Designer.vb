@@ -67,14 +67,14 @@ Partial Class FrmAccountingListOne
         '
         'TxtSumBed
         '
-        Me.TxtSumBed.Location = New System.Drawing.Point(108, 506)
+        Me.TxtSumBed.Location = New System.Drawing.Point(108, 380)
         Me.TxtSumBed.Name = "TxtSumBed"
         Me.TxtSumBed.Size = New System.Drawing.Size(100, 29)
         Me.TxtSumBed.TabIndex = 2
         '
         'TxtSumBes
         '
-        Me.TxtSumBes.Location = New System.Drawing.Point(6, 506)
+        Me.TxtSumBes.Location = New System.Drawing.Point(6, 380)
         Me.TxtSumBes.Name = "TxtSumBes"
         Me.TxtSumBes.Size = New System.Drawing.Size(100, 29)
         Me.TxtSumBes.TabIndex = 1
@@ -89,7 +89,7 @@ Partial Class FrmAccountingListOne
         Me.DGVSanadList.Name = "DGVSanadList"
         Me.DGVSanadList.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.DGVSanadList.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.Sunken
-        Me.DGVSanadList.Size = New System.Drawing.Size(1172, 405)
+        Me.DGVSanadList.Size = New System.Drawing.Size(1172, 354)
         Me.DGVSanadList.TabIndex = 0
         '
         'Cln_SanadNumber
