@@ -76,10 +76,10 @@ Public Class FrmAccountingListOne
             ' RowCount can include the empty new row. Its Nothing value converts to 0, so it does
             ' not change the sums.
             For i As Integer = 0 To DGVSanadList.RowCount - 1
-                ' A DBNull amount makes CDbl throw. The empty Catch then stops the loop, so the
-                ' boxes keep the totals reached so far.
-                TxtSumBed.Text += CDbl(DGVSanadList.Item("Cln_Bedehkar", i).Value)
-                TxtSumBes.Text += CDbl(DGVSanadList.Item("Cln_Bestankar", i).Value)
+                ' A DBNull amount would make CDbl throw, so it is skipped and adds nothing to
+                ' the sums.
+                If Not IsDBNull(DGVSanadList.Item("Cln_Bedehkar", i).Value) Then TxtSumBed.Text += CDbl(DGVSanadList.Item("Cln_Bedehkar", i).Value)
+                If Not IsDBNull(DGVSanadList.Item("Cln_Bestankar", i).Value) Then TxtSumBes.Text += CDbl(DGVSanadList.Item("Cln_Bestankar", i).Value)
             Next
 
             ' Totals of three characters or fewer are left unformatted, because Format(0,
@@ -133,6 +133,7 @@ Public Class FrmAccountingListOne
             ' actually shown.
             CalculateMon()
         Catch ex As Exception
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "ManageFactor", "GetFactor")
         End Try
     End Sub
