@@ -5,7 +5,7 @@ Partial Public Class FrmAdd_EditeBimehManagement
 
     ''' <summary>
     ''' The company list is loaded first so CmbCompany has a data source before an index is chosen
-    ''' or its SelectedValue is read for the rate. Any exception here ends loading silently and
+    ''' or its SelectedValue is read for the rate. Any exception here is reported, ends loading and
     ''' leaves the remaining steps undone.
     ''' </summary>
     Private Sub FrmAdd_EditeBimehManagement_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -25,7 +25,7 @@ Partial Public Class FrmAdd_EditeBimehManagement
             GetMonth(TxtDate.ThisText)
             TxtRateBimeh.Text = GetRateBimeh(CmbCompany.SelectedValue)
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmAdd_EditeBimehManagement", "FrmAdd_EditeBimehManagement_Load")
         End Try
     End Sub
 
