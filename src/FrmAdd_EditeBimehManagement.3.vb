@@ -266,7 +266,7 @@ Partial Public Class FrmAdd_EditeBimehManagement
                         ' on, starting at the current row. If the current row already holds data,
                         ' it is overwritten.
                         DGV.AllowUserToAddRows = False
-                        DGV.Rows.Add()
+                        If i >= DGV.Rows.Count Then DGV.Rows.Add()
                         DGV.Item("Cln_PersonnelName", i).Value = KGo.Namekala
                         DGV.Item("Cln_PersonnelId", i).Value = KGo.IdKala
                         ' If no Define_PersonnelTamin row is found, the identity columns are
