@@ -90,7 +90,7 @@ Partial Public Class FrmAdd_EditeBimehManagement
                     SumSalaryDay += If(DGV("Cln_salaryDay", i).Value Is DBNull.Value Or DGV("Cln_salaryDay", i).Value.ToString.Equals("") = True, 0, CDbl(DGV("Cln_salaryDay", i).Value))
                     SumSalaryMonth += If(DGV("Cln_salaryMonth", i).Value Is DBNull.Value Or DGV("Cln_salaryMonth", i).Value.ToString.Equals("") = True, 0, CDbl(DGV("Cln_salaryMonth", i).Value))
                     SumBenefitMonth += If(DGV("Cln_BenefitMonth", i).Value Is DBNull.Value Or DGV("Cln_BenefitMonth", i).Value.ToString.Equals("") = True, 0, CDbl(DGV("Cln_BenefitMonth", i).Value))
-                    SumBenefitNotIncluded += If(DGV("Cln_BenefitNotIncluded", i).Value Is DBNull.Value Or DGV("Cln_BenefitNotIncluded", i).Value.ToString.Equals("") = True, 0, CDbl(DGV("Cln_BenefitNotIncluded", i).Value))
+                    SumBenefitNotIncluded += If(DGV("Cln_BenefitNotIncluded", i).Value Is Nothing OrElse DGV("Cln_BenefitNotIncluded", i).Value Is DBNull.Value OrElse DGV("Cln_BenefitNotIncluded", i).Value.ToString.Equals("") = True, 0, CDbl(DGV("Cln_BenefitNotIncluded", i).Value))
                     SumTotal_Mon += If(DGV("Cln_Total_Mon", i).Value Is DBNull.Value Or DGV("Cln_Total_Mon", i).Value.ToString.Equals("") = True, 0, CDbl(DGV("Cln_Total_Mon", i).Value))
                     SumpersonnelBimeh += If(DGV("Cln_personnelBimeh", i).Value Is DBNull.Value Or DGV("Cln_personnelBimeh", i).Value.ToString.Equals("") = True, 0, CDbl(DGV("Cln_personnelBimeh", i).Value))
                     SumOwnerBimeh += If(DGV("Cln_OwnerBimeh", i).Value Is DBNull.Value Or DGV("Cln_OwnerBimeh", i).Value.ToString.Equals("") = True, 0, CDbl(DGV("Cln_OwnerBimeh", i).Value))
@@ -226,8 +226,8 @@ Partial Public Class FrmAdd_EditeBimehManagement
     ''' <summary>
     ''' Accepts only three "/"-separated parts, with a year of 2 or 4 characters no smaller than
     ''' 1300, a month from 1 to 12, and a day from 1 to 31. Day 31 is accepted for every month.
-    ''' Because Or does not short-circuit, every part is converted. A non-numeric part throws
-    ''' instead of returning False.
+    ''' Because Or does not short-circuit, every part is converted. A non-numeric part makes it
+    ''' return False.
     ''' </summary>
     Private Function DateFormat(ByVal TmpDate As String) As Boolean
         Dim retSTR As Boolean = True
@@ -237,7 +237,8 @@ Partial Public Class FrmAdd_EditeBimehManagement
             retSTR = False
             Return retSTR
         End If
-        If Not ((Dd(0).Length = 2) Or (Dd(0).Length = 4)) Or Convert.ToInt64(Dd(0)) < 1300 Or Convert.ToInt64(Dd(1)) < 1 Or Convert.ToInt64(Dd(1)) > 12 Or Convert.ToInt64(Dd(2)) < 1 Or Convert.ToInt64(Dd(2)) > 31 Then
+        Dim n As Long
+        If Not (Long.TryParse(Dd(0), n) AndAlso Long.TryParse(Dd(1), n) AndAlso Long.TryParse(Dd(2), n)) OrElse (Not ((Dd(0).Length = 2) Or (Dd(0).Length = 4)) Or Convert.ToInt64(Dd(0)) < 1300 Or Convert.ToInt64(Dd(1)) < 1 Or Convert.ToInt64(Dd(1)) > 12 Or Convert.ToInt64(Dd(2)) < 1 Or Convert.ToInt64(Dd(2)) > 31) Then
             MessageBox.Show("تاریخ  وارد شده صحییح نمی باشد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             retSTR = False
         End If
