@@ -6,12 +6,13 @@ Public Class FrmAlmasExitSanad
     Public AlmasConnection As String = ""
     Dim DtSoftwareInterfaces As New DataTable
     ''' <summary>
-    ''' The counters and the DGV rows are never reset. Rows accumulate across clicks in the same
-    ''' form, every export writes all of them, and RowID numbering carries on per type.
+    ''' The counters and the DGV rows are reset at the start of each export, so every export
+    ''' writes only the receipts picked for it, with RowID numbering from 1 per type.
     ''' </summary>
     Dim Count1 As Integer = 1
     Dim Count2 As Integer = 1
     Dim Count3 As Integer = 1
+    Dim ExportFailed As Boolean = False
     Private Sub BtnExiteGetSanad_Click(sender As Object, e As EventArgs) Handles BtnExiteGetSanad.Click
         CNamKala.Clear()
         Using Frm As New FrmGetPayMobile
@@ -24,13 +25,18 @@ Public Class FrmAlmasExitSanad
         ' CNamKala was cleared before the dialog, so a nonzero count means receipts were picked in
         ' it this time.
         If CNamKala.Count > 0 Then
+            ExportFailed = False
             ExiteSanad()
         Else
             TxtNot.Text = "هیچ دریافت تایید شده ایی انتخاب نشده است"
             BtnExiteGetSanad.Enabled = True
             Exit Sub
         End If
-        TxtNot.Text = "عملیات ساخت فایل خروجی به پایان رسید"
+        If ExportFailed Then
+            TxtNot.Text = "خطا در ساخت فایل خروجی"
+        Else
+            TxtNot.Text = "عملیات ساخت فایل خروجی به پایان رسید"
+        End If
         BtnExiteGetSanad.Enabled = True
     End Sub
 
@@ -51,8 +57,13 @@ Public Class FrmAlmasExitSanad
         End Try
     End Sub
     Private Sub ExiteSanad()
+        Dim ConAlmas As SqlClient.SqlConnection = Nothing
         Try
-            Dim ConAlmas As New SqlClient.SqlConnection(AlmasConnection)
+            ConAlmas = New SqlClient.SqlConnection(AlmasConnection)
+            DGV.Rows.Clear()
+            Count1 = 1
+            Count2 = 1
+            Count3 = 1
             ' The Insert methods fill cells by index, so the order of these adds is the cell
             ' layout: RowID is 0 and Typ is 16. Each column is added only once, so later clicks
             ' reuse the same columns.
@@ -97,13 +108,15 @@ Public Class FrmAlmasExitSanad
                 If Dt.Rows(0)("SanadChek") <> 0 Then InsertExiteSanadChek(Dt)
                 '-----------------------------------------ایجاد سند دریافت از طریق واریزی
                 If Dt.Rows(0)("SanadHavaleh") <> 0 Then InsertExiteSanadHavaleh(Dt)
-                If Pb.Value < Pb.Maximum Then Pb.Value = 1
+                If Pb.Value < Pb.Maximum Then Pb.Value += 1
             Next
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             If ConAlmas.State <> ConnectionState.Closed Then ConAlmas.Close()
             ExportDTToExcel()
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            If ConAlmas IsNot Nothing Then ConAlmas.Dispose()
+            ExportFailed = True
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmAlmasExitSanad", "ExiteSanad")
         End Try
     End Sub
@@ -206,24 +219,24 @@ Public Class FrmAlmasExitSanad
         End Try
     End Sub
     Public Sub ExportDTToExcel()
+        Dim OldCulture As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim MinaXlObj As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim MinaXlWb As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Try
             Pb.Value = 0
             ' The export runs on the UI thread, so DoEvents lets the reset progress bar repaint.
             Application.DoEvents()
             Dim misValue As Object = System.Reflection.Missing.Value
 
-            Dim OldCulture As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
             ' Excel automation can reject calls made under a thread culture that differs from
             ' Excel's installed language, so en-US is set before any Excel object is created.
             Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
-            SaveFileD.ShowDialog()
-            ' An empty name means the dialog was cancelled. End stops the whole application, not
-            ' just this form.
-            If SaveFileD.FileName = "" Then
-                End
+            ' A cancelled dialog or an empty name ends this export without writing a file.
+            If SaveFileD.ShowDialog() <> DialogResult.OK OrElse SaveFileD.FileName = "" Then
+                Exit Sub
             End If
-            Dim MinaXlObj As New Microsoft.Office.Interop.Excel.Application
-            Dim MinaXlWb As Microsoft.Office.Interop.Excel.Workbook = MinaXlObj.Workbooks.Add(misValue)
+            MinaXlObj = New Microsoft.Office.Interop.Excel.Application
+            MinaXlWb = MinaXlObj.Workbooks.Add(misValue)
             Dim CheckSheet As Microsoft.Office.Interop.Excel.Worksheet = MinaXlWb.Sheets.Add(After:=MinaXlWb.Sheets(MinaXlWb.Sheets.Count))
 
             Dim MoneySheet As Microsoft.Office.Interop.Excel.Worksheet = MinaXlWb.Sheets.Add(After:=MinaXlWb.Sheets(MinaXlWb.Sheets.Count))
@@ -325,7 +338,7 @@ Public Class FrmAlmasExitSanad
                         k = i
                     Next
                 End If
-                If Pb.Value < Pb.Maximum Then Pb.Value = 1
+                If Pb.Value < Pb.Maximum Then Pb.Value += 1
             Next
 
             Try
@@ -356,7 +369,16 @@ Public Class FrmAlmasExitSanad
             Application.DoEvents()
             Pb.Value = Pb.Maximum
         Catch ex As Exception
+            Try
+                If MinaXlWb IsNot Nothing Then MinaXlWb.Close()
+                If MinaXlObj IsNot Nothing Then MinaXlObj.Quit()
+            Catch
+            End Try
+            If MinaXlObj IsNot Nothing Then releaseObject(MinaXlObj)
+            ExportFailed = True
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, Reflection.MethodBase.GetCurrentMethod.Name)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = OldCulture
         End Try
     End Sub
     Private Sub FrmAlmasExitSanad_Load(sender As Object, e As EventArgs) Handles MyBase.Load
