@@ -108,7 +108,7 @@ Public Class FrmAlmasSetConnection
 
                 Application.DoEvents()
 
-                Dim Con As New SqlConnection(Con_Str)
+                Using Con As New SqlConnection(Con_Str)
 
                 Application.DoEvents()
 
@@ -128,12 +128,12 @@ Public Class FrmAlmasSetConnection
 
                         rd.Read()
 
-                        Do While rd.Read()
+                        Do
 
-                            If (UCase(rd("name").ToString.Substring(0, 3)) = "MIS") Then
+                            If UCase(rd("name").ToString).StartsWith("MIS", StringComparison.Ordinal) Then
                                 CbDatabaase.Items.Add(UCase(rd("name")))
                             End If
-                        Loop
+                        Loop While rd.Read()
                         Con.Close()
                         SqlClient.SqlConnection.ClearPool(Con)
                         Con.Dispose()
@@ -155,9 +155,12 @@ Public Class FrmAlmasSetConnection
 
 
                 End Using
+                End Using
             End If
         Catch ex As Exception
-
+            BtnConnectIp.Text = "اتصال"
+            BtnConnectIp.Enabled = True
+            MessageBox.Show("ارتباط با سرور برقرار نشد , متن خطا (" + ex.Message.ToString + ")", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
 
