@@ -165,14 +165,14 @@ Public Class FrmAlmasSync
 
     ''' <summary>
     ''' Counts remote customers with no mapping and enables the button only when the count is
-    ''' nonzero. The mapped codes have spaces removed before the comparison.
+    ''' nonzero. The mapped codes are compared exactly as stored.
     ''' </summary>
     Private Sub ChkCountPeople()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim StrId As String = GetPeople()
-            Dim str As String = "Select Count(CustCode) As CountPeople from SalCustDef where CustCode not in (" & StrId & ")"
+            Dim str As String = "Select Count(CustCode) As CountPeople from SalCustDef" & If(StrId = "0", "", " where CustCode not in (" & StrId & ")")
             Dim rdr As SqlClient.SqlDataReader = Nothing
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -192,6 +192,9 @@ Public Class FrmAlmasSync
                 BtnSyncPeople.Enabled = True
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "ChkCountPeople")
         End Try
     End Sub
@@ -230,7 +233,7 @@ Public Class FrmAlmasSync
     ''' </summary>
     Private Function GetPeople() As String
         Try
-            Dim Result As String = GetAlmasIdList(0, True)
+            Dim Result As String = GetAlmasIdList(0, False)
             If Result.Length = 0 Then
                 Return "0"
             End If
@@ -244,13 +247,13 @@ Public Class FrmAlmasSync
     End Function
 
     Private Sub SelectPeople()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim dt As New DataTable
             Dim StrId As String = GetPeople()
             ' With no mappings, the NOT IN filter is left off and every remote customer is read.
             ' Null StateDef and CityDefSer become 1 and null void becomes 0.
             Dim str As String = "select CustCode, CmpName , Tel ,  mobile ,  Fax ,  Addr1 ,isnull(StateDef ,1) as StateDef ,isnull(CityDefSer,1) as CityDefSer,isnull(void,0) as void, ID , EconomicCode from SalCustDef  " & If(StrId = "0", "", " where CustCode  not in (" & StrId & ") ")
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -296,6 +299,9 @@ Public Class FrmAlmasSync
                 TxtNot.Text = "بروز خطا در حین بروز رسانی طرف حساب ها"
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "SelectPeople")
         End Try
     End Sub
@@ -393,11 +399,11 @@ Public Class FrmAlmasSync
     End Function
 
     Private Sub ChkCountAnbar()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim StrId As String = GetAnbar()
             Dim str As String = "Select Count(InvCode) As CountAnbar from InvDef where InvCode not in (" & StrId & ")"
             Dim rdr As SqlClient.SqlDataReader = Nothing
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -415,6 +421,9 @@ Public Class FrmAlmasSync
                 BtnSyncAnbar.Enabled = True
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "ChkCountAnbar")
         End Try
     End Sub
@@ -439,12 +448,12 @@ Public Class FrmAlmasSync
     End Function
 
     Private Sub SelectAnbar()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim dt As New DataTable
             Dim StrId As String = GetAnbar()
             ' Warehouse codes are compared exactly as stored, with no space removal.
             Dim str As String = "select InvCode,cast(FName as nvarchar(max)) as FName , cast(FDesc as nvarchar(max)) as FDesc  from InvDef where InvCode not in (" & StrId & ")"
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -460,6 +469,9 @@ Public Class FrmAlmasSync
                 TxtNot.Text = "بروز خطا در حین بروز رسانی انبار"
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "SelectAnbar")
         End Try
     End Sub
@@ -517,11 +529,11 @@ Public Class FrmAlmasSync
     End Function
 
     Private Sub ChkCountKala()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim StrId As String = GetKala()
             Dim str As String = "Select Count(PrdCode) As CountKala from InvPrdDef where PrdCode not in (" & StrId & ")"
             Dim rdr As SqlClient.SqlDataReader = Nothing
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -539,13 +551,16 @@ Public Class FrmAlmasSync
                 BtnSyncKala.Enabled = True
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "ChkCountKala")
         End Try
     End Sub
 
     Private Function GetKala() As String
         Try
-            Dim Result As String = GetAlmasIdList(1, True)
+            Dim Result As String = GetAlmasIdList(1, False)
             If Result.Length = 0 Then
                 Return "'0'"
             End If
@@ -559,13 +574,12 @@ Public Class FrmAlmasSync
     End Function
 
     Private Sub SelectKala()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim dt As New DataTable
             Dim StrId As String = GetKala()
-            ' Goods codes are compared with spaces stripped from the stored mappings. A stored
-            ' code P 01 therefore filters out a remote PrdCode of P01.
+            ' Goods codes are compared exactly as stored, with no space removal.
             Dim str As String = "select PrdCode,cast(FName as nvarchar(max)) as FName , isnull(cast(void as bigint),0) as void from InvPrdDef where PrdCode not in (" & StrId & ")"
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -581,6 +595,9 @@ Public Class FrmAlmasSync
                 TxtNot.Text = "بروز خطا در حین بروز رسانی کالاها"
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "SelectKala")
         End Try
     End Sub
@@ -794,11 +811,11 @@ Public Class FrmAlmasSync
     End Sub
 
     Private Sub ChkCountBox()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim StrId As String = GetBox()
             Dim str As String = "Select Count(CashCode) As CountBox from CashDef where CashCode not in (" & StrId & ")"
             Dim rdr As SqlClient.SqlDataReader = Nothing
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -816,6 +833,9 @@ Public Class FrmAlmasSync
                 BtnSyncBox.Enabled = True
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "ChkCountBox")
         End Try
     End Sub
@@ -836,11 +856,11 @@ Public Class FrmAlmasSync
     End Function
 
     Private Sub SelectBox()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim dt As New DataTable
             Dim StrId As String = GetBox()
             Dim str As String = "select CashCode , cast(FName as nvarchar(max)) as FName From CashDef where CashCode not in (" & StrId & ")"
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -856,6 +876,9 @@ Public Class FrmAlmasSync
                 TxtNot.Text = "بروز خطا در حین بروز رسانی صندوق"
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "SelectBox")
         End Try
     End Sub
@@ -915,13 +938,13 @@ Public Class FrmAlmasSync
     End Function
 
     Private Sub ChkCountBank()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim StrId As String = GetBank()
             ' Counts bank accounts joined to their bank. An account whose BankCode has no
             ' CashBankDef row is never counted or copied.
             Dim str As String = "Select Count(AccBankCode) As CountBank from CashBankDef inner join CashAccBankDef On CashAccBankDef.BankCode=CashBankDef.BankCode where AccBankCode not in (" & StrId & ")"
             Dim rdr As SqlClient.SqlDataReader = Nothing
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -939,6 +962,9 @@ Public Class FrmAlmasSync
                 BtnSyncBank.Enabled = True
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "ChkCountBank")
         End Try
     End Sub
@@ -963,10 +989,9 @@ Public Class FrmAlmasSync
         Try
             Dim dt As New DataTable
             Dim StrId As String = GetBank()
-            ' A CAST to nvarchar with no length yields at most 30 characters. Longer bank names,
-            ' branch names or account numbers arrive shortened. One local bank row is created per
-            ' AccBankCode.
-            Dim str As String = "select AccBankCode , cast(CashBankDef.FName as nvarchar) as FName , cast(CashAccBankDef.BranchName as nvarchar) as BranchName , cast(CashAccBankDef.AccNo as nvarchar) as AccNo , cast(CashAccBankDef.Void as nvarchar) as Void   From CashBankDef inner join CashAccBankDef On CashAccBankDef.BankCode=CashBankDef.BankCode where AccBankCode not in (" & StrId & ")"
+            ' Bank names, branch names and account numbers are cast to nvarchar(max), so they
+            ' arrive whole. One local bank row is created per AccBankCode.
+            Dim str As String = "select AccBankCode , cast(CashBankDef.FName as nvarchar(max)) as FName , cast(CashAccBankDef.BranchName as nvarchar(max)) as BranchName , cast(CashAccBankDef.AccNo as nvarchar(max)) as AccNo , cast(CashAccBankDef.Void as nvarchar) as Void   From CashBankDef inner join CashAccBankDef On CashAccBankDef.BankCode=CashBankDef.BankCode where AccBankCode not in (" & StrId & ")"
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
@@ -1281,25 +1306,31 @@ Public Class FrmAlmasSync
     ''' Mande keeps its previous value.
     ''' </summary>
     Private Sub SelectMoeinPeople()
+        Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
         Try
             Dim dt As New DataTable
             Dim StrId As String = GetPeople()
             ' Mande is total debit minus total credit. Example: Bed 1200 and Bes 450 give 750.
             ' Only accounts in SalCustAcc and centres present in SalCustDef are summed.
-            Dim str As String = "SELECT CustCode , Mande=SUM(Bed) - SUM(Bes) FROM vw_AccSalInfo WITH (NOLOCK) WHERE AccountSer IN ( SELECT AccountSer FROM dbo.SalCustAcc) AND AccCenter1 IN ( SELECT CenterCode FROM SalCustDef) And CustCode in (" & StrId & ") GROUP BY CustCode "
-            Dim Alconectn As New SqlClient.SqlConnection(AlmasConnection)
+            Dim str As String = "SELECT CustCode , Mande=SUM(Bed) - SUM(Bes) FROM vw_AccSalInfo WITH (NOLOCK) WHERE AccountSer IN ( SELECT AccountSer FROM dbo.SalCustAcc) AND AccCenter1 IN ( SELECT CenterCode FROM SalCustDef) And CustCode in (" & If(StrId = "0", "N'0'", StrId) & ") GROUP BY CustCode "
             If Not Alconectn.State = ConnectionState.Open Then
                 Alconectn.Open()
             End If
             Using cmd As New SqlClient.SqlCommand(str, Alconectn)
                 dt.Load(cmd.ExecuteReader)
             End Using
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             If InsertMoeinPeople(dt) = True Then
                 TxtNot.Text = "بروزرسانی معین طرف حساب ها با موفقیت انجام شد"
             Else
                 TxtNot.Text = "بروز خطا در حین بروز رسانی معین طرف حساب ها"
             End If
         Catch ex As Exception
+            If Not Alconectn.State = ConnectionState.Closed Then
+                Alconectn.Close()
+            End If
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmAlmasSync", "SelectMoeinPeople")
         End Try
     End Sub
