@@ -94,11 +94,12 @@ Public Class FrmAnbarLevel
         GetCategory()
         ' The tree must already be loaded here, because both SearchTheTreeView and the parent
         ' combo depend on the data GetCategory builds.
+        SetButton()
         If IdCategory > 0 Then
             If Edit1 = True Then
                 TV.SelectedNode = SearchTheTreeView(IdCategory)
-                BtnEdite_Click(Nothing, Nothing)
-            Else
+                If BtnEdite.Enabled Then BtnEdite_Click(Nothing, Nothing)
+            ElseIf BtnNew.Enabled Then
                 BtnNew_Click(Nothing, Nothing)
                 CmbTwoAnbar.SelectedValue = IdCategory
                 TxtName.Focus()
