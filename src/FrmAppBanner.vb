@@ -7,12 +7,16 @@ Public Class FrmAppBanner
             Dim i As Integer = 0
             ' The image is scaled to 700x300, the size the hint in Label1 asks for, before any
             ' quality is chosen.
-            i = GetLevel(New Bitmap(img, New Size(700, 300)), 1, 90) ' تعیین میکنه که چند درصد از کیفیت عکس اولیه رو براش حفظ کنه
+            Using Resized As New Bitmap(img, New Size(700, 300))
+                i = GetLevel(Resized, 1, 90) ' تعیین میکنه که چند درصد از کیفیت عکس اولیه رو براش حفظ کنه
+            End Using
 
             If i = -1 Then
                 Return False
             End If
-            MemStream = CompressAndSaveImage(New Bitmap(img, New Size(700, 300)), i) ' متد اصلی فشرده کردن عکسو صدا میزنه و نهایتا یک مموری استریم برای ما برمیگردوند.
+            Using Resized As New Bitmap(img, New Size(700, 300))
+                MemStream = CompressAndSaveImage(Resized, i) ' متد اصلی فشرده کردن عکسو صدا میزنه و نهایتا یک مموری استریم برای ما برمیگردوند.
+            End Using
 
             ' A second limit of 1,000,000 bytes applies to the final stream. When it fails,
             ' PicBox1 keeps its previous image.
@@ -214,9 +218,15 @@ Public Class FrmAppBanner
                 Exit Sub
             End If
 
-            ' Editing mode is entered even when this returns False.
-            If Not Imagecompression(System.Drawing.Image.FromFile(opnf.FileName)) Then
+            ' Editing mode is entered only when this returns True.
+            Dim Compressed As Boolean
+            Using SrcImage As Image = System.Drawing.Image.FromFile(opnf.FileName)
+                Compressed = Imagecompression(SrcImage)
+            End Using
+            If Not Compressed Then
                 MessageBox.Show("حجم بنر انتخابی باید از یک مگابایت کمتر باشد", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                opnf.Dispose()
+                Exit Sub
             End If
             TxtLink1.Text = ""
             TxtLink1.Enabled = True
@@ -374,9 +384,9 @@ Public Class FrmAppBanner
             Me.Enabled = False
             Dim dt As New DataTable
             ' ROW_NUMBER starts at 1 within each slot and becomes the file name suffix, e.g.
-            ' Banner_2_1.jpg and Banner_2_2.jpg. It is ordered by the partition column itself, so
-            ' the number is not tied to BannerOrder.
-            Dim da As New SqlDataAdapter("Select [BannerImage],[BannerType],[BannerNumber]=ROW_NUMBER() over (partition by BannerType Order By BannerType) From DefineAppBanner", DataSource)
+            ' Banner_2_1.jpg and Banner_2_2.jpg. It is ordered by BannerOrder, so the number
+            ' follows the order set in the grid.
+            Dim da As New SqlDataAdapter("Select [BannerImage],[BannerType],[BannerNumber]=ROW_NUMBER() over (partition by BannerType Order By BannerOrder) From DefineAppBanner", DataSource)
             da.Fill(dt)
             If dt.Rows.Count = 0 Then
                 MessageBox.Show("بنری برای ذخیره در مسیر انتخاب نشده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -388,6 +398,7 @@ Public Class FrmAppBanner
 
                 bitmap = StringToImage(Row("BannerImage"))
                 If bitmap IsNot Nothing Then bitmap.Save(ImagePath & "\Banner_" & Row("BannerType").ToString & "_" & Row("BannerNumber").ToString & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                If bitmap IsNot Nothing Then bitmap.Dispose()
             Next
             MessageBox.Show("ذخیره سازی بنرها در مسیر با موفقیت انجام شد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Me.Enabled = True
