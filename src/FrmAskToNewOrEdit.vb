@@ -18,9 +18,13 @@ Public Class FrmAskToNewOrEdit
     End Sub
 
     ''' <summary>
-    ''' Enter on either button, including BtnEdit, reports new rather than edit.
+    ''' Enter on BtnNew reports new; Enter on BtnEdit reports edit.
     ''' </summary>
     Private Sub BtnNew_KeyDown(sender As Object, e As KeyEventArgs) Handles BtnNew.KeyDown, BtnEdit.KeyDown
+        If sender Is BtnEdit AndAlso e.KeyCode = Keys.Enter Then
+            Me.Close()
+            Return
+        End If
        
         getkey(e)
 
