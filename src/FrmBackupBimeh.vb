@@ -261,7 +261,7 @@ Public Class FrmBackupBimeh
 
 
             Dim dsk_num As Integer = 0
-            Dim dsk_trooz As Integer = 0
+            Dim dsk_trooz As Double = 0
             Dim dsk_tmah As Double = 0
             Dim dsk_tmaz As Double = 0
             Dim dsk_tmash As Double = 0
@@ -280,16 +280,15 @@ Public Class FrmBackupBimeh
 
             If dt Is Nothing Then
                 Call DisableOREnable_BTN(True)
-                Return ""
+                Return False
             End If
 
             ' dsk_num is filled from the total-days column, and DSK_NAME below is filled from the
             ' personnel count. In the insert they are sent as count first, then days, which
             ' matches the query order.
             dsk_num = Convert.ToInt32(dt.Rows(0).Item("DSK_TDD").ToString)
-            ' dsk_trooz is an Integer, so a daily-wage total above 2,147,483,647 makes
-            ' Convert.ToInt32 throw and the method returns False.
-            dsk_trooz = Convert.ToInt32(dt.Rows(0).Item("dsk_trooz").ToString)
+            ' dsk_trooz is a Double, like the other money totals, so large daily-wage totals fit.
+            dsk_trooz = Convert.ToDouble(dt.Rows(0).Item("dsk_trooz").ToString)
             dsk_tmah = Convert.ToDouble(dt.Rows(0).Item("dsk_tmah").ToString)
             dsk_tmaz = Convert.ToDouble(dt.Rows(0).Item("dsk_tmaz").ToString)
             dsk_tmash = Convert.ToDouble(dt.Rows(0).Item("dsk_tmash").ToString)
@@ -372,6 +371,7 @@ Public Class FrmBackupBimeh
                     ' Only row 0 is used. The query filters on List_Tamin.id, so it returns at
                     ' most one row.
                     Cmd.ExecuteNonQuery()
+                    ProgBar.Value += 1
                 End Using
             End Using
             Return True
@@ -413,7 +413,7 @@ Public Class FrmBackupBimeh
 
             If dtt Is Nothing Then
                 Call DisableOREnable_BTN(True)
-                Return ""
+                Return False
             End If
 
 
@@ -511,6 +511,7 @@ Public Class FrmBackupBimeh
 
                         Cmd.CommandType = CommandType.Text
                         Cmd.ExecuteNonQuery()
+                        ProgBar.Value += 1
 
                     End Using
                 End Using
