@@ -2,8 +2,8 @@ Public Class FrmCalcCostLevel
     Public hasChanged As Boolean = False
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
         Try
-            ' Set before validating; only a No at the confirmation resets it to False.
-            hasChanged = True
+            ' Cleared before validating; only a Yes at the confirmation sets it to True.
+            hasChanged = False
             If txtSmallPercent.Text.Trim = "" Then
                 MessageBox.Show("لطفا درصد مورد نظر را وارد کنید", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtSmallPercent.Focus()
@@ -23,6 +23,7 @@ Public Class FrmCalcCostLevel
                 Exit Sub
             End If
 
+            hasChanged = True
             Me.Close()
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmCalcCostLevel", "Button1_Click")
