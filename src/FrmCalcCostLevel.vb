@@ -53,7 +53,7 @@ Public Class FrmCalcCostLevel
 
         ' Only digits, Backspace, Tab and a first "." get through. The checks below re-allow keys
         ' this one blocked.
-        If Char.IsNumber(e.KeyChar) = False Then
+        If e.KeyChar < "0"c OrElse e.KeyChar > "9"c Then
             e.Handled = True
         End If
         If e.KeyChar = vbBack Then

@@ -30,9 +30,6 @@ Public Class FrmCalcCostMethod
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             If ChkCostSmall.Checked = True Then
-                ' Set as soon as a ticked level is reached, before its value is checked; only a No
-                ' at the confirmation below sets it back to False.
-                hasChanged = True
                 If txtSmallPercent.Text.Trim = "" Then
                     MessageBox.Show("لطفا درصد مورد نظر را وارد کنید", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtSmallPercent.Focus()
@@ -51,7 +48,6 @@ Public Class FrmCalcCostMethod
              End If
 
             If ChkCostBig.Checked = True Then
-                hasChanged = True
                 If txtBigPercent.Text.Trim = "" Then
                     MessageBox.Show("لطفا درصد مورد نظر را وارد کنید", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtBigPercent.Focus()
@@ -68,7 +64,6 @@ Public Class FrmCalcCostMethod
             End If
 
             If ChkCostEnd.Checked = True Then
-                hasChanged = True
                 If txtEndPercent.Text.Trim = "" Then
                     MessageBox.Show("لطفا درصد مورد نظر را وارد کنید", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtEndPercent.Focus()
@@ -85,7 +80,6 @@ Public Class FrmCalcCostMethod
             End If
 
             If ChkCostlevel4.Checked = True Then
-                hasChanged = True
                 If txtLevel4Percent.Text.Trim = "" Then
                     MessageBox.Show("لطفا درصد مورد نظر را وارد کنید", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtLevel4Percent.Focus()
@@ -102,7 +96,6 @@ Public Class FrmCalcCostMethod
             End If
 
             If ChkCostlevel5.Checked = True Then
-                hasChanged = True
                 If txtLevel5Percent.Text.Trim = "" Then
                     MessageBox.Show("لطفا درصد مورد نظر را وارد کنید", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtLevel5Percent.Focus()
@@ -118,6 +111,9 @@ Public Class FrmCalcCostMethod
 
             End If
 
+            ' Set only once every ticked level has passed its check; only a No at the confirmation
+            ' below sets it back to False.
+            hasChanged = ChkCostSmall.Checked OrElse ChkCostBig.Checked OrElse ChkCostEnd.Checked OrElse ChkCostlevel4.Checked OrElse ChkCostlevel5.Checked
             ' The prompt also appears when no level is ticked; in that case the dialog closes with
             ' hasChanged still False.
             If MessageBox.Show("بر اساس این سیاست، قیمت کل ستون های انتخاب شده تغییر خواهد کرد. آیا مایل به انجام این کار هستید", "توجه", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then
@@ -150,9 +146,9 @@ Public Class FrmCalcCostMethod
     End Sub
     Private Sub txtSmallPercent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSmallPercent.KeyPress
         ' Every non-digit is rejected first, and the checks below re-allow backspace, tab and one
-        ' dot, so this order matters. Char.IsNumber also passes digits from other scripts, such as
-        ' Persian ones.
-        If Not Char.IsNumber(e.KeyChar) Then
+        ' dot, so this order matters. Only the ASCII digits 0 to 9 pass, since the later number
+        ' conversion does not read digits from other scripts.
+        If e.KeyChar < "0"c OrElse e.KeyChar > "9"c Then
             e.Handled = True
         End If
 
@@ -173,7 +169,7 @@ Public Class FrmCalcCostMethod
 
     Private Sub txtBigPrecent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBigPercent.KeyPress
 
-        If Not Char.IsNumber(e.KeyChar) Then
+        If e.KeyChar < "0"c OrElse e.KeyChar > "9"c Then
             e.Handled = True
         End If
 
@@ -192,7 +188,7 @@ Public Class FrmCalcCostMethod
     End Sub
 
     Private Sub txtEndPrecent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEndPercent.KeyPress
-        If Not Char.IsNumber(e.KeyChar) Then
+        If e.KeyChar < "0"c OrElse e.KeyChar > "9"c Then
             e.Handled = True
         End If
         If e.KeyChar = vbBack Then
@@ -244,7 +240,7 @@ Public Class FrmCalcCostMethod
 
     Private Sub RdoBuyCost_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RdoBuyCost.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ChkCostEnd.Focus()
+            RdoEndCost.Focus()
         End If
         GetKey(e)
     End Sub
