@@ -401,7 +401,7 @@ Public Class FrmAnbarLevel
         Try
             e.Node.SelectedImageIndex = e.Node.ImageIndex
 
-            DGV.Rows(SearchTheRow(TV.SelectedNode.Tag)).Cells(0).Selected = True
+            DGV.CurrentCell = DGV.Rows(SearchTheRow(TV.SelectedNode.Tag)).Cells(0)
             DGV_SelectionChanged(Nothing, Nothing)
         Catch ex As Exception
         End Try

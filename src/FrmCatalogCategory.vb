@@ -157,9 +157,9 @@ Public Class FrmCatalogCategory
                 StrLevel &= "   "
             Next
             If ImageData IsNot Nothing Then
-                Using mstream As New System.IO.MemoryStream(ImageData)
-                    img = Image.FromStream(mstream)
-                End Using
+                ' The stream stays open because the image reads from it while it is in use.
+                Dim mstream As New System.IO.MemoryStream(ImageData)
+                img = Image.FromStream(mstream)
             End If
             DGV.Rows.Add(StrLevel.Replace("   ", " — ") & Name, ManualCode, Id, Parent, level, If(ImageData Is Nothing, Nothing, img))
             ' The combo shows the same indented names, after the "no parent" row.
@@ -429,7 +429,7 @@ Public Class FrmCatalogCategory
                 Exit Sub
             End If
             If Edit Then
-                If CInt(CbCategory.SelectedValue) = DGV.CurrentRow.Cells("ClnId").Value Then
+                If IsSelfOrDescendant(Dt, CLng(CbCategory.SelectedValue), CLng(DGV.CurrentRow.Cells("ClnId").Value)) Then
                     MessageBox.Show("دسته بندی مادر نمی تواند با خود دسته بندی ویرایشی همسان باشد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                     Exit Sub
                 End If
@@ -506,6 +506,8 @@ Public Class FrmCatalogCategory
             ' Image.FromFile keeps the file open for as long as the image is alive.
             img = Image.FromFile(opf.FileName)
             PCImage.Image = img
+            ' Pictures shown from the grid still belong to it; only a replaced picked file is released.
+            If OldImage IsNot Nothing AndAlso Not DGV.Rows.Cast(Of DataGridViewRow)().Any(Function(R) R.Cells("ClnImage").Value Is OldImage) Then OldImage.Dispose()
             PCImage.SizeMode = PictureBoxSizeMode.StretchImage
             opf.Dispose()
         Catch ex As Exception
@@ -529,7 +531,7 @@ Public Class FrmCatalogCategory
             e.Node.SelectedImageIndex = e.Node.ImageIndex
             ' Selects the matching grid row, or row 0 if none matches. Errors such as an empty
             ' grid are ignored.
-            DGV.Rows(SearchTheRow(TV.SelectedNode.Tag)).Cells(0).Selected = True
+            DGV.CurrentCell = DGV.Rows(SearchTheRow(TV.SelectedNode.Tag)).Cells(0)
             DGV_SelectionChanged(Nothing, Nothing)
         Catch ex As Exception
         End Try
@@ -553,6 +555,20 @@ Public Class FrmCatalogCategory
             PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmCatalogCategory", "BtnSave.GetLevel")
             Return -1
         End Try
+    End Function
+
+    ''' <summary>
+    ''' True when Id is AncestorId or lies below it, found by following Parent values in Dt up to
+    ''' a root.
+    ''' </summary>
+    Friend Shared Function IsSelfOrDescendant(ByVal Dt As DataTable, ByVal Id As Long, ByVal AncestorId As Long) As Boolean
+        Do While Id <> 0
+            If Id = AncestorId Then Return True
+            Dim Row As DataRow = (From R As DataRow In Dt Where CLng(R("Id")) = Id).FirstOrDefault()
+            If Row Is Nothing Then Return False
+            Id = CLng(Row("Parent"))
+        Loop
+        Return False
     End Function
 
 End Class

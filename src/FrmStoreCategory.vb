@@ -157,9 +157,9 @@ Public Class FrmStoreCategory
                 StrLevel &= "   "
             Next
             If image IsNot Nothing Then
-                Using ms As New MemoryStream(image)
-                    img = System.Drawing.Image.FromStream(ms)
-                End Using
+                ' The stream stays open because the image reads from it while it is in use.
+                Dim ms As New MemoryStream(image)
+                img = System.Drawing.Image.FromStream(ms)
             End If
 
             Name = If(Name = "Uncategorized", "دسته بندی نشده", Name)
@@ -353,6 +353,8 @@ Public Class FrmStoreCategory
             PCImage.Image = Nothing
             img = Image.FromFile(FileDialog.FileName)
             PCImage.Image = img
+            ' Pictures shown from the grid still belong to it; only a replaced picked file is released.
+            If CurrentImage IsNot Nothing AndAlso Not DGV.Rows.Cast(Of DataGridViewRow)().Any(Function(R) R.Cells("ClnImage").Value Is CurrentImage) Then CurrentImage.Dispose()
             PCImage.SizeMode = PictureBoxSizeMode.StretchImage
             ' This marks the picture as newly chosen, which UpdateCategory sends as ImageUpdate.
             EditImage = True
@@ -466,8 +468,8 @@ Public Class FrmStoreCategory
                 Exit Sub
             End If
             If Edit = True Then
-                ' This only stops a category from being its own direct parent.
-                If CInt(CbCategory.SelectedValue) = DGV.CurrentRow.Cells("ClnId").Value Then
+                ' A category cannot become its own parent or the child of its own descendant.
+                If FrmCatalogCategory.IsSelfOrDescendant(Dt, CLng(CbCategory.SelectedValue), CLng(DGV.CurrentRow.Cells("ClnId").Value)) Then
                     MessageBox.Show("دسته بندی مادر نمی تواند با خود دسته بندی ویرایشی همسان باشد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign, False)
                     Exit Sub
                 End If
