@@ -72,7 +72,7 @@ Public Class FrmCatalogSuggestKala
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
             ' Id is built as ",3,7" and Remove(0,1) turns it into "3,7", so the list must not be
             ' empty.
-            Using Cmd As New SqlClient.SqlCommand("Update CatalogKalaCategoryR Set Suggested = 1 Where Id in (" & Id.Remove(0, 1) & ")", ConectionBank)
+            Using Cmd As New SqlClient.SqlCommand("Update CatalogKalaCategoryR Set Suggested = 1 Where Idkala in (" & Id.Remove(0, 1) & ")", ConectionBank)
                 Cmd.ExecuteNonQuery()
             End Using
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
