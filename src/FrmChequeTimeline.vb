@@ -97,7 +97,7 @@ Public Class FrmChequeTimeline
                             ' Only numeric text is grouped: "1500000" becomes "1,500,000" when the
                             ' culture's group separator is a comma. Empty or non-numeric text is
                             ' shown unchanged.
-                            Dim ChkMoneyFormatted As String = If(IsNumeric(MoneyChkStr), Convert.ToInt64(MoneyChkStr).ToString("N0"), MoneyChkStr)
+                            Dim ChkMoneyFormatted As String = If(IsNumeric(MoneyChkStr), CDec(MoneyChkStr).ToString("N0"), MoneyChkStr)
                             DescriptionPersian = $"چک شماره {ExtractFromJson(SnapshotJson, "NumChk")} به مبلغ {ChkMoneyFormatted} در تاریخ {ExtractFromJson(SnapshotJson, "GetDate")} ثبت شد"
 
 
@@ -115,7 +115,7 @@ Public Class FrmChequeTimeline
                             Dim stateDate = ExtractFromJson(SnapshotJson, "D_Date")
 
                             DescriptionPersian = $"تغییر وضعیت به: [{stateName}] در تاریخ {stateDate}"
-                            If Not String.IsNullOrEmpty(descText.Trim()) Then
+                            If Not String.IsNullOrWhiteSpace(descText) Then
                                 DescriptionPersian &= $" (توضیحات: {descText})"
                             End If
 
@@ -133,7 +133,7 @@ Public Class FrmChequeTimeline
                             Dim DatePayStrChange = ExtractFromJson(SnapshotJson, "PayDate")
                             Dim MoneyStrChange = ExtractFromJson(SnapshotJson, "PayMon")
                             ' This is the only branch that appends the Rial unit to the amount.
-                            Dim ChkMoneyChangeFormatted As String = If(IsNumeric(MoneyStrChange), Convert.ToInt64(MoneyStrChange).ToString("N0") & " ریال", MoneyStrChange)
+                            Dim ChkMoneyChangeFormatted As String = If(IsNumeric(MoneyStrChange), CDec(MoneyStrChange).ToString("N0") & " ریال", MoneyStrChange)
                             DescriptionPersian = $"عملیات برگشت چک در تاریخ {DatePayStrChange} به مبلغ {ChkMoneyChangeFormatted} انجام شد"
 
                         Case "Chk_Id"
@@ -233,9 +233,10 @@ Public Class FrmChequeTimeline
             }
 
             ' The ellipse region clips the 14x14 dot panel into a circle.
-            Dim path As New GraphicsPath()
-            path.AddEllipse(0, 0, PnlDot.Width, PnlDot.Height)
-            PnlDot.Region = New Region(path)
+            Using path As New GraphicsPath()
+                path.AddEllipse(0, 0, PnlDot.Width, PnlDot.Height)
+                PnlDot.Region = New Region(path)
+            End Using
 
             ' -- لیبل عنوان --
             Dim LblTitleAction As New Label With {
