@@ -36,7 +36,7 @@ Public Class FrmConflictEndAccounting
 
     Private Sub DGV_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellClick
         If DGV.RowCount <= 0 Then Exit Sub
-        If DGV.CurrentCell.ColumnIndex = DGV.Columns("Cln_Delete").Index Then
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex = DGV.Columns("Cln_Delete").Index Then
             ' The button text doubles as the enable flag; an empty cell does nothing.
             If DGV.Item("Cln_Delete", DGV.CurrentRow.Index).Value = "اصلاح تاریخ" Then
                 RepairSAnad(Str_Date, DGV.CurrentRow.Cells("Cln_Idsanad").Value, DGV.CurrentRow.Cells("Cln_Idsanad2").Value, DGV.CurrentRow.Cells("Cln_type_sanad").Value, DGV.CurrentRow.Cells("Cln_D_date1").Value)
@@ -50,6 +50,7 @@ Public Class FrmConflictEndAccounting
     ''' </summary>
     Private Function RepairSAnad(ByVal StrDate As String, ByVal Idsanad As Long, ByVal Idsanad2 As Long, ByVal type As Integer, ByVal Date1 As String) As Boolean
         Dim tx As New CommittableTransaction
+        Dim committed As Boolean = False
         Try
 
             Dim Table_Update As String = ""
@@ -126,6 +127,7 @@ Public Class FrmConflictEndAccounting
             End If
             ' The log entry and the grid row removal run only after a successful commit.
             tx.Commit()
+            committed = True
             tx.Dispose()
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()
@@ -133,7 +135,7 @@ Public Class FrmConflictEndAccounting
             TraceUser(Id_User, GetDate(0), DateTime.Now.ToLongTimeString(), "لیست مغایرت دوره بستن با تاریخ  ", "آپدیت تاریخ", "جدول :" & Table_Update & " مربوط به بخش:" & msg & "بروز رسانی به تاریخ" & StrDate, "")
             DGV.Rows.RemoveAt(DGV.CurrentRow.Index)
         Catch ex As Exception
-            tx.Rollback()
+            If Not committed Then tx.Rollback()
             tx.Dispose()
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()

@@ -109,7 +109,7 @@ Public Class FrmShowPeopleRelation
 
     Private Sub DGV_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellClick
         If DGV.RowCount > 0 Then
-            If DGV.CurrentCell.ColumnIndex = DGV.Columns("Cln_Delete").Index Then
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex = DGV.Columns("Cln_Delete").Index Then
                 ' This literal must match the text set in GetEnable_DelteTable. Rows with an empty
                 ' cell ignore the click.
                 If DGV.Item("Cln_Delete", DGV.CurrentRow.Index).Value = "حذف" Then
