@@ -6,10 +6,10 @@ Partial Public Class FrmConvertSanad
         ' Only a double-click in the Cln_IdSanad column opens the voucher form. A double-click in
         ' any other column falls to the Else, which opens the source record chosen by
         ' Cln_IdTypeSanad.
-        If e.ColumnIndex = DGV.CurrentRow.Cells("Cln_IdSanad").ColumnIndex And (DGV.Item("Cln_IdSanad", DGV.CurrentRow.Index).Value IsNot vbNullString Or DGV.Item("Cln_IdSanad", DGV.CurrentRow.Index).Value IsNot DBNull.Value) Then
+        If e.ColumnIndex = DGV.CurrentRow.Cells("Cln_IdSanad").ColumnIndex And (DGV.Item("Cln_IdSanad", DGV.CurrentRow.Index).Value IsNot vbNullString AndAlso DGV.Item("Cln_IdSanad", DGV.CurrentRow.Index).Value IsNot DBNull.Value) Then
             If e.ColumnIndex = DGV.CurrentRow.Cells("Cln_IdSanad").ColumnIndex Then
-                ' An exception in this branch is caught with no message or log entry, so the
-                ' voucher form simply does not appear.
+                ' An exception in this branch is caught and logged, and the voucher form does
+                ' not appear.
                 Try
                     ' Using disposes Frm_ShowSanad after its modal dialog closes.
                     Using Frm As New Frm_ShowSanad
@@ -17,6 +17,7 @@ Partial Public Class FrmConvertSanad
                         Frm.ShowDialog()
                     End Using
                 Catch ex As Exception
+                    GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmConvertSanad", "DGV_CellDoubleClick()")
                 End Try
             End If
         Else
@@ -40,6 +41,7 @@ Partial Public Class FrmConvertSanad
                     ' The invoice is found by Cln_AutoId. Cln_IdSanad is not used on this path.
                     m.TxtIdFac.Text = Me.DGV.Item("Cln_AutoId", Me.DGV.CurrentRow.Index).Value
                     m.ShowDialog()
+                    m.Dispose()
                 Catch ex As Exception
                     ' The message and the stack trace are sent as one string, separated by a blank
                     ' line.
@@ -147,6 +149,7 @@ Partial Public Class FrmConvertSanad
                     ' Pro-forma invoices open modally like type 0, so this handler waits until the
                     ' form is closed.
                     m.ShowDialog()
+                    m.Dispose()
                 Catch ex As Exception
                     GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmConvertSanad", "DGV_CellDoubleClick()")
                 End Try
