@@ -35,6 +35,7 @@ Public Class FrmConvertpishSanadToTemp
 
             End If
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmConvertTemSanadToPermanent", "GetLatestDateAndNumberSanad")
 
 
         End Try
