@@ -59,7 +59,7 @@ Partial Public Class FrmDarsadSarmaye
         End Try
     End Sub
     Private Sub SetGrid()
-        Dim SumResult As Long = 0
+        Dim SumResult As Double = 0
         For Each Dr As DataGridViewRow In DGV.Rows
             ' Zero shows yellow, positive white, negative pink.
             If CDbl(Dr.Cells("ClnResult").Value) = 0 Then
@@ -69,8 +69,8 @@ Partial Public Class FrmDarsadSarmaye
             ElseIf CDbl(Dr.Cells("ClnResult").Value) < 0 Then
                 Dr.Cells("ClnResult").Style.BackColor = Color.Pink
             End If
-            ' Summed before the cell is reformatted with separators. SumResult is Long, so each
-            ' addition rounds the running total to a whole number.
+            ' Summed before the cell is reformatted with separators. SumResult is Double, so each
+            ' addition keeps the fractional part of the running total.
             SumResult += CDbl(Dr.Cells("ClnResult").Value)
             ' Only values longer than three characters get separators, so 0 is never formatted to
             ' an empty string.
