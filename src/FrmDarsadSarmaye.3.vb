@@ -122,10 +122,13 @@ Partial Public Class FrmDarsadSarmaye
         End If
 
         Dim extraTransAztoCyvovo = ""
+        Dim extraTransAztoCyvovoNoBatch = ""
         If hasProductionLine = True Then
             ' When hasProductionLine is set, one more union branch lists every product found in
             ' tranlate_anbar. It begins with " union all " and is appended as the last branch of
-            ' each product list. It supplies exactly the seven Define_Kala columns, and UNION ALL
+            ' each product list. It supplies the seven Define_Kala columns, plus Batch and the
+            ' expiry columns in RdoVizheh mode to match the outer product lists;
+            ' extraTransAztoCyvovoNoBatch keeps only the seven for the opening-stock lists. UNION ALL
             ' needs the same column count and order in every branch it joins. The INNER JOIN gives
             ' one row per transfer line; the SELECT DISTINCT around the list collapses them to one
             ' per product.
@@ -136,9 +139,12 @@ Partial Public Class FrmDarsadSarmaye
                                            ",Define_Kala.Nam " +
                                            ",Define_Kala.IdCodeOne " +
                                            ",Define_Kala.IdCodeTwo " +
-                                           ",Define_Kala.Activ " +
+                                           ",Define_Kala.Activ " + If(RdoVizheh.Checked = True, ", tranlate_anbar.Batch " + If(ExpState = 1, " ,(case when tranlate_anbar.ShamsiExp is null then '' else tranlate_anbar.ShamsiExp end) as ShamsiExp,(case when tranlate_anbar.MiladiExp is null then '' else tranlate_anbar.MiladiExp end) as MiladiExp ", ""), "") +
                                            "FROM Define_Kala " +
                                            "INNER JOIN tranlate_anbar ON tranlate_anbar.IdKala = Define_Kala.Id  "
+            extraTransAztoCyvovoNoBatch = " union all " +
+                                           "SELECT Define_Kala.Ex_date ,Define_Kala.Id ,Define_Kala.DK ,Define_Kala.Nam ,Define_Kala.IdCodeOne ,Define_Kala.IdCodeTwo ,Define_Kala.Activ " +
+                                           "FROM Define_Kala INNER JOIN tranlate_anbar ON tranlate_anbar.IdKala = Define_Kala.Id  "
         End If
 
         If ChkTime.Checked = False Or (ChkAzDate.Checked = False And ChkTaDate.Checked = True) Then
@@ -198,7 +204,7 @@ Partial Public Class FrmDarsadSarmaye
                   IIf(ChkDiscount.Checked = True, "", " UNION ALL  SELECT Disc=N'تخفیفات حجمی فاکتور فروش امانی',ISNULL(SUM(DarsadMon),0) AS BedMon FROM KalaFactorSell INNER JOIN ListFactorSell ON KalaFactorSell.IdFactor=ListFactorSell.IdFactor WHERE ListFactorSell.Activ =1 AND ListFactorSell.Stat =5 " & wherefrom) &
                   " UNION ALL SELECT Disc=N'تخفیفات نقدی فاکتور فروش امانی',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorSell WHERE ListFactorSell.Activ =1 AND ListFactorSell.Stat =5 " & wherefrom &
                   IIf(ChkDiscount.Checked = True, "", " UNION ALL SELECT Disc=N'تخفیفات حجمی فاکتور خدمات',ISNULL(SUM(DarsadMon),0) AS BedMon FROM KalaFactorService INNER JOIN ListFactorService ON KalaFactorService.IdFactor=ListFactorService.IdFactor WHERE ListFactorService.Activ =1 " & wherefrom) &
-                  " UNION ALL SELECT Disc=N'تخفیفات نقدی فاکتور خدمات',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorService WHERE ListFactorService.Activ =1" &
+                  " UNION ALL SELECT Disc=N'تخفیفات نقدی فاکتور خدمات',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorService WHERE ListFactorService.Activ =1 " & wherefrom &
                   ") AS DiscountF) AS DiscountFrosh" &
                   ",(SELECT SUM(bedmon) FROM (SELECT Disc=N'تخفیفات دریافت از طرف حساب',ISNULL(SUM(Discount),0) AS BedMon FROM Get_Pay_Sanad WHERE [State]=0 AND Active =1 " & wherefrom &
                   ") AS discountfroshPeople) AS DiscountFroshPeople" &
@@ -417,7 +423,7 @@ Partial Public Class FrmDarsadSarmaye
                   IIf(ChkDiscount.Checked = True, "", " UNION ALL  SELECT Disc=N'تخفیفات حجمی فاکتور فروش امانی',ISNULL(SUM(DarsadMon),0) AS BedMon FROM KalaFactorSell INNER JOIN ListFactorSell ON KalaFactorSell.IdFactor=ListFactorSell.IdFactor WHERE ListFactorSell.Activ =1 AND ListFactorSell.Stat =5 " & wherefrom) & " UNION ALL " &
                   "SELECT Disc=N'تخفیفات نقدی فاکتور فروش امانی',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorSell WHERE ListFactorSell.Activ =1 AND ListFactorSell.Stat =5 " & wherefrom &
                   IIf(ChkDiscount.Checked = True, "", " UNION ALL SELECT Disc=N'تخفیفات حجمی فاکتور خدمات',ISNULL(SUM(DarsadMon),0) AS BedMon FROM KalaFactorService INNER JOIN ListFactorService ON KalaFactorService.IdFactor=ListFactorService.IdFactor WHERE ListFactorService.Activ =1 " & wherefrom) & " UNION ALL " &
-                  "SELECT Disc=N'تخفیفات نقدی فاکتور خدمات',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorService WHERE ListFactorService.Activ =1) AS DiscountF) AS DiscountFrosh" &
+                  "SELECT Disc=N'تخفیفات نقدی فاکتور خدمات',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorService WHERE ListFactorService.Activ =1 " & wherefrom & ") AS DiscountF) AS DiscountFrosh" &
                   ",(SELECT SUM(bedmon) FROM (SELECT Disc=N'تخفیفات دریافت از طرف حساب',ISNULL(SUM(Discount),0) AS BedMon FROM Get_Pay_Sanad WHERE [State]=0 AND Active =1 " & wherefrom & ") AS discountfroshPeople) AS DiscountFroshPeople" &
                   ",(SELECT SUM(BedMon) FROM (" &
                   "SELECT Disc=N'تخفیفات هزینه فاکتور خرید',ISNULL(SUM(Discount),0) AS BedMon " &
@@ -562,7 +568,7 @@ Partial Public Class FrmDarsadSarmaye
                   ",Define_Kala.Nam " &
                   ",Define_Kala.IdCodeOne " &
                   ",Define_Kala.IdCodeTwo " &
-                  ",Define_Kala.Activ FROM Define_Kala INNER JOIN Define_PrimaryKala ON Define_PrimaryKala.IdKala = Define_Kala.Id " & extraTransAztoCyvovo &
+                  ",Define_Kala.Activ FROM Define_Kala INNER JOIN Define_PrimaryKala ON Define_PrimaryKala.IdKala = Define_Kala.Id " & extraTransAztoCyvovoNoBatch &
                   " ) AS LIST ) AS AllKala ,Define_Anbar ) AS AllKalaAnbar2) As Allinfo2) As Allinfo3 WHERE Id=AllKalaAnbar.id and AllKalaAnbar.idanbar=idanbar " & IIf(RdoVizheh.Checked = True, " AND Batch=AllKalaAnbar.Batch " & IIf(ExpState = 1, " AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & ") As OneKala" &
                   ",(SELECT ISNULL(SUM(Mon" & If(ChkDiscount.Checked = False, ")", "- DarsadMon)") & ",0) FROM (" &
                   "SELECT KalaFactorBuy.IdFactor AS Id,KalaFactorBuy.JozCount,KalaFactorBuy.KolCount,KalaFactorBuy.Mon " & IIf(ChkCharge.Checked = True, "+ (CAST(KalaFactorBuy.Mon AS FLOAT) * (" & IIf(ChkCharge.Checked = True, " SELECT ISNULL(SUM(Mon),0) " &
@@ -746,7 +752,7 @@ Partial Public Class FrmDarsadSarmaye
                   ") As ListA) As ListAA" &
                   ",(SELECT SUM(BedMon) FROM (" & IIf(ChkDiscount.Checked = True, "", "SELECT Disc=N'تخفیفات حجمی فاکتور برگشت از خرید',ISNULL(SUM(DarsadMon),0) AS BedMon FROM KalaFactorBackBuy INNER JOIN ListFactorBackBuy ON KalaFactorBackBuy.IdFactor=ListFactorBackBuy.IdFactor WHERE ListFactorBackBuy.Activ =1 " & wherefrom & " UNION ALL") & " SELECT Disc=N'تخفیفات نقدی فاکتور برگشت از خرید',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorBackBuy WHERE ListFactorBackBuy.Activ =1 " & wherefrom & IIf(ChkDiscount.Checked = True, "", " UNION ALL SELECT Disc=N'تخفیفات حجمی فاکتور فروش',ISNULL(SUM(DarsadMon),0) AS BedMon FROM KalaFactorSell INNER JOIN ListFactorSell ON KalaFactorSell.IdFactor=ListFactorSell.IdFactor WHERE ListFactorSell.Activ =1 AND ListFactorSell.Stat =3 " & wherefrom) & " UNION ALL SELECT Disc=N'تخفیفات نقدی فاکتور فروش',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorSell WHERE ListFactorSell.Activ =1 AND ListFactorSell.Stat =3 " & wherefrom &
                   IIf(ChkDiscount.Checked = True, "", " UNION ALL  SELECT Disc=N'تخفیفات حجمی فاکتور فروش امانی',ISNULL(SUM(DarsadMon),0) AS BedMon FROM KalaFactorSell INNER JOIN ListFactorSell ON KalaFactorSell.IdFactor=ListFactorSell.IdFactor WHERE ListFactorSell.Activ =1 AND ListFactorSell.Stat =5 " & wherefrom) & " UNION ALL SELECT Disc=N'تخفیفات نقدی فاکتور فروش امانی',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorSell WHERE ListFactorSell.Activ =1 AND ListFactorSell.Stat =5 " & wherefrom & IIf(ChkDiscount.Checked = True, "", " UNION ALL SELECT Disc=N'تخفیفات حجمی فاکتور خدمات',ISNULL(SUM(DarsadMon),0) AS BedMon FROM KalaFactorService INNER JOIN ListFactorService ON KalaFactorService.IdFactor=ListFactorService.IdFactor WHERE ListFactorService.Activ =1 " & wherefrom) &
-                  " UNION ALL SELECT Disc=N'تخفیفات نقدی فاکتور خدمات',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorService WHERE ListFactorService.Activ =1) AS DiscountF) AS DiscountFrosh" &
+                  " UNION ALL SELECT Disc=N'تخفیفات نقدی فاکتور خدمات',ISNULL(SUM(Discount),0) AS BedMon FROM ListFactorService WHERE ListFactorService.Activ =1 " & wherefrom & ") AS DiscountF) AS DiscountFrosh" &
                   ",(SELECT SUM(bedmon) FROM (SELECT Disc=N'تخفیفات دریافت از طرف حساب',ISNULL(SUM(Discount),0) AS BedMon FROM Get_Pay_Sanad WHERE [State]=0 AND Active =1 " & wherefrom & ") AS discountfroshPeople) AS DiscountFroshPeople" &
                   ",(SELECT SUM(BedMon) FROM (" &
                   "SELECT Disc=N'تخفیفات هزینه فاکتور خرید',ISNULL(SUM(Discount),0) AS BedMon " &
@@ -857,7 +863,7 @@ Partial Public Class FrmDarsadSarmaye
                   ",Define_Kala.Nam " &
                   ",Define_Kala.IdCodeOne " &
                   ",Define_Kala.IdCodeTwo " &
-                  ",Define_Kala.Activ FROM Define_Kala INNER JOIN Define_PrimaryKala ON Define_PrimaryKala.IdKala = Define_Kala.Id " & extraTransAztoCyvovo &
+                  ",Define_Kala.Activ FROM Define_Kala INNER JOIN Define_PrimaryKala ON Define_PrimaryKala.IdKala = Define_Kala.Id " & extraTransAztoCyvovoNoBatch &
                   ") AS LIST ) AS AllKala ," & "Define_Anbar ) AS AllKalaAnbar2) As Allinfo2) As Allinfo3 WHERE Id=AllKalaAnbar.id and AllKalaAnbar.idanbar=idanbar " & IIf(RdoVizheh.Checked = True, " AND Batch=AllKalaAnbar.Batch " & IIf(ExpState = 1, " AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & ") As OneKala" &
                   ",(SELECT ISNULL(SUM(Mon" & If(ChkDiscount.Checked = False, ")", "- DarsadMon)") & ",0) FROM (" &
                   "SELECT KalaFactorBuy.IdFactor AS Id,KalaFactorBuy.JozCount,KalaFactorBuy.KolCount,KalaFactorBuy.Mon " & IIf(ChkCharge.Checked = True, "+ (CAST(KalaFactorBuy.Mon AS FLOAT) * (" & IIf(ChkCharge.Checked = True, " SELECT ISNULL(SUM(Mon),0) " &
@@ -900,9 +906,9 @@ Partial Public Class FrmDarsadSarmaye
                   "INNER JOIN listFactorDamage ON KalaFactorDamage.IdFactor=ListFactorDamage.IdFactor " &
                   "WHERE (KalaFactorDamage.Activ =1 and ListFactorDamage.Activ =1) And IdKala =AllKalaAnbar.id and AllKalaAnbar.idanbar=idanbar " & IIf(RdoVizheh.Checked = True, " AND Batch=AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & IIf(ChkTaDate.Checked = True, "AND (d_date <=@D2)", "") &
                   " UNION ALL " &
-                  "SELECT ISNULL(SUM(Kol) * ( 1), 0) AS KolCount FROM Tranlate_Anbar WHERE IdKala = AllKalaAnbar.id AND IdTwoAnbar=AllKalaAnbar.Idanbar " & If(RdoVizheh.Checked = True, " AND Batch = AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & " AND(d_date <=@D2 )" &
+                  "SELECT ISNULL(SUM(Kol) * ( 1), 0) AS KolCount FROM Tranlate_Anbar WHERE IdKala = AllKalaAnbar.id AND IdTwoAnbar=AllKalaAnbar.Idanbar " & If(RdoVizheh.Checked = True, " AND Batch = AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & IIf(ChkTaDate.Checked = True, " AND(d_date <=@D2 )", "") &
                   " UNION ALL " &
-                  "SELECT ISNULL(SUM(Kol) * ( -1), 0) AS KolCount FROM Tranlate_Anbar WHERE IdKala = AllKalaAnbar.id AND IdOneAnbar =allKalaAnbar.Idanbar " & If(RdoVizheh.Checked = True, " AND Batch = AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & " AND(d_date <=@D2 ) " &
+                  "SELECT ISNULL(SUM(Kol) * ( -1), 0) AS KolCount FROM Tranlate_Anbar WHERE IdKala = AllKalaAnbar.id AND IdOneAnbar =allKalaAnbar.Idanbar " & If(RdoVizheh.Checked = True, " AND Batch = AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & IIf(ChkTaDate.Checked = True, " AND(d_date <=@D2 ) ", "") &
                   ") AS AllKolCount) As KolCount" &
                   ",(SELECT ISNULL(SUM(AllJozCount.JozCount),0) FROM (SELECT ISNULL(SUM(Count_joz),0) AS JozCount FROM Define_PrimaryKala WHERE IdKala =AllKalaAnbar.id and AllKalaAnbar.idanbar=idanbar " & IIf(RdoVizheh.Checked = True, " AND Batch=AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & IIf(ChkTaDate.Checked = True, "AND (d_date <=@d2)", "") &
                   " UNION ALL " &
@@ -931,9 +937,9 @@ Partial Public Class FrmDarsadSarmaye
                   "INNER JOIN listFactorDamage ON KalaFactorDamage.IdFactor=ListFactorDamage.IdFactor " &
                   "WHERE (KalaFactorDamage.Activ =1 and ListFactorDamage.Activ =1) And IdKala =AllKalaAnbar.id and AllKalaAnbar.idanbar=idanbar " & IIf(RdoVizheh.Checked = True, " AND Batch=AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & IIf(ChkTaDate.Checked = True, "AND (d_date <=@D2)", "") &
                   " UNION ALL " &
-                  "SELECT ISNULL(SUM(Joz) * ( 1), 0) AS JozCount FROM Tranlate_Anbar WHERE IdKala = AllKalaAnbar.id AND IdTwoAnbar=AllKalaAnbar.Idanbar " & If(RdoVizheh.Checked = True, " AND Batch = AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & " AND(d_date <=@D2 )" &
+                  "SELECT ISNULL(SUM(Joz) * ( 1), 0) AS JozCount FROM Tranlate_Anbar WHERE IdKala = AllKalaAnbar.id AND IdTwoAnbar=AllKalaAnbar.Idanbar " & If(RdoVizheh.Checked = True, " AND Batch = AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & IIf(ChkTaDate.Checked = True, " AND(d_date <=@D2 )", "") &
                   " UNION ALL " &
-                  "SELECT ISNULL(SUM(Joz) * ( -1), 0) AS JozCount FROM Tranlate_Anbar WHERE IdKala = AllKalaAnbar.id AND IdOneAnbar =allKalaAnbar.Idanbar " & If(RdoVizheh.Checked = True, " AND Batch = AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & " AND(d_date <=@D2 )" &
+                  "SELECT ISNULL(SUM(Joz) * ( -1), 0) AS JozCount FROM Tranlate_Anbar WHERE IdKala = AllKalaAnbar.id AND IdOneAnbar =allKalaAnbar.Idanbar " & If(RdoVizheh.Checked = True, " AND Batch = AllKalaAnbar.Batch " & IIf(ExpState = 1, "  AND (case when ShamsiExp is null then '' else ShamsiExp end) = AllKalaAnbar.ShamsiExp  AND (case when MiladiExp is null then '' else MiladiExp end) = AllKalaAnbar.MiladiExp ", ""), "") & IIf(ChkTaDate.Checked = True, " AND(d_date <=@D2 )", "") &
                   ") AS AllJozCount) AS JozCount" &
                   " FROM (SELECT AllKala.* ," &
                   "Define_Anbar.nam AS NamAnbar ,Define_Anbar.ID AS Idanbar FROM ( SELECT DISTINCT * FROM ( " &
