@@ -42,6 +42,9 @@ Partial Public Class FrmDarsadSarmaye
             End If
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "ReportsodKha", "Sod")
+        Finally
+            If Read IsNot Nothing Then Read.Close()
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         End Try
     End Sub
 
