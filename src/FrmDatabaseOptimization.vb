@@ -38,7 +38,7 @@ Public Class FrmDatabaseOptimization
             ' default comes back as '' for both definition and name, and AlterColumnType reads ''
             ' as "no default".
             Using Da As New SqlClient.SqlDataAdapter("DECLARE @TableName NVARCHAR(500) DECLARE @ColumnName NVARCHAR(500) DECLARE @SQL NVARCHAR(MAX) DECLARE @DataLen INT " & _
-                "DECLARE @DefaultValue NVARCHAR(700) DECLARE @DefaultValueName NVARCHAR(700) " & _
+                "DECLARE @DefaultValue NVARCHAR(700) DECLARE @DefaultValueName NVARCHAR(700) DECLARE @IsNullable BIT " & _
                 "IF OBJECT_ID('tempdb..#Results') IS NOT NULL DROP TABLE #Results " & _
                 "CREATE TABLE #Results ( TableName NVARCHAR(200) ,ColumnName NVARCHAR(200) ,DataType NVARCHAR(50) ,MaxLength INT ,IsNullable BIT ,MaxDataLen INT ,DefaultValue nvarchar(500) ,DefaultValueName nvarchar(500) ) " & _
                 "DECLARE cur CURSOR FOR SELECT t.name AS TableName ,c.name AS ColumnName ,ty.name AS DataType ,c.max_length ,c.is_nullable ,isnull(dc.definition,'') AS DefaultValue ,isnull(dc.name,'') As DefaultValueName " & _
@@ -47,11 +47,11 @@ Public Class FrmDatabaseOptimization
                 "WHERE ty.name = 'nvarchar' AND c.max_length = - 1 AND s.name = 'dbo' " & _
                 "AND t.name NOT IN ( 'Tax_Setting' ,'DefineAppBanner' ,'tbl_KalaImage' ,'tbl_VisitorImage' ,'DB_Info' ,'Define_PeopleSignature' ,'Moshakhasat' ,'Branches' ,'BranchLines' ,'CycleVisitDetails' ,'tbl_CustomerComment' ,'TraceUserTwo' ,'Tax_Setting' ,'LOG' ,'DefineKalaPrice' ,'SMS_Text' ,'SMS_Textdefault' ,'Tax_ResponseBill' ,'TaxGovStuff' ,'TaxGovStuff_TMP' ,'TTAC_Response' ,'Define_PrimaryKala_TTAC' ,'Mobile_Setting' ) " & _
                 "AND c.name NOT IN ( 'Signature' ,'Token' ,'Document' ,'MerchantCode','ArticleDesc') " & _
-                "OPEN cur FETCH NEXT FROM cur INTO @TableName ,@ColumnName ,@SQL ,@DataLen ,@DataLen ,@DefaultValue ,@DefaultValueName " & _
+                "OPEN cur FETCH NEXT FROM cur INTO @TableName ,@ColumnName ,@SQL ,@DataLen ,@IsNullable ,@DefaultValue ,@DefaultValueName " & _
                 "WHILE @@FETCH_STATUS = 0 BEGIN SET @SQL = ' SELECT @OutLen = ISNULL(MAX(LEN(' + QUOTENAME(@ColumnName) + ')), 0) FROM ' + QUOTENAME(@TableName) + ';' " & _
                 "EXEC sp_executesql @SQL ,N'@OutLen INT OUTPUT' ,@OutLen = @DataLen OUTPUT " & _
-                "INSERT INTO #Results ( TableName ,ColumnName ,DataType ,MaxLength ,IsNullable ,MaxDataLen ,DefaultValue ,DefaultValueName ) VALUES ( @TableName ,@ColumnName ,'nvarchar' ,- 1 ,@DataLen ,@DataLen ,@DefaultValue ,@DefaultValueName ) " & _
-                "FETCH NEXT FROM cur INTO @TableName ,@ColumnName ,@SQL ,@DataLen ,@DataLen ,@DefaultValue ,@DefaultValueName END " & _
+                "INSERT INTO #Results ( TableName ,ColumnName ,DataType ,MaxLength ,IsNullable ,MaxDataLen ,DefaultValue ,DefaultValueName ) VALUES ( @TableName ,@ColumnName ,'nvarchar' ,- 1 ,@IsNullable ,@DataLen ,@DefaultValue ,@DefaultValueName ) " & _
+                "FETCH NEXT FROM cur INTO @TableName ,@ColumnName ,@SQL ,@DataLen ,@IsNullable ,@DefaultValue ,@DefaultValueName END " & _
                 "CLOSE cur DEALLOCATE cur SELECT TableName ,ColumnName ,MaxDataLen ,IsNullable ,DefaultValue ,DefaultValueName FROM #Results ORDER BY TableName ,ColumnName ,MaxDataLen DESC", DataSource)
 
                 Da.Fill(DtMain)
@@ -144,8 +144,8 @@ Public Class FrmDatabaseOptimization
 
     ''' <summary>
     ''' A default constraint blocks ALTER COLUMN, so it is dropped first and then re-added with the
-    ''' same name and definition. If the ALTER throws after the drop, the function returns before
-    ''' the re-add and the column stays without its default.
+    ''' same name and definition. If the ALTER throws after the drop, the default is still re-added
+    ''' before the error is returned.
     ''' </summary>
     Private Function AlterColumnType(TableName As String, ColumnName As String, IsNullable As Boolean, NewLen As Integer, DefaultValue As String, DefaultValueName As String) As String
         Try
@@ -157,16 +157,19 @@ Public Class FrmDatabaseOptimization
                     Cmd.ExecuteNonQuery()
                 End Using
             End If
-            Using Cmd As New SqlClient.SqlCommand("Alter Table " & QuoteIdentifier(TableName) & " Alter Column " & QuoteIdentifier(ColumnName) & " Nvarchar(" & NewLen & ")", ConectionBank)
-                Cmd.ExecuteNonQuery()
-            End Using
-            If DefaultValue <> "" And DefaultValueName <> "" Then
-                ' The definition is inserted as read from sys.default_constraints, which already
-                ' holds it as a complete expression, so it is not quoted again.
-                Using Cmd As New SqlClient.SqlCommand("ALTER TABLE " & QuoteIdentifier(TableName) & "  ADD CONSTRAINT " & QuoteIdentifier(DefaultValueName) & " DEFAULT " & DefaultValue & " FOR " & QuoteIdentifier(ColumnName), ConectionBank)
+            Try
+                Using Cmd As New SqlClient.SqlCommand("Alter Table " & QuoteIdentifier(TableName) & " Alter Column " & QuoteIdentifier(ColumnName) & " Nvarchar(" & NewLen & ")" & If(IsNullable, " NULL", " NOT NULL"), ConectionBank)
                     Cmd.ExecuteNonQuery()
                 End Using
-            End If
+            Finally
+                If DefaultValue <> "" And DefaultValueName <> "" Then
+                    ' The definition is inserted as read from sys.default_constraints, which already
+                    ' holds it as a complete expression, so it is not quoted again.
+                    Using Cmd As New SqlClient.SqlCommand("ALTER TABLE " & QuoteIdentifier(TableName) & "  ADD CONSTRAINT " & QuoteIdentifier(DefaultValueName) & " DEFAULT " & DefaultValue & " FOR " & QuoteIdentifier(ColumnName), ConectionBank)
+                        Cmd.ExecuteNonQuery()
+                    End Using
+                End If
+            End Try
             Return "انجام شد"
         Catch ex As Exception
             ' Errors go back as text into the row's result cell, so one failing column does not
@@ -352,7 +355,7 @@ Public Class FrmDatabaseOptimization
         End Try
     End Function
     Private Sub DGV2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DGV2.RowPostPaint
-        If DGV1.RowCount < 1000 Then
+        If DGV2.RowCount < 1000 Then
             Using Brush As SolidBrush = New SolidBrush(DGV2.RowHeadersDefaultCellStyle.ForeColor)
                 e.Graphics.DrawString(e.RowIndex + 1, DGV2.DefaultCellStyle.Font, Brush, e.RowBounds.Location.X + DGV2.Size.Width - 53, e.RowBounds.Location.Y)
             End Using
