@@ -38,8 +38,8 @@ Public Class FrmDefineBatchLabel
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
         Try
+            If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
             ' No WHERE clause, so every SettingProgram row gets the new caption.
             Using cmd As New SqlCommand("Update SettingProgram SET LabelBatchNam=@LabelBatchNam", ConectionBank)
                 cmd.Parameters.AddWithValue("@LabelBatchNam", SqlDbType.NVarChar).Value = TxtBatchText.Text
