@@ -219,9 +219,9 @@ Public Class FrmDefineGroup_P_Anbar
                 ' entry is written.
                 Dim namGroup As String = DGV("Cln_NamGroup", DGV.CurrentRow.Index).Value
                 Dim NamAnbar As String = DGV2("Cln_NamAnbar", DGV2.CurrentRow.Index).Value
-                DeleteAnbar(DGV2("Cln_Id", DGV2.CurrentRow.Index).Value)
+                Dim Deleted As Boolean = DeleteAnbar(DGV2("Cln_Id", DGV2.CurrentRow.Index).Value)
                 RefreshBank()
-                TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString, "رابطه گروه ویژه و  انبار ", "حذف انبار", "انبار :" & NamAnbar & " مربوط به گروه ویژه :" & namGroup, "")
+                If Deleted Then TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString, "رابطه گروه ویژه و  انبار ", "حذف انبار", "انبار :" & NamAnbar & " مربوط به گروه ویژه :" & namGroup, "")
             End If
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineGroup_P_Anbar", "BtnDelKala_Click")
