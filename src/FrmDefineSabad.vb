@@ -261,6 +261,7 @@ Public Class FrmDefineSabad
             End If
 
             EnableButtons(False)
+            SetButton()
             txtNameSabad.Text = ""
             txtDesc.Text = ""
             GetSabad()
@@ -292,7 +293,7 @@ Public Class FrmDefineSabad
                 Application.DoEvents()
             End Using
 
-            TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString, "تعریف سبد کالا", "ثبت", "ثبت سبد کالا : " & IdSabad & " " & txtNameSabad.Text, "")
+            TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString, "تعریف سبد کالا", "ثبت", "ثبت سبد کالا : " & ID & " " & txtNameSabad.Text, "")
 
             conn.Commit()
             conn.Dispose()
@@ -413,6 +414,7 @@ Public Class FrmDefineSabad
     ''' </summary>
     Private Sub btnCancelS_Click(sender As Object, e As EventArgs) Handles btnCancelS.Click
         EnableButtons(False)
+        SetButton()
         txtNameSabad.Text = ""
         txtDesc.Text = ""
         IdSabad = ""
