@@ -242,9 +242,9 @@ Public Class FrmDefineSabadRCity
                 ' deleted row disappears from the grid.
                 Dim NameSabad As String = DGV.Item("Cln_SabadName", DGV.CurrentRow.Index).Value
                 Dim NameCity As String = DGV2.Item("Cln_City", DGV2.CurrentRow.Index).Value
-                DeleteCity(DGV2.Item("Cln_Id", DGV2.CurrentRow.Index).Value)
+                Dim Deleted As Boolean = DeleteCity(DGV2.Item("Cln_Id", DGV2.CurrentRow.Index).Value)
                 RefreshBank()
-                TraceUser(Id_User, PublicFunction.GetDate(0), Date.Now.ToLongTimeString, "رابطه سبد و شهرستان ممنوعه", "حذف شهرستان", "شهرستان :" & NameCity & " مربوط به سبد :" & NameSabad, "")
+                If Deleted Then TraceUser(Id_User, PublicFunction.GetDate(0), Date.Now.ToLongTimeString, "رابطه سبد و شهرستان ممنوعه", "حذف شهرستان", "شهرستان :" & NameCity & " مربوط به سبد :" & NameSabad, "")
             End If
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineSabadRCity", "BtnDelKala_Click")

@@ -200,9 +200,9 @@ Public Class FrmTelegramManagement
                 ' Section and activity are joined with no separator, e.g. "Orders" and "Insert"
                 ' give "OrdersInsert".
                 Dim pr As String = DGV2.Item("Cln_Section", DGV2.CurrentRow.Index).Value & DGV2.Item("cln_Type_Activity", DGV2.CurrentRow.Index).Value
-                DeleteSection(DGV2.Item("Cln_Id", DGV2.CurrentRow.Index).Value)
+                Dim Deleted As Boolean = DeleteSection(DGV2.Item("Cln_Id", DGV2.CurrentRow.Index).Value)
                 RefreshBank()
-                TraceUser(Id_User, GetDate(0), Now.ToLongTimeString(), "مدریت پیام تلگرام", "حذف بخش (فرم)", "پیام :" & pr & " مربوط به کاربر :" & kr, "")
+                If Deleted Then TraceUser(Id_User, GetDate(0), Now.ToLongTimeString(), "مدریت پیام تلگرام", "حذف بخش (فرم)", "پیام :" & pr & " مربوط به کاربر :" & kr, "")
             End If
         Catch ex As Exception
             GetError(ex.Message & ControlChars.NewLine & ControlChars.NewLine & ex.StackTrace, "FrmTelegramManagement", "BtnDelSection_Click")
