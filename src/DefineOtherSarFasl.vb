@@ -462,7 +462,7 @@ Public Class DefineOtherSarFasl
         da.Fill(ds, "Define_OneSarFasl")
 
         If ds.Tables("Define_OneSarFasl").Rows.Count >= 1 Then
-            If (ds.Tables("Define_OneSarFasl").Rows(0).Item("NamOne") <> TxtNamOne.Text) Or (ds.Tables("Define_OneSarFasl").Rows(0).Item("NamOne") = str_name) Then Return True Else Return False
+            If ds.Tables("Define_OneSarFasl").Rows(0).Item("NamOne").ToString.Trim = str_name Then Return True Else Return False
         Else
             Return True
         End If
@@ -707,7 +707,7 @@ Public Class DefineOtherSarFasl
         da.Fill(ds, "Define_SarFasl")
 
         If ds.Tables("Define_SarFasl").Rows.Count >= 1 Then
-            If (ds.Tables("Define_SarFasl").Rows(0).Item("Nam") <> TxtNamTwo.Text) Or (ds.Tables("Define_SarFasl").Rows(0).Item("Nam") = str_nameTwo And ((ds.Tables("Define_SarFasl").Rows(0).Item("IdOne") <> TxtOneId.Text) Or (ds.Tables("Define_SarFasl").Rows(0).Item("IdOne") = Id_City))) Then Return True Else Return False
+            If (ds.Tables("Define_SarFasl").Rows(0).Item("Nam").ToString.Trim = str_nameTwo And ((ds.Tables("Define_SarFasl").Rows(0).Item("IdOne") <> TxtOneId.Text) Or (ds.Tables("Define_SarFasl").Rows(0).Item("IdOne") = Id_City))) Then Return True Else Return False
         Else : Return True
 
         End If

@@ -118,11 +118,11 @@ Partial Public Class FrmDefineSalaryParameter
             Return True
         Else
 
-            ' Saving is allowed when the stored name is not equal to the text box value by .NET
-            ' comparison, or when it is the name the row had when editing began (str_name). This
+            ' Saving is allowed only when the row the database matched is the name the row had
+            ' when editing began (str_name). This
             ' way a row can keep its own name. Any other existing row with that name blocks the
             ' save.
-            If dt_Acces.Tables("SalaryParameter").Rows(0).Item("parameterName") <> Me.TxtPameter.Text Or dt_Acces.Tables("SalaryParameter").Rows(0).Item("parameterName").ToString.Trim = str_name Then
+            If dt_Acces.Tables("SalaryParameter").Rows(0).Item("parameterName").ToString.Trim = str_name Then
                 Return True
             Else
                 Return False
