@@ -234,7 +234,7 @@ Public Class FrmDefineVisitorSharekala
                 ' current rows. They are only used in the trace text.
                 Dim Tmp_Visitor As String = DGV.Item("Cln_Nam", DGV.CurrentRow.Index).Value
                 Dim Tmp_Kala As String = DGV2.Item("Cln_Namekala", DGV2.CurrentRow.Index).Value
-                Call Deletekala(DGV2.Item("Cln_Id", DGV2.CurrentRow.Index).Value)
+                If Not Deletekala(DGV2.Item("Cln_Id", DGV2.CurrentRow.Index).Value) Then Exit Sub
                 TraceUser(Id_User, GetDate(0), Date.Now.ToLongTimeString, "سهمیه بندی ویزیتور -کالا", "حذف کالا", "نام کالا :" & Tmp_Kala & " مربوط به ویزیتور :" & Tmp_Visitor, "")
                 ' Once a visitor's last product is gone, the grouped visitor query no longer
                 ' returns that visitor, so the visitor list is reloaded.
@@ -260,6 +260,7 @@ Public Class FrmDefineVisitorSharekala
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             Return True
         Catch ex As Exception
+            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             Call GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefineVisitorSharekala", "Deletekala")
             Return False
         End Try
