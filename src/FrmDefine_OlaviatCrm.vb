@@ -65,8 +65,9 @@ Public Class FrmDefine_OlaviatCrm
                 ConectionBank.Close()
             End If
         Catch ex As Exception
-            ' A failure only closes the connection. No message is shown, and Btn_Save_Click still
+            ' A failure shows the error and closes the connection; Btn_Save_Click still
             ' reloads the grid.
+            MessageBox.Show(ex.Message, "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If ConectionBank.State = 0 Then
             Else
                 ConectionBank.Close()
@@ -77,6 +78,10 @@ Public Class FrmDefine_OlaviatCrm
         Try
             If String.IsNullOrEmpty(TxtBox_NosellReasonName.Text) Then
                 MessageBox.Show(" برای دلیل مورد نظر عنوان وارد نشده است  ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                Exit Sub
+            End If
+            If String.IsNullOrEmpty(TxtBox_NosellId.Text) Then
+                MessageBox.Show("موردی برای ویرایش انتخاب نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 Exit Sub
             End If
 
@@ -96,6 +101,7 @@ Public Class FrmDefine_OlaviatCrm
                 ConectionBank.Close()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If ConectionBank.State = 0 Then
             Else
                 ConectionBank.Close()

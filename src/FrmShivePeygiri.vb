@@ -67,6 +67,7 @@ Public Class FrmShivePeygiri
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If ConectionBank.State <> ConnectionState.Closed Then
                 ConectionBank.Close()
             End If
@@ -77,6 +78,8 @@ Public Class FrmShivePeygiri
         Try
             If String.IsNullOrEmpty(TxtBox_NosellReasonName.Text) Then
                 MessageBox.Show(" برای دلیل مورد نظر عنوان وارد نشده است  ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ElseIf String.IsNullOrEmpty(TxtBox_NosellId.Text) Then
+                MessageBox.Show("موردی برای ویرایش انتخاب نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 If ConectionBank.State <> ConnectionState.Open Then
                     ConectionBank.Open()
@@ -91,6 +94,7 @@ Public Class FrmShivePeygiri
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If ConectionBank.State <> ConnectionState.Closed Then
                 ConectionBank.Close()
             End If

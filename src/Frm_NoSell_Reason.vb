@@ -166,7 +166,8 @@ Public Class Frm_NoSell_Reason
 
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         Catch ex As Exception
-            ' Any failure only closes the connection. Nothing is shown to the user.
+            ' A failure shows the error and closes the connection.
+            MessageBox.Show(ex.Message, "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
 
         End Try
@@ -183,6 +184,10 @@ Public Class Frm_NoSell_Reason
                 MessageBox.Show(" برای دلیل مورد نظر عنوان وارد نشده است  ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
+            If String.IsNullOrEmpty(TxtBox_NosellId.Text) Then
+                MessageBox.Show("موردی برای ویرایش انتخاب نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             If Not ConectionBank.State = ConnectionState.Open Then ConectionBank.Open()
 
             Using Update_NoSell_Reason As New SqlCommand("Update NoSellReason Set reason=@reason WHERE Id=@Id", ConectionBank)
@@ -194,6 +199,7 @@ Public Class Frm_NoSell_Reason
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
 
         End Try
