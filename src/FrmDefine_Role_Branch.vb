@@ -81,7 +81,7 @@ Public Class FrmDefine_Role_Branch
                 FrmAddEdit_Role_Branch.ShowDialog()
             End Using
             Call RefreshBank()
-            DGV.Item("Cln_NamBranch", RowNo).Selected = True
+            If RowNo < DGV.RowCount Then DGV.CurrentCell = DGV.Item("Cln_NamBranch", RowNo)
 
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefine_Role_Branch", "cmdedit_Click")
@@ -220,7 +220,7 @@ Public Class FrmDefine_Role_Branch
                     Dim RowNo As Integer = DGV.CurrentRow.Index
                     DelOneGroup(CType(DGV2.Item("Cln_IdOneGroup", DGV2.CurrentRow.Index).Value, Long), CType(DGV.Item("Cln_IdBranch", DGV.CurrentRow.Index).Value, Long))
                     Call RefreshBank()
-                    DGV.Item("Cln_NamBranch", RowNo).Selected = True
+                    DGV.CurrentCell = DGV.Item("Cln_NamBranch", RowNo)
                 End If
             End If
         Catch ex As Exception
