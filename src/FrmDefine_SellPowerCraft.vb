@@ -177,6 +177,9 @@ Public Class FrmDefine_SellPowerCraft
             Me.DGV.DataSource = ds.Tables(0).DefaultView
         Catch ex As Exception
             ' Any failure while loading the list closes the form.
+            If ConectionBank.State = Data.ConnectionState.Open Then
+                ConectionBank.Close()
+            End If
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDefine_SellPowerCraft", "RefreshBank")
             Call Me.Close()
         End Try
@@ -296,6 +299,7 @@ Public Class FrmDefine_SellPowerCraft
         Dim frm As New Kala_List
         frm.BtnNewKala.Enabled = False
         frm.ShowDialog()
+        frm.Dispose()
         ' Kala_List reports its choice through the shared Tmp_Namkala and IdKala values. An empty
         ' name means nothing was chosen.
         If Not Tmp_Namkala = "" Then
