@@ -134,7 +134,7 @@ Public Class FrmDelayFactorSetting
             InsertQuery &= "(" & Id_User & ",'FrmDelayFactor','DataGridColumn','ChkReciveNam','" & ChkReciveNam.Checked.ToString & "'),"
             InsertQuery &= "(" & Id_User & ",'FrmDelayFactor','DataGridColumn','ChkCashCollector','" & ChkCashCollector.Checked.ToString & "'),"
             InsertQuery &= "(" & Id_User & ",'FrmDelayFactor','DataGridColumn','ChkDriverNam','" & ChkDriverNam.Checked.ToString & "')"
-            ' The form stays open when the save fails, and SaveData shows no message in that case.
+            ' The form stays open when the save fails, and SaveData reports the error in that case.
             If SaveData(InsertQuery, Id_User) = True Then Me.Close()
 
         Catch ex As Exception
@@ -170,6 +170,7 @@ Public Class FrmDelayFactorSetting
             tx.Rollback()
             tx.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDelayFactorSetting", "SaveData")
             Return False
         End Try
     End Function
