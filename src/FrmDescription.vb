@@ -123,7 +123,7 @@ Public Class FrmDescription
     End Sub
 
     Private Sub DGV_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.RowEnter
-        fromGrid = True
+        If DGV.ContainsFocus Then fromGrid = True
     End Sub
 
 End Class
