@@ -45,7 +45,7 @@ Partial Public Class FrmDiscountSabad
                     DGV("Cln_MiladiExp", DGV.CurrentRow.Index).Value = ""
                 Else
                     Try
-                        If DGV.CurrentRow.Cells("Cln_Code").Value > 0 Then
+                        If IsNumeric(DGV.CurrentRow.Cells("Cln_Code").Value) AndAlso DGV.CurrentRow.Cells("Cln_Code").Value > 0 Then
                             For k As Integer = 0 To alternativeKalaArray.Length - 1
                                 ' Replacement entries are matched by product code and grid row
                                 ' index. Matches are marked with idKala = 0 rather than removed,
@@ -55,6 +55,12 @@ Partial Public Class FrmDiscountSabad
                                 End If
                             Next
                         End If
+                        ' Entries of the rows below move up one index along with their rows.
+                        For k As Integer = 0 To alternativeKalaArray.Length - 1
+                            If alternativeKalaArray(k).IdSabadDiscount > DGV.CurrentRow.Index Then
+                                alternativeKalaArray(k).IdSabadDiscount -= 1
+                            End If
+                        Next
                     Catch ex As Exception
                         GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmDiscountSabad", "DGV_UserDeletingRow")
                         ' On failure the row is not removed.
@@ -161,10 +167,12 @@ Partial Public Class FrmDiscountSabad
                     Frm1.TxtSearch.Text = e.KeyChar
                     Frm1.TxtStateShowKala.Text = 0 '‰„«Ì‘ Â„Â ﬂ«·«Â«
                     Frm1.ShowDialog()
+                    Frm1.Dispose()
                 Else
                     Dim Frm1 As Kala_List = New Kala_List()
                     Frm1.TxtSearch.Text = e.KeyChar
                     Frm1.ShowDialog()
+                    Frm1.Dispose()
                 End If
                 DGV.Focus()
                 ' The chosen product comes back through Tmp_Namkala, IdKala, DK, DK_KOL, DK_JOZ
@@ -312,9 +320,8 @@ Partial Public Class FrmDiscountSabad
             Dim dt As DataTable = New DataTable
             ' In edit mode the rule's own groups come first with T=1, and the other groups follow
             ' with T=0. For a new rule there is no Where clause and every row gets T=1. In edit
-            ' mode StrEditGroup must be non-empty, because an empty IN list makes Fill throw, and
-            ' the form then closes.
-            Using SqlDataAdapter1 As SqlDataAdapter = New SqlDataAdapter("SELECT nam,Id,T=1 FROM Define_Group_P " & If(EDIT.Text <> "0", "Where Id in (" & StrEditGroup & ")", "") & If(EDIT.Text <> "0", " union All SELECT nam,Id,T=0 FROM Define_Group_P Where Id not in (" & StrEditGroup & ")", ""), DataSource)
+            ' mode an empty StrEditGroup gives no T=1 rows, and every group follows with T=0.
+            Using SqlDataAdapter1 As SqlDataAdapter = New SqlDataAdapter("SELECT nam,Id,T=1 FROM Define_Group_P " & If(EDIT.Text <> "0", If(StrEditGroup = "", "Where 1=0", "Where Id in (" & StrEditGroup & ")"), "") & If(EDIT.Text <> "0", " union All SELECT nam,Id,T=0 FROM Define_Group_P" & If(StrEditGroup = "", "", " Where Id not in (" & StrEditGroup & ")"), ""), DataSource)
                 SqlDataAdapter1.Fill(dt)
             End Using
             ChkComGroup.DropDownDataSource = dt
@@ -343,7 +350,7 @@ Partial Public Class FrmDiscountSabad
         str = ""
         Try
             DtChkGroup = New DataTable
-            Using DA As SqlDataAdapter = New SqlDataAdapter("Select IdDiscount,Idkala,IdService,sabad_Discount.Active,ActiveDate,IdGroup From sabad_Discount INNER JOIN ListSabad_Discount on ListSabad_Discount.ID=sabad_Discount.IdDiscount INNER JOIN Define_Sabad ON ListSabad_Discount.IdSabad = Define_Sabad.IdSabad WHERE ListSabad_Discount.IdSabad=" & IdSabad & "   And Idkala=" & Idkala & " And kol=" & kol & " And joz =" & joz & " And Count1=" & count1 & " And Count2=" & count2, DataSource)
+            Using DA As SqlDataAdapter = New SqlDataAdapter("Select IdDiscount,Idkala,IdService,sabad_Discount.Active,ActiveDate,IdGroup From sabad_Discount INNER JOIN ListSabad_Discount on ListSabad_Discount.ID=sabad_Discount.IdDiscount INNER JOIN Define_Sabad ON ListSabad_Discount.IdSabad = Define_Sabad.IdSabad WHERE ListSabad_Discount.IdSabad=" & IdSabad & "   And Idkala=" & Idkala & " And kol=" & kol.ToString(System.Globalization.CultureInfo.InvariantCulture) & " And joz =" & joz.ToString(System.Globalization.CultureInfo.InvariantCulture) & " And Count1=" & count1.ToString(System.Globalization.CultureInfo.InvariantCulture) & " And Count2=" & count2.ToString(System.Globalization.CultureInfo.InvariantCulture), DataSource)
                 DA.Fill(DtChkGroup)
             End Using
             For I = 0 To DtChkGroup.Rows.Count - 1
