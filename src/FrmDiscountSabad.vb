@@ -66,9 +66,9 @@ Partial Public Class FrmDiscountSabad
 
             If e.ColumnIndex = DGV.Columns("Cln_Count1").Index Then
 
-                ' Or does not short-circuit, so both comparisons run even when the value is
-                ' DBNull.
-                If DGV.Item(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value Or DGV.Item(e.ColumnIndex, e.RowIndex).Value <> "" Then
+                ' AndAlso short-circuits, so the text comparison runs only when the value is
+                ' neither Nothing nor DBNull.
+                If DGV.Item(e.ColumnIndex, e.RowIndex).Value IsNot Nothing AndAlso DGV.Item(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value AndAlso DGV.Item(e.ColumnIndex, e.RowIndex).Value.ToString() <> "" Then
                     ' On the grid's last row the cursor moves forward with a single Tab instead of
                     ' stepping back.
                     If Not e.RowIndex = DGV.RowCount - 1 Then
@@ -85,7 +85,7 @@ Partial Public Class FrmDiscountSabad
             ElseIf e.ColumnIndex = DGV.Columns("Cln_DKol").Index Then
 
 
-                If DGV.Item(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value Or DGV.Item(e.ColumnIndex, e.RowIndex).Value <> "" Then
+                If DGV.Item(e.ColumnIndex, e.RowIndex).Value IsNot Nothing AndAlso DGV.Item(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value AndAlso DGV.Item(e.ColumnIndex, e.RowIndex).Value.ToString() <> "" Then
 
                     ' One Shift+Tab steps back to the neighbouring cell after the discount is
                     ' entered.
