@@ -38,8 +38,8 @@ Public Class FrmFactorBarcodeSetting
 
     ''' <summary>
     ''' Each filter replaces the previous one on the same view. If a filter matches nothing, Item(0)
-    ''' throws and the empty Catch stops loading. Every later control then keeps its designer
-    ''' default.
+    ''' throws and the Catch logs the error and stops loading. Every later control then keeps its
+    ''' designer default.
     ''' </summary>
     Private Sub SetData(ByVal Dv As DataView)
         Try
@@ -119,6 +119,7 @@ Public Class FrmFactorBarcodeSetting
 
             End If
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmFactorBarcodeSetting", "SetData")
         End Try
     End Sub
 
@@ -218,7 +219,7 @@ Public Class FrmFactorBarcodeSetting
 
     ''' <summary>
     ''' Deletes this user's rows and inserts the new set in one transaction, along with the KalaDup
-    ''' update. If any step fails, everything rolls back and the old settings stay. The error is not
+    ''' update. If any step fails, everything rolls back and the old settings stay. The error is
     ''' logged, and False keeps the dialog open.
     ''' </summary>
     Private Function SaveData(ByVal InsertQuery As String, ByVal IdUser As Int64) As Boolean
@@ -257,6 +258,7 @@ Public Class FrmFactorBarcodeSetting
         Catch ex As Exception
             TR.Rollback()
             TR.Dispose()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmFactorBarcodeSetting", "SaveData")
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()
             End If
