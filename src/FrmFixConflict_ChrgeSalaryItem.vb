@@ -9,6 +9,7 @@ Public Class FrmFixConflict_ChrgeSalaryItem
     End Sub
     Dim Dv As DataView
     Dim Dt As New DataTable
+    Dim IdChargeFix As Long
     Private Sub GetConflict()
         Try
 
@@ -58,6 +59,7 @@ Public Class FrmFixConflict_ChrgeSalaryItem
 
                     ' A failed update is reported inside updateKalaotherCharge, and the loop goes
                     ' on with the next row.
+                    IdChargeFix = CLng(CType(DGV.Rows(j).DataBoundItem, DataRowView)("SubSystemId"))
                     If updateKalaotherCharge(DGV("Cln_IdSanadCharge", j).Value, DGV("Cln_Mon_salary", j).Value) Then
                     End If
                 End If
@@ -76,12 +78,13 @@ Public Class FrmFixConflict_ChrgeSalaryItem
     Private Function updateKalaotherCharge(ByVal Id As Long, ByVal MonCharge As Double) As Boolean
         Try
             If (ConectionBank.State = ConnectionState.Closed) Then ConectionBank.Open()
-            ' Matches on IdSanad alone, so every expense row of that voucher takes the same
-            ' amount.
-            Using sc As New SqlCommand("update KalaOtherCharge set Mon=@Mon   where IdSanad=@Id", ConectionBank)
+            ' Matches on IdSanad and the charge, and moves the difference into one expense row so
+            ' the charge's total on the voucher equals the salary amount.
+            Using sc As New SqlCommand("update top (1) KalaOtherCharge set Mon=Mon+(@Mon-(select sum(Mon) from KalaOtherCharge where IdSanad=@Id and IdCharge=@IdCharge))   where IdSanad=@Id and IdCharge=@IdCharge", ConectionBank)
 
                 sc.Parameters.AddWithValue("@Id", SqlDbType.BigInt).Value = Id
                 sc.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = MonCharge
+                sc.Parameters.AddWithValue("@IdCharge", SqlDbType.BigInt).Value = IdChargeFix
 
                 sc.ExecuteNonQuery()
 
