@@ -36,6 +36,7 @@ Partial Public Class FrmFloatingCoding
         Dim Frm As New Moein_List
         Frm.TxtSearch.Text = e.KeyChar
         Frm.ShowDialog()
+        e.Handled = True
         If tempNameMoein <> "" Then
             TxtMoeinName.Text = tempNameMoein
             TxtMoeinRefrence.Text = temprefrence
