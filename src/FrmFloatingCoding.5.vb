@@ -8,11 +8,11 @@ Partial Public Class FrmFloatingCoding
 
     Private Sub DGVTafsil_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DGVTafsil.RowEnter
         Try
-            ' Any exception from loading the row's information is discarded, and the row is still
-            ' entered.
+            ' Any exception from loading a data row's information is reported to the user, and the
+            ' row is still entered. The blank new row holds no values yet, so its error is not shown.
             getInfoManual(e.RowIndex)
         Catch ex As Exception
-
+            If e.RowIndex <> DGVTafsil.NewRowIndex Then MessageBox.Show(ex.Message)
         End Try
     End Sub
 
