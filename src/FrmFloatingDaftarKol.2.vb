@@ -273,7 +273,7 @@ Partial Public Class FrmFloatingDaftarKol
                 "          FROM  " & vbCrLf &
                 "          ListsanadDouble  " & vbCrLf &
                 "         INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad  " & vbCrLf &
-                "        INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & v & ") AS d  " & vbCrLf &
+                "        INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & v & where1 & ") AS d  " & vbCrLf &
                 "        WHERE  " & vbCrLf &
                 "         StatusOnBalanceSheet <> 0" & vbCrLf &
                 "         ) " & vbCrLf &
@@ -352,8 +352,8 @@ Partial Public Class FrmFloatingDaftarKol
 
                 ' Level keyed by group and kol. In the six-column query the account filter is
                 ' appended after WHERE StatusOnBalanceSheet <> 0, so it narrows the previous rows
-                ' as well as the current ones. The eight-column query groups by idkol alone, so
-                ' idgroup can reach its name lookup only through max(dd.idgroup).
+                ' as well as the current ones. The eight-column query groups by idgroup and idkol,
+                ' and its lookups read idgroup through max(dd.idgroup).
                 If RBtTaraz4.Checked Then
 
                     ' ISNULL turns a missing name into an empty string, so a kol without a name
@@ -434,7 +434,7 @@ Partial Public Class FrmFloatingDaftarKol
                               ",MandehBed = CASE WHEN ((BedMon + BedPrim + BedPrv) - (BesMon + BesPrim + BesPrv)) <= 0 THEN 0 ELSE ((BedMon + BedPrim + BedPrv) - (BesMon + BesPrim + BesPrv)) END " & vbCrLf &
                               ",MandehBes = CASE WHEN ((BesMon + BesPrim + Besprv) - (BedMon + Bedprim + BedPrv)) <= 0 THEN 0 ELSE ((BesMon + BesPrim + Besprv) - (BedMon + Bedprim + BedPrv)) END" & vbCrLf &
                               "FROM (SELECT  ( ( SELECT nam FROM define_coding WHERE idgroup = max(dd.idgroup) AND idkol = dd.idkol AND Idmoein = 0 ) ) AS nam" & vbCrLf &
-                                           ",( SELECT refrence FROM define_coding WHERE idgroup = max(dd.idgroup) AND idkol = 0 ) AS refrence" & vbCrLf &
+                                           ",( SELECT refrence FROM define_coding WHERE idgroup = max(dd.idgroup) AND idkol = dd.idkol AND Idmoein = 0 ) AS refrence" & vbCrLf &
                                            ",SUM(BedPrim) AS BedPrim" & vbCrLf &
                                            ",SUM(BesPrim) AS BesPrim" & vbCrLf &
                                            ",SUM(BedPrv) AS BedPrv" & vbCrLf &
@@ -476,7 +476,7 @@ Partial Public Class FrmFloatingDaftarKol
             "          WHERE " & vbCrLf &
             "           StatusOnBalanceSheet <> 0 " & v & ") AS d " & where & vbCrLf &
             "          )" & vbCrLf &
-            "          AS dd GROUP BY idkol" & vbCrLf &
+            "          AS dd GROUP BY Idgroup ,idkol" & vbCrLf &
             "          ) AS ddd" & vbCrLf &
             "WHERE (" & vbCrLf &
              "       ddd.BedMon > 0" & vbCrLf &
@@ -508,6 +508,7 @@ Partial Public Class FrmFloatingDaftarKol
       " " & wheresearch & " " & " " & "GROUP BY Idgroup ,idKol ,define_coding.Idmoein ) " & vbCrLf &
             "AS d WHERE ( d.BedMon > 0 OR d.BesMon > 0 )"
                 ElseIf RBtTaraz6.Checked Then
+                    where = where.Replace("define_coding.Idmoein", "Idmoein")
 
                     '------------------------------
                     Sql = "DECLARE @Prv INT " & vbCrLf &
@@ -515,7 +516,7 @@ Partial Public Class FrmFloatingDaftarKol
                   "SELECT * " & vbCrLf &
                   ",MandehBed = CASE WHEN ((BedMon + BedPrv) - (BesMon + BesPrv)) <= 0 THEN 0 ELSE ((BedMon + BedPrv) - (BesMon + BesPrv)) END  " & vbCrLf &
                   ",MandehBes = CASE WHEN ((BesMon + Besprv) - (BedMon + BedPrv)) <= 0 THEN 0 ELSE ((BesMon + Besprv) - (BedMon + BedPrv)) END " & vbCrLf &
-                  "FROM (SELECT  ( ( SELECT nam FROM define_coding WHERE idgroup = dd.idgroup AND idkol = dd.idKol AND Idmoein = 0 ) ) AS nam " & vbCrLf &
+                  "FROM (SELECT  ( ( SELECT nam FROM define_coding WHERE idgroup = dd.idgroup AND idkol = dd.idKol AND Idmoein = dd.Idmoein AND IdTafsil = 0 ) ) AS nam " & vbCrLf &
                   ",( SELECT refrence FROM define_coding WHERE idgroup = dd.idgroup AND idkol = dd.idKol AND Idmoein = dd.Idmoein AND IdTafsil = 0 ) AS refrence" & vbCrLf &
                   ",SUM(BedPrv) AS BedPrv" &
                   ",SUM(BesPrv) AS BesPrv" &
@@ -615,7 +616,7 @@ Partial Public Class FrmFloatingDaftarKol
             "          INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad" & vbCrLf &
             "          INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence" & vbCrLf &
             "          WHERE " & vbCrLf &
-            "           StatusOnBalanceSheet <> 0 " & v & ") AS d " & where & vbCrLf &
+            "           StatusOnBalanceSheet <> 0 " & v & ") AS d " & where.Replace("define_coding.Idmoein", "Idmoein") & vbCrLf &
             "          )" & vbCrLf &
             "          AS dd GROUP BY idkol ,Idgroup ,Idmoein" & vbCrLf &
             "          ) AS ddd" & vbCrLf &
@@ -796,6 +797,7 @@ Partial Public Class FrmFloatingDaftarKol
                 ' Moein level again, but the name joins the kol row and the moein row with '/'.
                 ' Under SQL Server's default CONCAT_NULL_YIELDS_NULL setting, a missing row on
                 ' either side makes the whole name NULL.
+                where = where.Replace("define_coding.Idmoein", "Idmoein")
                 If RBtTaraz4.Checked Then
 
                     ' Both name parts are scalar subqueries, and each must return at most one row
@@ -810,7 +812,7 @@ Partial Public Class FrmFloatingDaftarKol
                                          ",SUM(bed) AS BedMon " & vbCrLf &
                                          ",SUM(bes) AS BesMon FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad " & vbCrLf &
       "INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & vbCrLf &
-      "GROUP BY Idgroup ,idKol ,define_coding.Idmoein ) " & vbCrLf &
+      " " & wheresearch & " GROUP BY Idgroup ,idKol ,define_coding.Idmoein ) " & vbCrLf &
             "AS d WHERE ( d.BedMon > 0 OR d.BesMon > 0 )"
                 ElseIf RBtTaraz6.Checked Then
 
@@ -843,7 +845,7 @@ Partial Public Class FrmFloatingDaftarKol
                 "        FROM " & vbCrLf &
                 "        ListsanadDouble " & vbCrLf &
                 "        INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad " & vbCrLf &
-                "        INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & vbCrLf &
+                "        INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & wheresearch & vbCrLf &
                  "         UNION ALL " & vbCrLf &
                 "         SELECT stat = 1  " & vbCrLf &
                 "          ,bed AS BedPrv   " & vbCrLf &
@@ -934,6 +936,7 @@ Partial Public Class FrmFloatingDaftarKol
 
             ElseIf CmbSarFasl.Text = CmbSarFasl.Items(5) Then
                 ' Tafsil level with a two-part name: the moein name first, then the tafsil name.
+                where = where.Replace("define_coding.Idmoein", "Idmoein")
                 If RBtTaraz4.Checked Then
 
                     ' + is string concatenation here, so nam reads as the moein name, a slash,
@@ -948,7 +951,7 @@ Partial Public Class FrmFloatingDaftarKol
                                          ",SUM(bed) AS BedMon " & vbCrLf &
                                          ",SUM(bes) AS BesMon FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad " & vbCrLf &
       "INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & vbCrLf &
-      "GROUP BY Idgroup ,IdKol ,define_coding.idmoein ,define_coding.IdTafsil ) " & vbCrLf &
+      " " & wheresearch & " GROUP BY Idgroup ,IdKol ,define_coding.idmoein ,define_coding.IdTafsil ) " & vbCrLf &
             "AS d WHERE ( d.BedMon > 0 OR d.BesMon > 0 )"
                 ElseIf RBtTaraz6.Checked Then
 
@@ -1074,6 +1077,7 @@ Partial Public Class FrmFloatingDaftarKol
             ElseIf CmbSarFasl.Text = CmbSarFasl.Items(6) Then
                 ' Same grouping as the previous item; only the order of the name parts differs,
                 ' with the tafsil name first and the moein name second.
+                where = where.Replace("define_coding.Idmoein", "Idmoein")
                 If RBtTaraz4.Checked Then
 
                     Sql = "SELECT * " & vbCrLf &
@@ -1086,7 +1090,7 @@ Partial Public Class FrmFloatingDaftarKol
                                          ",SUM(bed) AS BedMon " & vbCrLf &
                                          ",SUM(bes) AS BesMon FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad " & vbCrLf &
       "INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & vbCrLf &
-      "GROUP BY Idgroup ,IdKol ,define_coding.idmoein ,define_coding.IdTafsil ) " & vbCrLf &
+      " " & wheresearch & " GROUP BY Idgroup ,IdKol ,define_coding.idmoein ,define_coding.IdTafsil ) " & vbCrLf &
             "AS d WHERE ( d.BedMon > 0 OR d.BesMon > 0 )"
                 ElseIf RBtTaraz6.Checked Then
 
@@ -1213,20 +1217,21 @@ Partial Public Class FrmFloatingDaftarKol
             ElseIf CmbSarFasl.Text = CmbSarFasl.Items(7) Then
                 ' Tafsil level with a three-part name built from three lookups joined by '/'. All
                 ' three must find a row for nam not to be NULL.
+                where = where.Replace("define_coding.Idmoein", "Idmoein")
                 If RBtTaraz4.Checked Then
 
 
                     Sql = "SELECT * " & vbCrLf &
                                          ",MandehBed = CASE WHEN (BedMon - BesMon) <= 0 THEN 0 ELSE (BedMon - BesMon) END " & vbCrLf &
                                          ",MandehBes = CASE WHEN (BesMon - BedMon) <= 0 THEN 0 ELSE (BesMon - BedMon) END " & vbCrLf &
-                                         ",( ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = 0 ) + '/' + ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = 0 ) + '/' + ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = d.IdTafsil  ) ) AS nam FROM ( SELECT define_coding.Idgroup " & vbCrLf &
+                                         ",( ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = 0 ) + '/' + ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = 0 ) + '/' + ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = d.IdTafsil  ) ) AS nam FROM ( SELECT define_coding.Idgroup " & vbCrLf &
                                          ",define_coding.idKol" & vbCrLf &
                                          ",define_coding.Idmoein" & vbCrLf &
                                          ",define_coding.IdTafsil" & vbCrLf &
                                          ",SUM(bed) AS BedMon " & vbCrLf &
                                          ",SUM(bes) AS BesMon FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad " & vbCrLf &
       "INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & vbCrLf &
-      "GROUP BY Idgroup ,IdKol ,define_coding.idmoein ,define_coding.IdTafsil ) " & vbCrLf &
+      " " & wheresearch & " GROUP BY Idgroup ,IdKol ,define_coding.idmoein ,define_coding.IdTafsil ) " & vbCrLf &
             "AS d WHERE ( d.BedMon > 0 OR d.BesMon > 0 )"
                 ElseIf RBtTaraz6.Checked Then
 
@@ -1321,7 +1326,7 @@ Partial Public Class FrmFloatingDaftarKol
          "        FROM" & vbCrLf &
          "        ListsanadDouble" & vbCrLf &
          "        INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad" & vbCrLf &
-         "        INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & vbCrLf &
+         "        INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & wheresearch & vbCrLf &
   "         UNION ALL" & vbCrLf &
          "        SELECT stat = 1" & vbCrLf &
          "          ,bed AS BedPrv" & vbCrLf &
