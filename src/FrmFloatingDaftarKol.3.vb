@@ -19,15 +19,15 @@ Partial Public Class FrmFloatingDaftarKol
             If ConectionBank.State <> ConnectionState.Closed Then
                 ConectionBank.Close()
             End If
-            ' The Boolean widens to Long, so this returns -1 when active duplicates exist and 0
-            ' otherwise.
-            Return CountDoubleSand > 0
+            ' Returns the number of active vouchers.
+            Return CountDoubleSand
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then
                 ConectionBank.Close()
             End If
-            ' This stays 0 unless the count was read before the failure, for example when Close
-            ' throws.
+            ' The connection is closed and the error is reported. The count read so far is returned,
+            ' 0 when the query failed, on which both callers stop.
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmFloatingDaftarKol", "CountSanad")
             Return CountDoubleSand
         End Try
     End Function
