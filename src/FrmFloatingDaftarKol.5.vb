@@ -70,7 +70,7 @@ Partial Public Class FrmFloatingDaftarKol
         ' With no vouchers only a message is shown, and none of the filter controls are loaded.
         If CountSanad() = 0 Then
             MessageBox.Show("سندی جهت نمایش وجود ندارد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Me.Enabled = True
+            Me.Close()
         Else
             Me.Show()
             ' The centre list stays disabled until ChkFloatingCenter is checked.
@@ -370,7 +370,7 @@ Partial Public Class FrmFloatingDaftarKol
 
     Private Sub CmbTafsil_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbTafsil.SelectedValueChanged
         Try
-            If IsNumeric(CmbMoein.SelectedValue) Then
+            If IsNumeric(CmbTafsil.SelectedValue) Then
                 TxtTafsilId.Text = CmbTafsil.SelectedValue
             End If
 
