@@ -46,6 +46,10 @@ Public Class FrmGenerateQrBarCode_visitor
                 Return ""
             End If
         Catch ex As Exception
+            If ConectionBank.State = ConnectionState.Closed Then
+            Else
+                ConectionBank.Close()
+            End If
             Return ""
         End Try
     End Function
@@ -227,7 +231,7 @@ Public Class FrmGenerateQrBarCode_visitor
             Else
                 ConectionBank.Close()
             End If
-
+            GetError(ex.Message, "FrmGenerateQrBarCode_visitor", "GetList_Period")
         End Try
     End Sub
     Private Sub BtnCreate_Click(sender As System.Object, e As System.EventArgs) Handles BtnCreate.Click
@@ -245,7 +249,7 @@ Public Class FrmGenerateQrBarCode_visitor
             End If
         End If
         QRCode = ""
-        If GenerateQrBarCode(Dt_Period.Rows(0)("DbName"), txtIP.Text.Trim) Then
+        If Dt_Period.Rows.Count > 0 AndAlso GenerateQrBarCode(Dt_Period.Rows(0)("DbName"), txtIP.Text.Trim) Then
             SaveBarcode()
         End If
     End Sub
