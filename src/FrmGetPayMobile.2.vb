@@ -26,14 +26,15 @@ Partial Public Class FrmGetPayMobile
                 For i = 0 To DGV.Rows.Count - 1
                     ' Each running total lives in its text box as text and is parsed again for
                     ' every row.
-                    Me.TxtChk.Text = CDbl(Me.TxtChk.Text) + IIf(Me.DGV.Item("Cln_MonChk", i).Value.ToString = "", 0, CDbl(Me.DGV.Item("Cln_MonChk", i).Value.ToString))
-                    Me.TxtHavale.Text = CDbl(Me.TxtHavale.Text) + IIf(Me.DGV.Item("Cln_MonHavale", i).Value.ToString = "", 0, CDbl(Me.DGV.Item("Cln_MonHavale", i).Value.ToString))
-                    Me.TxtTakhfif.Text = CDbl(Me.TxtTakhfif.Text) + IIf(Me.DGV.Item("Cln_Disc", i).Value.ToString = "", 0, CDbl(Me.DGV.Item("Cln_Disc", i).Value.ToString))
-                    Me.TxtNaghd.Text = CDbl(Me.TxtNaghd.Text) + IIf(Me.DGV.Item("Cln_Cash", i).Value.ToString = "", 0, CDbl(Me.DGV.Item("Cln_Cash", i).Value.ToString))
+                    Me.TxtChk.Text = CDbl(Me.TxtChk.Text) + If(Convert.ToString(Me.DGV.Item("Cln_MonChk", i).Value) = "", 0, CDbl(Me.DGV.Item("Cln_MonChk", i).Value.ToString))
+                    Me.TxtHavale.Text = CDbl(Me.TxtHavale.Text) + If(Convert.ToString(Me.DGV.Item("Cln_MonHavale", i).Value) = "", 0, CDbl(Me.DGV.Item("Cln_MonHavale", i).Value.ToString))
+                    Me.TxtTakhfif.Text = CDbl(Me.TxtTakhfif.Text) + If(Convert.ToString(Me.DGV.Item("Cln_Disc", i).Value) = "", 0, CDbl(Me.DGV.Item("Cln_Disc", i).Value.ToString))
+                    Me.TxtNaghd.Text = CDbl(Me.TxtNaghd.Text) + If(Convert.ToString(Me.DGV.Item("Cln_Cash", i).Value) = "", 0, CDbl(Me.DGV.Item("Cln_Cash", i).Value.ToString))
                 Next
             End If
             Me.TxtSum.Text = CDbl(Me.TxtChk.Text) + CDbl(Me.TxtHavale.Text) + CDbl(Me.TxtTakhfif.Text) + CDbl(Me.TxtNaghd.Text)
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmGetPayMobile", "Calculate")
         End Try
         ' This runs even when the loop threw, so TxtSum always equals the four totals as they
         ' stand.
@@ -162,7 +163,7 @@ Partial Public Class FrmGetPayMobile
                 conName = ""
             End If
             If Me.ChkBSanad.Checked = True And Not String.IsNullOrEmpty(Me.TxtSanad.Text) Then
-                conSanadCode = " AND id=@FilterId"
+                conSanadCode = " AND CAST(id AS nvarchar(50))=@FilterId"
             Else
                 conSanadCode = ""
             End If
@@ -268,6 +269,9 @@ Partial Public Class FrmGetPayMobile
     ''' </summary>
     Private Sub SetButton()
         Try
+            Me.BtnAccept.Enabled = True
+            Me.BtnAutoSave.Enabled = True
+            Me.BtnCancel.Enabled = True
             If Me.F = "F190" Then
                 Access_Form = Get_Access_Form("F190")
                 If Access_Form <> "-1" Then
@@ -276,7 +280,7 @@ Partial Public Class FrmGetPayMobile
                         Me.BtnAutoSave.Enabled = False
                         Me.BtnCancel.Enabled = False
                     Else
-                        ' Buttons are only disabled here and never enabled again.
+                        ' Buttons are enabled at the start and disabled here where access denies them.
                         If CDbl(Access_Form.Substring(1, 1)) = 0 Then
                             Me.BtnAccept.Enabled = False
                         End If
