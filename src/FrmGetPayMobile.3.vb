@@ -49,7 +49,7 @@ Partial Public Class FrmGetPayMobile
 
             ' Status 1 means the receipt is already confirmed and -1 means it is already rejected.
             ' Only other values go on to rejection.
-            If DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "1" Or DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "-1" Then
+            If DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value IsNot DBNull.Value AndAlso (DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "1" Or DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "-1") Then
                 If DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "1" Then
                     MessageBox.Show("این سند قبلا تایید شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "-1" Then
@@ -94,7 +94,7 @@ Partial Public Class FrmGetPayMobile
             Exit Sub
         End If
 
-        If DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "1" Or DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "-1" Then
+        If DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value IsNot DBNull.Value AndAlso (DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "1" Or DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "-1") Then
             If DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "1" Then
                 MessageBox.Show("این سند قبلا تایید شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf DGV.Item("Cln_Kindsanad", DGV.CurrentRow.Index).Value = "-1" Then
