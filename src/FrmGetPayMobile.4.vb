@@ -119,7 +119,7 @@ Partial Public Class FrmGetPayMobile
                     If .Rows(0)("Chk") <= 0 Then
                         ' The ResidGetpaySanadA5 setting chooses A5 over A4.
                         If .Rows(0)("ResidGetpaySanadA5") = True Then
-                            Dim Rp As New CRP_Resid_Pardakht_TarrafHesabA5
+                            Using Rp As New CRP_Resid_Pardakht_TarrafHesabA5
                             Rp.PrintOptions.PaperSize = PaperSize.PaperA5
                             Application.DoEvents()
                             Rp.SetDataSource(Dt)
@@ -146,8 +146,9 @@ Partial Public Class FrmGetPayMobile
                                 Rp.PrintToPrinter(1, False, 1, Integer.MaxValue)
                             Next
                             Application.DoEvents()
+                            End Using
                         Else
-                            Dim Rp As New CRP_Resid_Pardakht_TarrafHesab
+                            Using Rp As New CRP_Resid_Pardakht_TarrafHesab
                             Rp.PrintOptions.PaperSize = PaperSize.PaperA4
                             Application.DoEvents()
                             Rp.SetDataSource(Dt)
@@ -168,6 +169,7 @@ Partial Public Class FrmGetPayMobile
                                 Rp.PrintToPrinter(1, False, 1, Integer.MaxValue)
                             Next
                             Application.DoEvents()
+                            End Using
                         End If
                     Else
 
@@ -390,7 +392,7 @@ Partial Public Class FrmGetPayMobile
                         ' The A5/A4 choice is the same as for receipts without cheques, but with
                         ' the cheque-line reports.
                         If .Rows(0)("ResidGetpaySanadA5") = True Then
-                            Dim Rp As New CRP_Resid_Pardakht_TarrafHesab2_A5
+                            Using Rp As New CRP_Resid_Pardakht_TarrafHesab2_A5
                             Rp.PrintOptions.PaperSize = PaperSize.PaperA5
                             Application.DoEvents()
                             Rp.SetDataSource(Dt)
@@ -411,8 +413,9 @@ Partial Public Class FrmGetPayMobile
                                 Rp.PrintToPrinter(1, False, 1, Integer.MaxValue)
                             Next
                             Application.DoEvents()
+                            End Using
                         Else
-                            Dim Rp As New CRP_Resid_Pardakht_TarrafHesab2
+                            Using Rp As New CRP_Resid_Pardakht_TarrafHesab2
                             Rp.PrintOptions.PaperSize = PaperSize.PaperA4
                             Application.DoEvents()
                             Rp.SetDataSource(Dt)
@@ -434,6 +437,7 @@ Partial Public Class FrmGetPayMobile
                                 Rp.PrintToPrinter(1, False, 1, Integer.MaxValue)
                             Next
                             Application.DoEvents()
+                            End Using
                         End If
                     End If
                 End If
