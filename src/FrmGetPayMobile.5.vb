@@ -30,7 +30,7 @@ Partial Public Class FrmGetPayMobile
     End If
     ' Pink takes precedence: a row with Cln_Kindsanad "-1" is never turned yellow, even if its
     ' Cln_IdPeople is negative.
-    If DGV.Item("Cln_Kindsanad", e.RowIndex).Value = "-1" Then
+    If DGV.Item("Cln_Kindsanad", e.RowIndex).Value IsNot DBNull.Value AndAlso DGV.Item("Cln_Kindsanad", e.RowIndex).Value = "-1" Then
       DGV.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.Pink
     ElseIf DGV.Item("Cln_IdPeople", e.RowIndex).Value < 0 Then
       DGV.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.Yellow
@@ -39,9 +39,9 @@ Partial Public Class FrmGetPayMobile
 
   Private Sub DGV_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellDoubleClick
     Try
-      ' Any exception in these guards or in FrmGetPay is caught below and dropped without a
-      ' message. That includes a header double-click, where RowIndex is -1.
-      If DGV.CurrentRow Is Nothing Or DGV.CurrentCell Is Nothing Then Exit Sub
+      ' A header double-click (RowIndex -1) does nothing. Any other exception in these guards or
+      ' in FrmGetPay is caught below and reported through GetError.
+      If e.RowIndex < 0 OrElse DGV.CurrentRow Is Nothing Or DGV.CurrentCell Is Nothing Then Exit Sub
       If DGV.Item("Cln_IdSanadSystem", e.RowIndex).Value Is Nothing Then Exit Sub
       If DGV.Item("Cln_IdSanadSystem", e.RowIndex).Value Is DBNull.Value Then Exit Sub
       If String.IsNullOrEmpty(DGV.Item("Cln_IdSanadSystem", e.RowIndex).Value) Then Exit Sub
@@ -57,7 +57,7 @@ Partial Public Class FrmGetPayMobile
       End Using
 
     Catch ex As Exception
-
+      GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmGetPayMobile", "DGV_CellDoubleClick")
     End Try
   End Sub
 
@@ -207,7 +207,7 @@ Partial Public Class FrmGetPayMobile
       B.ShowDialog()
     End Using
     e.Handled = True
-    TxtName.Focus()
+    TxtVisitorNam.Focus()
 
 
     If Not Tmp_Namkala = "" Then
