@@ -85,6 +85,7 @@ Public Class FrmGetMoneyMobile
         Next
         Dim Multi As Boolean = MultiHavaleh And DtHavaleh.Rows.Count > 0 And Havaleh > 0
         Dim Tr As New Transactions.CommittableTransaction
+        Dim Committed As Boolean = False
         Try
             BtnSave.Enabled = False
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
@@ -123,7 +124,7 @@ Public Class FrmGetMoneyMobile
                                                "INSERT INTO Chk_State ( Id ,D_Date ,Current_State ,Disc ,TmpId ,IdUser ,Current_Number_Type,C_Kind,C_Type,C_Type_Chk,C_IdPeople ) VALUES ( @IdChk ,@PayDate ,0 ,@Disc ,NULL ,@IdUser ,@IdSanad ,0,12,1,@IdPeople); SELECT @IdChk",
                                                "@GetDate", R("sodorDate"), "@PayDate", R("Getdate"), "@MoneyChk", R("MoneyChk"), "@NumChk", R("NumChk"), "@Shobeh", R("Shobeh"), "@N_Bank", R("N_Bank"), "@Number_N", R("Number_N"),
                                                "@Disc", R("Sanad_Disc"), "@IdSanad", IdSanad, "@IdUser", IdUser, "@SayadiNumber", R("Sayadi"), "@IdPeople", CLng(TxtIdName.Text))
-                    Exec("UPDATE Mobile_Chk_Get_Pay SET IdSanadSystem=@IdSanadSystem,Confirm=1 WHERE idSanad=@idSanad", "@IdSanadSystem", IdChk, "@idSanad", IdMobile)
+                    Exec("UPDATE Mobile_Chk_Get_Pay SET IdSanadSystem=@IdSanadSystem,Confirm=1 WHERE idSanad=@idSanad AND IdMobileChk=@IdMobileChk", "@IdSanadSystem", IdChk, "@idSanad", IdMobile, "@IdMobileChk", R("IdMobileChk"))
                 Next
                 IdSanadChk = MoeinPeople(IdSanad, Chk, " مبلغ چک بابت سند" & IdSanad & Desc(TxtDisc_Chk), 7)
             End If
@@ -147,6 +148,7 @@ Public Class FrmGetMoneyMobile
             End If
             Exec("UPDATE Mobile_Get_Pay_Sanad SET Idpeople=@Idpeople,IdSanadSystem=@IdSanadSystem,Confirm=1 WHERE Id=@Id", "@Idpeople", CLng(TxtIdName.Text), "@IdSanadSystem", IdSanad, "@Id", IdMobile)
             Tr.Commit()
+            Committed = True
             Tr.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             LIdFac.Text = IdSanad
@@ -155,8 +157,10 @@ Public Class FrmGetMoneyMobile
             If Recivers <> "" Then CheckAppNotification("SwitchingGetpay", "ZarinOrderApp", 0, Recivers)
             Me.Close()
         Catch ex As Exception
-            Tr.Rollback()
-            Tr.Dispose()
+            If Not Committed Then
+                Tr.Rollback()
+                Tr.Dispose()
+            End If
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             BtnSave.Enabled = True
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmGetMoneyMobile", "BtnSave_Click")

@@ -21,6 +21,7 @@ Partial Public Class FrmGetPayMobile
       ' All receipts in one run share this transaction. A failure on any of them rolls back every
       ' receipt already posted in the same run.
       Dim tsSavePay As New Transactions.CommittableTransaction
+      Dim payCommitted As Boolean = False
       Dim filter As String = ""
       Dim CountSelect As Long = 0
 
@@ -94,6 +95,10 @@ Partial Public Class FrmGetPayMobile
             filterTFactor = " WHERE IdSanad IN (" & filterTFactor.Substring(0, filterTFactor.Length() - 1) & ")"
          Else
             MessageBox.Show("فاکتور سندهای موجود، تایید نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            tsSavePay.Dispose()
+            If ConectionBank.State = ConnectionState.Open Then
+               ConectionBank.Close()
+            End If
             Me.Enabled = True
             Exit Sub
          End If
@@ -173,7 +178,7 @@ Partial Public Class FrmGetPayMobile
             Idmoeinbank = 0
             IdsanadChk = 0
 
-            If ConectionBank.State <> ConnectionState.Closed Then
+            If ConectionBank.State = ConnectionState.Broken Then
                ConectionBank.Close()
             End If
 
@@ -405,9 +410,10 @@ Partial Public Class FrmGetPayMobile
                      cmdInsert_check.Parameters.Clear()
                   End Using
 
-                  Using cmdUpdateSanadMobile As New SqlCommand("update Mobile_Chk_Get_Pay set IdSanadSystem=@IdSanadSystem,Confirm=1 where idSanad=@idSanad", ConectionBank)
+                  Using cmdUpdateSanadMobile As New SqlCommand("update Mobile_Chk_Get_Pay set IdSanadSystem=@IdSanadSystem,Confirm=1 where idSanad=@idSanad and IdMobileChk=@IdMobileChk", ConectionBank)
                      cmdUpdateSanadMobile.Parameters.AddWithValue("@IdSanadSystem", SqlDbType.BigInt).Value = idchkgetpay
                      cmdUpdateSanadMobile.Parameters.AddWithValue("@idSanad", SqlDbType.BigInt).Value = DtsFactorcheck.Tables("TCheck").DefaultView(j)("idSanad")
+                     cmdUpdateSanadMobile.Parameters.AddWithValue("@IdMobileChk", SqlDbType.BigInt).Value = DtsFactorcheck.Tables("TCheck").DefaultView(j)("IdMobileChk")
                      cmdUpdateSanadMobile.CommandTimeout = 0
                      cmdUpdateSanadMobile.ExecuteNonQuery()
                   End Using
@@ -551,6 +557,7 @@ Partial Public Class FrmGetPayMobile
          ' The commit comes after every receipt, and notifications are sent only after it, so no
          ' user is told about a posting that was rolled back.
          tsSavePay.Commit()
+         payCommitted = True
          tsSavePay.Dispose()
 
          If ConectionBank.State = ConnectionState.Open Then
@@ -574,8 +581,10 @@ Partial Public Class FrmGetPayMobile
          ' The flag is reset so a failed run cannot carry a multi-transfer state into the next
          ' run.
          MultiHavaleh_savestate = False
-         tsSavePay.Rollback()
-         tsSavePay.Dispose()
+         If Not payCommitted Then
+            tsSavePay.Rollback()
+            tsSavePay.Dispose()
+         End If
 
          If ConectionBank.State = ConnectionState.Open Then
             ConectionBank.Close()
