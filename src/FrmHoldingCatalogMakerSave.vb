@@ -4,6 +4,7 @@ Imports System.IO
 Public Class FrmHoldingCatalogMakerSave
     Dim ImgTemp As Image
     Dim ProgressValue As Integer = 0
+    Dim CatalogSaved As Boolean = False
     Public strDbName As String = ""
 
 
@@ -13,14 +14,14 @@ Public Class FrmHoldingCatalogMakerSave
     End Sub
     ''' <summary>
     ''' Shown fires once the dialog is visible, so the work below runs on the UI thread with the
-    ''' form already painted. UpdateNewInsert runs even when SaveCatalogInpath was cancelled or hit
-    ''' an error, because nothing is reported back.
+    ''' form already painted. UpdateNewInsert runs only when SaveCatalogInpath finished every
+    ''' entry, as recorded in CatalogSaved.
     ''' </summary>
     Private Sub FrmHoldingCatalogMakerSave_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' This lets the label and progress bar paint before the long synchronous save starts.
         Application.DoEvents()
         SaveCatalogInpath()
-        UpdateNewInsert()
+        If CatalogSaved Then UpdateNewInsert()
     End Sub
 
 
@@ -187,12 +188,13 @@ Public Class FrmHoldingCatalogMakerSave
                 Application.DoEvents()
                 Dim img As Image = Nothing
                 For Each tr As DataRow In tblImages.Rows
-                    img = ByteToImageForSave(tr("Image"))
+                    img = ByteToImageForSave(TryCast(tr("Image"), Byte()))
                     If img IsNot Nothing Then
                         ' The name always ends in .jpg, even when CatalogImagesFormat is png. Only
                         ' the encoding changes. ImageOrder in the name keeps several images of one
                         ' product apart.
                         img.Save(Catalogimgpath & "\Img_" & tr("IdKala").ToString & "_" & tr("ImageOrder").ToString & ".jpg", If(CatalogImagesFormat = "png", System.Drawing.Imaging.ImageFormat.Png, System.Drawing.Imaging.ImageFormat.Jpeg))
+                        img.Dispose()
                     End If
                     mCounter += 1
                     ProgressValue = mCountCatImg - (mCountCatImg - mCounter)
@@ -212,6 +214,7 @@ Public Class FrmHoldingCatalogMakerSave
                     img = ByteToImageForSave(tr("Image"))
                     If img IsNot Nothing Then
                         img.Save(Catalogimgpath & "\Category\Cat_" & tr("IdCategory").ToString & ".jpg", If(CatalogImagesFormat = "png", System.Drawing.Imaging.ImageFormat.Png, System.Drawing.Imaging.ImageFormat.Jpeg))
+                        img.Dispose()
                     End If
                     mCounter += 1
                     ProgressValue = mCountCatImg - (mCountCatImg - mCounter)
@@ -230,6 +233,7 @@ Public Class FrmHoldingCatalogMakerSave
                     img = ByteToImageForSave(tr("Image"))
                     If img IsNot Nothing Then
                         img.Save(Catalogimgpath & "\Brand\Br_" & tr("Id").ToString & ".jpg", If(CatalogImagesFormat = "png", System.Drawing.Imaging.ImageFormat.Png, System.Drawing.Imaging.ImageFormat.Jpeg))
+                        img.Dispose()
                     End If
                     mCounter += 1
                     ProgressValue = mCountCatImg - (mCountCatImg - mCounter)
@@ -252,12 +256,14 @@ Public Class FrmHoldingCatalogMakerSave
                         MS = New IO.MemoryStream(ImageByte)
                         img = Image.FromStream(MS)
                         img.Save(Catalogimgpath & "\Banner\Companyicon.Png", System.Drawing.Imaging.ImageFormat.Png)
+                        img.Dispose()
                         If tblImagesCompany IsNot Nothing Then tblImagesCompany.Dispose()
                     Catch ex As Exception
                         PublicFunction.GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmCatalogMakerSave", "SaveCatalogInpath-CompanyImage")
                     End Try
                 End If
             Next m
+            CatalogSaved = True
             ' The success message is shown only when every entry finishes. The GoTo exits jump
             ' past it to CloseForm.
             Me.Close()
