@@ -79,7 +79,7 @@ Public Class FrmIncreaseCreditLimit
     ''' <summary>
     ''' The insert runs on the shared connection, enlisted in its own transaction. TraceUser runs
     ''' only after a commit and outside the transaction. If the insert fails it is rolled back,
-    ''' nothing is logged and the caller is not told.
+    ''' nothing is logged, the error is shown to the user and the caller is not told.
     ''' </summary>
     Private Sub Save()
         Dim CommitTran As New System.Transactions.CommittableTransaction
@@ -104,6 +104,7 @@ Public Class FrmIncreaseCreditLimit
             CommitTran.Rollback()
             CommitTran.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            MessageBox.Show(ex.Message, "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -130,6 +131,7 @@ Public Class FrmIncreaseCreditLimit
             CommitTran.Rollback()
             CommitTran.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            MessageBox.Show(ex.Message, "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -162,6 +164,7 @@ Public Class FrmIncreaseCreditLimit
             CommitTran.Rollback()
             CommitTran.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            MessageBox.Show(ex.Message, "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
