@@ -288,10 +288,11 @@ Public Class FrmKalaAnbarListMSetting
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             Return True
         Catch ex As Exception
-            ' Failures are not reported from here. The caller only sees False.
+            ' Failures are reported from here, and the caller sees False.
             Oterans.Rollback()
             Oterans.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            PublicFunction.GetError(ex.Message & ControlChars.NewLine & ControlChars.NewLine & ex.StackTrace, "FrmKalaAnbarListMSetting", "SaveData")
             Return False
         End Try
     End Function
