@@ -198,7 +198,7 @@ Public Class FrmKalaAnbarListSetting
                 Str_Query &= ",(" & Id_User & ",'Kala_Anbar_List','SortList','ChkSortList','" & CmbSort.SelectedIndex & "')"
             End If
 
-            ' The form stays open when the save fails. SaveData shows no error message.
+            ' The form stays open when the save fails. SaveData reports the error.
             If Me.SaveData(Str_Query, Id_User) = True Then
                 Me.Close()
             End If
@@ -237,6 +237,7 @@ Public Class FrmKalaAnbarListSetting
             Trans.Rollback()
             Trans.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmKalaAnbarListSetting", "SaveData")
             Return False
         End Try
     End Function
