@@ -132,7 +132,8 @@ Public Class FrmKalaListSetting
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then
                 PublicFunction.ConectionBank.Close()
             End If
-            ' Failure is not reported here. BtnSave_Click then keeps the form open.
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmKalaListSetting", "SaveData")
+            ' Failure is reported here, and BtnSave_Click then keeps the form open.
             Return False
         End Try
     End Function
