@@ -11,10 +11,12 @@ Public Class FrmKavenegar
         If Access_Form <> "-1" Then
             If String.IsNullOrEmpty(Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                Me.Close()
                 Exit Sub
             End If
             If Access_Form.Substring(0, 1) = 0 Then
                 MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                Me.Close()
                 Exit Sub
             End If
         End If
