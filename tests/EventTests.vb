@@ -123,6 +123,36 @@ Public Class EventTests
         End Using
     End Sub
 
+    ' FrmDarsadCostKala: a markup typed into the grid editor prices the row at the final cost plus
+    ' the markup, rounded up to a multiple of five: 1236 at 10 percent is 1359.6, priced 1360.
+    <Fact>
+    Public Sub DarsadCostKala_MarkupPriceRoundsUpToFive()
+        Using F As New CYVOVO.FrmDarsadCostKala, Editor As New DataGridViewTextBoxEditingControl
+            F.DGV.Rows.Add()
+            F.DGV("Cln_Name", 0).Value = "چای" : F.DGV("Cln_CostFinal", 0).Value = 1236.0
+            F.DGV.CurrentCell = F.DGV("ClnDarsad1", 0)
+            F.GetType().GetProperty("txt_dgv", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F, Editor)
+            Editor.Text = "10"
+            Assert.Equal(1360.0, CDbl(F.DGV("Cln_Cost", 0).Value))
+        End Using
+    End Sub
+
+    ' FrmConflictEndAccounting: only a click on a row's repair button repairs that row (with no
+    ' server the repair ends in its error box); a header click repairs nothing, even while the
+    ' current cell is a repair button.
+    <Fact>
+    Public Sub ConflictEndAccounting_OnlyTheClickedButtonRepairs()
+        Using F As New CYVOVO.FrmConflictEndAccounting
+            F.DGV.Rows.Add(0, 5, "1403/01/10", "", "", "", 6, "اصلاح تاریخ")
+            F.DGV.CurrentCell = F.DGV("Cln_Delete", 0)
+            Dim Col As Integer = F.DGV.Columns("Cln_Delete").Index
+            Dim Header = Modal.Run(Sub() Modal.Invoke(F, "DGV_CellClick", F.DGV, New DataGridViewCellEventArgs(Col, -1)))
+            Dim Button = Modal.Run(Sub() Modal.Invoke(F, "DGV_CellClick", F.DGV, New DataGridViewCellEventArgs(Col, 0)))
+            Assert.Empty(Header)
+            Assert.StartsWith("MessageBoxForm:خطا:", Assert.Single(Button))
+        End Using
+    End Sub
+
     ' FrmDefineSalaryParameter: the two dates of the time limit follow ChkTime.
     <Fact>
     Public Sub DefineSalaryParameter_TimeBoxEnablesDates()
@@ -236,6 +266,52 @@ Public Class EventTests
             F.txt_dgv = New DataGridViewTextBoxEditingControl
             F.txt_dgv.Text = "2"
             Assert.Equal("4", CStr(F.DGV("Cln_DJoz", R).Value))
+        End Using
+    End Sub
+
+    ' FrmAdd_EditeBimehManagement: a start date with a letter in it is refused with the warning and
+    ' blanked, as a month past 12 is.
+    <Fact>
+    Public Sub BimehStartDateWithALetterIsRefused()
+        Dim Seen As New List(Of String)
+        Using B As New CYVOVO.FrmAdd_EditeBimehManagement
+            B.DGV.Rows.Add(1)
+            B.DGV.CurrentCell = B.DGV("Cln_StartDate", 0)
+            For Each D In {"1403/1a/01", "1403/13/01"}
+                B.DGV("Cln_StartDate", 0).Value = D
+                Seen.Add(Modal.Run(Sub() Modal.Invoke(B, "DGV_CellEndEdit", B.DGV, New DataGridViewCellEventArgs(B.DGV.Columns("Cln_StartDate").Index, 0))).Count & "|" & CStr(B.DGV("Cln_StartDate", 0).Value))
+            Next
+        End Using
+        Assert.Equal({"1|", "1|"}, Seen)
+    End Sub
+
+    ' FrmAccountingListOne: a row with no amount adds nothing to the debit and credit totals, and the
+    ' rows after it still count.
+    <Fact>
+    Public Sub AccountingListOne_RowWithNoAmountAddsNothing()
+        Using F As New CYVOVO.FrmAccountingListOne
+            Dim T As New DataTable
+            T.Columns.Add("MonBed", GetType(Double)) : T.Columns.Add("MonBes", GetType(Double))
+            T.Rows.Add(1500, 0) : T.Rows.Add(DBNull.Value, 700) : T.Rows.Add(2500, 3300)
+            F.DGVSanadList.AutoGenerateColumns = False
+            F.DGVSanadList.DataSource = T
+            Modal.Invoke(F, "CalculateMon")
+            Assert.Equal({Format(4000, "###,###,###"), Format(4000, "###,###,###")}, {F.TxtSumBed.Text, F.TxtSumBes.Text})
+        End Using
+    End Sub
+
+    ' FrmDiscountSabad: Delete removes a row above the last one even when its goods were blanked
+    ' (empty code), and the rows below move up.
+    <Fact>
+    Public Sub DiscountSabad_DeleteRemovesABlankedRow()
+        Using F As New CYVOVO.FrmDiscountSabad
+            F.DGV.Rows.Add(2)
+            F.DGV("Cln_Namkala", 0).Value = "" : F.DGV("Cln_Code", 0).Value = ""
+            F.DGV("Cln_Namkala", 1).Value = "چای" : F.DGV("Cln_Code", 1).Value = 12
+            F.DGV.CurrentCell = F.DGV("Cln_DKol", 0)
+            Dim Boxes As List(Of String) = Modal.Run(Sub() Modal.Invoke(F, "DGV_KeyDown", F.DGV, New KeyEventArgs(Keys.Delete)))
+            Assert.Empty(Boxes)
+            Assert.Equal("چای", CStr(F.DGV("Cln_Namkala", 0).Value))
         End Using
     End Sub
 End Class

@@ -42,4 +42,17 @@ Public Class GetPayKindTests
                       "MessageBoxForm:هشدار:طرف حساب بستانکار را انتخاب کنید", "الف|3", "MessageBoxForm:هشدار:مبلغ سند وارد نشده است",
                       "MessageBoxForm:هشدار:طرف حساب بدهکار را انتخاب کنید", "خطا:BtnSave_Click"}, Seen)
     End Sub
+
+    ' Mobile receipts (FrmGetPayMobile): a receipt with no cheque amount (an empty cell) counts as 0
+    ' in the totals, and the other amounts still add up.
+    <Fact>
+    Public Sub MobileReceipts_TotalsCountEmptyCellsAsZero()
+        Using F As New CYVOVO.FrmGetPayMobile
+            F.DGV.Rows.Add(1)
+            F.DGV("Cln_MonChk", 0).Value = DBNull.Value
+            F.DGV("Cln_MonHavale", 0).Value = "500" : F.DGV("Cln_Disc", 0).Value = "0" : F.DGV("Cln_Cash", 0).Value = "1000"
+            Assert.Empty(Modal.Run(Sub() Modal.Invoke(F, "Calculate")))
+            Assert.Equal({"0", "500", "0", Format(1000, "###,###,###"), Format(1500, "###,###,###")}, {F.TxtChk.Text, F.TxtHavale.Text, F.TxtTakhfif.Text, F.TxtNaghd.Text, F.TxtSum.Text})
+        End Using
+    End Sub
 End Class

@@ -105,6 +105,26 @@ Public Class OperationTests
         Assert.Equal({"10|120", "7|84", "8|96"}, Dt.Rows.Cast(Of DataRow).Select(Function(R) R("KolMandeh") & "|" & R("JozMandeh")))
     End Sub
 
+    ' Goods circulation: with or without a start date, a transfer out of a store (Pre 6) is an
+    ' issue with its own count, and a sales return (Pre 4) nets its count and money against issues.
+    <Fact>
+    Public Sub GardeshKala_TransfersOutAndSalesReturnsAsIssues()
+        Dim Sqls As New List(Of String)
+        OpenFromMenu(Of CYVOVO.FrmGardeshKala)("FrmGardeshKala",
+            Sub(F)
+                F.DGV.Rows.Add("گروه", 5, "کالا", True, True)
+                For Each FromDate In {False, True}
+                    F.ChkTime.Checked = FromDate : F.ChkAzDate.Checked = FromDate
+                    Modal.Run(Sub() F.BtnPrint.PerformClick(), Sub(W) If TypeOf W Is CYVOVO.FrmPrint Then Sqls.Add(CType(W, CYVOVO.FrmPrint).PrintSQl))
+                Next
+            End Sub, "admin")
+        Dim Negated = Function(S As String, Pre As Integer) As Integer
+                          Dim Part = S.Substring(S.IndexOf("Pre = " & Pre), S.IndexOf("Pre = " & (Pre + 1)) - S.IndexOf("Pre = " & Pre)).Replace(" ", "")
+                          Return (Part.Length - Part.Replace("*-1", "").Length) \ 3
+                      End Function
+        Assert.Equal({"0|3", "0|3"}, Sqls.Select(Function(S) Negated(S, 6) & "|" & Negated(S, 4)))
+    End Sub
+
     ' Others: the menu's customer inquiry refuses to show without a party, opens FrmValue only for
     ' an id above zero, and FrmValue names the balance's side.
     <Fact>
@@ -122,5 +142,21 @@ Public Class OperationTests
         Assert.Contains("LCode=7", Opened)
         Assert.Single(Opened.Where(Function(S) S.StartsWith("FrmValue:")))
         Assert.Equal({"بدهکار", "بستانکار", "بی حساب"}, {CYVOVO.FrmValue.BalanceState(250), CYVOVO.FrmValue.BalanceState(-1), CYVOVO.FrmValue.BalanceState(0)})
+    End Sub
+
+    ' Cheques: the cheque profile's timeline shows a state change whose snapshot has no
+    ' description (no "Disc" key) with its state and date only.
+    <Fact>
+    Public Sub ChequeTimeline_StateWithoutDescription()
+        Dim Logs As New DataTable
+        For Each C As String In "ReferenceTable ActionType SnapshotJson OldState NewState ReferenceId ChangedFields ActionDate".Split(" "c)
+            Logs.Columns.Add(C)
+        Next
+        Logs.Rows.Add("Chk_State", "INSERT", "{""D_Date"":""1403/05/02""}", "0", "2", "9", "", "")
+        Using F As New CYVOVO.FrmChequeTimeline
+            Modal.Invoke(F, "BuildTimeline", Logs)
+            Dim Texts = F.FlpTimeline.Controls(0).Controls.OfType(Of Label)().Select(Function(L) L.Text)
+            Assert.Equal({"ثبت وضعیت جدید", "تغییر وضعیت به: [برگشتی] در تاریخ 1403/05/02", ""}, Texts)
+        End Using
     End Sub
 End Class

@@ -152,4 +152,43 @@ Public Class PickerTests
             Assert.Equal("id=6  and st =2", Dv.RowFilter.Trim())
         End Using
     End Sub
+
+    ' Insurance list: picking a person in the name cell of a filled row fills that row and adds no
+    ' empty row, so the grid keeps its two people and its new-row line.
+    <Fact>
+    Public Sub PeopleList_PickOnAFilledBimehRowAddsNoRow()
+        Dim Names As New List(Of String), List As CYVOVO.People_List = Nothing
+        Using F As New CYVOVO.FrmAdd_EditeBimehManagement
+            F.DGV.Rows.Add(2)
+            F.DGV("Cln_PersonnelName", 0).Value = "حسن" : F.DGV("Cln_PersonnelName", 1).Value = "رضا"
+            F.DGV.CurrentCell = F.DGV("Cln_PersonnelName", 0)
+            Modal.Run(Sub() Modal.Invoke(F, "txt_dgv_KeyPress", F.txt_dgv, New KeyPressEventArgs("ع"c)),
+                Sub(W)
+                    Dim L As CYVOVO.People_List = TryCast(W, CYVOVO.People_List)
+                    If L Is Nothing Then Exit Sub
+                    List = L
+                    L.DGV.DataSource = Table("Id Nam refrence Tell1 Tell2 Address GroupName", {7, "علی", "", "0912", "", "تهران", "عمده"}, {8, "عباس", "", "0913", "", "قم", "خرده"}).DefaultView
+                    L.DGV.CurrentCell = L.DGV("Cln_Nam", 1)
+                    L.BtnOk.PerformClick()
+                End Sub)
+            List.Dispose()
+            Names.AddRange(F.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Cln_PersonnelName").Value)))
+        End Using
+        Assert.Equal({"عباس", "رضا", Nothing}, Names)
+    End Sub
+
+    ' People attributes: in AttributePeople_list's search box each Down moves the current row (two
+    ' from the first row reach the third) and Enter hands back the row moved to.
+    <Fact>
+    Public Sub AttributePeopleList_DownKeysMoveTheRowEnterPicksIt()
+        Using F As New CYVOVO.AttributePeople_list
+            F.DGV.AutoGenerateColumns = False
+            F.DGV.DataSource = Table("IdA IdV NamA NamV Manualcode", {1, 0, "رنگ", "", 1}, {2, 5, "سایز", "بزرگ", 2}, {3, 0, "جنس", "", 3}).DefaultView
+            F.DGV.CurrentCell = F.DGV(0, 0)
+            For Each K In {Keys.Down, Keys.Down, Keys.Return}
+                Modal.Invoke(F, "TxtSearch_KeyDown", F.TxtSearch, New KeyEventArgs(K))
+            Next
+        End Using
+        Assert.Equal({"3", "جنس"}, {CStr(CYVOVO.IdKala), CYVOVO.Tmp_Namkala})
+    End Sub
 End Class

@@ -64,4 +64,23 @@ Public Class SmallBreakTests
         Assert.Equal({"چای|12|3|30|خوراکی - نوشیدنی", "برنج|14|7|0|خوراکی - غلات"}, Rows)
         Assert.Empty(CYVOVO.AllSelectKala)
     End Sub
+
+    ' DefineLevelCostKala in a read-only period: the buttons that delete or add are off, and so are
+    ' "حذف قیمت درتمام سطوح" and the city import, which delete prices in every level or add levels.
+    ' With no server its Load closes the form after the error box of its list, so the form is taken
+    ' while that box is open and read once it has closed.
+    <Fact>
+    Public Sub LevelCostKala_ReadOnlyPeriodOffersNoBulkDeleteOrImport()
+        Dim F As CYVOVO.DefineLevelCostKala = Nothing, Before As Long = CYVOVO.AllowEdit
+        CYVOVO.AllowEdit = 1
+        Try
+            OperationTests.OpenFromMenu(Of Form)("DefineLevelCostKala",
+                Sub(W) If F Is Nothing Then F = Application.OpenForms.OfType(Of CYVOVO.DefineLevelCostKala)().FirstOrDefault(), "admin")
+        Finally
+            CYVOVO.AllowEdit = Before
+        End Try
+        Using F
+            Assert.Equal("False|False|False|False", String.Join("|", F.BtnDelKala.Enabled, F.BtnDelKalaAll.Enabled, F.cmdadd.Enabled, F.btnImportCityCostKala.Enabled))
+        End Using
+    End Sub
 End Class
