@@ -92,7 +92,7 @@ Public Class FormSetstartId
         End If
     End Sub
 
-    Private Function ToAsciiDigits(value As String) As String
+    Friend Shared Function ToAsciiDigits(value As String) As String
         Dim sb As New System.Text.StringBuilder()
         For Each c As Char In value
             If Char.IsDigit(c) Then

@@ -54,7 +54,7 @@ Public Class FrmCatalogTagList
             If Not String.IsNullOrEmpty(TxtSerch.Text.Trim) Then
                 ' Doubling single quotes keeps the filter expression valid for names containing an
                 ' apostrophe.
-                DtTag.DefaultView.RowFilter = "TagName like '%" & EscapeLikeChars(TxtSerch.Text.Trim).Replace("'", "''") & "%'"
+                DtTag.DefaultView.RowFilter = "TagName like '%" & FrmFloatingCodingList.EscapeLike(TxtSerch.Text.Trim) & "%'"
             Else
                 DtTag.DefaultView.RowFilter = ""
             End If
@@ -62,18 +62,6 @@ Public Class FrmCatalogTagList
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmCatalogTagList", "TxtName_TextChanged")
         End Try
     End Sub
-    Private Function EscapeLikeChars(Value As String) As String
-        Dim Sb As New System.Text.StringBuilder
-        For Each C As Char In Value
-            Select Case C
-                Case "*"c, "["c, "]"c
-                    Sb.Append("[").Append(C).Append("]")
-                Case Else
-                    Sb.Append(C)
-            End Select
-        Next
-        Return Sb.ToString
-    End Function
     Private Sub DGV_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellValueChanged
         Try
             If DGV.Rows.Count > 0 Then

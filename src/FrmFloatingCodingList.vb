@@ -82,7 +82,7 @@ Public Class FrmFloatingCodingList
         End Try
     End Sub
 
-    Private Function EscapeLike(ByVal s As String) As String
+    Friend Shared Function EscapeLike(ByVal s As String) As String
         Dim sb As New System.Text.StringBuilder
         For Each c As Char In s
             Select Case c

@@ -55,7 +55,7 @@ Public Class SetStartIdFactorFrom
     Private Sub valid()
         ' Digits typed on a Persian layout pass the key filter; they are turned into Latin digits.
         For Each Txt As TextBox In {TxtSell, TxtBackSell, TxtBuy, TxtBackBuy}
-            Txt.Text = New String(Txt.Text.Select(Function(c) If(Char.IsDigit(c), ChrW(AscW("0"c) + CInt(Char.GetNumericValue(c))), c)).ToArray())
+            Txt.Text = FormSetstartId.ToAsciiDigits(Txt.Text)
         Next
         ' An empty field falls back to 1, so the conversions below never get an empty string.
         If TxtSell.Text = "" Then TxtSell.Text = "1"
