@@ -244,7 +244,7 @@ Public Class FrmManageChkSetting
     End Sub
     ''' <summary>
     ''' Runs the delete and the insert in one transaction, so a failed insert rolls back and the
-    ''' user's earlier rows survive. Returns False on failure without reporting it, and the caller
+    ''' user's earlier rows survive. Reports the error and returns False on failure, and the caller
     ''' then leaves the window open.
     ''' </summary>
     Private Function SaveData(ByVal InsertQuery As String, ByVal IdUser As Int64) As Boolean
@@ -272,6 +272,7 @@ Public Class FrmManageChkSetting
             TransactionScope.Rollback()
             TransactionScope.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmManageChkSetting", "SaveData")
             Return False
         End Try
     End Function
