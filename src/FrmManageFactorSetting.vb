@@ -281,7 +281,7 @@ Public Class FrmManageFactorSetting
     End Sub
     ''' <summary>
     ''' Replaces all ManageFactor rows for IdUser with the given VALUES list in one transaction.
-    ''' Returns False on any failure without reporting the error.
+    ''' Returns False on any failure after reporting the error.
     ''' </summary>
     Private Function SaveData(ByVal InsertQuery As String, ByVal IdUser As Long) As Boolean
         Dim Sql As String
@@ -320,6 +320,7 @@ Public Class FrmManageFactorSetting
             TranSql.Rollback()
             TranSql.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmManageFactorSetting", "SaveData")
             SaveData = False
         End Try
     End Function
