@@ -134,10 +134,10 @@ Partial Public Class FrmManageFollowing_CRM
         Dim sql As String = ""
         Dim adp As New SqlClient.SqlDataAdapter
         Dim ds As New DataSet
-        ' Usernam here comes from the user on FirstFollow_Crm. In the overdue and current lists it
-        ' is the activity's user, while filtering and grouping here still use the activity's user.
+        ' Usernam here comes from the activity's user, as in the overdue and current lists, and
+        ' matches the user used for filtering and grouping.
         sql = "SELECT FirstFollow_Crm.id AS Id,IdPeople,FollowingActivity_Crm.IdUser,max(D_Date_StartNextFollow) as D_Date_StartNextFollow,D_datesave,max(D_Date_EndNextFollow) as D_Date_EndNextFollow,Define_People.Nam as peopleNam,Define_User.Nam as Usernam" & " " &
-"FROM FirstFollow_Crm INNER JOIN FollowingActivity_Crm ON FollowingActivity_Crm.IdFirstFollw = FirstFollow_Crm.id INNER JOIN Define_People ON Define_People.ID = FirstFollow_Crm.idpeople INNER JOIN define_user ON define_user.Id = FirstFollow_Crm.iduser where @Today<D_Date_StartNextFollow " & If(Id_User = 1, "", " and FollowingActivity_Crm.IdUser=@IdUser") & " group by FirstFollow_Crm.id,IdPeople,Define_People.Nam ,D_datesave,FollowingActivity_Crm.IdUser,Define_User.Nam "
+"FROM FirstFollow_Crm INNER JOIN FollowingActivity_Crm ON FollowingActivity_Crm.IdFirstFollw = FirstFollow_Crm.id INNER JOIN Define_People ON Define_People.ID = FirstFollow_Crm.idpeople INNER JOIN define_user ON define_user.Id = FollowingActivity_Crm.iduser where @Today<D_Date_StartNextFollow " & If(Id_User = 1, "", " and FollowingActivity_Crm.IdUser=@IdUser") & " group by FirstFollow_Crm.id,IdPeople,Define_People.Nam ,D_datesave,FollowingActivity_Crm.IdUser,Define_User.Nam "
 
         adp = New SqlClient.SqlDataAdapter(sql, DataSource)
         adp.SelectCommand.Parameters.AddWithValue("@Today", GetDate(0))
