@@ -239,7 +239,7 @@ Public Class FrmManageKalaPrice
                             ' After a removal, selection moves to the row above, clamped to 0 when
                             ' the first row was deleted.
                             NextRow = DGV.CurrentRow.Index - 1
-                            DGV.Rows.RemoveAt(DGV.CurrentRow.Index)
+                            If Not DGV.CurrentRow.IsNewRow Then DGV.Rows.RemoveAt(DGV.CurrentRow.Index)
                         End If
 
 
