@@ -20,7 +20,7 @@ Public Class FrmMobileFactorAutoSaveError
     End Sub
 
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
-        Dim SFD = New SaveFileDialog
+        Using SFD As New SaveFileDialog
 
         SFD.Title = "تعیین مسیر ذخیره سازی فایل"
 
@@ -28,8 +28,8 @@ Public Class FrmMobileFactorAutoSaveError
 
         ' Cancelling the dialog leaves FileName empty, so nothing is written.
         If Not SFD.FileName = "" Then
-            ' ".txt" is always appended, so a name typed as "a.txt" is saved as "a.txt.txt".
-            Dim url = SFD.FileName + ".txt"
+            ' ".txt" is appended unless the chosen name already ends with it.
+            Dim url = If(SFD.FileName.EndsWith(".txt", StringComparison.OrdinalIgnoreCase), SFD.FileName, SFD.FileName + ".txt")
             Dim st = New StreamWriter(url, True)
             st.Close()
             If (exportDataGridView(url, DGV)) Then
@@ -40,10 +40,11 @@ Public Class FrmMobileFactorAutoSaveError
                 MessageBox.Show("بروز خطا در حین ذخیره فایل", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
+        End Using
     End Sub
     ''' <summary>
-    ''' Writes each cell on its own line, with a dash line after each row. Any exception, including
-    ''' an empty cell, returns False.
+    ''' Writes each cell on its own line, with a dash line after each row. An empty cell is written
+    ''' as a blank line. Any exception returns False.
     ''' </summary>
     Private Function exportDataGridView(ByVal filePath As String, ByVal DGV As DataGridView) As Boolean
         Try
@@ -52,7 +53,7 @@ Public Class FrmMobileFactorAutoSaveError
                 For Each r As DataGridViewRow In DGV.Rows
                     For Each cell As DataGridViewCell In r.Cells
                         If (cell.ColumnIndex <> 3) Then
-                            writer.WriteLine(cell.Value.ToString())
+                            writer.WriteLine(Convert.ToString(cell.Value))
                         End If
                     Next
                     writer.WriteLine("-----------------------------")

@@ -27,7 +27,7 @@ Public Class FrmTTMSShowError
     End Sub
 
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
-        Dim bm As New SaveFileDialog
+        Using bm As New SaveFileDialog
 
         bm.Title = "تعیین مسیر ذخیره سازی فایل"
 
@@ -35,7 +35,7 @@ Public Class FrmTTMSShowError
 
         Dim subPath As [String] = bm.FileName
         If subPath = "" Then Return
-        subPath = subPath + ".txt"
+        If Not subPath.EndsWith(".txt", StringComparison.OrdinalIgnoreCase) Then subPath = subPath + ".txt"
         ' This only ensures the file exists; the export opens it again without append and
         ' overwrites it.
         Dim s As IO.StreamWriter = New IO.StreamWriter(subPath, True)
@@ -48,7 +48,7 @@ Public Class FrmTTMSShowError
         Else
             MessageBox.Show("بروز خطا در حین ذخیره فایل", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
-
+        End Using
     End Sub
 
     Private Function exportDataGridView(ByVal filePath As String, ByVal DGV As DataGridView) As Boolean
@@ -59,9 +59,8 @@ Public Class FrmTTMSShowError
                         ' Index 3 is the hidden Need column, so each exported row holds Id, Name
                         ' and Error. This depends on the column order in the designer.
                         If cell.ColumnIndex <> 3 Then
-                            ' A cell holding Nothing throws here, and the whole export then
-                            ' reports failure.
-                            writer.WriteLine(cell.Value.ToString())
+                            ' A cell holding Nothing is written as a blank line.
+                            writer.WriteLine(Convert.ToString(cell.Value))
                         End If
                     Next
                     writer.WriteLine("-----------------------------")
