@@ -221,8 +221,8 @@ Public Class FrmMobileManageFactorSetting
             Query_Str &= "(@IdUser,'MobileManageFactor','DataGridColumn','ChkClnSumKol','" & ChkClnSumKol.Checked.ToString & "'),"
             Query_Str &= "(@IdUser,'MobileManageFactor','DataGridColumn','ChkAnbar','" & ChkAnbar.Checked.ToString & "')"
 
-            ' When the save fails, the form stays open with no message, because SaveData returns
-            ' False instead of raising the error.
+            ' When the save fails, the form stays open, because SaveData logs the error and
+            ' returns False instead of raising it.
             If SaveData(Query_Str, Id_User) Then
                 Me.Close()
             End If
@@ -256,12 +256,13 @@ Public Class FrmMobileManageFactorSetting
             End If
             Return True
         Catch ex As Exception
-            ' Returns False without logging anything, and the caller leaves the form open.
+            ' Logs the error and returns False, and the caller leaves the form open.
             ts.Rollback()
             ts.Dispose()
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()
             End If
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmMobileManageFactorSetting", "SaveData")
             Return False
         End Try
     End Function
