@@ -11,14 +11,15 @@ Partial Public Class AllKalaSod
             ' An empty or missing access string means no rights were assigned, so the form closes.
             If String.IsNullOrEmpty(Access_Form) = True Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' Close does not end this handler, so the column and filter setup below still
-                ' runs.
+                ' Close does not end this handler, so Exit Sub skips the setup below.
                 Me.Close()
+                Exit Sub
             ElseIf CType(Access_Form.Substring(0, 1), Double) = 0 Then
                 ' Only the first character is read, and it must be numeric; "0" means access to
                 ' this form is blocked.
                 MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
+                Exit Sub
             End If
         End If
         ' Batch and expiry columns show only when in use: with neither, all three columns and the

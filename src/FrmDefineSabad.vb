@@ -19,6 +19,7 @@ Public Class FrmDefineSabad
             If String.IsNullOrEmpty(Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
+                Exit Sub
             Else
                 ' Access_Form is read by position: 0 open, 1 add, 2 edit, 3 delete, with "0"
                 ' meaning denied. For example, "1101" opens the form and allows add and edit but
@@ -26,6 +27,7 @@ Public Class FrmDefineSabad
                 If Access_Form.Substring(0, 1) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If

@@ -76,13 +76,15 @@ Public Class FrmDefine_SellPowerCraft
             If String.IsNullOrEmpty(Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Call Me.Close()
+                Exit Sub
             Else
-                ' Close does not leave this handler, so RefreshBank and SetButton below still run
-                ' on a form that is closing. Any of the first three digits being 0 closes it;
+                ' Close does not leave this handler, so Exit Sub skips RefreshBank and SetButton
+                ' below. Any of the first three digits being 0 closes it;
                 ' non-digit text there makes CDbl throw, and this handler has no catch.
                 If CDbl(Access_Form.Substring(0, 1)) = 0 Or CDbl(Access_Form.Substring(1, 1)) = 0 Or CDbl(Access_Form.Substring(2, 1)) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Call Me.Close()
+                    Exit Sub
                 End If
             End If
         End If

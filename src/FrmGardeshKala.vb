@@ -6,12 +6,14 @@ Public Class FrmGardeshKala
             If String.IsNullOrEmpty(Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Close()
+                Exit Sub
             Else
                 ' An Access_Form of "-1" skips all checks. An empty value means no rights have
                 ' been set. A leading 0 means access is blocked.
                 If Access_Form.Substring(0, 1) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Close()
+                    Exit Sub
                 End If
             End If
         End If

@@ -223,10 +223,12 @@ Partial Public Class FrmGetPayMobile
                 If String.IsNullOrEmpty(Access_Form) Then
                     MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 Else
                     If CDbl(Access_Form.Substring(0, 1)) = 0 Then
                         MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Me.Close()
+                        Exit Sub
                     End If
                 End If
             End If
@@ -236,10 +238,12 @@ Partial Public Class FrmGetPayMobile
                 If String.IsNullOrEmpty(Access_Form) Then
                     MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 Else
                     If CDbl(Access_Form.Substring(0, 1)) = 0 Then
                         MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Me.Close()
+                        Exit Sub
                     End If
                 End If
             End If

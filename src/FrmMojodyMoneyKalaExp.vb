@@ -24,10 +24,12 @@ Public Class FrmMojodyMoneyKalaExp
                 If String.IsNullOrEmpty(Access_Form) Then
                     MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 Else
                     If Access_Form.Substring(0, 1) = 0 Then
                         MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Me.Close()
+                        Exit Sub
                     End If
                 End If
             End If
@@ -61,8 +63,8 @@ Public Class FrmMojodyMoneyKalaExp
     Private Sub GetKala(Optional ByVal i As Long = 2)
         Try
             If Not firstLoad Then Exit Sub
-            ' The form stays disabled while the query runs. Only the success path turns it back
-            ' on.
+            ' The form stays disabled while the query runs. Both the success and the error path
+            ' turn it back on.
             Me.Enabled = False
             Ds.Clear()
             ' Ds.Clear keeps the "Define_Kala" table and removes its rows, so Fill loads into the
@@ -151,6 +153,7 @@ Public Class FrmMojodyMoneyKalaExp
             CalculateMon()
             Me.Enabled = True
         Catch ex As Exception
+            Me.Enabled = True
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmMojodyMoneyKalaExp", "GetKala")
         End Try
     End Sub
@@ -359,13 +362,13 @@ Public Class FrmMojodyMoneyKalaExp
         ' example, 1234567.89 becomes "1,234,568". Shorter text such as "0.5" stays as it is.
         If TxtAllMon.Text.Length > 3 Then
             FormatedStr = Format(TxtAllMon.Text.Replace(",", ""))
-            TxtAllMon.Text = Format(Val(FormatedStr), "###,###,###")
+            TxtAllMon.Text = Format(Val(FormatedStr), "###,###,##0")
         Else
             TxtAllMon.Text = CDbl(TxtAllMon.Text)
         End If
         If TxtEndAllMon.Text.Length > 3 Then
             FormatedStr = Format(TxtEndAllMon.Text.Replace(",", ""))
-            TxtEndAllMon.Text = Format(Val(FormatedStr), "###,###,###")
+            TxtEndAllMon.Text = Format(Val(FormatedStr), "###,###,##0")
         Else
             TxtEndAllMon.Text = CDbl(TxtEndAllMon.Text)
         End If
@@ -382,9 +385,9 @@ Public Class FrmMojodyMoneyKalaExp
             If ChkMojody.Checked = True And Not ChkGroup.Checked Then
                 dv.RowFilter = If(RdoP.Checked = True, "KolCount>0", If(RdoZ.Checked = True, "KolCount=0", "KolCount<0"))
             ElseIf Not ChkMojody.Checked And ChkGroup.Checked Then
-                dv.RowFilter = "IdCodeOne=" & CmbOne.SelectedValue & If(ChkTwoGroup.Checked = True, " AND IdCodeTwo=" & Cmbtwo.SelectedValue, "") & If(ChkKala.Checked = True, " AND Id=" & TxtIdName.Text, "") & If(ChkSelectBatch.Checked = True, " AND batch=" & TxtIdPart.Text, "")
+                dv.RowFilter = "IdCodeOne=" & CmbOne.SelectedValue & If(ChkTwoGroup.Checked = True, " AND IdCodeTwo=" & Cmbtwo.SelectedValue, "") & If(ChkKala.Checked = True, " AND Id=" & TxtIdName.Text, "") & If(ChkSelectBatch.Checked = True, " AND batch='" & TxtIdPart.Text & "'", "")
             ElseIf ChkMojody.Checked = True And ChkGroup.Checked = True Then
-                dv.RowFilter = If(RdoP.Checked = True, "KolCount>0", If(RdoZ.Checked = True, "KolCount=0", "KolCount<0")) & " AND IdCodeOne=" & CmbOne.SelectedValue & If(ChkTwoGroup.Checked = True, " AND IdCodeTwo=" & Cmbtwo.SelectedValue, "") & If(ChkKala.Checked = True, " AND Id=" & TxtIdName.Text, "") & If(ChkSelectBatch.Checked = True, " AND batch=" & TxtIdPart.Text, "")
+                dv.RowFilter = If(RdoP.Checked = True, "KolCount>0", If(RdoZ.Checked = True, "KolCount=0", "KolCount<0")) & " AND IdCodeOne=" & CmbOne.SelectedValue & If(ChkTwoGroup.Checked = True, " AND IdCodeTwo=" & Cmbtwo.SelectedValue, "") & If(ChkKala.Checked = True, " AND Id=" & TxtIdName.Text, "") & If(ChkSelectBatch.Checked = True, " AND batch='" & TxtIdPart.Text & "'", "")
             Else
                 dv.RowFilter = ""
             End If
@@ -466,6 +469,8 @@ Public Class FrmMojodyMoneyKalaExp
             ChkAzDate.Enabled = True
             ChkTaDate.Enabled = True
             ChkTaDate.Checked = True
+            FarsiDate1.Enabled = ChkAzDate.Checked
+            FarsiDate2.Enabled = ChkTaDate.Checked
         Else
             FarsiDate1.Enabled = False
             FarsiDate2.Enabled = False
@@ -512,9 +517,9 @@ Public Class FrmMojodyMoneyKalaExp
     ''' AccessToFormKalaList is 1 only while the list is open.
     ''' </summary>
     Private Sub TxtName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtName.KeyPress
-        AccessToFormKalaList = 1
         If e.KeyChar = ChrW(13) Then Exit Sub
-        If e.KeyChar = ChrW(27) Then Me.Close()
+        If e.KeyChar = ChrW(27) Then Me.Close() : Exit Sub
+        AccessToFormKalaList = 1
         Using Frm As New Kala_List
             Frm.TxtSearch.Text = e.KeyChar
             Frm.strone = CmbOne.Text
@@ -607,7 +612,7 @@ Public Class FrmMojodyMoneyKalaExp
             FRM.ShowDialog()
         End Using
         If Tmp_Namkala <> "" Then
-            If DGV.RowCount > 1 Then
+            If DGV.RowCount > 0 Then
                 For i As Integer = 0 To DGV.RowCount - 1
                     If DGV("Cln_Id", i).Value = IdKala Then
                         DGV("Cln_Nam", i).Selected = True
@@ -692,7 +697,7 @@ Public Class FrmMojodyMoneyKalaExp
         Dim query As String = ""
 
         StringOptionToPrint = ""
-        StringOptionToPrint = " گزارش موجودی ریالی انبار بر حسب  "
+        StringOptionToPrint = " گزارش موجودی ریالی کالا بر حسب  "
         If RdoFifo.Checked Or RdoFifoWMA.Checked Then
             StringOptionToPrint = StringOptionToPrint & " " & RdoFifo.Text
         ElseIf RdoMozon.Checked Then

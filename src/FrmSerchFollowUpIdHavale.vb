@@ -23,11 +23,13 @@ Public Class FrmSerchFollowUpIdHavale
             If String.IsNullOrEmpty(Access_Form) = True Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
+                Exit Sub
 
             Else
                 If Access_Form.Substring(0, 1) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If

@@ -12,10 +12,12 @@ Partial Public Class FrmStoreOrder
             If String.IsNullOrEmpty(Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 Me.Close()
+                Exit Sub
             Else
                 If Access_Form.Substring(0, 1) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If

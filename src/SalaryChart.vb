@@ -17,6 +17,7 @@ Public Class SalaryChart
             If String.IsNullOrEmpty(Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
+                Exit Sub
             Else
                 ' The first character of the access string is the open or blocked flag, and "0"
                 ' means blocked. VB converts it for the comparison with the number 0.
@@ -25,6 +26,7 @@ Public Class SalaryChart
                                     MessageBoxButtons.OK,
                                     MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If
