@@ -56,10 +56,11 @@ Partial Public Class FrmMultiGetMoney
                 ' TxtExitFactor must hold a whole number here. Empty or non-numeric text makes
                 ' CType throw before any question is shown.
                 If FillDt_List_Havale(CType(TxtExitFactor.Text.Trim, Long), 12) = False Then
-                    ' The default button is No, so pressing Enter declines. Answering No leaves
-                    ' the form open but skips GetLabelMon, so the total boxes are not refreshed.
+                    ' The default button is No, so pressing Enter declines. Answering No closes
+                    ' the form.
                     ' Answering Yes continues, and the transfers must be entered again.
                     If MessageBox.Show("بازخوانی اطلاعات  چند حواله ای این سند دچار مشکل شده است برای ویرایش سند باید دوباره اطلاعات حواله ها را وارد کنید  برای ادامه کار مطمئن هستید  ", "سئوال", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
+                        Me.Close()
                         Exit Sub
                     End If
                 End If
