@@ -27,8 +27,8 @@ Partial Public Class FrmMultiGetMoney
              "WHERE Type_R = " & Type & " and Get_Pay_Sanad.IdExitFactor=" & IdExitFactor
             adapter = New SqlDataAdapter(StrHavaleh, DataSource)
             ' Dt_List_Havale must already exist. Rows already in it are not cleared here.
-            adapter.Fill(Dt_List_Havale)
-            If Dt_sanad_havaleh.Rows.Count > 0 Then
+            Dim LoadedRows As Integer = adapter.Fill(Dt_List_Havale)
+            If LoadedRows > 0 Then
                 MultiHavaleh_savestate = True
             End If
             Return True
