@@ -17,7 +17,7 @@ Partial Public Class FrmMultiGetMoney
                 _FrmHavalehBank.temporary_Active_Multihavaleh = True
                 ' The dialog is prefilled only for a positive transfer amount. Otherwise it opens
                 ' with amount 0.
-                If IIf(DGV.Item("Cln_MonHavaleh", DGV.CurrentRow.Index).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_MonHavaleh", DGV.CurrentRow.Index).Value), 0, CDbl(DGV.Item("Cln_MonHavaleh", DGV.CurrentRow.Index).Value)) > 0 Then
+                If If(DGV.Item("Cln_MonHavaleh", DGV.CurrentRow.Index).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_MonHavaleh", DGV.CurrentRow.Index).Value), 0, CDbl(DGV.Item("Cln_MonHavaleh", DGV.CurrentRow.Index).Value)) > 0 Then
                     _FrmHavalehBank.txtBank.Text = DGV.Item("Cln_NameBankHavaleh", DGV.CurrentRow.Index).Value
                     _FrmHavalehBank.txtIdBank.Text = DGV.Item("Cln_IdBank", DGV.CurrentRow.Index).Value
                     _FrmHavalehBank.txtMon.Text = DGV.Item("Cln_MonHavaleh", DGV.CurrentRow.Index).Value
@@ -56,7 +56,7 @@ Partial Public Class FrmMultiGetMoney
                                 List_HavaleArray(i).Type_R = If(Dt_List_Havale.DefaultView(i)("Type_R") Is DBNull.Value, 0, Dt_List_Havale.DefaultView(i)("Type_R"))
                                 List_HavaleArray(i).Type_number = Dt_List_Havale.DefaultView(i)("Type_number")
                                 List_HavaleArray(i).Idpos = If(Dt_List_Havale.DefaultView(i)("Idpos") Is DBNull.Value, 0, Dt_List_Havale.DefaultView(i)("Idpos"))
-                                List_HavaleArray(i).Namepos = If(Dt_List_Havale.DefaultView(i)("Idpos") Is DBNull.Value Or Dt_List_Havale.DefaultView(i)("Idpos") = 0, "", PublicFunction.GepDevicePosname(Dt_List_Havale.DefaultView(i)("Idpos")))
+                                List_HavaleArray(i).Namepos = If(Dt_List_Havale.DefaultView(i)("Idpos") Is DBNull.Value OrElse Dt_List_Havale.DefaultView(i)("Idpos") = 0, "", PublicFunction.GepDevicePosname(Dt_List_Havale.DefaultView(i)("Idpos")))
                             Next
                         End If
                         ' The filter is cleared first so that the positional RemoveAt below
@@ -239,10 +239,10 @@ Partial Public Class FrmMultiGetMoney
         ' 450,000. Any exception leaves both cells unchanged.
         Try
             Dim sum As Decimal = 0D
-            sum = IIf(DGV.Item("Cln_MonCash", RowNumber).Value Is DBNull.Value Or DGV.Item("Cln_MonCash", RowNumber).Value Is Nothing, 0, CDbl(DGV.Item("Cln_MonCash", RowNumber).Value)) +
-                (IIf(DGV.Item("Cln_MonHavaleh", RowNumber).Value Is DBNull.Value Or DGV.Item("Cln_MonHavaleh", RowNumber).Value Is Nothing, 0, CDbl(DGV.Item("Cln_MonHavaleh", RowNumber).Value)) +
-                IIf(DGV.Item("Cln_MonDiscount", RowNumber).Value Is DBNull.Value Or DGV.Item("Cln_MonDiscount", RowNumber).Value Is Nothing, 0, CDbl(DGV.Item("Cln_MonDiscount", RowNumber).Value))) +
-                IIf(DGV.Item("Cln_MonChk", RowNumber).Value Is DBNull.Value Or DGV.Item("Cln_MonChk", RowNumber).Value Is Nothing, 0, CDbl(DGV.Item("Cln_MonChk", RowNumber).Value))
+            sum = If(DGV.Item("Cln_MonCash", RowNumber).Value Is DBNull.Value OrElse DGV.Item("Cln_MonCash", RowNumber).Value Is Nothing, 0, CDbl(DGV.Item("Cln_MonCash", RowNumber).Value)) +
+                (If(DGV.Item("Cln_MonHavaleh", RowNumber).Value Is DBNull.Value OrElse DGV.Item("Cln_MonHavaleh", RowNumber).Value Is Nothing, 0, CDbl(DGV.Item("Cln_MonHavaleh", RowNumber).Value)) +
+                If(DGV.Item("Cln_MonDiscount", RowNumber).Value Is DBNull.Value OrElse DGV.Item("Cln_MonDiscount", RowNumber).Value Is Nothing, 0, CDbl(DGV.Item("Cln_MonDiscount", RowNumber).Value))) +
+                If(DGV.Item("Cln_MonChk", RowNumber).Value Is DBNull.Value OrElse DGV.Item("Cln_MonChk", RowNumber).Value Is Nothing, 0, CDbl(DGV.Item("Cln_MonChk", RowNumber).Value))
             If LEdit.Text = "0" Then
                 DGV.Item("Cln_SumMonGet", RowNumber).Value = Format(Val(sum), "###,###,###")
             Else
