@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Collections.Generic
 
 Imports DevComponents.DotNetBar.Controls
 Imports DevComponents.DotNetBar
@@ -48,6 +49,8 @@ Partial Public Class FrmMultiGetMoney
         ' Tr is created here but is only enlisted inside the second Try. The transfer-list
         ' gathering above does not touch the database.
         Dim Tr As New CommittableTransaction
+        Dim Committed As Boolean = False
+        Dim OldIds As New Dictionary(Of String, Object)
         '-----------------------------حواله های چندگانه------------------------------
         Try
             Dt_List_Havale.DefaultView.RowFilter = ""
@@ -93,6 +96,9 @@ Partial Public Class FrmMultiGetMoney
             ' after this line joins Tr.
             If ConectionBank.State <> System.Data.ConnectionState.Open Then ConectionBank.Open()
             ConectionBank.EnlistTransaction(Tr)
+            For Each IdCol As String In {"IdBoxMoein", "IdBankMoein", "IdSanadDiscount", "IdSanadCash", "IdSanadHavaleh", "IdSanadChk"}
+                OldIds(IdCol) = dsK.Tables("ListExitFactor").Rows(RowNumber).Item(IdCol)
+            Next
 
             '*************
             IdExitsanad = If(dsK.Tables("ListExitFactor").Rows(RowNumber).Item("IdBoxMoein") Is DBNull.Value, "", dsK.Tables("ListExitFactor").Rows(RowNumber).Item("IdBoxMoein"))
@@ -386,18 +392,18 @@ Partial Public Class FrmMultiGetMoney
                     Cmd.Parameters.AddWithValue("@EditFlag", SqlDbType.BigInt).Value = 1
                     Cmd.Parameters.AddWithValue("@Discount", SqlDbType.BigInt).Value = IIf(DGV.Item("Cln_MonDiscount", RowNumber).Value Is DBNull.Value Or DGV.Item("Cln_MonDiscount", RowNumber).Value Is Nothing, 0, DGV.Item("Cln_MonDiscount", RowNumber).Value)
                     Cmd.Parameters.AddWithValue("@IdSanadDiscount", SqlDbType.BigInt).Value = IIf(IdSanadDiscount = 0, DBNull.Value, IdSanadDiscount)
-                    Cmd.Parameters.AddWithValue("@Cash", SqlDbType.BigInt).Value = IIf(DGV.Item("Cln_MonCash", RowNumber).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_MonCash", RowNumber).Value) Or DGV.Item("Cln_MonCash", RowNumber).Value Is Nothing, 0, DGV.Item("Cln_MonCash", RowNumber).Value)
+                    Cmd.Parameters.AddWithValue("@Cash", SqlDbType.BigInt).Value = IIf(DGV.Item("Cln_MonCash", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_MonCash", RowNumber).Value) Or DGV.Item("Cln_MonCash", RowNumber).Value Is Nothing, 0, DGV.Item("Cln_MonCash", RowNumber).Value)
                     Cmd.Parameters.AddWithValue("@IdSanadCash", SqlDbType.BigInt).Value = IIf(IdSanadCash = 0, DBNull.Value, IdSanadCash)
-                    Cmd.Parameters.AddWithValue("@MonHavaleh", SqlDbType.BigInt).Value = IIf(DGV.Item("Cln_MonHavaleh", RowNumber).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_MonHavaleh", RowNumber).Value) Or DGV.Item("Cln_MonHavaleh", RowNumber).Value Is Nothing, 0, DGV.Item("Cln_MonHavaleh", RowNumber).Value)
+                    Cmd.Parameters.AddWithValue("@MonHavaleh", SqlDbType.BigInt).Value = IIf(DGV.Item("Cln_MonHavaleh", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_MonHavaleh", RowNumber).Value) Or DGV.Item("Cln_MonHavaleh", RowNumber).Value Is Nothing, 0, DGV.Item("Cln_MonHavaleh", RowNumber).Value)
                 ' In multi mode the bank is NULL, because each transfer carries its own bank.
-                Cmd.Parameters.AddWithValue("@IdBankHavaleh", SqlDbType.BigInt).Value = If(MultiHavaleh And IsMultiHavaleh, DBNull.Value, IIf(DGV.Item("Cln_IdBank", RowNumber).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_IdBank", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdBank", RowNumber).Value))
+                Cmd.Parameters.AddWithValue("@IdBankHavaleh", SqlDbType.BigInt).Value = If(MultiHavaleh And IsMultiHavaleh, DBNull.Value, IIf(DGV.Item("Cln_IdBank", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdBank", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdBank", RowNumber).Value))
                     Cmd.Parameters.AddWithValue("@IdSanadHavaleh", SqlDbType.BigInt).Value = IIf(IdSanadHavaleh = 0, DBNull.Value, IdSanadHavaleh)
-                    Cmd.Parameters.AddWithValue("@DiscHavaleh", SqlDbType.NVarChar).Value = IIf(DGV.Item("Cln_DescHavaleh", RowNumber).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_DescHavaleh", RowNumber).Value) Or DGV.Item("Cln_DescHavaleh", RowNumber).Value Is Nothing, "", DGV.Item("Cln_DescHavaleh", RowNumber).Value)
-                    Cmd.Parameters.AddWithValue("@MonPayChk", SqlDbType.BigInt).Value = IIf(DGV.Item("Cln_MonChk", RowNumber).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_MonChk", RowNumber).Value) Or DGV.Item("Cln_MonChk", RowNumber).Value Is Nothing, 0, DGV.Item("Cln_MonChk", RowNumber).Value)
+                    Cmd.Parameters.AddWithValue("@DiscHavaleh", SqlDbType.NVarChar).Value = IIf(DGV.Item("Cln_DescHavaleh", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_DescHavaleh", RowNumber).Value) Or DGV.Item("Cln_DescHavaleh", RowNumber).Value Is Nothing, "", DGV.Item("Cln_DescHavaleh", RowNumber).Value)
+                    Cmd.Parameters.AddWithValue("@MonPayChk", SqlDbType.BigInt).Value = IIf(DGV.Item("Cln_MonChk", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_MonChk", RowNumber).Value) Or DGV.Item("Cln_MonChk", RowNumber).Value Is Nothing, 0, DGV.Item("Cln_MonChk", RowNumber).Value)
                     Cmd.Parameters.AddWithValue("@MonSellChk", SqlDbType.BigInt).Value = 0
                     Cmd.Parameters.AddWithValue("@IdSanadChk", SqlDbType.BigInt).Value = IIf(IdSanadChk = 0, DBNull.Value, IdSanadChk)
-                    Cmd.Parameters.AddWithValue("@DiscDiscount", SqlDbType.NVarChar).Value = IIf(DGV.Item("Cln_DescDiscount", RowNumber).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_DescDiscount", RowNumber).Value) Or DGV.Item("Cln_DescDiscount", RowNumber).Value Is Nothing, "", DGV.Item("Cln_DescDiscount", RowNumber).Value)
-                    Cmd.Parameters.AddWithValue("@DiscChk", SqlDbType.NVarChar).Value = IIf(DGV.Item("Cln_DescChk", RowNumber).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_DescChk", RowNumber).Value) Or DGV.Item("Cln_DescChk", RowNumber).Value Is Nothing, "", DGV.Item("Cln_DescChk", RowNumber).Value)
+                    Cmd.Parameters.AddWithValue("@DiscDiscount", SqlDbType.NVarChar).Value = IIf(DGV.Item("Cln_DescDiscount", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_DescDiscount", RowNumber).Value) Or DGV.Item("Cln_DescDiscount", RowNumber).Value Is Nothing, "", DGV.Item("Cln_DescDiscount", RowNumber).Value)
+                    Cmd.Parameters.AddWithValue("@DiscChk", SqlDbType.NVarChar).Value = IIf(DGV.Item("Cln_DescChk", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_DescChk", RowNumber).Value) Or DGV.Item("Cln_DescChk", RowNumber).Value Is Nothing, "", DGV.Item("Cln_DescChk", RowNumber).Value)
                     Cmd.Parameters.AddWithValue("@DiscSellChk", SqlDbType.NVarChar).Value = DBNull.Value
                     Cmd.Parameters.AddWithValue("@AllDisc", SqlDbType.NVarChar).Value = IIf(DGV.Item("Cln_AllDesc", RowNumber).Value Is DBNull.Value Or DGV.Item("Cln_AllDesc", RowNumber).Value Is Nothing, "", DGV.Item("Cln_AllDesc", RowNumber).Value)
                     Cmd.Parameters.AddWithValue("@DiscCash", SqlDbType.NVarChar).Value = If(DGV.Item("Cln_DescCash", RowNumber).Value Is DBNull.Value Or DGV.Item("Cln_DescCash", RowNumber).Value Is Nothing, "", DGV.Item("Cln_DescCash", RowNumber).Value)
@@ -436,9 +442,9 @@ Partial Public Class FrmMultiGetMoney
             ' PayLimitFrosh, otherwise PayFirstWantedFrosh. The same choice must be made in the
             ' insert below, because the delete-then-insert pair replaces this receipt's allocation
             ' row.
-            Using Cmd1 As New SqlCommand("Delete FROM  " & IIf(If(String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdFactor", RowNumber).Value) > 0, "PayLimitFrosh", "PayFirstWantedFrosh") & "  WHERE IdSanad=@IdSanad  AND IDFACTOR=@IdFactor", ConectionBank)
+            Using Cmd1 As New SqlCommand("Delete FROM  " & IIf(If(DGV.Item("Cln_IdFactor", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), 0, DGV.Item("Cln_IdFactor", RowNumber).Value) > 0, "PayLimitFrosh", "PayFirstWantedFrosh") & "  WHERE IdSanad=@IdSanad  AND (IDFACTOR=@IdFactor OR (@IdFactor IS NULL AND IDFACTOR IS NULL))", ConectionBank)
                 Cmd1.Parameters.AddWithValue("@IdSanad", SqlDbType.BigInt).Value = DGV.Item("Cln_IdSanad", RowNumber).Value
-                Cmd1.Parameters.AddWithValue("@IdFactor", SqlDbType.BigInt).Value = DGV.Item("Cln_IdFactor", RowNumber).Value
+                Cmd1.Parameters.AddWithValue("@IdFactor", SqlDbType.BigInt).Value = If(DGV.Item("Cln_IdFactor", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdFactor", RowNumber).Value)
                 Cmd1.ExecuteNonQuery()
             End Using
             ' Pay excludes the discount, which is stored on its own. For example, a sum of
@@ -446,9 +452,9 @@ Partial Public Class FrmMultiGetMoney
             ' sum gives 0 without subtracting.
             Dim IntPay As Long = If(String.IsNullOrEmpty(DGV.Item("Cln_SumMonGet", RowNumber).Value), 0, DGV.Item("Cln_SumMonGet", RowNumber).Value - DGV.Item("Cln_MonDiscount", RowNumber).Value)
             Dim IntDiscount As Long = If(String.IsNullOrEmpty(DGV.Item("Cln_MonDiscount", RowNumber).Value), 0, DGV.Item("Cln_MonDiscount", RowNumber).Value)
-            Using Cmd As New SqlCommand("INSERT INTO  " & IIf(If(String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdFactor", RowNumber).Value) > 0, "PayLimitFrosh", "PayFirstWantedFrosh") & " (IdSanad,IdFactor,Pay,Discount) VALUES(@IdSanad,@IdFactor,@Pay,@Discount)", ConectionBank)
+            Using Cmd As New SqlCommand("INSERT INTO  " & IIf(If(DGV.Item("Cln_IdFactor", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), 0, DGV.Item("Cln_IdFactor", RowNumber).Value) > 0, "PayLimitFrosh", "PayFirstWantedFrosh") & " (IdSanad,IdFactor,Pay,Discount) VALUES(@IdSanad,@IdFactor,@Pay,@Discount)", ConectionBank)
                 Cmd.Parameters.AddWithValue("@IdSanad", SqlDbType.BigInt).Value = DGV.Item("Cln_IdSanad", RowNumber).Value
-                Cmd.Parameters.AddWithValue("@IdFactor", SqlDbType.BigInt).Value = If(String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdFactor", RowNumber).Value)
+                Cmd.Parameters.AddWithValue("@IdFactor", SqlDbType.BigInt).Value = If(DGV.Item("Cln_IdFactor", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdFactor", RowNumber).Value)
                 Cmd.Parameters.AddWithValue("@Pay", SqlDbType.BigInt).Value = IntPay
                 Cmd.Parameters.AddWithValue("@Discount", SqlDbType.BigInt).Value = IntDiscount
                 Cmd.ExecuteNonQuery()
@@ -457,6 +463,7 @@ Partial Public Class FrmMultiGetMoney
             ' After commit the connection is closed. Everything below runs outside the transaction
             ' and cannot be rolled back with the ledger changes.
             Tr.Commit()
+            Committed = True
             Tr.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             Try
@@ -482,7 +489,7 @@ Partial Public Class FrmMultiGetMoney
             ' The multi path passes False as the last argument and the single path passes True. On
             ' success the list and the flag are cleared, so the next edited row starts without
             ' this row's transfers.
-            If MultiHavaleh And IsMultiHavaleh And (IIf(DGV.Item("Cln_MonHavaleh", RowNumber).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV.Item("Cln_MonHavaleh", RowNumber).Value), "0", DGV.Item("Cln_MonHavaleh", RowNumber).Value) > 0) Then
+            If MultiHavaleh And IsMultiHavaleh And (IIf(DGV.Item("Cln_MonHavaleh", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_MonHavaleh", RowNumber).Value), "0", DGV.Item("Cln_MonHavaleh", RowNumber).Value) > 0) Then
                 If InsertORupdateTable_Havaleh_Id(DGV.Item("Cln_IdSanad", RowNumber).Value, 12, IdSanadHavaleh, True, False) Then
                     IsMultiHavaleh = False
                     Array.Resize(List_HavaleArray, 0)
@@ -499,17 +506,22 @@ Partial Public Class FrmMultiGetMoney
             ErrorInSaveOredit = True
             Return True
         Catch ex As Exception
-            ' Rollback covers only the database. Ids already written back into dsK earlier in this
-            ' call are not reverted here.
-            Tr.Rollback()
+            ' Rollback covers only the database, so ids already written back into dsK earlier in
+            ' this call are restored here. After commit nothing is rolled back or restored.
+            If Not Committed Then
+                Tr.Rollback()
+                For Each kv As KeyValuePair(Of String, Object) In OldIds
+                    dsK.Tables("ListExitFactor").Rows(RowNumber).Item(kv.Key) = kv.Value
+                Next
+            End If
             Tr.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmMultiGetMoney", "Editpay")
-            ErrorInSaveOredit = False
+            ErrorInSaveOredit = Committed
             ' The form is re-enabled only on failure; the success path leaves Me.Enabled
             ' unchanged.
             Me.Enabled = True
-            Return False
+            Return Committed
         End Try
     End Function
 
