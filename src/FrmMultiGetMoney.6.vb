@@ -59,7 +59,13 @@ Partial Public Class FrmMultiGetMoney
                 e.Cancel = True
                 Exit Sub
             End If
-            If LEdit.Text = "0" Then
+            ' A RowCount above 1 is needed before asking, and only when ExitForm is set.
+            If DGV.RowCount > 1 And LEdit.Text = "0" And ExitForm = True Then
+                If MessageBox.Show("سند موردنظر ثبت نشده است آیا برای خروج مطمئن هستید؟", "سئوال", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
+                    e.Cancel = True
+                End If
+            End If
+            If LEdit.Text = "0" And Not e.Cancel Then
                 Try
                     If DGV.Rows.Count > 0 Then
                         ' The current row is given a voucher ID first. The loop below then removes
@@ -71,12 +77,6 @@ Partial Public Class FrmMultiGetMoney
                     End If
                 Catch
                 End Try
-            End If
-            ' A RowCount above 1 is needed before asking, and only when ExitForm is set.
-            If DGV.RowCount > 1 And LEdit.Text = "0" And ExitForm = True Then
-                If MessageBox.Show("سند موردنظر ثبت نشده است آیا برای خروج مطمئن هستید؟", "سئوال", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
-                    e.Cancel = True
-                End If
             End If
 
             If DGV.RowCount > 1 And LEdit.Text = "1" And ExitForm = True Then
