@@ -123,12 +123,12 @@ Partial Public Class FrmMultiGetMoneywithoutfactor
             ConectionBank.EnlistTransaction(AcceptTransaction)
 
             Using Cmd As New SqlCommand("INSERT ListmultiGetMoney" &
-                                        " (Date,IdUser,Idvisitor,IdReciver)" &
-                                        " VALUES(@Date,@IdUser,@Idvisitor,@IdReciver);" &
+                                        " (Date,IdUser,Idvisitor,IdReciver,IdDriver)" &
+                                        " VALUES(@Date,@IdUser,@Idvisitor,@IdReciver,@IdDriver);" &
                                         "SELECT @@IDENTITY", ConectionBank)
                 ' The second argument of AddWithValue only seeds the value; the Value set after it
-                ' is what is sent. The header row gets Date 0 and the form's visitor and receiver
-                ' ids.
+                ' is what is sent. The header row gets Date 0 and the form's visitor, receiver and
+                ' driver ids.
                 Cmd.Parameters.AddWithValue("@Date", SqlDbType.Int).Value = 0
                 Cmd.Parameters.AddWithValue("@IdUser", SqlDbType.Int).Value = Id_User
                 Cmd.Parameters.AddWithValue("@Idvisitor", SqlDbType.Int).Value = TxtIdVisitor.Text
@@ -287,10 +287,10 @@ Partial Public Class FrmMultiGetMoneywithoutfactor
     Private Sub CalculateRow()
         Try
             Dim SumMon As Decimal = 0
-            SumMon = IIf(DGV("Cln_MonCash", RowNumber).Value Is DBNull.Value Or DGV("Cln_MonCash", RowNumber).Value Is Nothing, 0, CDbl(DGV("Cln_MonCash", RowNumber).Value)) +
-                     (IIf(DGV("Cln_MonHavaleh", RowNumber).Value Is DBNull.Value Or DGV("Cln_MonHavaleh", RowNumber).Value Is Nothing, 0, CDbl(DGV("Cln_MonHavaleh", RowNumber).Value)) +
-                     IIf(DGV("Cln_MonDiscount", RowNumber).Value Is DBNull.Value Or DGV("Cln_MonDiscount", RowNumber).Value Is Nothing, 0, CDbl(DGV("Cln_MonDiscount", RowNumber).Value))) +
-                     IIf(DGV("Cln_MonChk", RowNumber).Value Is DBNull.Value Or DGV("Cln_MonChk", RowNumber).Value Is Nothing, 0, CDbl(DGV("Cln_MonChk", RowNumber).Value))
+            SumMon = If(DGV("Cln_MonCash", RowNumber).Value Is DBNull.Value Or DGV("Cln_MonCash", RowNumber).Value Is Nothing, 0, CDbl(DGV("Cln_MonCash", RowNumber).Value)) +
+                     (If(DGV("Cln_MonHavaleh", RowNumber).Value Is DBNull.Value Or DGV("Cln_MonHavaleh", RowNumber).Value Is Nothing, 0, CDbl(DGV("Cln_MonHavaleh", RowNumber).Value)) +
+                     If(DGV("Cln_MonDiscount", RowNumber).Value Is DBNull.Value Or DGV("Cln_MonDiscount", RowNumber).Value Is Nothing, 0, CDbl(DGV("Cln_MonDiscount", RowNumber).Value))) +
+                     If(DGV("Cln_MonChk", RowNumber).Value Is DBNull.Value Or DGV("Cln_MonChk", RowNumber).Value Is Nothing, 0, CDbl(DGV("Cln_MonChk", RowNumber).Value))
 
             If LEdit.Text = "0" Then
                 ' New lists show the sum with thousands separators, so 1234567 shows as

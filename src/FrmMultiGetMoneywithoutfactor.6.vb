@@ -75,11 +75,12 @@ Partial Public Class FrmMultiGetMoneywithoutfactor
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
             ConectionBank.EnlistTransaction(Tr)
             Dim IdList As Long = 0
-            Using Cmd As New SqlCommand("INSERT ListmultiGetMoney (Date,IdUser,Idvisitor,IdReciver) VALUES(@Date,@IdUser,@Idvisitor,@IdReciver);SELECT @@IDENTITY", ConectionBank)
+            Using Cmd As New SqlCommand("INSERT ListmultiGetMoney (Date,IdUser,Idvisitor,IdReciver,IdDriver) VALUES(@Date,@IdUser,@Idvisitor,@IdReciver,@IdDriver);SELECT @@IDENTITY", ConectionBank)
                 Cmd.Parameters.AddWithValue("@Date", 0)
                 Cmd.Parameters.AddWithValue("@IdUser", Id_User)
                 Cmd.Parameters.AddWithValue("@Idvisitor", If(Val(TxtIdVisitor.Text) = 0, DBNull.Value, CObj(CLng(Val(TxtIdVisitor.Text)))))
                 Cmd.Parameters.AddWithValue("@IdReciver", If(Val(TxtIdReciver.Text) = 0, DBNull.Value, CObj(CLng(Val(TxtIdReciver.Text)))))
+                Cmd.Parameters.AddWithValue("@IdDriver", If(Val(TxtIdDriver.Text) = 0, DBNull.Value, CObj(CLng(Val(TxtIdDriver.Text)))))
                 IdList = CLng(Cmd.ExecuteScalar())
             End Using
             For Each i As Integer In Rows
