@@ -135,7 +135,7 @@ Partial Public Class FrmMultiGetMoneywithoutfactor
             frm.ShowDialog()
         End Using
         e.Handled = True
-        TxtDriverName.Focus()
+        TxtBox.Focus()
         If Tmp_Namkala <> "" Then
             TxtIdBox.Text = IdKala
             TxtBox.Text = Tmp_Namkala
@@ -152,7 +152,7 @@ Partial Public Class FrmMultiGetMoneywithoutfactor
             frm.ShowDialog()
         End Using
         e.Handled = True
-        TxtDriverName.Focus()
+        TxtBank.Focus()
         ' The bank also needs a nonzero IdKala. Otherwise both boxes are cleared.
         If (Tmp_Namkala <> "" And IdKala <> 0) Then
             TxtIdBank.Text = IdKala
@@ -221,6 +221,7 @@ Partial Public Class FrmMultiGetMoneywithoutfactor
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()
             End If
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmMultiGetMoneywithoutfactor", "RoolBackSanad")
             Return False
         End Try
     End Function
