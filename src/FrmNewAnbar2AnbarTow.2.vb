@@ -66,7 +66,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     OrderCmd1.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", z).Value = True, (CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")) * CDbl(DGV1.Item("Cln_KOL", z).Value) / CDbl(DGV1.Item("Cln_JOZ", z).Value)), CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")))
                     OrderCmd1.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", z).Value = True, CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")), 0)
                     ' A null or empty row description is stored as an empty string.
-                    OrderCmd1.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
+                    OrderCmd1.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
                     OrderCmd1.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText()
                     OrderCmd1.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = Nothing, DBNull.Value, Id_User)
                     OrderCmd1.Parameters.AddWithValue("@Fe", SqlDbType.BigInt).Value = CDbl(DGV1.Item("Cln_Fe", z).Value)
@@ -132,28 +132,29 @@ Partial Public Class FrmNewAnbar2AnbarTow
 
             Dim LastIdSanad As Long = 0
 
-            Using OrderCmd As New SqlCommand("INSERT Tranlate_Anbar (IdOneAnbar,IdTwoAnbar,IdKala,Kol,Joz,Disc,D_date,IdUser,Fe,Mon) VALUES(@IdOneAnbar,@IdTwoAnbar,@IdKala,@Kol,@Joz,@Disc,@D_date,@IdUser,@Fe,@Mon)", ConectionBank)
+            Array.Resize(ListDelayPrintArray, 0)
+            Using OrderCmd As New SqlCommand("INSERT Tranlate_Anbar (IdOneAnbar,IdTwoAnbar,IdKala,Kol,Joz,Disc,D_date,IdUser,Fe,Mon) VALUES(@IdOneAnbar,@IdTwoAnbar,@IdKala,@Kol,@Joz,@Disc,@D_date,@IdUser,@Fe,@Mon);SELECT @@IDENTITY ", ConectionBank)
 
                 For z As Integer = 0 To DGV1.Rows.Count - 2
+                    Array.Resize(ListDelayPrintArray, ListDelayPrintArray.Length + 1)
                     OrderCmd.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = DGV1.Item("Cln_CodeOneAnbar", z).Value
                     OrderCmd.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = DGV1.Item("Cln_CodeTwoAnbar", z).Value
                     OrderCmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", z).Value
                     OrderCmd.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_count", z).Value)
                     OrderCmd.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_b", z).Value)
-                    OrderCmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
+                    OrderCmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
                     OrderCmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText()
                     OrderCmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = Nothing, DBNull.Value, Id_User)
                     OrderCmd.Parameters.AddWithValue("@Fe", SqlDbType.BigInt).Value = CDbl(DGV1.Item("Cln_Fe", z).Value)
                     OrderCmd.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = CDbl(DGV1.Item("Cln_Mon", z).Value)
-                    OrderCmd.ExecuteNonQuery()
+                    ListDelayPrintArray(z).IdFactor = OrderCmd.ExecuteScalar
                     OrderCmd.Parameters.Clear()
 
                 Next
             End Using
-            ' The ids used here come from ListDelayPrintArray as it was last filled; this method
-            ' does not refill it. With no rows, Substring gets a negative length and throws. This
-            ' inner Catch swallows that error and any update error, so the transaction still
-            ' commits.
+            ' The ids used here come from ListDelayPrintArray as filled by the insert loop above.
+            ' With no rows, Substring gets a negative length and throws. This inner Catch passes
+            ' that error and any update error on, so the transaction rolls back.
             Try
                 Dim Sanad = ""
                 ' The same last-row skip as the insert loop, so K runs over as many entries as
@@ -166,6 +167,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     OrderCmda.ExecuteNonQuery()
                 End Using
             Catch ex As Exception
+                Throw
             End Try
 
             scope.Commit()
@@ -241,7 +243,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     CMD_InserLaghv11.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", z).Value
                     CMD_InserLaghv11.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", z).Value = True, (CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")) * CDbl(DGV1.Item("Cln_KOL", z).Value) / CDbl(DGV1.Item("Cln_JOZ", z).Value)), CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")))
                     CMD_InserLaghv11.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", z).Value = True, CDbl(DGV1.Item("Cln_AllJoz", z).Value.ToString.Replace("/", ".")), 0)
-                    CMD_InserLaghv11.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
+                    CMD_InserLaghv11.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
                     CMD_InserLaghv11.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText
                     If Insert_UserEditeSanad = True Then
                         CMD_InserLaghv11.Parameters.AddWithValue("@IdUserEdit", SqlDbType.BigInt).Value = IIf(Id_User = Nothing, DBNull.Value, Id_User)

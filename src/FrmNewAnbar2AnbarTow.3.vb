@@ -44,7 +44,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     cmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", i).Value
                     cmd.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", i).Value = True, ((CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", "."))) * CDbl(DGV1.Item("Cln_KOL", i).Value)) / CDbl(DGV1.Item("Cln_JOZ", i).Value), CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".")))
                     cmd.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", i).Value = True, CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".")), 0)
-                    cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", i).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Item("Cln_Disc", i).Value), "", DGV1.Item("Cln_Disc", i).Value)
+                    cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", i).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Item("Cln_Disc", i).Value), "", DGV1.Item("Cln_Disc", i).Value)
                     cmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText
                     cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
                     cmd.Parameters.AddWithValue("@Fe", SqlDbType.BigInt).Value = CDbl(DGV1.Item("Cln_Fe", i).Value)
@@ -110,7 +110,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     ' decimal separator is replaced with "." before conversion.
                     cmd.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", i).Value = True, ((CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", "."))) * CDbl(DGV1.Item("Cln_KOL", i).Value)) / CDbl(DGV1.Item("Cln_JOZ", i).Value), CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".")))
                     cmd.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = If(DGV1.Item("Cln_DK", i).Value = True, CDbl(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".")), 0)
-                    cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", i).Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Item("Cln_Disc", i).Value), "", DGV1.Item("Cln_Disc", i).Value)
+                    cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", i).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Item("Cln_Disc", i).Value), "", DGV1.Item("Cln_Disc", i).Value)
                     cmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText
                     cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
                     cmd.Parameters.AddWithValue("@Fe", SqlDbType.BigInt).Value = CDbl(DGV1.Item("Cln_Fe", i).Value)
