@@ -34,10 +34,10 @@ Partial Public Class FrmNewAnbar2AnbarTow
                                 ' Decimals are stored with "/" as the separator and read back by
                                 ' swapping in ".". With DK_KOL <= 0 the count grows by 1. For
                                 ' example, 2 + 1.5 is stored as "3/5".
-                                DGV1("cln_count", i).Value = (CDbl(DGV1("cln_count", i).Value) + If(DK_KOL <= 0, 1, DK_KOL)).ToString.Replace(".", "/")
+                                DGV1("cln_count", i).Value = (CDbl(DGV1("cln_count", i).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL)).ToString.Replace(".", "/")
                                 ' The fallback of 1 is chosen by DK_KOL, not DK_JOZ, so a
                                 ' non-positive DK_KOL adds 1 whatever DK_JOZ holds.
-                                DGV1("Cln_AllJoz", i).Value = (CDbl(DGV1("Cln_AllJoz", i).Value) + If(DK_KOL <= 0, 1, DK_JOZ)).ToString.Replace(".", "/")
+                                DGV1("Cln_AllJoz", i).Value = (CDbl(DGV1("Cln_AllJoz", i).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_JOZ)).ToString.Replace(".", "/")
 
                                 ' The amount is AllJoz × Fe with no decimals, and an empty AllJoz
                                 ' counts as 1. For example, "3/5" and 1200 give 4200.

@@ -231,10 +231,10 @@ Partial Public Class FrmNewFormulProduction
                                 ' A repeated pick adds DK_KOL when it is above zero, otherwise 1.
                                 ' The grid shows the decimal point as "/", so 2 plus 0.25 is
                                 ' stored as "2/25".
-                                DGV1("cln_count", j).Value = (CDbl(DGV1("cln_count", j).Value) + If(PublicFunction.AllSelectKala(i).DK_KOL <= 0, 1, PublicFunction.AllSelectKala(i).DK_KOL)).ToString.Replace(".", "/")
+                                DGV1("cln_count", j).Value = (CDbl(DGV1("cln_count", j).Value.ToString.Replace("/", ".")) + If(PublicFunction.AllSelectKala(i).DK_KOL <= 0, 1, PublicFunction.AllSelectKala(i).DK_KOL)).ToString.Replace(".", "/")
                                 ' Cln_AllJoz grows by DK_JOZ only when DK_KOL is above zero,
                                 ' otherwise by 1. With DK_KOL 0.25 and DK_JOZ 1, 8 becomes 9.
-                                DGV1("Cln_AllJoz", j).Value = (CDbl(DGV1("Cln_AllJoz", j).Value) + If(PublicFunction.AllSelectKala(i).DK_KOL <= 0, 1, PublicFunction.AllSelectKala(i).DK_JOZ)).ToString.Replace(".", "/")
+                                DGV1("Cln_AllJoz", j).Value = (CDbl(DGV1("Cln_AllJoz", j).Value.ToString.Replace("/", ".")) + If(PublicFunction.AllSelectKala(i).DK_KOL <= 0, 1, PublicFunction.AllSelectKala(i).DK_JOZ)).ToString.Replace(".", "/")
                                 ' The cost is Cln_AllJoz times Cln_Fe, rounded to whole numbers.
                                 ' The "/" is turned back into "." before parsing, and an empty
                                 ' Cln_AllJoz counts as 1.

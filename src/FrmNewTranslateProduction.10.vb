@@ -49,10 +49,10 @@ Partial Public Class FrmNewTranslateProduction
                                 ' are switched back to "." before any arithmetic. The count grows
                                 ' by DK_KOL, or by 1 when DK_KOL is zero or less. Example: count 2
                                 ' with DK_KOL 3 becomes 5.
-                                DGV2("cln_count2", i).Value = Valid2CurrencyNumber(CDec(DGV2("cln_count2", i).Value) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
+                                DGV2("cln_count2", i).Value = Valid2CurrencyNumber(CDec(DGV2("cln_count2", i).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
                                 ' The unit total grows by DK_JOZ, but the fallback to 1 is decided
                                 ' by DK_KOL, the same test as the line above.
-                                DGV2("Cln_AllJoz2", i).Value = Valid2CurrencyNumber(CDec(DGV2("Cln_AllJoz2", i).Value) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
+                                DGV2("Cln_AllJoz2", i).Value = Valid2CurrencyNumber(CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
                                 ' Row amount = unit total × unit price, rounded to whole numbers.
                                 ' An empty unit total counts as 1. Example: 12 × 1,500 = 18,000.
                                 DGV2("Cln_Mon2", i).Value = FormatNumber((If(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".") = "", 1, CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", "."))) * CDbl(DGV2("Cln_Fe2", i).Value)), 0)

@@ -28,9 +28,9 @@ Partial Public Class FrmNewTranslateProduction
                                 ' reader swaps "/" for "." before CDec. The count grows by DK_KOL,
                                 ' or by 1 when DK_KOL is zero or less; for example, a count of 2
                                 ' with DK_KOL of 12 becomes 14.
-                                DGV1("cln_count", Rowss).Value = Valid2CurrencyNumber(CDec(DGV1("cln_count", Rowss).Value) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
+                                DGV1("cln_count", Rowss).Value = Valid2CurrencyNumber(CDec(DGV1("cln_count", Rowss).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
                                 ' Adds DK_JOZ, or 1 when DK_KOL is zero or less.
-                                DGV1("Cln_AllJoz", Rowss).Value = Valid2CurrencyNumber(CDec(DGV1("Cln_AllJoz", Rowss).Value) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
+                                DGV1("Cln_AllJoz", Rowss).Value = Valid2CurrencyNumber(CDec(DGV1("Cln_AllJoz", Rowss).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
                                 ' Amount is AllJoz times Fe, rounded to whole units, and an empty
                                 ' AllJoz counts as 1. For example, "2/5" × 1,000 gives 2,500.
                                 DGV1("Cln_Mon", Rowss).Value = FormatNumber(CDec((If(DGV1("Cln_AllJoz", Rowss).Value.ToString.Replace("/", ".") = "", 1D, CDec(DGV1("Cln_AllJoz", Rowss).Value.ToString.Replace("/", ".")))) * CDbl(DGV1("Cln_Fe", Rowss).Value)), 0)

@@ -62,8 +62,8 @@ Partial Public Class FrmNewFormulProduction
                                 ' Quantities are stored with "/" as the decimal mark. Every read
                                 ' in this form swaps it back to "." before converting, and any new
                                 ' arithmetic on these cells must do the same.
-                                DGV2("cln_count2", i).Value = PublicFunction.Valid2CurrencyNumber(CDec(DGV2("cln_count2", i).Value) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_KOL), 7).ToString.Replace(".", "/")
-                                DGV2("Cln_AllJoz2", i).Value = PublicFunction.Valid2CurrencyNumber(CDec(DGV2("Cln_AllJoz2", i).Value) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_JOZ), 7).ToString.Replace(".", "/")
+                                DGV2("cln_count2", i).Value = PublicFunction.Valid2CurrencyNumber(CDec(DGV2("cln_count2", i).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_KOL), 7).ToString.Replace(".", "/")
+                                DGV2("Cln_AllJoz2", i).Value = PublicFunction.Valid2CurrencyNumber(CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_JOZ), 7).ToString.Replace(".", "/")
                                 DGV2("Cln_Mon2", i).Value = FormatNumber(CDec(If(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".") = "", 1, CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", "."))) * CDbl(DGV2("Cln_Fe2", i).Value)), 0)
 
                                 DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
