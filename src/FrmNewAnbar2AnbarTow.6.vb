@@ -64,7 +64,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
         Try
             ' If both codes are blank or whitespace, only Tmp_Namkala is cleared. The other Tmp
             ' fields keep their old values.
-            If (String.IsNullOrEmpty(Barcode.TrimStart) And String.IsNullOrEmpty(ManualCode.TrimStart)) Then
+            If (String.IsNullOrWhiteSpace(Barcode) And String.IsNullOrWhiteSpace(ManualCode)) Then
                 PublicFunction.Tmp_Namkala = ""
                 Return
             End If
@@ -152,6 +152,10 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 Tmp_Namkala = ""
                 namAnbar = ""
             End If
+            reader1.Close()
+            If (PublicFunction.ConectionBank.State <> ConnectionState.Closed) Then
+                PublicFunction.ConectionBank.Close()
+            End If
 
             DGV1.RefreshEdit()
 
@@ -159,6 +163,12 @@ Partial Public Class FrmNewAnbar2AnbarTow
             If (PublicFunction.ConectionBank.State <> ConnectionState.Closed) Then
                 PublicFunction.ConectionBank.Close()
             End If
+            Tmp_OneGroup = ""
+            Tmp_TwoGroup = ""
+            Tmp_Namkala = ""
+            namAnbar = ""
+            GetError(ex.Message & ControlChars.NewLine & ControlChars.NewLine & ex.StackTrace,
+                     "FrmNewAnbar2AnbarTow", "CalculateKalaBarcodeOrManualCode")
         End Try
     End Sub
 
