@@ -102,6 +102,8 @@ Partial Public Class FrmNewAnbarToAnbarShow
                     PublicFunction.DK_JOZ = 0
                     PublicFunction.DK_KOL = 0
                 End If
+                reader.Close()
+                If PublicFunction.ConectionBank.State <> 0 Then PublicFunction.ConectionBank.Close()
             Else
                 If PublicFunction.ConectionBank.State <> 0 Then PublicFunction.ConectionBank.Close()
                 PublicFunction.Tmp_OneGroup = ""
@@ -112,6 +114,11 @@ Partial Public Class FrmNewAnbarToAnbarShow
             DGV1.RefreshEdit()
         Catch ex As Exception
             If PublicFunction.ConectionBank.State <> 0 Then PublicFunction.ConectionBank.Close()
+            PublicFunction.Tmp_OneGroup = ""
+            PublicFunction.Tmp_TwoGroup = ""
+            PublicFunction.Tmp_Namkala = ""
+            PublicFunction.namAnbar = ""
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewAnbarToAnbarShow", "CalculateKalaBarcode")
         End Try
     End Sub
 

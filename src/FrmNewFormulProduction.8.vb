@@ -71,7 +71,7 @@ Partial Public Class FrmNewFormulProduction
         Try
             Dim GetQueryString As String
             ' A blank or whitespace-only barcode clears Tmp_Namkala and skips the query.
-            If String.IsNullOrEmpty(Barcode.TrimStart()) Then
+            If String.IsNullOrWhiteSpace(Barcode) Then
                 PublicFunction.Tmp_Namkala = ""
                 Exit Sub
             End If
@@ -111,6 +111,8 @@ Partial Public Class FrmNewFormulProduction
                     PublicFunction.DK_JOZ = 0
                     PublicFunction.DK_KOL = 0
                 End If
+                TmpDR.Close()
+                If PublicFunction.ConectionBank.State <> ConnectionState.Closed Then PublicFunction.ConectionBank.Close()
             Else
                 If PublicFunction.ConectionBank.State <> ConnectionState.Closed Then PublicFunction.ConectionBank.Close()
                 PublicFunction.Tmp_OneGroup = ""
@@ -121,6 +123,11 @@ Partial Public Class FrmNewFormulProduction
             Me.DGV1.RefreshEdit()
         Catch ex As Exception
             If PublicFunction.ConectionBank.State <> ConnectionState.Closed Then PublicFunction.ConectionBank.Close()
+            PublicFunction.Tmp_OneGroup = ""
+            PublicFunction.Tmp_TwoGroup = ""
+            PublicFunction.Tmp_Namkala = ""
+            PublicFunction.namAnbar = ""
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewFormulProduction", "CalculateKalaBarcode")
         End Try
     End Sub
 

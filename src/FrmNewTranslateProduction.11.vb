@@ -8,9 +8,8 @@ Partial Public Class FrmNewTranslateProduction
     ''' </summary>
     Private Sub CalculateKalaBarcode(ByVal Barcode As String)
         Try
-            ' A whitespace-only barcode clears the name. A null barcode throws here, and the catch
-            ' below ends the call.
-            If String.IsNullOrEmpty(Barcode.TrimStart()) Then
+            ' A whitespace-only or null barcode clears the name.
+            If String.IsNullOrWhiteSpace(Barcode) Then
                 Tmp_Namkala = ""
             Else
                 If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
@@ -37,6 +36,8 @@ Partial Public Class FrmNewTranslateProduction
                         DK_JOZ = 0
                         DK_KOL = 0
                     End If
+                    myreader.Close()
+                    If ConectionBank.State <> 0 Then ConectionBank.Close()
                 Else
                     ' With no match, only the names are cleared, so IdKala, Idanbar and DK keep
                     ' their earlier values. An empty Tmp_Namkala is the no-match signal.
@@ -50,6 +51,11 @@ Partial Public Class FrmNewTranslateProduction
             End If
         Catch ex As Exception
             If ConectionBank.State <> 0 Then ConectionBank.Close()
+            Tmp_OneGroup = ""
+            Tmp_TwoGroup = ""
+            Tmp_Namkala = ""
+            namAnbar = ""
+            Call GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, Me.Name, "CalculateKalaBarcode")
         End Try
     End Sub
 

@@ -400,6 +400,10 @@ Partial Public Class FrmProfileKala
                         DK_JOZ = 0
                         DK_KOL = 0
                     End If
+                    Red.Close()
+                    If ConectionBank.State = 0 = False Then
+                        ConectionBank.Close()
+                    End If
                 Else
                     If ConectionBank.State = 0 = False Then
                         ConectionBank.Close()
@@ -414,6 +418,11 @@ Partial Public Class FrmProfileKala
             If ConectionBank.State = 0 = False Then
                 ConectionBank.Close()
             End If
+            Tmp_OneGroup = ""
+            Tmp_TwoGroup = ""
+            Tmp_Namkala = ""
+            namAnbar = ""
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmProfileKala", "CalculateKalaBarcode")
         End Try
     End Sub
     Private Sub TxtS_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles TxtS.KeyDown
