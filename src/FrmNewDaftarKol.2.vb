@@ -264,7 +264,7 @@ Partial Public Class FrmNewDaftarKol
                         & wherebeforeSession _
                         & ") AS d " _
                         & "WHERE IdManualSanad <> 1 " _
-                        & "AND StatusOnBalanceSheet <> 0 " _
+                        & "AND StatusOnBalanceSheet <> 0 " & WhereGroupCoding _
                         & ") AS dd " _
                         & "GROUP BY Idgroup " _
                         & ") AS ddd " _
@@ -375,6 +375,7 @@ Partial Public Class FrmNewDaftarKol
                         & "WHERE IdManualSanad <> 1 " _
                         & "AND StatusOnBalanceSheet <> 0 " & wherebeforeSession _
                         & " ) AS d " _
+                        & WhereGroupCoding _
                         & ") AS dd " _
                         & "GROUP BY Idgroup " _
                         & ") AS ddd " _
@@ -677,6 +678,7 @@ Partial Public Class FrmNewDaftarKol
                     ' The union branches carry Idmoein so the outer GROUP BY can reach it. nam is
                     ' read from the kol row (Idmoein = 0), and refrence from the moein row
                     ' (IdTafsil = 0).
+                    WhereGroupCoding = WhereGroupCoding.Replace("define_coding.Idmoein", "Idmoein")
                     Query = "DECLARE @Prv INT SET @Prv = " & wherebeforeSessionForTaraz6 & " SELECT * " _
                         & ",MandehBed = CASE WHEN ((BedMon + BedPrv) - (BesMon + BesPrv)) <= 0 " _
                         & "THEN 0 " _
@@ -781,6 +783,7 @@ Partial Public Class FrmNewDaftarKol
                     ' The order of the GROUP BY list does not change the result; idkol, Idgroup
                     ' and Idmoein together form the key. nam is read from the moein row (idtafsil
                     ' = 0), and refrence from the kol row (Idmoein = 0).
+                    WhereGroupCoding = WhereGroupCoding.Replace("define_coding.Idmoein", "Idmoein")
                     Query = "DECLARE @Prv INT SET @Prv = " & wherebeforeSessionForTaraz6 & " SELECT * " _
                         & ",MandehBed = CASE WHEN ((BedMon + BedPrim + BedPrv) - (BesMon + BesPrim + BesPrv)) <= 0 " _
                         & "THEN 0 " _
@@ -1210,6 +1213,7 @@ Partial Public Class FrmNewDaftarKol
                         & ",SUM(bes) AS BesMon " _
                         & "FROM ListsanadDouble " _
                         & "INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " _
+                        & ItemSanadQuery & " " _
                         & "GROUP BY Idgroup " _
                         & ",idKol " _
                         & ",define_coding.Idmoein " _
@@ -1220,6 +1224,7 @@ Partial Public Class FrmNewDaftarKol
                 ElseIf Me.RBtTaraz6.Checked = True Then
                     ' nam is "kol name/moein name". refrence comes from the moein row (IdTafsil =
                     ' 0), so each moein must have exactly one such row.
+                    WhereGroupCoding = WhereGroupCoding.Replace("define_coding.Idmoein", "Idmoein")
                     Query = "DECLARE @Prv INT SET @Prv = " & wherebeforeSessionForTaraz6 & " SELECT * " _
                         & ",MandehBed = CASE WHEN ((BedMon + BedPrv) - (BesMon + BesPrv)) <= 0 " _
                         & "THEN 0 " _
@@ -1298,7 +1303,8 @@ Partial Public Class FrmNewDaftarKol
                         & ",ListsanadDouble.d_date " _
                         & "FROM ListsanadDouble " _
                         & "INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " _
-                        & "UNION ALL " _
+                        & ItemSanadQuery _
+                        & " UNION ALL " _
                         & "SELECT stat = 1 " _
                         & ",bed AS BedPrv " _
                         & ",Bes " _
@@ -1481,6 +1487,7 @@ Partial Public Class FrmNewDaftarKol
                         & ",SUM(bes) AS BesMon " _
                         & "FROM ListsanadDouble " _
                         & "INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " _
+                        & ItemSanadQuery & " " _
                         & "GROUP BY Idgroup " _
                         & ",IdKol " _
                         & ",define_coding.idmoein " _
@@ -1764,6 +1771,7 @@ Partial Public Class FrmNewDaftarKol
                         & ",SUM(bes) AS BesMon " _
                         & "FROM ListsanadDouble " _
                         & "INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " _
+                        & ItemSanadQuery & " " _
                         & "GROUP BY Idgroup " _
                         & ",IdKol " _
                         & ",define_coding.idmoein " _
@@ -2028,8 +2036,7 @@ Partial Public Class FrmNewDaftarKol
                         & "FROM Define_Coding " _
                         & "WHERE Idgroup = d.Idgroup " _
                         & "AND idKol = d.IdKol " _
-                        & "AND Idmoein = d.Idmoein " _
-                        & "AND IdTafsil = 0 " _
+                        & "AND Idmoein = 0 " _
                         & ") + '/' + ( SELECT nam " _
                         & "FROM Define_Coding " _
                         & "WHERE Idgroup = d.Idgroup " _
@@ -2052,6 +2059,7 @@ Partial Public Class FrmNewDaftarKol
                         & ",SUM(bes) AS BesMon " _
                         & "FROM ListsanadDouble " _
                         & "INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " _
+                        & ItemSanadQuery & " " _
                         & "GROUP BY Idgroup " _
                         & ",IdKol " _
                         & ",define_coding.idmoein " _
@@ -2278,7 +2286,8 @@ Partial Public Class FrmNewDaftarKol
                         & ",ListsanadDouble.d_date " _
                         & "FROM ListsanadDouble " _
                         & "INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " _
-                        & "UNION ALL " _
+                        & ItemSanadQuery _
+                        & " UNION ALL " _
                         & "SELECT stat = 1 " _
                         & ",bed AS BedPrv " _
                         & ",Bes " _
