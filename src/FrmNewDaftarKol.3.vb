@@ -279,7 +279,7 @@ Partial Public Class FrmNewDaftarKol
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & CheckDouble & _
                         " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ," & ManySanadColums & " AS IdList ,StatusOnBalanceSheet ,ListsanadDouble.d_date" & _
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & _
-                        " WHERE Idmanualsanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
+                        " WHERE ListsanadDouble.Idmanualsanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
                         " ) AS d ) AS dd GROUP BY Idgroup " & _
                         ") AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
                 End If
@@ -367,7 +367,7 @@ Partial Public Class FrmNewDaftarKol
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & CheckDouble & _
                         " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,define_coding.Idtafsil ," & ManySanadColums & " AS IdList ,StatusOnBalanceSheet ,ListsanadDouble.d_date" & _
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & _
-                        " WHERE IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
+                        " WHERE ListsanadDouble.IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
                         " ) AS d " & whereKol & _
                         " ) AS dd GROUP BY idkol " & _
                         ") AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
@@ -442,7 +442,7 @@ Partial Public Class FrmNewDaftarKol
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & CheckDouble & _
                         " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,define_coding.Idtafsil ," & ManySanadColums & " AS IdList ,StatusOnBalanceSheet ,ListsanadDouble.d_date" & _
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & _
-                        " WHERE IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
+                        " WHERE ListsanadDouble.IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
                         " ) AS d " & whereKol & _
                         " ) AS dd GROUP BY idkol ,Idgroup ,Idmoein " & _
                         ") AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
@@ -524,7 +524,7 @@ Partial Public Class FrmNewDaftarKol
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & CheckDouble & _
                         " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,define_coding.IdTafsil ," & ManySanadColums & " AS IdList ,StatusOnBalanceSheet ,ListsanadDouble.d_date" & _
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & _
-                        " WHERE IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
+                        " WHERE ListsanadDouble.IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
                         " ) AS d " & whereKol & _
                         " ) AS dd GROUP BY idkol ,Idgroup ,Idmoein ,IdTafsil " & _
                         ") AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
@@ -600,7 +600,7 @@ Partial Public Class FrmNewDaftarKol
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & CheckDouble & _
                         " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,define_coding.Idtafsil ," & ManySanadColums & " AS IdList ,StatusOnBalanceSheet ,ListsanadDouble.d_date" & _
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & _
-                        " WHERE IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
+                        " WHERE ListsanadDouble.IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
                         " ) AS d " & whereKol & _
                         " ) AS dd GROUP BY idkol ,Idgroup ,Idmoein " & _
                         ") AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
@@ -671,7 +671,7 @@ Partial Public Class FrmNewDaftarKol
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & CheckDouble & _
                         " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,define_coding.IdTafsil ," & ManySanadColums & " AS IdList ,StatusOnBalanceSheet ,ListsanadDouble.d_date" & _
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & _
-                        " WHERE IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
+                        " WHERE ListsanadDouble.IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
                         " ) AS d " & whereKol & _
                         " ) AS dd GROUP BY idkol ,Idgroup ,Idmoein ,IdTafsil " & _
                         ") AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
@@ -743,7 +743,7 @@ Partial Public Class FrmNewDaftarKol
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & CheckDouble & _
                         " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,define_coding.IdTafsil ," & ManySanadColums & " AS IdList ,StatusOnBalanceSheet ,ListsanadDouble.d_date" & _
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & _
-                        " WHERE IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
+                        " WHERE ListsanadDouble.IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
                         " ) AS d " & whereKol & _
                         " ) AS dd GROUP BY idkol ,Idgroup ,Idmoein ,IdTafsil " & _
                         ") AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
@@ -755,7 +755,7 @@ Partial Public Class FrmNewDaftarKol
                     Query = "SELECT * ,RealMoeinState = CASE WHEN RealMande < 0 THEN N'بس' WHEN RealMande = 0 THEN N'بی' ELSE N'بد' END ,abs(RealMande) AS Mandeh " & _
                      "FROM ( SELECT * ,MandehBed = CASE WHEN (BedMon - BesMon) <= 0 THEN 0 ELSE (BedMon - BesMon) END " & _
                      ",MandehBes = CASE WHEN (BesMon - BedMon) <= 0 THEN 0 ELSE (BesMon - BedMon) END " & _
-                        ",( ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = 0 ) + '/' + ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = 0 ) + '/' + ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = d.IdTafsil ) ) AS nam " & _
+                        ",( ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = 0 ) + '/' + ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = 0 ) + '/' + ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = d.Idmoein AND IdTafsil = d.IdTafsil ) ) AS nam " & _
                         ",RealMande = sum(mons) OVER ( PARTITION BY Idgroup ,idKol ,Idmoein ,IdTafsil ORDER BY rownumber ROWS UNBOUNDED PRECEDING ) " & _
                         "FROM ( SELECT define_coding.Idgroup ,define_coding.idKol ,define_coding.Idmoein ,define_coding.IdTafsil ,SUM(bed) AS BedMon ,SUM(bes) AS BesMon " & _
                         ",ROW_NUMBER() OVER ( " & (If(ChkMergedSanad.Checked, " ORDER BY ListMergeSanad.D_Date,SUM(bed) desc ", " ORDER BY Idgroup ,idKol ,define_coding.idmoein ,define_coding.IdTafsil ")) & " ) AS RowNumber " & _
@@ -818,7 +818,7 @@ Partial Public Class FrmNewDaftarKol
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & CheckDouble & _
                         " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,define_coding.IdTafsil ," & ManySanadColums & " AS IdList ,StatusOnBalanceSheet ,ListsanadDouble.d_date" & _
                         " FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence " & MergedJoin & _
-                        " WHERE IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
+                        " WHERE ListsanadDouble.IdManualSanad <> 1 AND StatusOnBalanceSheet <> 0 " & PreviousYear & _
                         " ) AS d " & whereKol & _
                         " ) AS dd GROUP BY idkol ,Idgroup ,Idmoein ,IdTafsil " & _
                         ") AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
