@@ -109,7 +109,7 @@ Partial Public Class FrmFloatingDaftarKol
                 ConectionBank.Open()
             End If
             Using Cmd1 As New SqlCommand("select max(IdManualSanad) as Id from ListsanadDouble", ConectionBank)
-                Str = Cmd1.ExecuteScalar
+                Str = Convert.ToString(Cmd1.ExecuteScalar)
             End Using
             ' ConnectionState.Closed is zero, so this closes the shared connection in every state
             ' other than Closed.

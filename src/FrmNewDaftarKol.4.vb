@@ -52,7 +52,7 @@ Partial Public Class FrmNewDaftarKol
             ChkComOstan.Enabled = True
             ChkP.Enabled = True
             ChkCity.Enabled = True
-            ' Get_Ostan runs after Get_Part, so its table is the one left bound to CmbPart.
+            ' Get_Ostan runs after Get_Part and binds the province table to CmbOstan.
             Get_Part(strOstan, strCity)
             Get_Ostan()
             CmbOstan.Focus()
@@ -99,7 +99,7 @@ Partial Public Class FrmNewDaftarKol
             End If
             dataAdapter = New SqlClient.SqlDataAdapter("SELECT Code,NamO FROM Define_Ostan", DataSource)
             dataAdapter.Fill(table)
-            CmbPart.DataSource = table
+            CmbOstan.DataSource = table
             ChkComOstan.DropDownDataSource = table
             Exit Sub
         Catch ex As Exception
@@ -119,7 +119,7 @@ Partial Public Class FrmNewDaftarKol
             dataAdapter = New SqlClient.SqlDataAdapter("", DataSource)
             dataAdapter.SelectCommand.CommandText = "SELECT Code,NamCi FROM Define_City WHERE IdOstan in(" & AddInParameters(dataAdapter.SelectCommand, "IdOstan", Id) & ")"
             dataAdapter.Fill(table)
-            CmbPart.DataSource = table
+            CmbCity.DataSource = table
             ChkComCity.DropDownDataSource = table
             Exit Sub
         Catch ex As Exception
@@ -145,6 +145,7 @@ Partial Public Class FrmNewDaftarKol
             ChkComPart.DropDownDataSource = table
             Exit Sub
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDaftarKol", "Get_Part")
             Exit Sub
         End Try
     End Sub
@@ -369,7 +370,7 @@ Partial Public Class FrmNewDaftarKol
             ' Fills the upper document-number bound with the highest IdManualSanad, so the default
             ' range covers every document.
             Using com = New System.Data.SqlClient.SqlCommand("select max(IdManualSanad) as Id from ListsanadDouble", ConectionBank)
-                Id = com.ExecuteScalar()
+                Id = Convert.ToString(com.ExecuteScalar())
             End Using
 
             If ConectionBank.State Then ConectionBank.Close()
@@ -410,6 +411,7 @@ Partial Public Class FrmNewDaftarKol
         NewFrm.TxtSearch.Text = e.KeyChar
         NewFrm.BtnNewP.Enabled = True
         NewFrm.ShowDialog()
+        NewFrm.Dispose()
         ' Marking the key handled stops the character from reaching TxtGroup, whose text comes
         ' only from the search result.
         e.Handled = True
@@ -439,7 +441,7 @@ Partial Public Class FrmNewDaftarKol
                     Exit Sub
                 End If
                 ChkComCity.Enabled = ChkCity.Checked
-                Get_Part(strOstan, strCity)
+                Get_City(String.Join(",", ChkComOstan.CheckedValues))
             Catch ex As Exception
             End Try
         Else
