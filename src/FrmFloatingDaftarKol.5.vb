@@ -319,6 +319,8 @@ Partial Public Class FrmFloatingDaftarKol
         If ChkMahdodiatsanad.Checked Then
             ChkAzSanad.Enabled = True
             ChkTaSanad.Enabled = True
+            TxtAzSanad.Enabled = ChkAzSanad.Checked
+            TxtTaSanad.Enabled = ChkTaSanad.Checked
         Else
             ' Turning off the range disables both text boxes, but the from/to checks keep their
             ' state.

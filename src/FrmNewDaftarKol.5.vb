@@ -43,6 +43,8 @@ Partial Public Class FrmNewDaftarKol
         If ChkMahdodiatsanad.Checked Then
             ChkAzSanad.Enabled = True
             ChkTaSanad.Enabled = True
+            TxtAzSanad.Enabled = ChkAzSanad.Checked
+            TxtTaSanad.Enabled = ChkTaSanad.Checked
         Else
             ' Voucher text boxes are disabled here directly, because ChkAzSanad and ChkTaSanad are
             ' only disabled, not unticked.
@@ -98,9 +100,8 @@ Partial Public Class FrmNewDaftarKol
     Private Sub CmbTafsil_SelectedValueChanged(ByVal sender As System.Object, _
                                                ByVal e As System.EventArgs) Handles CmbTafsil.SelectedValueChanged
         Try
-            ' TxtTafsilId is only filled while CmbMoein holds a numeric value, even though the
-            ' value copied comes from CmbTafsil.
-            If IsNumeric(CmbMoein.SelectedValue) Then
+            ' TxtTafsilId is only filled while CmbTafsil holds a numeric value.
+            If IsNumeric(CmbTafsil.SelectedValue) Then
                 TxtTafsilId.Text = CmbTafsil.SelectedValue
             End If
         Catch ex As Exception
