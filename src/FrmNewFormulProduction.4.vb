@@ -51,6 +51,7 @@ Partial Public Class FrmNewFormulProduction
                 If Not res.HasRows Then
                     If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                     Close()
+                    Return
                 Else
                     While res.Read
                         ' Only the people ids and names are checked for DBNull. The other columns
