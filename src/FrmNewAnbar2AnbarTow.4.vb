@@ -25,7 +25,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                         For Each j As DataGridViewRow In DGV1.Rows
                             ' A DBNull or empty code counts as 0.
                             IdSearchKala = IIf(DGV1.Rows(i).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_Code").Value), 0, DGV1.Rows(i).Cells("Cln_Code").Value)
-                            If IdSearchKala = IdKala Then
+                            If IdSearchKala = IdKala And i <> DGV1.CurrentRow.Index Then
 
                                 ' The uncommitted new row cannot be removed, so adding rows is
                                 ' switched off around RemoveAt and switched back on afterwards to
@@ -35,9 +35,8 @@ Partial Public Class FrmNewAnbar2AnbarTow
                                 ' swapping in ".". With DK_KOL <= 0 the count grows by 1. For
                                 ' example, 2 + 1.5 is stored as "3/5".
                                 DGV1("cln_count", i).Value = (CDbl(DGV1("cln_count", i).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL)).ToString.Replace(".", "/")
-                                ' The fallback of 1 is chosen by DK_KOL, not DK_JOZ, so a
-                                ' non-positive DK_KOL adds 1 whatever DK_JOZ holds.
-                                DGV1("Cln_AllJoz", i).Value = (CDbl(DGV1("Cln_AllJoz", i).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_JOZ)).ToString.Replace(".", "/")
+                                ' A non-positive DK_JOZ adds 1.
+                                DGV1("Cln_AllJoz", i).Value = (CDbl(DGV1("Cln_AllJoz", i).Value.ToString.Replace("/", ".")) + If(DK_JOZ <= 0, 1, DK_JOZ)).ToString.Replace(".", "/")
 
                                 ' The amount is AllJoz × Fe with no decimals, and an empty AllJoz
                                 ' counts as 1. For example, "3/5" and 1200 give 4200.
@@ -142,7 +141,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 ' The row is only re-priced when it has no cost yet. Here the count is the
                 ' quantity when JOZ <= 0.
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
-                    Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
+                    Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString.Replace("/", ".")), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                 End If
@@ -176,7 +175,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
             ' This handler only records the target cell in nextRow/nextColumn and sets
             ' flag_cell_edited. The order is name or manual code, then count, then b, then Fe (or
             ' Disc when ShowFeInTranslateAnbar is off), then Disc, then the next row's name.
-            If DGV1.Item(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value Or DGV1.Item(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
+            If DGV1.Item(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value OrElse DGV1.Item(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
                 If e.RowIndex <> DGV1.RowCount - 1 Then
                     FirstLoad = 0
                     ' The nextRow <= current row guard keeps a target that is already set further

@@ -109,7 +109,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 							' DK_KOL is zero or less. For example, a count of 2 with DK_KOL 0
 							' becomes 3. The result stores "/" in place of ".".
 							DGV1("cln_count", i).Value = (CDbl(DGV1("cln_count", i).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_KOL)).ToString.Replace(".", "/")
-							DGV1("Cln_AllJoz", i).Value = (CDbl(DGV1("Cln_AllJoz", i).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_JOZ)).ToString.Replace(".", "/")
+							DGV1("Cln_AllJoz", i).Value = (CDbl(DGV1("Cln_AllJoz", i).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_JOZ <= 0, 1, PublicFunction.DK_JOZ)).ToString.Replace(".", "/")
 							' Amount is AllJoz times Fe, formatted with no decimals, and an empty
 							' AllJoz counts as 1. For example, AllJoz 3 and Fe 1500 give 4500.
 							DGV1("Cln_Mon", i).Value = FormatNumber((If(DGV1("Cln_AllJoz", i).Value.ToString.Replace("/", ".") = "", 1, CDbl(DGV1("Cln_AllJoz", i).Value.ToString.Replace("/", "."))) * CDbl(DGV1("Cln_Fe", i).Value)), 0)

@@ -25,7 +25,7 @@ Partial Public Class FrmNewFormulProduction
                             ' A DBNull or empty code reads as 0, so blank rows are compared as
                             ' code 0.
                             codekala = CLng(IIf(DGV1.Rows(I).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(I).Cells("Cln_Code").Value), 0, DGV1.Rows(I).Cells("Cln_Code").Value))
-                            If codekala = IdKala Then
+                            If codekala = IdKala And I <> DGV1.CurrentRow.Index Then
                                 ' The new-row placeholder is switched off around the removal and
                                 ' restored before the last row is selected, so selection lands on
                                 ' the empty entry row.
@@ -33,9 +33,9 @@ Partial Public Class FrmNewFormulProduction
                                 ' Decimals are stored with "/" as the separator, and every reader
                                 ' swaps it back to "." before parsing. Example: 2.5 is kept as
                                 ' "2/5". The step is DK_KOL, or 1 when DK_KOL is zero or negative.
-                                DGV1("cln_count", I).Value = Valid2CurrencyNumber((CDec(DGV1("cln_count", I).Value) + If(DK_KOL <= 0, 1, DK_KOL)), 7).ToString.Replace(".", "/")
-                                ' The fallback to 1 is keyed on DK_KOL, not DK_JOZ.
-                                DGV1("Cln_AllJoz", I).Value = Valid2CurrencyNumber((CDbl(CDec(DGV1("Cln_AllJoz", I).Value)) + If(DK_KOL <= 0, 1, DK_JOZ)), 7).ToString.Replace(".", "/")
+                                DGV1("cln_count", I).Value = Valid2CurrencyNumber((CDec(DGV1("cln_count", I).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL)), 7).ToString.Replace(".", "/")
+                                ' The fallback to 1 is keyed on DK_JOZ.
+                                DGV1("Cln_AllJoz", I).Value = Valid2CurrencyNumber((CDbl(CDec(DGV1("Cln_AllJoz", I).Value.ToString.Replace("/", "."))) + If(DK_JOZ <= 0, 1, DK_JOZ)), 7).ToString.Replace(".", "/")
                                 ' Amount = AllJoz × Fe, rounded to whole units, with an empty
                                 ' AllJoz counted as 1. Example: AllJoz "2/5" and Fe 1000 give
                                 ' 2,500.
@@ -93,7 +93,7 @@ Partial Public Class FrmNewFormulProduction
                 ' is kept when the count changes.
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
                     Dim fe2 As Double
-                    fe2 = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CBool(DGV1("Cln_DK", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value), CDbl(CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value))), If(CBool(DGV1("Cln_DK", DGV1.CurrentRow.Index).Value), "JOZ", "KOL"), TxtKalaDate.ThisText, "", "True", "True", CStr(If(((DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value Is DBNull.Value) = False) And PartNumber = 1, DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value, "")), "", 0, 0, 0)
+                    fe2 = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CBool(DGV1("Cln_DK", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value), CDbl(CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString.Replace("/", ".")))), If(CBool(DGV1("Cln_DK", DGV1.CurrentRow.Index).Value), "JOZ", "KOL"), TxtKalaDate.ThisText, "", "True", "True", CStr(If(((DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value Is DBNull.Value) = False) And PartNumber = 1, DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value, "")), "", 0, 0, 0)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(fe2, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(fe2, 0)
                 End If
@@ -127,7 +127,7 @@ Partial Public Class FrmNewFormulProduction
             ' Navigation order is count → b → Fe → name of the next row, and Disc → name of the
             ' next row. The "nextRow <= current" checks keep a pending target from being pulled
             ' backwards. flag_cell_edited marks that nextRow/nextColumn are set.
-            If DGV1(e.ColumnIndex, e.RowIndex).Value Is DBNull.Value = False Or DGV1(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
+            If DGV1(e.ColumnIndex, e.RowIndex).Value Is DBNull.Value = False OrElse DGV1(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
                 If Not (e.RowIndex = DGV1.RowCount - 1) Then
                     FirstLoad = 0
                     If e.ColumnIndex = DGV1.Columns("cln_count").Index And nextRow <= DGV1.CurrentRow.Index Then

@@ -37,9 +37,8 @@ Partial Public Class FrmNewFormulProduction
                             ' For example, count 2 with DK_KOL 12 becomes 14. The decimal point is
                             ' stored as "/".
                             DGV2.Item("cln_count2", l).Value = Valid2CurrencyNumber(CDec(DGV2.Item("cln_count2", l).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
-                            ' This guard tests DK_KOL, not DK_JOZ. So when DK_KOL <= 0, AllJoz
-                            ' grows by 1 even if DK_JOZ is set.
-                            DGV2.Item("Cln_AllJoz2", l).Value = Valid2CurrencyNumber(CDec(DGV2.Item("Cln_AllJoz2", l).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
+                            ' AllJoz grows by DK_JOZ, or by 1 when DK_JOZ is zero or less.
+                            DGV2.Item("Cln_AllJoz2", l).Value = Valid2CurrencyNumber(CDec(DGV2.Item("Cln_AllJoz2", l).Value.ToString.Replace("/", ".")) + If(DK_JOZ <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
                             ' The amount is AllJoz times Fe, rounded to no decimals, and an empty
                             ' AllJoz counts as 1. For example, "2/5" with Fe 1000 gives 2,500.
                             DGV2.Item("Cln_Mon2", l).Value = FormatNumber(CDec(If(DGV2.Item("Cln_AllJoz2", l).Value.ToString.Replace("/", ".") = "", 1, CDec(DGV2.Item("Cln_AllJoz2", l).Value.ToString.Replace("/", "."))) * CDbl(DGV2.Item("Cln_Fe2", l).Value)), 0)
@@ -177,7 +176,7 @@ Partial Public Class FrmNewFormulProduction
                         CodeKala = IIf(DGV1.Rows(l).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(l).Cells("Cln_Code").Value), 0, DGV1.Rows(l).Cells("Cln_Code").Value)
                         If CodeKala = IdKala Then
                             DGV1.Item("cln_count", l).Value = Valid2CurrencyNumber(CDec(DGV1.Item("cln_count", l).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
-                            DGV1.Item("Cln_AllJoz", l).Value = Valid2CurrencyNumber(CDec(DGV1.Item("Cln_AllJoz", l).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
+                            DGV1.Item("Cln_AllJoz", l).Value = Valid2CurrencyNumber(CDec(DGV1.Item("Cln_AllJoz", l).Value.ToString.Replace("/", ".")) + If(DK_JOZ <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
                             ' Unlike the second grid's version, the result is not wrapped in CDec
                             ' before formatting.
                             DGV1.Item("Cln_Mon", l).Value = FormatNumber(If(DGV1.Item("Cln_AllJoz", l).Value.ToString.Replace("/", ".") = "", 1, CDec(DGV1.Item("Cln_AllJoz", l).Value.ToString.Replace("/", "."))) * CDbl(DGV1.Item("Cln_Fe", l).Value), 0)

@@ -39,7 +39,7 @@ Partial Public Class FrmNewTranslateProduction
                               0,
                               DGV2.Rows(i).Cells("Cln_Code2").Value)
 
-                            If dupli = IdKala Then
+                            If dupli = IdKala And i <> DGV2.CurrentRow.Index Then
                                 ' Adding rows is switched off while the typed row is removed and
                                 ' switched back on afterwards. The name cell of the last row is
                                 ' then selected for the next entry.
@@ -50,9 +50,9 @@ Partial Public Class FrmNewTranslateProduction
                                 ' by DK_KOL, or by 1 when DK_KOL is zero or less. Example: count 2
                                 ' with DK_KOL 3 becomes 5.
                                 DGV2("cln_count2", i).Value = Valid2CurrencyNumber(CDec(DGV2("cln_count2", i).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
-                                ' The unit total grows by DK_JOZ, but the fallback to 1 is decided
-                                ' by DK_KOL, the same test as the line above.
-                                DGV2("Cln_AllJoz2", i).Value = Valid2CurrencyNumber(CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
+                                ' The unit total grows by DK_JOZ, or by 1 when DK_JOZ is zero or
+                                ' less.
+                                DGV2("Cln_AllJoz2", i).Value = Valid2CurrencyNumber(CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".")) + If(DK_JOZ <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
                                 ' Row amount = unit total × unit price, rounded to whole numbers.
                                 ' An empty unit total counts as 1. Example: 12 × 1,500 = 18,000.
                                 DGV2("Cln_Mon2", i).Value = FormatNumber((If(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".") = "", 1, CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", "."))) * CDbl(DGV2("Cln_Fe2", i).Value)), 0)
@@ -120,7 +120,7 @@ Partial Public Class FrmNewTranslateProduction
                 If DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value <= 0 Then
 
                     Dim cost As Double = GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value,
-                                                                 If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value), CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value)),
+                                                                 If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value.ToString.Replace("/", ".")), CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value)),
                                                                  If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"),
                                                                  TxtKalaDate.ThisText, "", "True", "True", "", "", CStr(0), 0, 0)
                     DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value = FormatNumber(cost, 0)
@@ -152,7 +152,7 @@ Partial Public Class FrmNewTranslateProduction
 ' Keyboard routing within a row: count, then b2, then Fe2, then the name of the next row. Disc2
 ' also jumps to the next row. The stored target is applied in DGV1_SelectionChanged.
 SetFocusDGV2:
-            If DGV2(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value Or DGV2(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
+            If DGV2(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value OrElse DGV2(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
 
                 If e.RowIndex <> DGV2.RowCount - 1 Then
                     FirstLoad = 0

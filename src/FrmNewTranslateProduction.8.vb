@@ -19,7 +19,7 @@ Partial Public Class FrmNewTranslateProduction
                             ' An empty or DBNull code reads as 0, so blank rows never match a real
                             ' IdKala.
                             iDK_KolCode = CLng(IIf(DGV1.Rows(Rowss).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(Rowss).Cells("Cln_Code").Value), 0, DGV1.Rows(Rowss).Cells("Cln_Code").Value))
-                            If iDK_KolCode = IdKala Then
+                            If iDK_KolCode = IdKala And Rowss <> DGV1.CurrentRow.Index Then
                                 ' Row adding is turned off while the duplicate scan row is removed
                                 ' and turned back on after, so the grid ends with one blank entry
                                 ' row whose name cell then takes the selection.
@@ -29,8 +29,8 @@ Partial Public Class FrmNewTranslateProduction
                                 ' or by 1 when DK_KOL is zero or less; for example, a count of 2
                                 ' with DK_KOL of 12 becomes 14.
                                 DGV1("cln_count", Rowss).Value = Valid2CurrencyNumber(CDec(DGV1("cln_count", Rowss).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
-                                ' Adds DK_JOZ, or 1 when DK_KOL is zero or less.
-                                DGV1("Cln_AllJoz", Rowss).Value = Valid2CurrencyNumber(CDec(DGV1("Cln_AllJoz", Rowss).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
+                                ' Adds DK_JOZ, or 1 when DK_JOZ is zero or less.
+                                DGV1("Cln_AllJoz", Rowss).Value = Valid2CurrencyNumber(CDec(DGV1("Cln_AllJoz", Rowss).Value.ToString.Replace("/", ".")) + If(DK_JOZ <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")
                                 ' Amount is AllJoz times Fe, rounded to whole units, and an empty
                                 ' AllJoz counts as 1. For example, "2/5" × 1,000 gives 2,500.
                                 DGV1("Cln_Mon", Rowss).Value = FormatNumber(CDec((If(DGV1("Cln_AllJoz", Rowss).Value.ToString.Replace("/", ".") = "", 1D, CDec(DGV1("Cln_AllJoz", Rowss).Value.ToString.Replace("/", ".")))) * CDbl(DGV1("Cln_Fe", Rowss).Value)), 0)
@@ -90,7 +90,7 @@ Partial Public Class FrmNewTranslateProduction
                 ' the row, including one typed by hand, is kept. The lookup quantity is Cln_JOZ
                 ' when that is positive, otherwise the count.
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
-                    Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
+                    Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString.Replace("/", ".")), CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                 End If
@@ -114,7 +114,7 @@ Partial Public Class FrmNewTranslateProduction
             ' Records where focus goes next: count moves to b, b moves to Fe, and Fe or Disc moves
             ' to the name of the next row. A target already ahead of this row (nextRow greater
             ' than the current index) is left alone.
-            If Not DGV1(e.ColumnIndex, e.RowIndex).Value Is DBNull.Value Or DGV1(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
+            If Not DGV1(e.ColumnIndex, e.RowIndex).Value Is DBNull.Value OrElse DGV1(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
                 If e.RowIndex <> DGV1.RowCount - 1 Then
                     FirstLoad = 0
                     If e.ColumnIndex = DGV1.Columns("cln_count").Index And nextRow <= DGV1.CurrentRow.Index Then

@@ -44,9 +44,8 @@ Partial Public Class FrmNewTranslateProduction
                             ' example, 2 with DK_KOL 0 becomes 3. The dot is stored as "/", the
                             ' decimal mark used throughout these grids.
                             DGV1("cln_count", j).Value = PublicFunction.Valid2CurrencyNumber((CDec(DGV1("cln_count", j).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_KOL)), 7).ToString.Replace(".", "/")
-                            ' The test is on DK_KOL, not DK_JOZ. So whenever DK_KOL is 0 or less,
-                            ' AllJoz grows by 1 whatever DK_JOZ holds.
-                            DGV1("Cln_AllJoz", j).Value = PublicFunction.Valid2CurrencyNumber((CDec(DGV1("Cln_AllJoz", j).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_JOZ)), 7).ToString.Replace(".", "/")
+                            ' AllJoz grows by DK_JOZ, or by 1 when DK_JOZ is 0 or less.
+                            DGV1("Cln_AllJoz", j).Value = PublicFunction.Valid2CurrencyNumber((CDec(DGV1("Cln_AllJoz", j).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_JOZ <= 0, 1, PublicFunction.DK_JOZ)), 7).ToString.Replace(".", "/")
                             ' Amount = AllJoz × Fe, shown with no decimals. An empty AllJoz counts
                             ' as 1. For example, "3/5" × 1000 gives 3,500.
                             DGV1("Cln_Mon", j).Value = FormatNumber(If(DGV1("Cln_AllJoz", j).Value.ToString.Replace("/", ".") = "", 1D, CDec(DGV1("Cln_AllJoz", j).Value.ToString.Replace("/", "."))) * CDbl(DGV1("Cln_Fe", j).Value), 0)
@@ -241,8 +240,8 @@ Partial Public Class FrmNewTranslateProduction
                             ' Same merge rules as DGV1: the increment is DK_KOL, or 1 when it is 0
                             ' or less.
                             DGV2("cln_count2", j).Value = PublicFunction.Valid2CurrencyNumber((CDec(DGV2("cln_count2", j).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_KOL)), 7).ToString.Replace(".", "/")
-                            ' Here too, the DK_KOL test decides between 1 and DK_JOZ.
-                            DGV2("Cln_AllJoz2", j).Value = PublicFunction.Valid2CurrencyNumber((CDec(DGV2("Cln_AllJoz2", j).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_JOZ)), 7).ToString.Replace(".", "/")
+                            ' Here too, AllJoz grows by DK_JOZ, or by 1 when it is 0 or less.
+                            DGV2("Cln_AllJoz2", j).Value = PublicFunction.Valid2CurrencyNumber((CDec(DGV2("Cln_AllJoz2", j).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_JOZ <= 0, 1, PublicFunction.DK_JOZ)), 7).ToString.Replace(".", "/")
                             ' Amount = AllJoz2 × Fe2, shown with no decimals; an empty AllJoz2
                             ' counts as 1.
                             DGV2("Cln_Mon2", j).Value = FormatNumber(CDec(If(DGV2("Cln_AllJoz2", j).Value.ToString.Replace("/", ".") = "", 1D, CDec(DGV2("Cln_AllJoz2", j).Value.ToString.Replace("/", "."))) * CDbl(DGV2("Cln_Fe2", j).Value)), 0)

@@ -47,7 +47,7 @@ Partial Public Class FrmNewFormulProduction
                     Dim Tmp_code As Long = 0
                     ' With merging on, a scanned item already in the grid adds to its existing row
                     ' and the scanned row is removed. Count grows by DK_KOL and AllJoz by DK_JOZ,
-                    ' or each grows by 1 when DK_KOL is 0 or less. Example: a count of 2 with
+                    ' or each grows by 1 when its step is 0 or less. Example: a count of 2 with
                     ' DK_KOL 0 becomes 3.
                     If KalDup = True Then
                         Dim i As Integer = 0
@@ -55,7 +55,7 @@ Partial Public Class FrmNewFormulProduction
                             ' Empty code cells read as 0, so the blank entry row matches only an
                             ' item whose IdKala is 0.
                             Tmp_code = IIf(DGV2.Rows(i).Cells("Cln_Code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_Code2").Value), 0, DGV2.Rows(i).Cells("Cln_Code2").Value)
-                            If Tmp_code = PublicFunction.IdKala Then
+                            If Tmp_code = PublicFunction.IdKala And i <> DGV2.CurrentRow.Index Then
                                 ' The add-row is turned off for the removal and back on
                                 ' afterwards, so the grid again ends with its blank entry row.
                                 DGV2.AllowUserToAddRows = False
@@ -63,7 +63,7 @@ Partial Public Class FrmNewFormulProduction
                                 ' in this form swaps it back to "." before converting, and any new
                                 ' arithmetic on these cells must do the same.
                                 DGV2("cln_count2", i).Value = PublicFunction.Valid2CurrencyNumber(CDec(DGV2("cln_count2", i).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_KOL), 7).ToString.Replace(".", "/")
-                                DGV2("Cln_AllJoz2", i).Value = PublicFunction.Valid2CurrencyNumber(CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_KOL <= 0, 1, PublicFunction.DK_JOZ), 7).ToString.Replace(".", "/")
+                                DGV2("Cln_AllJoz2", i).Value = PublicFunction.Valid2CurrencyNumber(CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".")) + If(PublicFunction.DK_JOZ <= 0, 1, PublicFunction.DK_JOZ), 7).ToString.Replace(".", "/")
                                 DGV2("Cln_Mon2", i).Value = FormatNumber(CDec(If(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", ".") = "", 1, CDec(DGV2("Cln_AllJoz2", i).Value.ToString.Replace("/", "."))) * CDbl(DGV2("Cln_Fe2", i).Value)), 0)
 
                                 DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
@@ -116,7 +116,7 @@ Partial Public Class FrmNewFormulProduction
                 ' A price above zero is kept; only a missing or non-positive one is looked up, for
                 ' the JOZ quantity when DK is set, else for the count.
                 If DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value <= 0 Then
-                    Dim CostItemWithoutFe As Double = PublicFunction.GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value, If(DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value, CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value), CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value)), If(DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value, "JOZ", "KOL"), TxtKalaDate.ThisText, "", "True", "True", If(DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value IsNot DBNull.Value And PublicFunction.PartNumber = 1, DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value, ""), "", 0, 0, 0)
+                    Dim CostItemWithoutFe As Double = PublicFunction.GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value, If(DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value, CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value), CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value.ToString.Replace("/", "."))), If(DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value, "JOZ", "KOL"), TxtKalaDate.ThisText, "", "True", "True", If(DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value IsNot DBNull.Value And PublicFunction.PartNumber = 1, DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value, ""), "", 0, 0, 0)
                     DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value = FormatNumber(CostItemWithoutFe, 0)
                     DGV2("Cln_FeOLD2", DGV2.CurrentRow.Index).Value = FormatNumber(CostItemWithoutFe, 0)
                 End If
@@ -147,7 +147,7 @@ Partial Public Class FrmNewFormulProduction
                 End If
                 CalcDarsad(DGV2.Name)
             End If
-            If DGV2(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value Or DGV2(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
+            If DGV2(e.ColumnIndex, e.RowIndex).Value IsNot DBNull.Value OrElse DGV2(e.ColumnIndex, e.RowIndex).Value.ToString <> "" Then
                 If Not e.RowIndex = DGV2.RowCount - 1 Then
                     FirstLoad = 0
                     ' A jump is planned only when nextRow is not past the current row, so a
