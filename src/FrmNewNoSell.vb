@@ -7,6 +7,7 @@ Public Class FrmNewNoSell
         ' TxtState is compared as a number: 0 means a new entry, any other number means editing
         ' the row whose id is in TxtId. The caller must set it before the form loads.
         If TxtState.Text = 0 Then
+            Dim Tr As SqlTransaction = Nothing
             Try
                 Dim Jcalendar As New System.Globalization.PersianCalendar()
                 Dim Strtime As String = ""
@@ -15,10 +16,12 @@ Public Class FrmNewNoSell
                 Strtime = Jcalendar.GetHour(Dt).ToString & ":" & Jcalendar.GetMinute(Dt).ToString
                 Dim LastId As Long = 0
                 If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
+                Tr = ConectionBank.BeginTransaction()
                 ' SELECT @@IDENTITY returns the id just created on this connection. The reason row
                 ' below is linked by it, so both commands must run on the same open connection, in
                 ' this order.
                 Using Cmd As New SqlClient.SqlCommand("INSERT INTO Mobile_NoSales(idname,reason,comment,iduser,d_date,t_time,Disc,D_DateFollowUp) VALUES(@idname,@reason,@comment,@iduser,@d_date,@t_time,@Disc,@D_DateFollowUp);SELECT @@IDENTITY", ConectionBank)
+                    Cmd.Transaction = Tr
                     Cmd.Parameters.AddWithValue("@idname", SqlDbType.NVarChar).Value = TxtIdPeople.Text
                     Cmd.Parameters.AddWithValue("@reason", SqlDbType.NVarChar).Value = TxtIdReason.Text
                     Cmd.Parameters.AddWithValue("@comment", SqlDbType.NVarChar).Value = TxtComment.Text
@@ -33,17 +36,26 @@ Public Class FrmNewNoSell
                 End Using
 
                 Using Cmd As New SqlClient.SqlCommand("INSERT INTO Mobile_NoSell_Reason (NoSellId,ReasonId) VALUES(@NoSellId,@ReasonId)", ConectionBank)
+                    Cmd.Transaction = Tr
                     Cmd.Parameters.AddWithValue("@NoSellId", SqlDbType.NVarChar).Value = LastId
                     Cmd.Parameters.AddWithValue("@ReasonId", SqlDbType.NVarChar).Value = TxtIdReason.Text
 
                     Cmd.ExecuteNonQuery()
                     Cmd.Parameters.Clear()
                 End Using
-                ' Reached only when both commands succeed. On an exception the catch is empty, so
-                ' the form stays open and the connection is left as it was.
+                Tr.Commit()
+                ' Reached only when both commands succeed. On an exception the entry is rolled
+                ' back and the error reported; the form stays open and the connection is left open.
                 If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                 Me.Close()
             Catch ex As Exception
+                If Tr IsNot Nothing AndAlso Tr.Connection IsNot Nothing Then
+                    Try
+                        Tr.Rollback()
+                    Catch
+                    End Try
+                End If
+                GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewNoSell", "Btn_Save_Click")
             End Try
         Else
             Try
@@ -81,6 +93,7 @@ Public Class FrmNewNoSell
                 If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                 Me.Close()
             Catch ex As Exception
+                GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewNoSell", "Btn_Save_Click")
             End Try
         End If
     End Sub
