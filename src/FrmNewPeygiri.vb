@@ -256,14 +256,17 @@ Public Class FrmNewPeygiri
 
             Using SqlComNew As New SqlCommand("select count(IdPeople) as CountIdPeople from FirstFollow_Crm where IdPeople=@IdPeople", ConectionBank)
                 SqlComNew.Parameters.AddWithValue("@IdPeople", TxtIdName.Text)
-                ' If this query throws, the empty Catch leaves CountIdPeople at 0, so the
-                ' new-header branch below runs.
+                ' If this query throws, the Catch shows a message and Add returns without
+                ' inserting anything.
                 CountIdPeople = SqlComNew.ExecuteScalar()
             End Using
 
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewPeygiri", "Add")
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            CRMTransaction.Dispose()
+            Exit Sub
         End Try
 
         ' If the customer has no FirstFollow_Crm row, the header and its first activity are
@@ -320,6 +323,7 @@ Public Class FrmNewPeygiri
                 If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             End Try
         Else
+            CRMTransaction.Dispose()
             Try
 
                 Dim IdFirstFollowCrm As Int64 = 0
@@ -327,8 +331,8 @@ Public Class FrmNewPeygiri
                     If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
 
                     ' If the customer has several headers, ExecuteScalar returns only the first
-                    ' id. If this lookup throws, IdFirstFollowCrm stays 0 and the insert below
-                    ' still runs with 0.
+                    ' id. If this lookup throws, the error goes to the outer Catch and the
+                    ' insert below does not run.
                     Using SqlComNew As New SqlCommand("select id from FirstFollow_Crm where idpeople=@IdPeople", ConectionBank)
                         SqlComNew.Parameters.AddWithValue("@IdPeople", TxtIdName.Text)
                         IdFirstFollowCrm = SqlComNew.ExecuteScalar()
@@ -336,7 +340,7 @@ Public Class FrmNewPeygiri
 
                     If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
                 ' This branch runs without a transaction and inserts only one row.
