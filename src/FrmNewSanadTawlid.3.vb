@@ -86,7 +86,7 @@ Partial Public Class FrmNewSanadTawlid
                     sc.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1("Cln_Code", i).Value
                     sc.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDbl(DGV1("Cln_KolCount", i).Value)
                     sc.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = CDbl(DGV1("Cln_JozCount", i).Value)
-                    sc.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1("Cln_Disc", i).Value Is DBNull.Value Or String.IsNullOrEmpty(CStr(DGV1("Cln_Disc", i).Value)), "", DGV1("Cln_Disc", i).Value)
+                    sc.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1("Cln_Disc", i).Value Is DBNull.Value OrElse String.IsNullOrEmpty(CStr(DGV1("Cln_Disc", i).Value)), "", DGV1("Cln_Disc", i).Value)
                     sc.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtDate.ThisText
                     sc.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
                     sc.Parameters.AddWithValue("@Fe", SqlDbType.Money).Value = CDbl(DGV1("Cln_Fe", i).Value)
