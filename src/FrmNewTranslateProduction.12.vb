@@ -244,8 +244,8 @@ Partial Public Class FrmNewTranslateProduction
                     TKol = TKol + A.Tables("Define_Kala").Rows(RoWKalaCount)("kolcount")
                 Next
                 ' imin is never assigned here, so the JOZ or KOL choice always comes from the
-                ' first returned row. If no rows come back, this throws and the catch leaves the
-                ' single entry only partly filled.
+                ' first returned row. If no rows come back, this throws and the catch clears the
+                ' entry without opening the report.
                 If A.Tables("Define_Kala").Rows(imin)("DK") = True Then
                     PublicFunction.FifoCostKalaArray(0).str = "JOZ"
                     PublicFunction.FifoCostKalaArray(0).co = TJoz
@@ -256,9 +256,11 @@ Partial Public Class FrmNewTranslateProduction
                 PublicFunction.FifoCostKalaArray(0).FSELL = 0
                 PublicFunction.FifoCostKalaArray(0).type = 0
             Catch ex As Exception
+                Array.Resize(PublicFunction.FifoCostKalaArray, 0)
+                PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Name, "EndCostKala")
+                Exit Sub
             End Try
-            ' The report opens even when the totals could not be built, because the catch above is
-            ' empty.
+            ' The report opens only when the totals were built.
             frm.ShowDialog()
         End Using
     End Sub
@@ -358,7 +360,7 @@ Partial Public Class FrmNewTranslateProduction
                         ' The sum is rounded to a whole number with thousands separators. For
                         ' example, 1250.6 is shown as "1,251", and that rounded figure is what
                         ' gets applied.
-                        txtSumCost.Text = Format(Val(txtSumCost.Text), "###,###,###")
+                        txtSumCost.Text = Format(Val(txtSumCost.Text), "###,###,##0")
                         If CDec(txtSumCost.Text) > 0 Then
                             CalcFeAfterCost(txtSumCost.Text)
                         End If
@@ -369,7 +371,7 @@ Partial Public Class FrmNewTranslateProduction
                         End If
                         txtSumCost.Text = "0"
                         txtIdCost.Text = PublicFunction.IdKala
-                        txtSumCost.Text = Format(Val(PublicFunction.Tmp_OneGroup), "###,###,###")
+                        txtSumCost.Text = Format(Val(PublicFunction.Tmp_OneGroup), "###,###,##0")
                         If CDec(txtSumCost.Text) > 0 Then
                             CalcFeAfterCost(txtSumCost.Text)
                         End If
