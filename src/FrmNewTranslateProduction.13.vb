@@ -30,7 +30,7 @@ Partial Public Class FrmNewTranslateProduction
         If e.KeyCode = Keys.Delete Then
             txtIdCost.Text = ""
             ' A zero cost leaves the price unchanged.
-            If CDec(txtSumCost.Text) > 0 Then
+            If IsNumeric(txtSumCost.Text) AndAlso CDec(txtSumCost.Text) > 0 Then
                 CalcFeBeforCost(CDec(txtSumCost.Text))
             End If
 
