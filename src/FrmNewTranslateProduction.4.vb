@@ -45,7 +45,7 @@ Partial Public Class FrmNewTranslateProduction
                     ' "." before CDec reads the number.
                     SaveKala.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDec(Valid2CurrencyNumber(CStr(If(DGV2.Item("Cln_DK2", I).Value = True, CDec(DGV2.Item("Cln_AllJoz2", I).Value.ToString.Replace("/", ".")) * CDbl(DGV2.Item("Cln_KOL2", I).Value) / CDbl(DGV2.Item("Cln_JOZ2", I).Value), CDec(DGV2.Item("Cln_AllJoz2", I).Value.ToString.Replace("/", ".")))), 7))
                     SaveKala.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = CDec(Valid2CurrencyNumber(CStr(If(DGV2.Item("Cln_DK2", I).Value = True, CDec(DGV2.Item("Cln_AllJoz2", I).Value.ToString.Replace("/", ".")), 0)), 7))
-                    SaveKala.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV2.Item("Cln_Disc2", I).Value Is DBNull.Value Or String.IsNullOrEmpty(CStr(DGV2.Item("Cln_Disc2", I).Value)), "", DGV2.Item("Cln_Disc2", I).Value)
+                    SaveKala.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV2.Item("Cln_Disc2", I).Value Is DBNull.Value OrElse String.IsNullOrEmpty(CStr(DGV2.Item("Cln_Disc2", I).Value)), "", DGV2.Item("Cln_Disc2", I).Value)
                     SaveKala.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText
                     SaveKala.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
                     SaveKala.Parameters.AddWithValue("@Fe", SqlDbType.BigInt).Value = CDbl(DGV2.Item("Cln_Fe2", I).Value)
@@ -94,7 +94,7 @@ Partial Public Class FrmNewTranslateProduction
                     ' counts sub-units, and Kol becomes AllJoz * KOL / JOZ.
                     SaveKala.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDec(Valid2CurrencyNumber(CStr(If(DGV1.Item("Cln_DK", I).Value = True, CDec(DGV1.Item("Cln_AllJoz", I).Value.ToString.Replace("/", ".")) * CDbl(DGV1.Item("Cln_KOL", I).Value) / CDbl(DGV1.Item("Cln_JOZ", I).Value), CDec(DGV1.Item("Cln_AllJoz", I).Value.ToString.Replace("/", ".")))), 7))
                     SaveKala.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = CDec(Valid2CurrencyNumber(CStr(If(DGV1.Item("Cln_DK", I).Value = True, CDec(DGV1.Item("Cln_AllJoz", I).Value.ToString.Replace("/", ".")), 0)), 7))
-                    SaveKala.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", I).Value Is DBNull.Value Or String.IsNullOrEmpty(CStr(DGV1.Item("Cln_Disc", I).Value)), "", DGV1.Item("Cln_Disc", I).Value)
+                    SaveKala.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", I).Value Is DBNull.Value OrElse String.IsNullOrEmpty(CStr(DGV1.Item("Cln_Disc", I).Value)), "", DGV1.Item("Cln_Disc", I).Value)
                     SaveKala.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText
                     SaveKala.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
                     SaveKala.Parameters.AddWithValue("@Fe", SqlDbType.BigInt).Value = CDbl(DGV1.Item("Cln_Fe", I).Value)
