@@ -166,8 +166,8 @@ Partial Public Class FrmNewAnbar2AnbarTow
 
         ElseIf e.KeyCode = Keys.Next Then
             ' PageDown on the last row does nothing. Otherwise it jumps to the name column of the
-            ' next row and records that position for Enter.
-            If DGV1.CurrentRow.Index = DGV1.Rows.Count - 1 Then
+            ' next row and records that position for Enter. Without a current row it does nothing.
+            If DGV1.CurrentRow Is Nothing OrElse DGV1.CurrentRow.Index = DGV1.Rows.Count - 1 Then
             Else
                 nextColumn = DGV1.Columns("cln_name").Index
                 nextRow = DGV1.CurrentRow.Index + 1

@@ -63,21 +63,25 @@ Partial Public Class FrmNewTranslateProduction
             If AnbarToAnbar(CLng(TxtSanad.Text), CLng(cmbFromAnbar.SelectedValue), CLng(CmbToProAnbar.SelectedValue)) = False Then
                 TrnScope.Rollback()
                 TrnScope.Dispose()
+                If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
                 Return False
             End If
             If AnbarToAnbar(CLng(TxtSanad.Text), CLng(CmbToProAnbar.SelectedValue), CLng(CmbToProAnbar.SelectedValue)) = False Then
                 TrnScope.Rollback()
                 TrnScope.Dispose()
+                If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
                 Return False
             End If
             If FinalProductToAnbar(CLng(TxtSanad.Text), CLng(CmbToProAnbar.SelectedValue), CLng(CmbToProAnbar.SelectedValue)) = False Then
                 TrnScope.Rollback()
                 TrnScope.Dispose()
+                If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
                 Return False
             End If
             If FinalProductToAnbar(CLng(TxtSanad.Text), CLng(CmbToProAnbar.SelectedValue), CLng(cmbToAnbar.SelectedValue)) = False Then
                 TrnScope.Rollback()
                 TrnScope.Dispose()
+                If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
                 Return False
             End If
             TrnScope.Commit()
@@ -115,7 +119,7 @@ Partial Public Class FrmNewTranslateProduction
             If BtnCancel.Enabled = True Then BtnCancel_Click(Nothing, Nothing)
         ElseIf e.KeyCode = Keys.Next Then
             ' You pressed the <pagedown> key
-            If Not DGV1.CurrentRow.Index = DGV1.Rows.Count - 1 Then
+            If DGV1.CurrentRow IsNot Nothing AndAlso Not DGV1.CurrentRow.Index = DGV1.Rows.Count - 1 Then
                 ' Page Down moves to the name column of the next row. Nothing happens on the last
                 ' row.
                 nextColumn = DGV1.Columns("cln_name").Index
