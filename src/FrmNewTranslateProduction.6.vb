@@ -67,6 +67,7 @@ Partial Public Class FrmNewTranslateProduction
                 If Not dv.HasRows Then
                     If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                     Me.Close()
+                    Exit Sub
                 Else
                     ' Turning off the new-row placeholder makes RowCount - 1 always point at the
                     ' row just added, and keeps the totals loop below from reading an empty row.
