@@ -137,7 +137,7 @@ Partial Public Class FrmNewTranslateProduction
             End Using
 
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            Return ""
+            Return cmb
         Catch ex As Exception
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewTranslateProduction", "getlatestManualCode")
