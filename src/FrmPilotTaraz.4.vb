@@ -399,10 +399,9 @@ Partial Public Class FrmPilotTaraz
                                           "order by cast(idgroup as int),cast(idkol as int)"
                 ElseIf RBtTaraz6.Checked Then
                     ' Six-column form at the Items(1) level, grouped by Idgroup and idkol. The
-                    ' StatusOnBalanceSheet <> 0 test sits inside the stat = 1 branch, followed by
-                    ' StrPrv; the stat = 0 rows are not tested on that column here. Both branches
-                    ' list Idgroup, idKol and Idmoein in the same positions, as UNION ALL
-                    ' requires.
+                    ' StatusOnBalanceSheet <> 0 test is applied on d, so it covers both branches.
+                    ' Both branches list Idgroup, idKol and Idmoein in the same positions, as
+                    ' UNION ALL requires.
                     SqlStr = " DECLARE @Prv INT" & _
                              " SET @Prv = " & Prv & _
                              " SELECT *" & _
@@ -475,7 +474,7 @@ Partial Public Class FrmPilotTaraz
                                                         " ,StatusOnBalanceSheet" & _
                                                         " ,ListsanadDouble.d_date FROM ListsanadDouble" & _
                                                     " INNER JOIN ItemSanadDouble" & _
-                                                    " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad and SanadState>0 " & JoinSTr & " WHERE  StatusOnBalanceSheet <> 0" & StrPrv & " ) AS d " & GroupStr & " ) AS dd" & _
+                                                    " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad and SanadState>0 " & JoinSTr & StrPrv & " ) AS d WHERE  StatusOnBalanceSheet <> 0 " & GroupStr & " ) AS dd" & _
                                             " GROUP BY Idgroup" & _
                                                 " ,idkol" & _
                                             " )" & _
@@ -507,13 +506,14 @@ Partial Public Class FrmPilotTaraz
                                     " FROM (" & _
                                         " SELECT ( ( SELECT nam" & _
                                                 " FROM define_coding" & _
-                                                " WHERE idgroup = max(dd.idgroup)" & _
+                                                " WHERE idgroup = dd.idgroup" & _
                                                     " AND idkol = dd.idkol" & _
                                                     " AND Idmoein = 0 ) ) AS nam" & _
                                                 " ,( SELECT refrence" & _
                                                 " FROM define_coding" & _
-                                                " WHERE idgroup = max(dd.idgroup)" & _
-                                                    " AND idkol = 0 ) AS refrence" & _
+                                                " WHERE idgroup = dd.idgroup" & _
+                                                    " AND idkol = dd.idkol" & _
+                                                    " AND Idmoein = 0 ) AS refrence" & _
                                                 " ,SUM(BedPrim) AS BedPrim" & _
                                                 " ,SUM(BesPrim) AS BesPrim" & _
                                                 " ,SUM(BedPrv) AS BedPrv" & _
@@ -568,7 +568,8 @@ Partial Public Class FrmPilotTaraz
                                                     " FROM ListsanadDouble" & _
                                                     " INNER JOIN ItemSanadDouble" & _
                                                         " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad and SanadState>0 " & JoinSTr & " WHERE  StatusOnBalanceSheet <> 0 " & StrPrv & " ) AS d " & GroupStr & " ) AS dd" & _
-                                                " GROUP BY idkol" & _
+                                                " GROUP BY Idgroup" & _
+                                                    " ,idkol" & _
                                             " )" & _
                                             " AS ddd" & _
                                     " WHERE (" & _
@@ -640,7 +641,8 @@ Partial Public Class FrmPilotTaraz
                                             " FROM define_coding" & _
                                             " WHERE idgroup = dd.idgroup" & _
                                                 " AND idkol = dd.idKol" & _
-                                                " AND Idmoein = 0 ) ) AS nam" & _
+                                                " AND Idmoein = dd.Idmoein" & _
+                                                " AND IdTafsil = 0 ) ) AS nam" & _
                                             " ,( SELECT refrence" & _
                                             " FROM define_coding" & _
                                             " WHERE idgroup = dd.idgroup" & _
@@ -742,7 +744,8 @@ Partial Public Class FrmPilotTaraz
                                             " FROM define_coding" & _
                                             " WHERE idgroup = dd.idgroup" & _
                                                 " AND idkol = dd.idKol" & _
-                                                " AND Idmoein = 0 ) AS refrence" & _
+                                                " AND Idmoein = dd.Idmoein" & _
+                                                " AND IdTafsil = 0 ) AS refrence" & _
                                         " ,SUM(BedPrim) AS BedPrim" & _
                                         " ,SUM(BesPrim) AS BesPrim" & _
                                         " ,SUM(BedPrv) AS BedPrv" & _
@@ -1199,7 +1202,7 @@ Partial Public Class FrmPilotTaraz
                                                 " ,ListsanadDouble.d_date" & _
                                             " FROM ListsanadDouble" & _
                                             " INNER JOIN ItemSanadDouble" & _
-                                                " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad " & JoinSTr & SqlStrMain & _
+                                                " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad and SanadState>0 " & JoinSTr & SqlStrMain & _
                                             " UNION ALL" & _
                                             " SELECT stat = 1" & _
                                                 " ,bed AS BedPrv" & _
@@ -1212,7 +1215,7 @@ Partial Public Class FrmPilotTaraz
                                                 " ,ListsanadDouble.d_date" & _
                                             " FROM ListsanadDouble" & _
                                             " INNER JOIN ItemSanadDouble" & _
-                                                " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad " & JoinSTr & StrPrv & " ) AS d" & _
+                                                " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad and SanadState>0 " & JoinSTr & StrPrv & " ) AS d" & _
                                         " WHERE  StatusOnBalanceSheet <> 0 " & GroupStr & " )" & _
                                     " AS dd" & _
                                     " GROUP BY Idgroup" & _
@@ -1318,7 +1321,7 @@ Partial Public Class FrmPilotTaraz
                                                 " ,ListsanadDouble.d_date" & _
                                             " FROM ListsanadDouble" & _
                                             " INNER JOIN ItemSanadDouble" & _
-                                                " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad " & JoinSTr & " WHERE  StatusOnBalanceSheet <> 0" & StrPrv & " ) AS d " & GroupStr & " ) AS dd" & _
+                                                " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad and SanadState>0 " & JoinSTr & " WHERE  StatusOnBalanceSheet <> 0" & StrPrv & " ) AS d " & GroupStr & " ) AS dd" & _
                                     " GROUP BY idkol" & _
                                         " ,Idgroup" & _
                                         " ,Idmoein" & _
@@ -1579,7 +1582,7 @@ Partial Public Class FrmPilotTaraz
                                                 IIf(PublicFunction.hasNewFloatingCoding, " ,FloatTafsilName,FloatTafsilRef  ", " ") & _
                                             " FROM ListsanadDouble" & _
                                             " INNER JOIN ItemSanadDouble" & _
-                                                " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad  " & JoinSTr & SqlStrMain & _
+                                                " ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad and SanadState>0 " & JoinSTr & SqlStrMain & _
                                             " UNION ALL" & _
                                             " SELECT stat = 1" & _
                                                 " ,bed AS BedPrv" & _
@@ -2182,12 +2185,12 @@ Partial Public Class FrmPilotTaraz
                 nshareslct2 = "TARAZ8DOBL8"
             End If
 
-            ' Str1 and State take the start and end date texts from ChkAzDate and ChkTaDate alone;
-            ' ChkDate is not consulted here. ShowDialog blocks until the preview closes, and Using
-            ' disposes the form afterwards.
+            ' Str1 and State take the start and end date texts only when ChkDate and the matching
+            ' bound box are ticked, as the query does. ShowDialog blocks until the preview closes,
+            ' and Using disposes the form afterwards.
             Using frm As New FrmPrint
-                frm.Str1 = IIf(ChkAzDate.Checked, FarsiDateaz.ThisText, "")
-                frm.State = IIf(ChkTaDate.Checked, FarsiDateta.ThisText, "")
+                frm.Str1 = IIf(ChkDate.Checked And ChkAzDate.Checked, FarsiDateaz.ThisText, "")
+                frm.State = IIf(ChkDate.Checked And ChkTaDate.Checked, FarsiDateta.ThisText, "")
                 frm.PrintSQl = SqlStr
                 frm.CHoose = nshareslct2
                 frm.ShowDialog()
