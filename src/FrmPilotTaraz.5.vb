@@ -88,7 +88,7 @@ Partial Public Class FrmPilotTaraz
             End If
             Dap = New SqlDataAdapter("SELECT Code,NamO FROM Define_Ostan", PublicFunction.DataSource)
             Dap.Fill(Doc)
-            CmbPart.DataSource = Doc
+            CmbOstan.DataSource = Doc
             ChkComOstan.DropDownDataSource = Doc
         Catch ex As Exception
             ' A failed province load is logged with its stack trace and then closes the form.
@@ -109,7 +109,7 @@ Partial Public Class FrmPilotTaraz
             ' command text has to be built on that same command before Fill runs.
             Dap.SelectCommand.CommandText = "SELECT Code,NamCi FROM Define_City WHERE IdOstan in(" & BuildInList(Dap.SelectCommand, "o", Id) & ")"
             Dap.Fill(Doc)
-            CmbPart.DataSource = Doc
+            CmbCity.DataSource = Doc
             ChkComCity.DropDownDataSource = Doc
         Catch ex As Exception
             PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmDaftarKol", "Get_City")
@@ -150,7 +150,7 @@ Partial Public Class FrmPilotTaraz
             CmbPart.DataSource = Nothing
             ' Cities are loaded from strOstan, which is built from the checked province values,
             ' not from the item selected in CmbOstan.
-            Get_City(strOstan)
+            If strOstan <> "" Then Get_City(strOstan)
         Catch ex As Exception
         End Try
     End Sub
@@ -167,7 +167,7 @@ Partial Public Class FrmPilotTaraz
             CmbPart.DataSource = Nothing
             Dim c = ChkComOstan.CheckedValues
             Dim ci = ChkComCity.CheckedValues
-            Get_Part(c.ToString, ci.ToString)
+            Get_Part(strOstan, strCity)
         Catch ex As Exception
         End Try
     End Sub
@@ -353,6 +353,7 @@ Partial Public Class FrmPilotTaraz
                     Exit Sub
                 End If
                 ChkComCity.Enabled = ChkCity.Checked
+                Get_City(strOstan)
                 Get_Part(strOstan, strCity)
             Catch ex As Exception
 

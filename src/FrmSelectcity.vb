@@ -196,6 +196,7 @@ Public Class FrmSelectcity
                 Else
                     ChkComCity.Enabled = ChkCity.Checked
                 End If
+                Call Get_City(strOstan)
                 Call Get_Part(strOstan, strCity)
 
             Catch ex As Exception
