@@ -28,6 +28,7 @@ Public Class FrmPrimarysanadList
             dv = ds.DefaultView
             DGVPrimaryList.DataSource = dv
         Catch ex As Exception
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             PublicFunction.GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "ManageFactor", "GetFactor")
         End Try
     End Sub
@@ -51,7 +52,7 @@ Public Class FrmPrimarysanadList
                 TimeFilter = " "
             End If
         End If
-        dv.RowFilter = "WHERE "
+        dv.RowFilter = TimeFilter.Trim()
     End Sub
 
     Private Function SetQuery() As String
