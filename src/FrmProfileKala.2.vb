@@ -638,8 +638,8 @@ Partial Public Class FrmProfileKala
                     SqlKala = "SELECT TOP " & CLng(TxtCount.Text) & " Nam ,D_date ,IdFactor ,JozCount ,KolCount ,Fe1 ,Fe2 " & _
                     ",EndCost = CASE WHEN MonFac = 0 OR MonCharge = 0  " & _
                     "THEN Fe2 ELSE ROUND(( ( ( ( Fe1 * CASE WHEN JozCount <= 0 " & _
-                    "THEN KolCount ELSE JozCount END ) * MonCharge ) / nullif(MonFac,0) ) ) / nullif((CASE WHEN JozCount <= 0 THEN KolCount ELSE JozCount END) + Fe2,0 " & _
-                    "), 0) " & _
+                    "THEN KolCount ELSE JozCount END ) * MonCharge ) / nullif(MonFac,0) ) ) / nullif((CASE WHEN JozCount <= 0 THEN KolCount ELSE JozCount END),0 " & _
+                    ") + Fe2, 0) " & _
                     "END " & IIf(ExpState = 1 Or PartNumber = 1, ",Batch ", "") & _
                     " FROM ( SELECT Nam" & _
                     ",D_date" & _
@@ -798,7 +798,7 @@ Partial Public Class FrmProfileKala
                                 ",IdFactor,JozCount,KolCount,Fe1,Fe2" & _
                                 ",EndCost = CASE WHEN MonFac = 0 OR MonCharge = 0 THEN Fe2 " & _
                                 "ELSE ROUND(( ( ( ( Fe1 * CASE WHEN JozCount <= 0 THEN KolCount ELSE JozCount END ) * MonCharge ) / nullif(MonFac,0) ) ) /" & _
-                                           " nullif(( CASE WHEN JozCount <= 0 THEN KolCount ELSE JozCount END ) + Fe2,0), 0) " & _
+                                           " nullif(( CASE WHEN JozCount <= 0 THEN KolCount ELSE JozCount END ),0) + Fe2, 0) " & _
                                 "END,Batch FROM (select top " & CLng(TxtCount.Text) & " * from " & _
                                 "(select KolCount,JozCount ,round((fe)/nullif(case when JozCount>0 then JozCount else KolCount end,0),2) as Fe1 " & _
                                 ",round((fe-DarsadMon)/nullif(case when JozCount>0 then JozCount else KolCount end,0),2) as Fe2,DarsadMon, IdFactor ,D_date ,Nam" & _
