@@ -89,9 +89,9 @@ Public Class FrmProfileKala_Barcode
             If CmbLevelCost.SelectedIndex = 2 Then where = "EndCost"
             If CmbLevelCost.SelectedIndex = 3 Then where = "CostLevel_4"
             If CmbLevelCost.SelectedIndex = 4 Then where = "CostLevel_5"
-            ' With cost levels on, the price comes from the selected level's Id in
-            ' Define_CostLevel, and the column picked above is ignored.
-            If UsingKalaCostLevel = True Then
+            ' With cost levels on and a level value selected, the price comes from the selected
+            ' level's Id in Define_CostLevel, and the column picked above is ignored.
+            If UsingKalaCostLevel = True AndAlso CmbLevelCost.SelectedValue IsNot Nothing Then
                 where = "isnull(( SELECT TOP 1 Define_KalaCostLevel.costkala " & _
                  "FROM Define_KalaCostLevel " & _
                  "WHERE idkala = Define_Kala.Id " & _
@@ -173,8 +173,10 @@ Public Class FrmProfileKala_Barcode
                 TxtBarcode.Text = ""
                 PCImage.Image = Nothing
             End If
+            dr.Close()
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmProfileKala_Barcode", "CalculateKalaBarcode")
         End Try
     End Sub
     ''' <summary>
@@ -183,7 +185,9 @@ Public Class FrmProfileKala_Barcode
     Private Function ByteToImageCategory(ByVal b() As Byte) As Image
         Try
             Using MyMemoryStream As New MemoryStream(b)
-                ImgKala = Image.FromStream(MyMemoryStream)
+                Using Src As Image = Image.FromStream(MyMemoryStream)
+                    ImgKala = New Bitmap(Src)
+                End Using
                 Return ImgKala
             End Using
         Catch ex As Exception
