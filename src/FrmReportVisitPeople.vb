@@ -9,6 +9,7 @@ Public Class FrmReportVisitPeople
     Dim dta_User As New SqlDataAdapter
     Private StrVisitor As String
     Private StrGroup As String
+    Private ShowApplied As Boolean
     Private Sub FrmReportVisitPeople_Load(sender As Object, e As EventArgs) Handles Me.Load
         Access_Form = Get_Access_Form("F246")
         If Not Access_Form = "-1" Then
@@ -229,6 +230,7 @@ Public Class FrmReportVisitPeople
         End Try
     End Sub
     Private Sub BtnShow_Click(sender As Object, e As EventArgs) Handles BtnShow.Click
+        ShowApplied = False
         If ChkDate.Checked Then
             ' Neither bound ticked: the "to" bound is ticked for the user and no filter is applied
             ' this time.
@@ -247,6 +249,7 @@ Public Class FrmReportVisitPeople
             End If
         End If
         Setfilter()
+        ShowApplied = True
     End Sub
     Private Sub GetKey(e As KeyEventArgs)
         If e.KeyCode = Keys.Escape Then
@@ -261,12 +264,14 @@ Public Class FrmReportVisitPeople
             Exit Sub
         ElseIf e.KeyCode = Keys.F5 Then
             GetKala()
+            Setfilter()
         End If
     End Sub
     Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles BtnPrint.Click
         Try
             ' Runs Show first so the printed rows match the current filter.
             BtnShow_Click(Nothing, Nothing)
+            If Not ShowApplied Then Exit Sub
             ' No rows to print: the dialog is not opened.
             If Not DGV.RowCount > 0 Then
                 Txtname.Focus()
@@ -459,6 +464,7 @@ Public Class FrmReportVisitPeople
     Private Sub DGV_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellDoubleClick
         ' The image is fetched by comment id only when the row carries the show marker from the
         ' query.
+        If DGV.CurrentRow Is Nothing OrElse e.RowIndex < 0 Then Exit Sub
         If DGV("Cln_imageVisit1", DGV.CurrentRow.Index).Value = "نمایش" Then
             Dim FrmShowPicture As New FrmShowPicture
             FrmShowPicture.StrShowImage = "SELECT tbl_CustomerComment.id AS Id ,tbl_CustomerComment.[image] AS imageVisit,State_byteImage=0 FROM tbl_CustomerComment where id=" & DGV.CurrentRow.Cells("Cln_Id").Value
@@ -477,7 +483,7 @@ Public Class FrmReportVisitPeople
         GetKey(e)
     End Sub
     Private Sub DGV_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellClick
-        If Not DGV.RowCount > 0 Then
+        If Not DGV.RowCount > 0 OrElse e.RowIndex < 0 Then
         Else
             ' A single click opens the image only in the image column; other cells do nothing.
             If DGV.CurrentCell.ColumnIndex = DGV.Columns.Item("Cln_imageVisit1").Index Then
