@@ -8,10 +8,12 @@ Public Class FrmSabadRDiscount
             If String.IsNullOrEmpty(Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
+                Exit Sub
             Else
                 If CDbl(Access_Form.Substring(0, 1)) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If
@@ -53,7 +55,7 @@ Public Class FrmSabadRDiscount
                 End If
                 For j = 0 To DTG.Rows.Count - 1
                     If j = 0 Then
-                        Using Cmd As New SqlClient.SqlCommand("Update DefinesabadRDiscount Set IdGroup=@IdGroup", ConectionBank)
+                        Using Cmd As New SqlClient.SqlCommand("Update DefinesabadRDiscount Set IdGroup=@IdGroup where IdGroup is null", ConectionBank)
                             Cmd.Parameters.AddWithValue("@IdGroup", DTG.Rows(j)("Id"))
                             Cmd.ExecuteNonQuery()
                         End Using
@@ -104,6 +106,7 @@ Public Class FrmSabadRDiscount
                     BtnEdit.Enabled = False
                     BtnDel.Enabled = False
                     BtnPrint.Enabled = False
+                    Exit Sub
                 End If
                 If CDbl(Access_Form.Substring(1, 1)) = 0 Then BtnNew.Enabled = False
                 If CDbl(Access_Form.Substring(2, 1)) = 0 Then BtnEdit.Enabled = False
