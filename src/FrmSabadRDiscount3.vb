@@ -146,6 +146,7 @@ Public Class FrmSabadRDiscount3
                 ' The shared array starts empty and grows by one per visible tier row, so a basket
                 ' with no tiers passes an empty array.
                 ReDim AllSelectKala(-1)
+                Dtv.RowFilter = "IdKala=" & IdKala
                 For Each Dr As DataGridViewRow In DGV2.Rows
                     ReDim Preserve AllSelectKala(AllSelectKala.Length)
                     AllSelectKala(AllSelectKala.Length - 1).IdKala = DGV1.CurrentRow.Cells("ClnIdKala").Value
@@ -168,6 +169,7 @@ Public Class FrmSabadRDiscount3
             FillDgv2()
             ' This reselects by index, which assumes the reload returns baskets in the same order.
             DGV1.Rows(Slct).Cells("ClnNam").Selected = False
+            DGV1.CurrentCell = DGV1.Rows(Slct).Cells("ClnNam")
             DGV1.Rows(Slct).Cells("ClnNam").Selected = True
             ' FillDgv2 created a new unfiltered view, so the edited basket's filter is applied
             ' again here.
@@ -242,6 +244,7 @@ Public Class FrmSabadRDiscount3
         End If
         For Each DRw As DataGridViewRow In DGV1.Rows
             If DRw.Cells("ClnIdKala").Value = IdKala Then
+                DGV1.CurrentCell = DGV1("ClnNam", DRw.Index)
                 DGV1("ClnNam", DRw.Index).Selected = True
                 DGV1_SelectionChanged(Nothing, Nothing)
                 Exit Sub
