@@ -237,9 +237,8 @@ Public Class FrmSabadRVisitor
             If DGV.RowCount > 0 Then
                 txtSabadName.Text = DGV("Cln_NameSabad", DGV.CurrentRow.Index).Value
                 TxtVisitorName.Text = DGV("Cln_NameVisitor", DGV.CurrentRow.Index).Value
-                ' A null Description cannot be assigned as text and throws. The empty catch then
-                ' leaves IdSabad, IdU and IdV holding the previous row's values.
-                txtDesc.Text = DGV("Cln_Desc", DGV.CurrentRow.Index).Value
+                ' A null Description is read as empty text.
+                txtDesc.Text = Convert.ToString(DGV("Cln_Desc", DGV.CurrentRow.Index).Value)
                 IdSabad = DGV("Cln_IdSabad", DGV.CurrentRow.Index).Value
                 IdU = DGV("Cln_IdUser", DGV.CurrentRow.Index).Value
                 IdV = DGV("Cln_IdVisitor", DGV.CurrentRow.Index).Value
@@ -283,6 +282,8 @@ Public Class FrmSabadRVisitor
             TR1.Rollback() : TR1.Dispose()
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
             PublicFunction.GetError(ex.Message, "FrmSabadRVisitor", "btnDelVS_Click()")
+        Finally
+            TR1.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -603,6 +604,7 @@ Public Class FrmSabadRVisitor
             Return True
         Catch ex As Exception
             tr1.Rollback() : tr1.Dispose()
+            If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
             PublicFunction.GetError(ex.Message, "FrmSabadRVisitor", "DeleteVisitor")
             Getvisitor()
             Return False
