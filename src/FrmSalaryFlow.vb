@@ -15,7 +15,7 @@ Public Class FrmSalaryFlow
                 Exit Sub
             End If
             ClickedBtn(BtnDefineParametr)
-            Panel1.Controls.Clear()
+            ClearPanel()
             Dim frmDefineSalaryParameterN As New FrmDefineSalaryParameter
             ' The same form serves four buttons, and the tab index chosen here decides which
             ' section it opens on: 0 salary items, 1 job groups, 2 groups and items, 3 groups and
@@ -37,6 +37,12 @@ Public Class FrmSalaryFlow
     End Sub
     Private Sub ClickedBtn(ByVal Btn As Button)
     End Sub
+    Private Sub ClearPanel()
+        For i As Integer = Panel1.Controls.Count - 1 To 0 Step -1
+            Panel1.Controls(i).Dispose()
+        Next
+        Panel1.Controls.Clear()
+    End Sub
     Private Sub BtnGroup_Click(sender As Object, e As EventArgs) Handles BtnGroup.Click
         Try
             Dim rtn = AccessFrm(1)
@@ -46,7 +52,7 @@ Public Class FrmSalaryFlow
                 Exit Sub
             End If
             ClickedBtn(BtnGroup)
-            Panel1.Controls.Clear()
+            ClearPanel()
             Dim frmDefineSalaryParameterN As New FrmDefineSalaryParameter
             frmDefineSalaryParameterN.TabControl1.SelectedIndex = 1
             With frmDefineSalaryParameterN
@@ -70,7 +76,7 @@ Public Class FrmSalaryFlow
                 Exit Sub
             End If
             ClickedBtn(BtnGroupRParameter)
-            Panel1.Controls.Clear()
+            ClearPanel()
             Dim frmDefineSalaryParameterN As New FrmDefineSalaryParameter
             frmDefineSalaryParameterN.TabControl1.SelectedIndex = 2
             With frmDefineSalaryParameterN
@@ -94,7 +100,7 @@ Public Class FrmSalaryFlow
                 Exit Sub
             End If
             ClickedBtn(BtnGroupRPersonnel)
-            Panel1.Controls.Clear()
+            ClearPanel()
             Dim frmDefineSalaryParameterN As New FrmDefineSalaryParameter
             frmDefineSalaryParameterN.TabControl1.SelectedIndex = 3
             With frmDefineSalaryParameterN
@@ -121,7 +127,7 @@ Public Class FrmSalaryFlow
             ' shown.
             PublicFunction.SalarySelectedTab = -1
             ClickedBtn(BtnSaveSalary)
-            Panel1.Controls.Clear()
+            ClearPanel()
             Dim FrmPaySalariesN As New FrmPaySalaries
             FrmPaySalariesN.TopLevel = False
             With Panel1.Controls
@@ -145,7 +151,7 @@ Public Class FrmSalaryFlow
             ' shown.
             PublicFunction.SalarySelectedTab = -1
             ClickedBtn(BtnPrintFish)
-            Panel1.Controls.Clear()
+            ClearPanel()
             Dim FrmSalaryManagementN As New FrmSalaryManagement
             FrmSalaryManagementN.TopLevel = False
             With Panel1.Controls
