@@ -6,8 +6,9 @@ Public Class FrmSanadOrdering
         Dim Tran = New System.Transactions.CommittableTransaction()
         Try
             Dim S_State As Long = GetPishNevisCount()
-            If S_State > 1 Then
+            If S_State > 0 Then
                 MessageBox.Show("کاربر گرامی وضعیت اسناد پیش نویس را مشخص نمایید ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Tran.Dispose()
                 Me.Close()
                 Return
             End If
