@@ -11,9 +11,9 @@ Partial Public Class FrmSelectMoeinForAutoDocument
 
         ' Both halves of the UNION ALL must list the same eleven columns in the same order,
         ' because rows are matched by position. UNION ALL takes column names from the first
-        ' select, so here the first column is called refrence, whereas PayQuery names it Idmoein.
+        ' select, so here the first column is called Idmoein, as in PayQuery.
         strQuery =
-"select d.refrence,(select Nam from Define_Coding where Idgroup=d.Idgroup and idKol=d.idKol and Idmoein=d.Idmoein and IdTafsil=0) as moeinName,
+"select d.Idmoein,(select Nam from Define_Coding where Idgroup=d.Idgroup and idKol=d.idKol and Idmoein=d.Idmoein and IdTafsil=0) as moeinName,
        d.IdTafsil,'' as TafsilName,d.disc,d.mon,d.State,AllDisc,D_date,Id,GetDate  from 
        (       
        SELECT 0 as ID,'' as GetDate,Define_Coding.Idmoein,Define_Coding.Nam,define_coding.IdTafsil,Define_Coding.refrence,Get_Pay_Sanad.AllDisc as disc,(Get_Pay_Sanad.Discount) as mon,Idgroup,idKol,0 as State,Get_Pay_Sanad.AllDisc as AllDisc,Get_Pay_Sanad.D_date FROM Get_Pay_Sanad 
