@@ -120,8 +120,8 @@ Partial Public Class FrmSelectMoeinForAutoDocument
     End Sub
 
     ''' <summary>
-    ''' The query text is the same as in FactorCharge. It also reads ListFactorCharge and
-    ''' kalaFactorCharge.
+    ''' The query text has the same shape as in FactorCharge, but reads ListOtherCharge and
+    ''' kalaOtherCharge.
     ''' </summary>
     Private Sub OtherCharge(ByVal IdSanad As Long)
         ' If no default reference is configured (0), the fixed code is used.
@@ -129,29 +129,29 @@ Partial Public Class FrmSelectMoeinForAutoDocument
         strQuery = "select d.Idmoein,(select Nam from Define_Coding where Idgroup=d.Idgroup and idKol=d.idKol and Idmoein=d.Idmoein and IdTafsil=0) as moeinName,
        d.IdTafsil,(select Nam from Define_Coding where Idgroup=d.Idgroup and idKol=d.idKol and Idmoein=d.Idmoein and IdTafsil=d.IdTafsil) as TafsilName,
 	   d.refrence,d.disc,d.mon,d.State,AllDisc,D_date from 
-       (SELECT Define_Coding.Idmoein,Define_Coding.Nam,define_coding.IdTafsil,Define_Coding.refrence,ListFactorCharge.Disc as disc,(ListFactorCharge.Discount) as mon,Idgroup,idKol,1 as State,ListFactorCharge.Disc as AllDisc,ListFactorCharge.D_date FROM ListFactorCharge 
-	   inner join Define_Coding on Define_Coding.refrence=" & rf & " and ListFactorCharge.Discount>0 where ListFactorCharge.Id=" & IdSanad & "
+       (SELECT Define_Coding.Idmoein,Define_Coding.Nam,define_coding.IdTafsil,Define_Coding.refrence,ListOtherCharge.Disc as disc,(ListOtherCharge.Discount) as mon,Idgroup,idKol,1 as State,ListOtherCharge.Disc as AllDisc,ListOtherCharge.D_date FROM ListOtherCharge 
+	   inner join Define_Coding on Define_Coding.refrence=" & rf & " and ListOtherCharge.Discount>0 where ListOtherCharge.Id=" & IdSanad & "
        ) as d 
 	   union all
 	   select '' as Idmoein,'' as moeinName,
-       d.IdTafsil, Nam as TafsilName,Refrence,d.disc,d.mon,d.State,AllDisc,D_date from (SELECT Define_Box.Nam,Define_FloatingCoding.FloatingCoding as IdTafsil,0 as refrence,Moein_Box.disc,Moein_Box.mon,1 as State,ListFactorCharge.Disc as AllDisc,ListFactorCharge.D_date FROM ListFactorCharge 
-       inner join Moein_Box on ListFactorCharge.IdBoxMoein=Moein_Box.ID  
+       d.IdTafsil, Nam as TafsilName,Refrence,d.disc,d.mon,d.State,AllDisc,D_date from (SELECT Define_Box.Nam,Define_FloatingCoding.FloatingCoding as IdTafsil,0 as refrence,Moein_Box.disc,Moein_Box.mon,1 as State,ListOtherCharge.Disc as AllDisc,ListOtherCharge.D_date FROM ListOtherCharge 
+       inner join Moein_Box on ListOtherCharge.IdBoxMoein=Moein_Box.ID  
        inner join Define_Box on Moein_Box.IDBox=Define_Box.ID  
-       inner join Define_FloatingCoding on Define_Box.id=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=1 where ListFactorCharge.id=" & IdSanad & "
+       inner join Define_FloatingCoding on Define_Box.id=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=1 where ListOtherCharge.id=" & IdSanad & "
        union all
-       SELECT Define_Bank.Nam,Define_FloatingCoding.FloatingCoding as IdTafsil,0 as refrence,Moein_Bank.disc,Moein_Bank.mon,1 as State,ListFactorCharge.Disc as AllDisc,ListFactorCharge.D_date FROM ListFactorCharge 
-       inner join Moein_Bank on ListFactorCharge.IdBankMoein=Moein_Bank.ID  
+       SELECT Define_Bank.Nam,Define_FloatingCoding.FloatingCoding as IdTafsil,0 as refrence,Moein_Bank.disc,Moein_Bank.mon,1 as State,ListOtherCharge.Disc as AllDisc,ListOtherCharge.D_date FROM ListOtherCharge 
+       inner join Moein_Bank on ListOtherCharge.IdBankMoein=Moein_Bank.ID  
        inner join Define_Bank  on Moein_Bank.IDBank =Define_Bank.ID  
-        inner join Define_FloatingCoding on Define_Bank.id=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=2 where ListFactorCharge.id=" & IdSanad & "
+        inner join Define_FloatingCoding on Define_Bank.id=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=2 where ListOtherCharge.id=" & IdSanad & "
        union all 
-       SELECT Define_people.Nam,Define_FloatingCoding.FloatingCoding as IdTafsil,0 as refrence,Moein_people.disc,Moein_people.mon,1 as State,ListFactorCharge.Disc as AllDisc,ListFactorCharge.D_date FROM ListFactorCharge 
-       inner join Moein_people on ListFactorCharge.IdSanadLend =Moein_people.ID  
+       SELECT Define_people.Nam,Define_FloatingCoding.FloatingCoding as IdTafsil,0 as refrence,Moein_people.disc,Moein_people.mon,1 as State,ListOtherCharge.Disc as AllDisc,ListOtherCharge.D_date FROM ListOtherCharge 
+       inner join Moein_people on ListOtherCharge.IdSanadLend =Moein_people.ID  
        inner join Define_people  on Moein_people.IDpeople =Define_people .ID  
-        inner join Define_FloatingCoding on Define_People.id=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=0 where ListFactorCharge.id=" & IdSanad & "
+        inner join Define_FloatingCoding on Define_People.id=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=0 where ListOtherCharge.id=" & IdSanad & "
 	   union all
-	   select Define_Charge.Nam,Define_FloatingCoding.FloatingCoding as IdTafsil,0 as refrence,kalaFactorCharge.CDisc,kalaFactorCharge.mon,0 as State,ListFactorCharge.Disc as AllDisc,ListFactorCharge.D_date from ListFactorCharge 
-       inner join kalaFactorCharge on ListFactorCharge.Id=kalaFactorCharge.IdSanad 
-       inner join Define_Charge on kalaFactorCharge.IdCharge=Define_Charge.ID 
-       inner join Define_FloatingCoding on Define_Charge.id=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=8 where ListFactorCharge.Id=" & IdSanad & ") as d"
+	   select Define_Charge.Nam,Define_FloatingCoding.FloatingCoding as IdTafsil,0 as refrence,kalaOtherCharge.CDisc,kalaOtherCharge.mon,0 as State,ListOtherCharge.Disc as AllDisc,ListOtherCharge.D_date from ListOtherCharge 
+       inner join kalaOtherCharge on ListOtherCharge.Id=kalaOtherCharge.IdSanad 
+       inner join Define_Charge on kalaOtherCharge.IdCharge=Define_Charge.ID 
+       inner join Define_FloatingCoding on Define_Charge.id=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=8 where ListOtherCharge.Id=" & IdSanad & ") as d"
     End Sub
 End Class
