@@ -4,10 +4,6 @@ Partial Public Class FrmSelectMoeinForAutoDocument
     Inherits Form
 
     Private Sub Factor(ByVal idFactor As Integer)
-        ' State 4 ends the method before any code lookup or query.
-        If (StateSanad = 4) Then
-            Return
-        End If
         ' States 2, 5 and 7 set only a title. Fie_Factor and Fie_Kala stay empty for them, and
         ' the queries below splice those names in as table names.
         Dim title As String = "", Fie_Factor As String = "", Fie_Kala As String = ""
@@ -135,7 +131,7 @@ Partial Public Class FrmSelectMoeinForAutoDocument
             ' 100,000) × 9 / 100 = 81,000. State 8 joins Define_Service on IdService and every
             ' other state joins Define_Kala on IdKala. Items without a matching definition row
             ' are left out of every total. discountCash is selected only for states 3 and 4.
-            dsFactor = New SqlDataAdapter("select sum(mon) as Mon," _
+            dsFactor = New SqlDataAdapter("select isnull(sum(mon),0) as Mon," _
             & IIf(StateSanad = 3 Or StateSanad = 4, " ( SELECT discount FROM " & Fie_Factor & " WHERE idfactor = " & idFactor & " ) AS discountCash,", "") _
                 & "isnull(Sum(darsadmon),0) as darsadmon,isnull(sum(Monaddedvalue),0) as Monaddedvalue,max(Disc) as Disc,max(D_Date) as D_Date,isnull(max(Cash),0) as Cash,isnull(max(MonAdd),0) as MonAdd,isnull(max(MonDec),0) as MonDec,isnull(max(MonHavaleh), 0) AS MonHavaleh " &
                 "from(select " & Fie_Factor & ".d_date," & Fie_Factor & ".disc," & Fie_Factor & ".Cash," & Fie_Factor & ".MonAdd," & Fie_Factor & ".MonDec," & Fie_Factor & ".MonHavaleh,Mon=(" & If(StateSanad = 8, " Mon ", "Mon") & "),DarsadMon,MonAddedValue=((( " & If(StateSanad = 8, "(Mon)", "(Mon)") & "-(darsadmon))*(darsad_AddedValue))/100) from " & Fie_Kala & "  " _
@@ -146,9 +142,8 @@ Partial Public Class FrmSelectMoeinForAutoDocument
             dsFactor.Fill(FactorSet, "PrimListFactor")
 
             ' An aggregate without GROUP BY always returns exactly one row, so Rows(0) exists
-            ' even for an unknown idFactor. sum(mon) has no isnull, though. An invoice with no
-            ' matching item rows gives DBNull here, and the conversion to Long throws
-            ' InvalidCastException.
+            ' even for an unknown idFactor. isnull turns the sum for an invoice with no
+            ' matching item rows into 0.
             Dim Sum_Mon As Long = FactorSet.Tables("PrimListFactor").Rows(0).Item("Mon")
 
             Dim DarsadMon As Long = FactorSet.Tables("PrimListFactor").Rows(0).Item("DarsadMon")
