@@ -150,7 +150,12 @@ Public Class FrmSelectcity
 
     Private Sub ChkComOstan_CheckedValuesChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkComOstan.CheckedValuesChanged
         strOstan = ""
-        If ChkComOstan.TextLength = 0 Then Return
+        If ChkComOstan.TextLength = 0 Then
+            ChkComCity.UncheckAll()
+            ChkComCity.DropDownDataSource = Nothing
+            strCity = ""
+            Return
+        End If
         For i As Integer = 0 To (ChkComOstan.CheckedValues.Count - 1)
             ' Each value is prepended, so the order is reversed and a trailing comma is left.
             ' Ticking 3 then 7 gives "7,3," and then "7,3" after the trim below.
