@@ -16,6 +16,7 @@ Public Class FrmSetRefrence
         Dim frm As New Moein_List()
         frm.TxtSearch.Text = e.KeyChar
         frm.ShowDialog()
+        frm.Dispose()
         If temprefrence <> "" Then
             TxtBuyer.Text = temprefrence
             LblBuyer.Text = tempNameMoein
@@ -31,9 +32,10 @@ Public Class FrmSetRefrence
     ''' <summary>
     ''' Applies each checked category in turn, each in its own CommittableTransaction. A failure
     ''' rolls back only that category; categories already committed stay. Exceptions are caught per
-    ''' category, and only the bank block shows a failure message.
+    ''' category, and each shows a failure message.
     ''' </summary>
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
+        Dim failed As Boolean = False
         If Chk_Buyer.Checked = True Then
             Dim trans As New CommittableTransaction()
             Try
@@ -67,6 +69,8 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
+                MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
         If Chk_Seller.Checked = True Then
@@ -93,6 +97,8 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
+                MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
         ' Exact flag combinations: a party with Other set together with Buyer or Seller matches
@@ -121,6 +127,8 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
+                MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
         If Chk_Other.Checked Then
@@ -147,6 +155,8 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
+                MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
         If Chk_MainGroup.Checked Then
@@ -176,6 +186,8 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
+                MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
         If Chk_GetChk.Checked Then
@@ -186,9 +198,8 @@ Public Class FrmSetRefrence
                 End If
                 ConectionBank.EnlistTransaction(trans)
 
-                ' AND binds tighter than OR, so any row with Current_State = 4 matches whatever
-                ' its Activ and Current_Kind.
-                Using com As New SqlClient.SqlCommand("Update Chk_Get_Pay set refrence=@Refrence WHERE (Activ =1 AND Current_Kind =0 And Current_State =0 or Current_State =4)", ConectionBank)
+                ' Current_State 0 and 4 both match, but only for active rows with Current_Kind 0.
+                Using com As New SqlClient.SqlCommand("Update Chk_Get_Pay set refrence=@Refrence WHERE (Activ =1 AND Current_Kind =0 And (Current_State =0 or Current_State =4))", ConectionBank)
                     ' TxtGetChk is disabled, so the text set in the designer is the value used
                     ' here.
                     com.Parameters.AddWithValue("@Refrence", Trim(TxtGetChk.Text))
@@ -204,6 +215,8 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
+                MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
         If Chk_PayCk.Checked Then
@@ -229,6 +242,8 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
+                MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
         If Chk_Box.Checked Then
@@ -259,6 +274,8 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
+                MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
         If Chk_Bank.Checked Then
@@ -287,20 +304,20 @@ Public Class FrmSetRefrence
             Catch ex As Exception
                 trans.Rollback()
                 trans.Dispose()
-                ' This is the only failure message in the method, and it covers just the bank
-                ' category.
+                ' This failure message covers just the bank category.
                 MessageBox.Show("عملیات با خطا مواجه گردید", "ناموفق")
+                failed = True
             End Try
         End If
-        ' This is shown after every run, including when an earlier category failed and was rolled
-        ' back.
-        MessageBox.Show("عملیات با موفقیت به اتمام رسید", "موفق")
+        ' This is shown only when no category failed.
+        If Not failed Then MessageBox.Show("عملیات با موفقیت به اتمام رسید", "موفق")
     End Sub
 
     Private Sub TxtSeller_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtSeller.KeyPress
         Dim frm As New Moein_List()
         frm.TxtSearch.Text = e.KeyChar
         frm.ShowDialog()
+        frm.Dispose()
         If temprefrence <> "" Then
             TxtSeller.Text = temprefrence
             LblSeller.Text = tempNameMoein
@@ -314,6 +331,7 @@ Public Class FrmSetRefrence
         Dim frm As New Moein_List()
         frm.TxtSearch.Text = e.KeyChar
         frm.ShowDialog()
+        frm.Dispose()
         If temprefrence <> "" Then
             TxtBoth.Text = temprefrence
             LblBoth.Text = tempNameMoein
@@ -327,6 +345,7 @@ Public Class FrmSetRefrence
         Dim frm As New Moein_List()
         frm.TxtSearch.Text = e.KeyChar
         frm.ShowDialog()
+        frm.Dispose()
         If temprefrence <> "" Then
             TxtOther.Text = temprefrence
             LblOther.Text = tempNameMoein
@@ -340,6 +359,7 @@ Public Class FrmSetRefrence
         Dim frm As New Moein_List()
         frm.TxtSearch.Text = e.KeyChar
         frm.ShowDialog()
+        frm.Dispose()
         If temprefrence <> "" Then
             TxtMainGroup.Text = temprefrence
             LblMainGroup.Text = tempNameMoein
@@ -354,6 +374,7 @@ Public Class FrmSetRefrence
         Dim frm As New Moein_List()
         frm.TxtSearch.Text = e.KeyChar
         frm.ShowDialog()
+        frm.Dispose()
         If temprefrence <> "" Then
             TxtBox.Text = temprefrence
             LblBox.Text = tempNameMoein
@@ -367,6 +388,7 @@ Public Class FrmSetRefrence
         Dim frm As New Moein_List()
         frm.TxtSearch.Text = e.KeyChar
         frm.ShowDialog()
+        frm.Dispose()
         If temprefrence <> "" Then
             TxtBank.Text = temprefrence
             LblBank.Text = tempNameMoein

@@ -64,19 +64,15 @@ Public Class PickerTests
     <Fact>
     Public Sub MoeinList_PickFillsFrmSetRefrence()
         Using F As New CYVOVO.FrmSetRefrence
-            Dim List As CYVOVO.Moein_List = Nothing
             Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "TxtBuyer_KeyPress", F.TxtBuyer, New KeyPressEventArgs("ب"c)),
                 Sub(W)
                     Dim L As CYVOVO.Moein_List = TryCast(W, CYVOVO.Moein_List)
                     If L Is Nothing Then Exit Sub
-                    List = L
                     Assert.Equal("ب", L.TxtSearch.Text)
                     L.DGV.DataSource = Table("refrence Nam Idgroup idKol Idmoein", {10301, "بدهکاران", 1, 3, 1}, {10302, "بستانکاران", 1, 3, 2}).DefaultView
                     L.DGV.CurrentCell = L.DGV("Cln_Nam", 1)
                     L.BtnOk.PerformClick()
                 End Sub)
-            ' The caller leaves the list undisposed; it is disposed here so no finalizer disposes it later.
-            List.Dispose()
             Assert.Contains(Seen, Function(S) S.StartsWith("Moein_List:"))
             Assert.Equal({"10302", "بستانکاران", "1", "3", "2"}, {F.TxtBuyer.Text, F.LblBuyer.Text, F.TxtGroupBuyer.Text, F.TxtKolBuyer.Text, F.TxtMoeinBuyer.Text})
         End Using
