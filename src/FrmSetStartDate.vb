@@ -6,8 +6,7 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class FrmSetStartDate
     Private Sub FrmSetStartDate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Any failure is swallowed, so boxes not yet disabled stay enabled and Save still writes
-        ' to those tables.
+        ' Any failure disables every box, so Save writes to none of the tables.
         Try
             FarsiDateAmval.ThisText = PublicFunction.GetDate(0)
             FarsiDateBank.ThisText = PublicFunction.GetDate(0)
@@ -54,7 +53,11 @@ Public Class FrmSetStartDate
                 FarsiDateSarmayeh.Enabled = False
             End If
         Catch ex As Exception
-
+            FarsiDateBox.Enabled = False
+            FarsiDateAmval.Enabled = False
+            FarsiDateBank.Enabled = False
+            FarsiDateSarmayeh.Enabled = False
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmSetStartDate", "FrmSetStartDate_Load")
         End Try
     End Sub
 
@@ -62,35 +65,47 @@ Public Class FrmSetStartDate
         If PublicFunction.ConectionBank.State <> ConnectionState.Open Then
             PublicFunction.ConectionBank.Open()
         End If
-        ' Only tables whose box Load left enabled are written.
-        If FarsiDateBox.Enabled = True Then
-            ' No WHERE clause, so every row gets this date, including rows already dated; the
-            ' three updates below behave the same.
-            Using com As New SqlClient.SqlCommand("Update Define_Box set d_date=@D_date", PublicFunction.ConectionBank)
-                com.Parameters.AddWithValue("@D_date", FarsiDateBox.ThisText)
-                com.ExecuteNonQuery()
-            End Using
-        End If
-        If FarsiDateAmval.Enabled = True Then
-            Using com As New SqlClient.SqlCommand("Update Define_Amval set d_date=@D_date", PublicFunction.ConectionBank)
-                com.Parameters.AddWithValue("@D_date", FarsiDateAmval.ThisText)
-                com.ExecuteNonQuery()
-            End Using
-        End If
-        If FarsiDateBank.Enabled = True Then
-            Using com As New SqlClient.SqlCommand("Update Define_Bank set d_date=@D_date", PublicFunction.ConectionBank)
-                com.Parameters.AddWithValue("@D_date", FarsiDateBank.ThisText)
-                com.ExecuteNonQuery()
-            End Using
-        End If
-        If FarsiDateSarmayeh.Enabled = True Then
-            Using com As New SqlClient.SqlCommand("Update Define_Sarmayeh set d_date=@D_date", PublicFunction.ConectionBank)
-                com.Parameters.AddWithValue("@D_date", FarsiDateSarmayeh.ThisText)
-                com.ExecuteNonQuery()
-            End Using
-        End If
-        ' Updates run without a transaction, so an exception above leaves earlier tables updated
-        ' and the dialog open.
+        Using tr As SqlTransaction = PublicFunction.ConectionBank.BeginTransaction()
+            Try
+                ' Only tables whose box Load left enabled are written.
+                If FarsiDateBox.Enabled = True Then
+                    ' Only rows without a date get this date; the three updates below behave the
+                    ' same.
+                    Using com As New SqlClient.SqlCommand("Update Define_Box set d_date=@D_date where d_date is null", PublicFunction.ConectionBank, tr)
+                        com.Parameters.AddWithValue("@D_date", FarsiDateBox.ThisText)
+                        com.ExecuteNonQuery()
+                    End Using
+                End If
+                If FarsiDateAmval.Enabled = True Then
+                    Using com As New SqlClient.SqlCommand("Update Define_Amval set d_date=@D_date where d_date is null", PublicFunction.ConectionBank, tr)
+                        com.Parameters.AddWithValue("@D_date", FarsiDateAmval.ThisText)
+                        com.ExecuteNonQuery()
+                    End Using
+                End If
+                If FarsiDateBank.Enabled = True Then
+                    Using com As New SqlClient.SqlCommand("Update Define_Bank set d_date=@D_date where d_date is null", PublicFunction.ConectionBank, tr)
+                        com.Parameters.AddWithValue("@D_date", FarsiDateBank.ThisText)
+                        com.ExecuteNonQuery()
+                    End Using
+                End If
+                If FarsiDateSarmayeh.Enabled = True Then
+                    Using com As New SqlClient.SqlCommand("Update Define_Sarmayeh set d_date=@D_date where d_date is null", PublicFunction.ConectionBank, tr)
+                        com.Parameters.AddWithValue("@D_date", FarsiDateSarmayeh.ThisText)
+                        com.ExecuteNonQuery()
+                    End Using
+                End If
+                tr.Commit()
+            Catch ex As Exception
+                ' Updates run in one transaction, so a failure above rolls back every table
+                ' and leaves the dialog open.
+                Try
+                    tr.Rollback()
+                Catch
+                End Try
+                PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmSetStartDate", "BtnSave_Click")
+                Exit Sub
+            End Try
+        End Using
         Close()
     End Sub
 End Class
