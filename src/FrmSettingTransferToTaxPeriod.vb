@@ -11,11 +11,12 @@ Public Class FrmSettingTransferToTaxPeriod
     Dim strarry() As String
     Private IpMabda As String = ""
     Private Function ConnectionTest(ByVal Con_Str As String) As Boolean
+        Dim Conn As SqlClient.SqlConnection = Nothing
         Try
             ' DoEvents lets the progress image repaint before Open, which can block for up to the
             ' 30-second Connection Timeout.
             System.Windows.Forms.Application.DoEvents()
-            Dim Conn As New SqlClient.SqlConnection(Con_Str)
+            Conn = New SqlClient.SqlConnection(Con_Str)
             System.Windows.Forms.Application.DoEvents()
             Conn.Open()
             System.Windows.Forms.Application.DoEvents()
@@ -26,7 +27,6 @@ Public Class FrmSettingTransferToTaxPeriod
                 dr = cmd.ExecuteReader
 
                 If dr.HasRows Then
-                    dr.Read()
                     While dr.Read()
                         ' The server is accepted only if it hosts a database named
                         ' MANAGE_CYVOVO, compared case-insensitively through UCase.
@@ -54,6 +54,9 @@ Public Class FrmSettingTransferToTaxPeriod
 
             End Using
         Catch ex As Exception
+            If Conn IsNot Nothing Then
+                Conn.Dispose()
+            End If
             Return False
         End Try
 
@@ -120,17 +123,18 @@ Public Class FrmSettingTransferToTaxPeriod
             ' The same DataTable stays bound to CmbPeriod, so it is cleared and refilled rather
             ' than replaced.
             dsP.Clear()
-            Dim con As New SqlClient.SqlConnection(Con_Str)
-            con.Open()
-            ' Newest period first (AutoId descending), so the default selection is the latest
-            ' period.
-            Using comm As New SqlClient.SqlCommand("SELECT  NameEnglish,PeriodName FROM  List_Period WHERE (Id = " & Id & ")  ORDER BY AutoId DESC ", con)
-                dsP.Load(comm.ExecuteReader)
+            Using con As New SqlClient.SqlConnection(Con_Str)
+                con.Open()
+                ' Newest period first (AutoId descending), so the default selection is the latest
+                ' period.
+                Using comm As New SqlClient.SqlCommand("SELECT  NameEnglish,PeriodName FROM  List_Period WHERE (Id = " & Id & ")  ORDER BY AutoId DESC ", con)
+                    dsP.Load(comm.ExecuteReader)
 
+                End Using
+                con.Close()
+                SqlClient.SqlConnection.ClearPool(con)
+                con.Dispose()
             End Using
-            con.Close()
-            SqlClient.SqlConnection.ClearPool(con)
-            con.Dispose()
 
             CmbPeriod.DataSource = dsP
             CmbPeriod.DisplayMember = "PeriodName"
@@ -143,21 +147,22 @@ Public Class FrmSettingTransferToTaxPeriod
     End Sub
     Private Sub GetListPeriodInfo(ByVal Id As Long)
         Try
-            ' Connection Timeout=0 waits without limit for the connection to open.
-            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=0"
+            ' Connection Timeout=30 limits the wait for the connection to open.
+            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=30"
             dsP.Clear()
-            Dim con As New SqlClient.SqlConnection(Con_Str)
-            con.Open()
-            ' Only the saved period (DB) is listed, so the combo shows the stored choice rather
-            ' than every period.
-            Using comm As New SqlClient.SqlCommand("SELECT  NameEnglish,PeriodName FROM  [Manage_Cyvovo].[dbo].List_Period WHERE (Id = " & Id & ") and NameEnglish=(@DbName) ORDER BY AutoId DESC ", con)
-                comm.Parameters.AddWithValue("@DbName", DB)
-                dsP.Load(comm.ExecuteReader)
+            Using con As New SqlClient.SqlConnection(Con_Str)
+                con.Open()
+                ' Only the saved period (DB) is listed, so the combo shows the stored choice rather
+                ' than every period.
+                Using comm As New SqlClient.SqlCommand("SELECT  NameEnglish,PeriodName FROM  [Manage_Cyvovo].[dbo].List_Period WHERE (Id = " & Id & ") and NameEnglish=(@DbName) ORDER BY AutoId DESC ", con)
+                    comm.Parameters.AddWithValue("@DbName", DB)
+                    dsP.Load(comm.ExecuteReader)
 
+                End Using
+                con.Close()
+                SqlClient.SqlConnection.ClearPool(con)
+                con.Dispose()
             End Using
-            con.Close()
-            SqlClient.SqlConnection.ClearPool(con)
-            con.Dispose()
 
             CmbPeriod.DataSource = dsP
             CmbPeriod.DisplayMember = "PeriodName"
@@ -172,15 +177,16 @@ Public Class FrmSettingTransferToTaxPeriod
         Try
             Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=30"
             ds.Clear()
-            Dim con As New SqlClient.SqlConnection(Con_Str)
-            con.Open()
-            Using comm As New SqlClient.SqlCommand("SELECT List_Accounting.Id, List_Accounting.NameFarsi FROM List_Accounting ", con)
-                ds.Load(comm.ExecuteReader)
+            Using con As New SqlClient.SqlConnection(Con_Str)
+                con.Open()
+                Using comm As New SqlClient.SqlCommand("SELECT List_Accounting.Id, List_Accounting.NameFarsi FROM List_Accounting ", con)
+                    ds.Load(comm.ExecuteReader)
 
+                End Using
+                con.Close()
+                SqlClient.SqlConnection.ClearPool(con)
+                con.Dispose()
             End Using
-            con.Close()
-            SqlClient.SqlConnection.ClearPool(con)
-            con.Dispose()
 
             CmbAccount.DataSource = ds
             CmbAccount.DisplayMember = "NameFarsi"
@@ -300,8 +306,8 @@ Public Class FrmSettingTransferToTaxPeriod
     ''' </summary>
     Public StateEndAccounting As Integer = 0
     Private Sub FrmSettingTransferToTaxPeriod_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        GetPrimInfo()
         AlterTransferSetting()
+        GetPrimInfo()
         ' Everything starts locked. BtnEdit unlocks the address box, and the transfer-mode group
         ' unlocks only through Ctrl+E.
         GroupBox1.Enabled = False
@@ -365,6 +371,7 @@ Public Class FrmSettingTransferToTaxPeriod
             Else
                 ConectionBank.Close()
             End If
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmSettingTransferToTaxPeriod", "AddNewDbToLinkedDb")
         End Try
 
         ' This second half creates the reverse link, from the chosen period's server back to the
@@ -403,6 +410,7 @@ Public Class FrmSettingTransferToTaxPeriod
             Else
                 NewConectionBankToTaxSetting.Close()
             End If
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmSettingTransferToTaxPeriod", "AddNewDbToLinkedDb")
         End Try
     End Sub
 

@@ -877,7 +877,6 @@ Public Class LoginForm
                 Dim Myr As SqlDataReader = Nothing
                 Myr = cmdN.ExecuteReader
                 If Myr.HasRows = True Then
-                    Myr.Read()
                     Do While Myr.Read
                         If UCase(Myr("name")) = "MANAGE_CYVOVO" Then Exist_DB = True
                     Loop
@@ -914,7 +913,6 @@ Public Class LoginForm
                     Dim Myr As SqlDataReader = Nothing
                     Myr = cmdN.ExecuteReader
                     If Myr.HasRows = True Then
-                        Myr.Read()
                         Do While Myr.Read
                             If UCase(Myr("name")) = "MANAGE_CYVOVO" Then
                                 cntC.Close()
