@@ -84,7 +84,7 @@ Public Class FrmShowDatabaseLog
         TxtShowVersion.Text = "    ورژن فعلی دیتابیس :" + CurentVersion.ToString
     End Sub
     ''' <summary>
-    ''' Errors are swallowed, but the shared connection is closed on both paths.
+    ''' Errors are passed on to the caller, but the shared connection is closed on both paths.
     ''' </summary>
     Private Sub DelLog()
         Try
@@ -97,6 +97,7 @@ Public Class FrmShowDatabaseLog
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            Throw
         End Try
     End Sub
 
