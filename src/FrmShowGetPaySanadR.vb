@@ -19,8 +19,8 @@ Public Class FrmShowGetPaySanadR
 #Region "Functions"
     Private Sub GetSanad()
         Try
-            ' Close does not leave this method, so the query below still runs.
-            If String.IsNullOrEmpty(TxtIdFactor.Text) Then Me.Close()
+            ' Close does not leave this method, so return right after it.
+            If String.IsNullOrEmpty(TxtIdFactor.Text) Then Me.Close() : Return
             Dim dt As New DataTable
             If PublicFunction.ConectionBank.State <> ConnectionState.Open Then PublicFunction.ConectionBank.Open()
             ' Rows with no FactorId take cash and discount from PayLimitFrosh, the others from
