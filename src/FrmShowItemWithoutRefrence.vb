@@ -193,7 +193,7 @@ ORDER BY
             DGVList.Columns("Cln_Name").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
         Catch ex As Exception
-
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmShowItemWithoutRefrence", "GetPrimDefineWithoutRefrence")
         End Try
 
     End Sub
@@ -216,9 +216,9 @@ ORDER BY
             IdTwoShowWithoutRefrence = 0
             If DGVList.Rows.Count > 0 Then IdShowWithoutRefrence = CType(DGVList.Item("Cln_Id", DGVList.CurrentRow.Index).Value, Long)
 
-            ' Clicks outside the button column only record the row id. No form is opened and the
-            ' list is not refreshed.
-            If DGVList.CurrentCell.ColumnIndex = DGVList.Columns("Cln_BtnSaverefrence").Index Then
+            ' Clicks outside the button column, and header clicks, only record the row id. No form
+            ' is opened and the list is not refreshed.
+            If (e Is Nothing OrElse e.RowIndex >= 0) AndAlso DGVList.CurrentCell.ColumnIndex = DGVList.Columns("Cln_BtnSaverefrence").Index Then
 
                 If DGVList.Item("Cln_Ord", DGVList.CurrentRow.Index).Value = 0 Then
 
@@ -348,6 +348,7 @@ ORDER BY
             ' behind.
             IdShowWithoutRefrence = 0
             IdTwoShowWithoutRefrence = 0
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmShowItemWithoutRefrence", "DGVList_CellClick")
         End Try
 
     End Sub
@@ -355,9 +356,8 @@ ORDER BY
     Private Sub DGVList_KeyDown(sender As Object, e As KeyEventArgs) Handles DGVList.KeyDown
 
         If e.KeyCode = Keys.Enter Then
-            ' Nothing is passed for both arguments, which works only because the click handler
-            ' reads CurrentRow and CurrentCell rather than e. Enter therefore behaves like a click
-            ' on the current cell.
+            ' Nothing is passed for both arguments. The click handler treats a missing e as a
+            ' click on the current cell, so Enter behaves like a click on it.
             DGVList_CellClick(Nothing, Nothing)
         End If
 
