@@ -99,8 +99,8 @@ Public Class FrmShowNegativeStock
                 SpExp = ",isnull(Batch,'') As Batch,isnull(ShamsiExp,'') As ShamsiExp,isnull(MiladiExp,'') As MiladiExp "
                 GRcorsorExp = ",Batch,ShamsiExp,MiladiExp "
             ElseIf PublicFunction.ExpState = 0 And PublicFunction.PartNumber = 1 Then
-                SpExp = ",isnull(ShamsiExp,'') As ShamsiExp,isnull(MiladiExp,'') As MiladiExp "
-                GRcorsorExp = ",ShamsiExp,MiladiExp "
+                SpExp = ",isnull(Batch,'') As Batch "
+                GRcorsorExp = ",Batch "
             End If
 
             Dim DT As New DataTable
