@@ -334,7 +334,9 @@ Partial Public Class FrmProfileKala
             Using ms As New MemoryStream(b)
                 ' On corrupt or non-image bytes this returns Nothing, and the caller shows no
                 ' picture.
-                ImgKala = Image.FromStream(ms)
+                Using Src As Image = Image.FromStream(ms)
+                    ImgKala = New Bitmap(Src)
+                End Using
                 Return ImgKala
             End Using
         Catch ex As Exception

@@ -49,6 +49,7 @@ Public Class FrmShowPicture
                 Dim MainB As Graphics = Graphics.FromImage(BmpTmp)
 
                 MainB.DrawImage(My.Resources.tick_ON_30, New Point(0, 0))
+                MainB.Dispose()
                 PCImage.Image = BmpTmp
                 ' Small images get a 200 pixel margin, e.g. 250x200 gives a 450x400 form; others
                 ' are sized exactly, e.g. 800x400 gives 810x410.
@@ -94,7 +95,8 @@ Public Class FrmShowPicture
         Try
             Using ms As New MemoryStream(_ImageByte)
                 Dim bIm As Image = Image.FromStream(ms)
-                ByteToImage = bIm
+                ByteToImage = New Bitmap(bIm)
+                bIm.Dispose()
 
             End Using
         Catch ex As Exception
@@ -106,8 +108,9 @@ Public Class FrmShowPicture
         Dim finalImage As Image = PCImage.Image
         ' Both sides must exceed 500, and the result is exactly 500x500 whatever the aspect ratio,
         ' e.g. 1000x600 becomes 500x500.
-        If (PCImage.Image.Height > 500 And PCImage.Image.Width > 500) Then
+        If PCImage.Image IsNot Nothing AndAlso (PCImage.Image.Height > 500 And PCImage.Image.Width > 500) Then
             Dim tempImage As Bitmap = reduce(finalImage, 500, 500)
+            PCImage.Image = tempImage
             finalImage.Dispose()
             finalImage = tempImage
             If saveImage(finalImage) Then
@@ -130,6 +133,7 @@ Public Class FrmShowPicture
         Dim graph As Graphics = Graphics.FromImage(sourceImage)
         graph.InterpolationMode = Drawing2D.InterpolationMode.Bicubic
         graph.DrawImage(img, 0, 0, width, height)
+        graph.Dispose()
         Return sourceImage
     End Function
 

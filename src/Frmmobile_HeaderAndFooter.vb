@@ -170,6 +170,7 @@ Public Class Frmmobile_HeaderAndFooter
 
         graphic.InterpolationMode = Drawing2D.InterpolationMode.Bicubic
         graphic.DrawImage(img, 0, 0, width, height)
+        graphic.Dispose()
 
         Return bmp
     End Function
