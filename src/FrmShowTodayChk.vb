@@ -284,6 +284,7 @@ Public Class FrmShowTodayChk
             ' This writes back to the shared S27, not to a local copy.
             If String.IsNullOrEmpty(S27) Then S27 = "00000000000"
             If S27.Length < 3 Then S27 = "00000000000"
+            If S27.Length < 6 Then S27 = S27.PadRight(6, "0"c)
 
             If GetStat Then
                 ' With all three digits "0" the result is "", which GetChk treats as no filter at
