@@ -7,10 +7,11 @@ Public Class FrmSodPart
     Private Sub TxtName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtName.KeyPress
         ' Enter is ignored so that moving on with Return does not open the list.
         If e.KeyChar = ChrW(Keys.Return) Then Exit Sub
-        If e.KeyChar = ChrW(Keys.Escape) Then Me.Close()
+        If e.KeyChar = ChrW(Keys.Escape) Then Me.Close() : Exit Sub
         Dim FKala As New Kala_List
         FKala.TxtSearch.Text = e.KeyChar
         FKala.ShowDialog()
+        FKala.Dispose()
         ' Handled keeps the typed character out of TxtName, so the name only comes from the
         ' dialog.
         e.Handled = True
@@ -42,6 +43,7 @@ Public Class FrmSodPart
             ' The product id reaches the batch list through its TxtIdKalaBatch box.
             FBatchList.TxtIdKalaBatch.Text = TxtIdName.Text
             FBatchList.ShowDialog()
+            FBatchList.Dispose()
             ' Handled is set after the dialog so the key that opened it does not land in TxtPart.
             e.Handled = True
             Me.TxtPart.Focus()
@@ -56,6 +58,7 @@ Public Class FrmSodPart
             End If
         Catch ex As Exception
             Dim str As String = "0"
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "TextBox1_KeyPress")
         End Try
     End Sub
 
@@ -149,9 +152,12 @@ Public Class FrmSodPart
             End If
         End If
         Dim _Where As String = ""
-        ' All three result boxes checked means no result filter at all.
+        ' All three result boxes checked means no result filter at all; none checked lets no row
+        ' through, as in AllKalaSod.
         If ChkSod.Checked And ChkZyan.Checked And ChkZ.Checked Then
             _Where = ""
+        ElseIf Not (ChkSod.Checked Or ChkZyan.Checked Or ChkZ.Checked) Then
+            _Where = " WHERE 1 = 0"
         Else
             ' This filter is placed on the Sod table before GROUP BY, so it keeps or drops single
             ' product, batch and warehouse rows, not the summed batch. A batch with profit in one
@@ -196,9 +202,9 @@ Public Class FrmSodPart
                 Groupselect = "  And Batch = N'" & TxtIdPart.Text.Replace("'", "''") & "'"
             End If
         End If
-        ' With no time limit, or with only the to-date, the query is cumulative. Every amount then
+        ' With no time limit, or with no from-date, the query is cumulative. Every amount then
         ' has at most the upper bound D_date <= FarsiDate2.
-        If ChkTime.Checked = False Or (ChkAzDate.Checked = False And ChkTaDate.Checked = True) Then
+        If ChkTime.Checked = False Or ChkAzDate.Checked = False Then
             ' Every distinct product and batch pair from purchases and opening stock is joined to
             ' every row of Define_Anbar with no join condition. Each pair is therefore costed once
             ' per warehouse, including warehouses where it never moved, and GROUP BY Id, Nam,
@@ -345,7 +351,7 @@ Public Class FrmSodPart
             ' In this text, sales, purchases, returns and damage are limited to D_date from
             ' FarsiDate1, plus up to FarsiDate2 when ChkTaDate is checked. The closing counts get
             ' only the upper bound.
-            FrmPrint.PrintSQl = "--WARNING! ERRORS ENCOUNTERED DURING SQL PARSING! SELECT * FROM " & "( SELECT DFrosh = CASE WHEN (sum(OneKala) + sum(Kharid) + sum(BackFrosh) - sum(BackKharid)) = 0 THEN '0' ELSE REPLACE(ROUND((CAST((sum(Frosh) - sum(Backfrosh)) AS FLOAT) * 100) / (sum(OneKala) + sum(Kharid) + sum(BackFrosh) - sum(BackKharid)), 2), '.', '/') END ,Id ,Nam AS NamKala ,sum(OneKala) AS OneKala ,sum(Kharid) AS Kharid ,sum(Frosh) AS Frosh ,sum(Damage) AS Damage ,sum(BackFrosh) AS BackFrosh ,sum(BackKharid) AS BackKharid ,sum(EndKala) AS EndKala " & _
+            FrmPrint.PrintSQl = " SELECT * FROM " & "( SELECT DFrosh = CASE WHEN (sum(OneKala) + sum(Kharid) + sum(BackFrosh) - sum(BackKharid)) = 0 THEN '0' ELSE REPLACE(ROUND((CAST((sum(Frosh) - sum(Backfrosh)) AS FLOAT) * 100) / (sum(OneKala) + sum(Kharid) + sum(BackFrosh) - sum(BackKharid)), 2), '.', '/') END ,Id ,Nam AS NamKala ,sum(OneKala) AS OneKala ,sum(Kharid) AS Kharid ,sum(Frosh) AS Frosh ,sum(Damage) AS Damage ,sum(BackFrosh) AS BackFrosh ,sum(BackKharid) AS BackKharid ,sum(EndKala) AS EndKala " & _
                         ",sum(((Frosh - BackFrosh) - (((Kharid + OneKala) - BackKharid) - EndKala))) AS SodKala " & _
                         ",CASE WHEN SUM(Frosh - BackFrosh) = 0 THEN 0 ELSE ROUND((sum(((Frosh - BackFrosh) - (((Kharid + OneKala) - BackKharid) - EndKala))) * 100) / SUM(Frosh - BackFrosh), 2) END AS Darsad" & _
                         " ,Batch FROM ( SELECT Id ,Nam ,OneKala ,Kharid ,Frosh ,TFrosh ,Damage ,BackFrosh ,BackKharid " & _
