@@ -232,7 +232,9 @@ Public Class FrmSodorPrimaryAndEnd
         End If
         Alter_ListsanadDouble_IdUserAuto()
         If RdBtnPrimary.Checked Then
-            AreYouEditPrim()
+            If Not AreYouEditPrim() Then
+                Exit Sub
+            End If
             If ExistsPrim >= 1 Then
                 ' msg holds the DialogResult as text. Yes becomes "6", which compares equal to
                 ' vbYes (6).
@@ -286,7 +288,9 @@ Public Class FrmSodorPrimaryAndEnd
                     Exit Sub
                 End If
             End If
-            AreYouHaveMoaghatSanad()
+            If Not AreYouHaveMoaghatSanad() Then
+                Exit Sub
+            End If
 
             ' While such entries exist, the conversion form is shown and this click ends without
             ' issuing the final closing entry; the user must click again afterwards.
