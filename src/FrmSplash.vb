@@ -70,7 +70,7 @@ Public Class FrmSplash
                 Me.TxtCustom3.Text = If(_Reader("SplashText3") Is DBNull.Value, "متن سفارشی سوم", _Reader("SplashText3"))
                 ' 0 or NULL means white, and any other value means the program theme. This must
                 ' match the 0/1 written in SvaeLogo.
-                If _Reader("SpalshBackGroundColor") Is DBNull.Value Or _Reader("SpalshBackGroundColor") = 0 Then
+                If _Reader("SpalshBackGroundColor") Is DBNull.Value OrElse _Reader("SpalshBackGroundColor") = 0 Then
                     Me.RdoBackGroundwhite.Checked = True
                 Else
                     Me.RdoBackGroundDefulte.Checked = True
@@ -88,6 +88,8 @@ Public Class FrmSplash
                     End Try
                 End If
             End If
+
+            _Reader.Close()
 
             ' The company image for the current user is used only when no splash logo was loaded.
             If PCImage.Image Is Nothing Then
@@ -323,7 +325,9 @@ Public Class FrmSplash
     Private Function ByteToImage(ByVal _ImageByte As Byte()) As System.Drawing.Image
         Try
             Using _MS As New MemoryStream(_ImageByte)
-                ImgTemp = System.Drawing.Image.FromStream(_MS)
+                Using _Src As System.Drawing.Image = System.Drawing.Image.FromStream(_MS)
+                    ImgTemp = New Bitmap(_Src)
+                End Using
                 Return ImgTemp
             End Using
         Catch ex As Exception
