@@ -23,7 +23,7 @@ Public Class FrmStoreAddAttributeV
         Try
             ' Both checks must pass before anything is written, and the form closes only when
             ' every insert succeeded.
-            If CheckRow() And CheckDuplicateValue(Me.Id) Then
+            If CheckRow() AndAlso CheckDuplicateValue(Me.Id) Then
                 If Me.SaveAttributeValue = True Then
                     Me.Close()
                 End If
@@ -35,20 +35,20 @@ Public Class FrmStoreAddAttributeV
     End Sub
 
     ''' <summary>
-    ''' Cells that are Nothing, such as the new-row placeholder, are skipped. Values are compared as
-    ''' entered, and trimming happens only in the database check and on insert.
+    ''' Cells that are Nothing, such as the new-row placeholder, are skipped. Values are compared
+    ''' trimmed, as in the database check and on insert.
     ''' </summary>
     Private Function CheckRow() As Boolean
         Try
             For Each Row As DataGridViewRow In DGV.Rows
                 If Row.Cells("ClnName").Value IsNot Nothing Then
-                    If String.IsNullOrEmpty(CType(Row.Cells("ClnName").Value, String)) Then
+                    If String.IsNullOrEmpty(Convert.ToString(Row.Cells("ClnName").Value)) Then
                         MessageBox.Show("مقدار سطر " & CStr(Row.Index + 1) & " وارد نشده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign, False)
                         Return False
                     Else
                         For Each R As DataGridViewRow In DGV.Rows
                             If Row.Index <> R.Index Then
-                                If Row.Cells("ClnName").Value = R.Cells("ClnName").Value Then
+                                If Convert.ToString(Row.Cells("ClnName").Value).Trim <> "" AndAlso Convert.ToString(Row.Cells("ClnName").Value).Trim = Convert.ToString(R.Cells("ClnName").Value).Trim Then
                                     MessageBox.Show("مقدار سطر " & CStr(Row.Index + 1) & " تکراری وارد شده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign, False)
                                     Return False
                                 End If
