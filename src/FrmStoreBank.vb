@@ -162,6 +162,7 @@ Public Class FrmStoreBank
             End If
             TxtBankName.Text = DGV.CurrentRow.Cells("ClnBankName").Value
             TxtBankTag.Text = DGV.CurrentRow.Cells("ClnBankTag").Value
+            BankId = DGV.CurrentRow.Cells("ClnBankId").Value
             GrBox1.Enabled = True
             GrBox2.Enabled = False
             BtnNew.Enabled = False
@@ -169,7 +170,7 @@ Public Class FrmStoreBank
             BtnDel.Enabled = False
             BtnSave.Enabled = True
             BtnCancel.Enabled = True
-            ' BankId is not reset here, so the selected row's bank is kept unless a new one is
+            ' BankId is taken from the selected row here, so its bank is kept unless a new one is
             ' picked.
             NewStat = False
         Catch ex As Exception
@@ -219,6 +220,11 @@ Public Class FrmStoreBank
         Try
             ' The shared connection is opened only if it is closed. It is closed again on both
             ' success and failure, so the next call starts from a closed state.
+            If BankId = "" Then
+                MessageBox.Show("بانکی انتخاب نشده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Save = False
+                Exit Function
+            End If
             If ConectionBank.State = ConnectionState.Closed Then ConectionBank.Open()
             Using cmd As New SqlCommand("Insert INTO  StoreBank (BankId,BankTag) VALUES (@BankId,@BankTag)", ConectionBank)
                 cmd.Parameters.AddWithValue("@BankId", SqlDbType.BigInt).Value = BankId
