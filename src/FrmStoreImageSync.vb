@@ -83,8 +83,9 @@ Partial Public Class FrmStoreImageSync
             End Using
 
         Catch ex As Exception
+            Throw
         End Try
-        ' Reached on a non-success status or any exception.
+        ' Reached on a non-success status.
         Return Nothing
     End Function
 
