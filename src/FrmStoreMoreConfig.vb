@@ -6,7 +6,11 @@
 Public Class FrmStoreMoreConfig
     Public SaveStat As Boolean = False
     Private Sub TxtPachedSize_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtPachedSize.KeyUp
-        If Not IsNumeric(e.KeyValue) Then e.Handled = True
+        Dim digitsOnly As String = System.Text.RegularExpressions.Regex.Replace(TxtPachedSize.Text, "[^0-9]", "")
+        If digitsOnly <> TxtPachedSize.Text Then
+            TxtPachedSize.Text = digitsOnly
+            TxtPachedSize.SelectionStart = TxtPachedSize.Text.Length
+        End If
     End Sub
 
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
