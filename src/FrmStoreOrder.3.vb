@@ -173,6 +173,8 @@ Partial Public Class FrmStoreOrder
                 Return "completed"
             Case "bslm-rejected"
                 Return "bslm-rejected"
+            Case Else
+                Return _status
         End Select
     End Function
 
