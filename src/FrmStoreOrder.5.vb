@@ -21,12 +21,13 @@ Partial Public Class FrmStoreOrder
             If Not DGV.CurrentRow Is Nothing Then
                 Dim MDG As MsgBoxResult = MessageBox.Show("برای حذف سفارش انتخابی مطمئن هستید ؟", "کاربر گرامی", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign, False)
                 If MDG = MsgBoxResult.Yes Then
-                    Dim rs = Await StoreObjectProperties.SyncDeleteOrder(CInt(DGV.CurrentRow.Cells("ClnId").Value))
+                    Dim SelId As Object = DGV.CurrentRow.Cells("ClnId").Value
+                    Dim rs = Await StoreObjectProperties.SyncDeleteOrder(CInt(SelId))
 
                     If rs Then
                         ' ElementAt(0) throws when no order with this id is in the list; the Catch
                         ' below logs it instead.
-                        Dim OP = (From x In OrderList Where x.id = DGV.CurrentRow.Cells("ClnId").Value).ElementAt(0)
+                        Dim OP = (From x In OrderList Where x.id = SelId).ElementAt(0)
                         OrderList.Remove(OP)
                         BtnShow_Click(Nothing, Nothing)
                     End If
