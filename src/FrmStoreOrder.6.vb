@@ -133,7 +133,7 @@ Partial Public Class FrmStoreOrder
                 ' lookup are dropped silently.
                 For Each ChangeOrderIten In StrCustomerInSite.line_items
                         If ChangeOrderIten.sku IsNot Nothing Then
-                            If ChangeOrderIten.sku <> "" Then
+                            If ChangeOrderIten.sku <> "" AndAlso IsNumeric(ChangeOrderIten.sku.Replace("/", "")) Then
                                 ' If a product appears both plain and as a variant, the filter
                                 ' matches two rows and only the first is used.
                                 tblStoreProductUnit.DefaultView.RowFilter = "Idkala=" & If(ChangeOrderIten.sku.Contains("/"), ChangeOrderIten.sku.Remove(ChangeOrderIten.sku.IndexOf("/")), ChangeOrderIten.sku)
