@@ -16,8 +16,10 @@ Partial Public Class FrmStoreOrder
                 ' selected.
                 DGV.CurrentRow.Cells("ClnState1").Value = NewStat
                 DGV.CurrentRow.Cells("ClnState").Value = "تکمیل شده"
+            Else
+                Return False
             End If
-            ' This also returns True when the shop rejects the update. Only an exception gives
+            ' A rejected update or an exception gives
             ' False.
             Return True
         Catch ex As Exception
