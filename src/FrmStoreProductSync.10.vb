@@ -153,7 +153,7 @@ SELECT  StoreDefineProduct.IdWp
        ,TotalSale = isnull(StoreProductTotalSale.Id,0)
 FROM    StoreDefineProduct
         INNER JOIN Define_kala ON Define_kala.Id = StoreDefineProduct.IdKala
-        LEFT JOIN CatalogTagRKala ON CatalogTagRKala.IdKala = Define_kala.Id
+        LEFT JOIN (SELECT IdKala, Id = MIN(Id) FROM CatalogTagRKala GROUP BY IdKala) AS CatalogTagRKala ON CatalogTagRKala.IdKala = Define_kala.Id
         LEFT JOIN StoreProductTotalSale ON StoreProductTotalSale.IdKala = StoreDefineProduct.IdKala
 WHERE   DeleteStat = 0
         AND IdWp IS NOT NULL
