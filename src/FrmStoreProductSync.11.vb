@@ -32,7 +32,7 @@ Partial Public Class FrmStoreProductSync
 Goto1:
             Dim ReturnInfo As ProductAttributePropertiesBatchResult = Await SyncAtr(Tmp)
             If ReturnInfo IsNot Nothing Then
-                Await InsertLocalAtr(productPropertiesList, ReturnInfo.create)
+                If Not (Await InsertLocalAtr(productPropertiesList, ReturnInfo.create)) Then Return False
                 TryCount = 0
                 Application.DoEvents()
             Else
@@ -76,6 +76,7 @@ Goto1:
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
             Return True
         Catch ex As Exception
+            Call GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmStoreProductSync", "InsertLocalAtr")
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
             Return False
         End Try
@@ -103,6 +104,7 @@ Goto1:
             ' id together with its values.
             For Each itemrow As IGrouping(Of Long, DataRow) In DtAtr.AsEnumerable().GroupBy(Function(x) x.Field(Of Long)("idWpAtr"))
                 productPropertiesList = New List(Of ProductAttributeTermProperties)
+                TryCount = 0
                 ' The filter limits DefaultView to this group's rows, so each batch holds only
                 ' values of one attribute.
                 DtAtr.DefaultView.RowFilter = " idWpAtr = " & itemrow.First().Field(Of Long)("idWpAtr")
@@ -131,7 +133,7 @@ Goto1:
 Goto1:
                 Dim ReturnInfo As ProductAttributeTermPropertiesBatch = Await SyncAtr_Term(itemrow.First().Field(Of Long)("idWpAtr"), Tmp)
                 If ReturnInfo IsNot Nothing Then
-                    Await InsertLocalAtr_term(productPropertiesList, ReturnInfo.create)
+                    If Not (Await InsertLocalAtr_term(productPropertiesList, ReturnInfo.create)) Then Return False
                     TryCount = 0
                     Application.DoEvents()
                 Else
@@ -188,6 +190,7 @@ Goto1:
             End If
             Return True
         Catch ex As Exception
+            Call GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmStoreProductSync", "InsertLocalAtr_term")
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
             Return False
         End Try
