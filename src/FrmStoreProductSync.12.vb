@@ -37,7 +37,7 @@ Partial Public Class FrmStoreProductSync
                 Dim result As BOL.StoreObjectProperties.ProductAttributePropertiesBatchResult = Await BOL.StoreObjectProperties.SyncAtr(send)
                 If result IsNot Nothing Then
 
-                    Await DeleteLocalAtr(send, result)
+                    If Not Await DeleteLocalAtr(send, result) Then Return False
                     ErrorCount = 0
                     Application.DoEvents()
                     Exit Do
@@ -101,7 +101,7 @@ Partial Public Class FrmStoreProductSync
             Return True
 
         Catch ex As Exception
-
+            PublicFunction.GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmStoreProductSync", "DeleteLocalAtr")
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
             Return False
         End Try
@@ -116,7 +116,7 @@ Partial Public Class FrmStoreProductSync
             ' Stat 1 is a tag with no shop id yet (Id is the local id), Stat 2 is a tag flagged
             ' UpdateStat = 1 (Id is the shop id), and Stat 3 is a sync row whose local tag is gone
             ' (Id is the shop id). Tags with an empty name are never sent.
-            Using da As SqlDataAdapter = New SqlDataAdapter("SELECT Stat = 1 ,Id ,TagName ,TagDesc = isnull(TagDesc, '') FROM DefineCatalogTag WHERE Id NOT IN ( SELECT IdTag FROM StoreTagSync WHERE [IdWpTag] IS NOT NULL ) And TagName <> '' UNION ALL SELECT Stat = 2 ,StoreTagSync.IdWpTag AS Id ,TagName ,TagDesc = isnull(TagDesc, '') FROM DefineCatalogTag INNER JOIN StoreTagSync ON StoreTagSync.IdTag = DefineCatalogTag.Id WHERE DefineCatalogTag.Id IN ( SELECT IdTag FROM StoreTagSync WHERE [IdWpTag] IS NOT NULL AND IdTag IS NOT NULL AND isnull(UpdateStat, 0) = 1 ) And TagName <> '' UNION ALL SELECT Stat = 3 ,IdWpTag AS Id ,TagName = '' ,TagDesc = '' FROM StoreTagSync WHERE IdTag IS NULL AND [IdWpTag] IS NOT NULL", PublicFunction.DataSource)
+            Using da As SqlDataAdapter = New SqlDataAdapter("SELECT Stat = 1 ,Id ,TagName ,TagDesc = isnull(TagDesc, '') FROM DefineCatalogTag WHERE Id NOT IN ( SELECT IdTag FROM StoreTagSync WHERE [IdWpTag] IS NOT NULL AND IdTag IS NOT NULL ) And TagName <> '' UNION ALL SELECT Stat = 2 ,StoreTagSync.IdWpTag AS Id ,TagName ,TagDesc = isnull(TagDesc, '') FROM DefineCatalogTag INNER JOIN StoreTagSync ON StoreTagSync.IdTag = DefineCatalogTag.Id WHERE DefineCatalogTag.Id IN ( SELECT IdTag FROM StoreTagSync WHERE [IdWpTag] IS NOT NULL AND IdTag IS NOT NULL AND isnull(UpdateStat, 0) = 1 ) And TagName <> '' UNION ALL SELECT Stat = 3 ,IdWpTag AS Id ,TagName = '' ,TagDesc = '' FROM StoreTagSync WHERE IdTag IS NULL AND [IdWpTag] IS NOT NULL", PublicFunction.DataSource)
                 da.Fill(Status)
             End Using
             ' Nothing to send, so no shop call is made and the run counts as successful.
@@ -169,7 +169,7 @@ Partial Public Class FrmStoreProductSync
                 Dim result As BOL.StoreObjectProperties.ProductTagPropertiesBatchResult = Await BOL.StoreObjectProperties.SyncTag(send)
                 If result IsNot Nothing Then
 
-                    Await InsertLocalTag(send, result)
+                    If Not Await InsertLocalTag(send, result) Then Return False
                     ErrorCount = 0
                     Application.DoEvents()
                     Exit Do
@@ -254,12 +254,13 @@ Partial Public Class FrmStoreProductSync
                     cmd.ExecuteNonQuery()
                 End Using
 
-                If Not PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Open()
+                If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
             End If
 
             Return True
 
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmStoreProductSync", "InsertLocalTag")
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
 
             Return False

@@ -93,7 +93,7 @@ IdWp = (Select TOP 1 IdWp FROM StoreCategorySync WHERE StoreCategorySync.IdCateg
 ParentWp = CASE WHEN CatalogCategory.Parent <> 0 THEN (Select TOP 1 IdWp FROM StoreCategorySync WHERE StoreCategorySync.IdCategory = CatalogCategory.Parent) ELSE 0 END 
 FROM CatalogCategory
 WHERE [UpdateStat] = 1 And ActiveCategory = 1 " & StringNotUpdateCategory & CatgeoryR & ") AS AllData UNION ALL
-SELECT [Count] = Count(Id) FROM CatalogCategory WHERE Id NOT IN (SELECT IdCategory FROM StoreCategorySync) And ActiveCategory = 1 " & StringNotUpdateCategory & CatgeoryR & " UNION ALL
+SELECT [Count] = Count(Id) FROM CatalogCategory WHERE Id NOT IN (SELECT IdCategory FROM StoreCategorySync WHERE IdCategory IS NOT NULL) And ActiveCategory = 1 " & StringNotUpdateCategory & CatgeoryR & " UNION ALL
 SELECT [Count] = Count(Id) FROM (SELECT 
 Id,[Name],Parent,
 IdWp = (Select TOP 1 IdWp FROM StoreCategorySync WHERE StoreCategorySync.IdCategory = CatalogCategory.Id),

@@ -24,7 +24,7 @@ Partial Public Class FrmStoreProductSync
             End If
             ' ParentIdWp is read from StoreCategorySync when this query runs. A parent uploaded
             ' later in this same run is therefore sent as 0.
-            Using SqlAdp As New SqlDataAdapter("Select Id,[Name],[ParentIdWp]=isnull((Select Idwp From StoreCategorySync Where StoreCategorySync.IdCategory=CatalogCategory.Parent),0) From CatalogCategory Where Id not in (Select IdCategory From StoreCategorySync) And ActiveCategory = 1 " & ChekParam & WhereSync, DataSource)
+            Using SqlAdp As New SqlDataAdapter("Select Id,[Name],[ParentIdWp]=isnull((Select Idwp From StoreCategorySync Where StoreCategorySync.IdCategory=CatalogCategory.Parent),0) From CatalogCategory Where Id not in (Select IdCategory From StoreCategorySync Where IdCategory is not null) And ActiveCategory = 1 " & ChekParam & WhereSync, DataSource)
                 SqlAdp.Fill(Dtc)
             End Using
             If Dtc.Rows.Count = 0 Then
