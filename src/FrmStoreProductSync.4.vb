@@ -78,7 +78,9 @@ start:
                 If AfterSending IsNot Nothing Then
                     while_index = 0
 
-                    Await InsertLocalBatchProductCategory(BeforSend, AfterSending)
+                    If Not Await InsertLocalBatchProductCategory(BeforSend, AfterSending) Then
+                        Return False
+                    End If
 
                     ' Stops Value from going past Maximum, which the ProgressBar would reject.
                     If PrbCategoryProductR.Value + PackedSend <= PrbCategoryProductR.Maximum Then
@@ -156,6 +158,7 @@ start:
             Return True
 
         Catch ex As Exception
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmStoreProductSync", "InsertLocalBatchProductCategory")
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()
             End If
