@@ -547,6 +547,7 @@ INNER JOIN StoreDefineAttributev ON StoreDefineAttributev.Id = StoreProductAttri
 INNER JOIN StoreDefineAttribute ON StoreDefineAttribute.Id = StoreDefineAttributev.IdAttribute
 INNER JOIN Define_Kala ON Define_Kala.Id = StoreDefineProduct.IdKala
 WHERE StoreDefineProduct.IdWp IS NULL AND StoreDefineVariableProduct.IdWp IS NULL
+AND isnull(StoreDefineProduct.DeleteStat, 0) = 0
 Order By StoreDefineProduct.IdVariable,StoreDefineAttribute.Id,StoreDefineAttributev.Id", PublicFunction.DataSource)
                 _daAttribute.Fill(_dtAttribute)
             End Using
