@@ -81,7 +81,7 @@ reTry:
                 MessageResult = Await _SyncProductForDelete(LMessage)
                 If MessageResult IsNot Nothing Then
                     l = 0
-                    Await DeleteLocalProductBatch(MessageResult)
+                    If Not (Await DeleteLocalProductBatch(MessageResult)) Then Return False
                     ' Setting Value above Maximum throws, so the bar stops at Maximum.
                     If Not ((PrBProduct.Value + size) > PrBProduct.Maximum) Then PrBProduct.Value = PrBProduct.Value + size
                     Application.DoEvents()
@@ -96,8 +96,8 @@ reTry:
                     End If
                 End If
 
-                ' A short batch is the last slice.
-                If LMessageForDelet.delete.GetRange(index * PackedSize, size).Count < PackedSize Then stf = False
+                ' The slice that reaches the end of the list is the last slice.
+                If LMessageForDelet.delete.Count <= ((index * PackedSize) + size) Then stf = False
                 index = index + 1
             End While
             Return True
@@ -127,31 +127,33 @@ reTry:
             ' found through StoreDefineProduct and StoreDefineVariableProduct, so those rows must
             ' still exist. Units keyed by IdWp go last because the step above reads them.
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
+            Dim tr As SqlTransaction = ConectionBank.BeginTransaction()
             'Delete Category
-            Using cmd As New SqlCommand("Delete StoreProductCategoryRSync Where Idkala in (Select Idkala From StoreDefineProduct Where IdWp in (" & Qupv & ") Union All Select Idkala From StoreProductUnit Where IdWp in (" & Qupv & "))", ConectionBank)
+            Using cmd As New SqlCommand("Delete StoreProductCategoryRSync Where Idkala in (Select Idkala From StoreDefineProduct Where IdWp in (" & Qupv & ") Union All Select Idkala From StoreProductUnit Where IdWp in (" & Qupv & "))", ConectionBank, tr)
                 cmd.ExecuteNonQuery()
             End Using
             'Delete unit
-            Using cmd As New SqlCommand("Delete StoreProductUnit WHERE Idkala in ( SELECT IdKala FROM StoreDefineProduct WHERE IdVariable IN ( SELECT Id FROM StoreDefineVariableProduct WHERE Idwp IN (" & Qupv & ") ) Union All SELECT IdKala FROM StoreDefineProduct WHERE IdWp IN (" & Qupv & "))", ConectionBank)
+            Using cmd As New SqlCommand("Delete StoreProductUnit WHERE Idkala in ( SELECT IdKala FROM StoreDefineProduct WHERE IdVariable IN ( SELECT Id FROM StoreDefineVariableProduct WHERE Idwp IN (" & Qupv & ") ) Union All SELECT IdKala FROM StoreDefineProduct WHERE IdWp IN (" & Qupv & "))", ConectionBank, tr)
                 cmd.ExecuteNonQuery()
             End Using
             'delete Image
-            Using cmd As New SqlCommand("Update StoreProductImageSync Set IdImage = NULL WHERE IdImage in ( SELECT CatalogKalaImage.Id FROM StoreDefineProduct INNER JOIN CatalogKalaImage ON CatalogKalaImage.IdKala = StoreDefineProduct.IdKala WHERE StoreDefineProduct.IdWp in (" & Qupv & ") union All SELECT CatalogKalaImage.Id FROM StoreProductUnit INNER JOIN CatalogKalaImage ON CatalogKalaImage.IdKala = StoreProductUnit.IdKala WHERE StoreProductUnit.IdWp in (" & Qupv & ") )", ConectionBank)
+            Using cmd As New SqlCommand("Update StoreProductImageSync Set IdImage = NULL WHERE IdImage in ( SELECT CatalogKalaImage.Id FROM StoreDefineProduct INNER JOIN CatalogKalaImage ON CatalogKalaImage.IdKala = StoreDefineProduct.IdKala WHERE StoreDefineProduct.IdWp in (" & Qupv & ") union All SELECT CatalogKalaImage.Id FROM StoreProductUnit INNER JOIN CatalogKalaImage ON CatalogKalaImage.IdKala = StoreProductUnit.IdKala WHERE StoreProductUnit.IdWp in (" & Qupv & ") )", ConectionBank, tr)
                 cmd.ExecuteNonQuery()
             End Using
             'Delete Bank
-            Using cmd As New SqlCommand("Delete StoreDefineProduct Where IdWp in (" & Qupv & ");", ConectionBank)
+            Using cmd As New SqlCommand("Delete StoreDefineProduct Where IdWp in (" & Qupv & ");", ConectionBank, tr)
                 cmd.ExecuteNonQuery()
             End Using
 
-            Using cmd As New SqlCommand("Delete StoreDefineProduct Where Idkala in (Select Idkala From StoreProductUnit Where IdWp in (" & Qupv & "));", ConectionBank)
+            Using cmd As New SqlCommand("Delete StoreDefineProduct Where Idkala in (Select Idkala From StoreProductUnit Where IdWp in (" & Qupv & "));", ConectionBank, tr)
                 cmd.ExecuteNonQuery()
             End Using
 
             Using cmd As New SqlCommand("Delete StoreProductUnit WHERE IdWp in (" & Qupv & ");" & _
-                ";Delete StoreDefineVariableProduct Where IdWp in (" & Qupv & ");", ConectionBank)
+                ";Delete StoreDefineVariableProduct Where IdWp in (" & Qupv & ");", ConectionBank, tr)
                 cmd.ExecuteNonQuery()
             End Using
+            tr.Commit()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             Return True
         Catch ex As Exception
