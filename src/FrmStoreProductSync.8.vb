@@ -57,7 +57,7 @@ Send:
 
                     ' Local rows are removed using the ids the shop returned, not the ids that
                     ' were sent.
-                    Await DeleteLocalCategoryBatch(back)
+                    If Not (Await DeleteLocalCategoryBatch(back)) Then Return False
                     ' The check keeps Value from passing Maximum, which would throw
                     ' ArgumentOutOfRangeException.
                     If PrBCategory.Value + PacketSize <= PrBCategory.Maximum Then PrBCategory.Value += PacketSize
@@ -74,8 +74,8 @@ Send:
                     ' deleted locally.
                     Return False
                 End If
-                ' The loop ends after a batch shorter than PackedSize.
-                If catBatchDelete.delete.GetRange(ImpotationCount * BOL.StoreObjectProperties.PackedSize, PacketSize).Count < BOL.StoreObjectProperties.PackedSize Then CanContinue = False
+                ' The loop ends after the batch that holds the last id.
+                If (ImpotationCount + 1) * BOL.StoreObjectProperties.PackedSize >= catBatchDelete.delete.Count Then CanContinue = False
 
                 ImpotationCount += 1
 
@@ -130,7 +130,8 @@ Send:
 
 
         Catch ex As Exception
-            ' Failures here are not passed to GetError. The caller only gets False.
+            ' Failures here are passed to GetError. The caller gets False.
+            GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmStoreProductSync", "DeleteLocalCategoryBatch")
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             Return False
         End Try
@@ -199,7 +200,7 @@ Send:
                     tryNumber = 0
 
                     ' Only categories the shop confirmed lose their UpdateStat flag.
-                    Await UpdateLocalCategoryBatch(back)
+                    If Not (Await UpdateLocalCategoryBatch(back)) Then Return False
                     If PrBCategory.Value + PacketSize <= PrBCategory.Maximum Then PrBCategory.Value += PacketSize
                     Application.DoEvents()
 
@@ -213,7 +214,7 @@ Send:
                     Return False
                 End If
 
-                If catForUpdate.GetRange(ImpotationCount * BOL.StoreObjectProperties.PackedSize, PacketSize).Count < BOL.StoreObjectProperties.PackedSize Then CanContinue = False
+                If (ImpotationCount + 1) * BOL.StoreObjectProperties.PackedSize >= catForUpdate.Count Then CanContinue = False
                 ImpotationCount += 1
             Loop
 
@@ -257,6 +258,7 @@ Send:
 
 
         Catch ex As Exception
+            GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmStoreProductSync", "UpdateLocalCategoryBatch")
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             Return False
         End Try
