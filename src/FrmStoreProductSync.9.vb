@@ -66,6 +66,7 @@ LoopPost:
                 If PostResult IsNot Nothing Then
                     CountError = 0
                     Dim result1 = Await InsertLocalCategoryBatch(CategoryPost, PostResult)
+                    If Not result1 Then Return False
                 Else
                     If CountError < 3 Then
                         CountError += 1
@@ -126,6 +127,7 @@ LoopPost:
 
             Return True
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmStoreProductSync", "InsertLocalCategoryBatch")
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()
             End If
