@@ -525,10 +525,11 @@ Public Class FrmStoreAddVariable
                 Bulk.DestinationTableName = "StoreDefineProduct"
                 Bulk.BatchSize = 10000
                 Bulk.WriteToServer(DtProduct)
-                ' Keeps only the lowest Id for each IdKala across the whole StoreDefineProduct
-                ' table. This clears the repeated rows Return_Products builds when an id is listed
-                ' more than once. For example, item 12 written as Id 40 and 41 leaves only 40.
-                Using cmdDelete As New SqlCommand("DELETE FROM StoreDefineProduct WHERE id IN ( SELECT Id FROM ( SELECT * FROM ( SELECT Count(Id) AS CountId ,Min(Id) AS MinId ,Idkala FROM StoreDefineProduct GROUP BY Idkala ) AS AllData WHERE AllData.CountId > 1 ) AS AllData2 INNER JOIN StoreDefineProduct ON StoreDefineProduct.Idkala = AllData2.Idkala AND id NOT IN (AllData2.MinId))", ConectionBank)
+                ' Keeps only the lowest Id for each IdKala among the undeleted rows of the whole
+                ' StoreDefineProduct table; soft-deleted rows are left alone, so a removed item can
+                ' be added again. This clears the repeated rows Return_Products builds when an id
+                ' is listed more than once. For example, item 12 written as Id 40 and 41 leaves only 40.
+                Using cmdDelete As New SqlCommand("DELETE FROM StoreDefineProduct WHERE id IN ( SELECT Id FROM ( SELECT * FROM ( SELECT Count(Id) AS CountId ,Min(Id) AS MinId ,Idkala FROM StoreDefineProduct WHERE DeleteStat = 0 GROUP BY Idkala ) AS AllData WHERE AllData.CountId > 1 ) AS AllData2 INNER JOIN StoreDefineProduct ON StoreDefineProduct.Idkala = AllData2.Idkala AND StoreDefineProduct.DeleteStat = 0 AND id NOT IN (AllData2.MinId))", ConectionBank)
                     cmdDelete.ExecuteNonQuery()
                 End Using
             End Using
@@ -661,7 +662,7 @@ Public Class FrmStoreAddVariable
                     Bulk.DestinationTableName = "StoreDefineProduct"
                     Bulk.BatchSize = 10000
                     Bulk.WriteToServer(DtProduct)
-                    Using cmdDelete As New SqlCommand("DELETE FROM StoreDefineProduct WHERE id IN ( SELECT Id FROM ( SELECT * FROM ( SELECT Count(Id) AS CountId ,Min(Id) AS MinId ,Idkala FROM StoreDefineProduct GROUP BY Idkala ) AS AllData WHERE AllData.CountId > 1 ) AS AllData2 INNER JOIN StoreDefineProduct ON StoreDefineProduct.Idkala = AllData2.Idkala AND id NOT IN (AllData2.MinId))", ConectionBank)
+                    Using cmdDelete As New SqlCommand("DELETE FROM StoreDefineProduct WHERE id IN ( SELECT Id FROM ( SELECT * FROM ( SELECT Count(Id) AS CountId ,Min(Id) AS MinId ,Idkala FROM StoreDefineProduct WHERE DeleteStat = 0 GROUP BY Idkala ) AS AllData WHERE AllData.CountId > 1 ) AS AllData2 INNER JOIN StoreDefineProduct ON StoreDefineProduct.Idkala = AllData2.Idkala AND StoreDefineProduct.DeleteStat = 0 AND id NOT IN (AllData2.MinId))", ConectionBank)
                         cmdDelete.ExecuteNonQuery()
                     End Using
                 End Using

@@ -24,7 +24,7 @@ Public Class FrmStoreProducts
                 End If
             End If
 
-            ' GetStoreSetting runs after this and overwrites BtnSyncCatalog.Enabled from the
+            ' GetStoreSetting runs after this and may also disable BtnSyncCatalog from the
             ' CatalogUpdate setting.
             SetButton()
             '____________________________
@@ -153,7 +153,7 @@ Public Class FrmStoreProducts
                 End Using
 
                 If Dt.Rows.Count > 0 Then
-                    BtnSyncCatalog.Enabled = Dt.Rows(0)("CatalogUpdate")
+                    BtnSyncCatalog.Enabled = BtnSyncCatalog.Enabled AndAlso CBool(Dt.Rows(0)("CatalogUpdate"))
                     AutoAddProduct = Dt.Rows(0)("AutoAddProduct")
                 End If
             Catch ex As Exception
@@ -495,10 +495,10 @@ Public Class FrmStoreProducts
                 bulkcopy.WriteToServer(Dt)
 
                 ' Removes duplicates across the whole table, not just the rows just copied. For
-                ' every IdKala with more than one row, only the smallest Id survives, whatever its
-                ' DeleteStat. Re-adding a product that already has a row, even a soft-deleted one,
-                ' leaves the older row and drops the new one.
-                Using Com As New SqlClient.SqlCommand("DELETE FROM StoreDefineProduct WHERE id IN ( SELECT Id FROM ( SELECT * FROM ( SELECT Count(Id) AS CountId ,Min(Id) AS MinId ,Idkala FROM StoreDefineProduct GROUP BY Idkala ) AS AllData WHERE AllData.CountId > 1 ) AS AllData2 INNER JOIN StoreDefineProduct ON StoreDefineProduct.Idkala = AllData2.Idkala AND id NOT IN (AllData2.MinId))", ConectionBank)
+                ' every IdKala with more than one row with DeleteStat = 0, only the smallest such
+                ' Id survives. Soft-deleted rows are left alone, so a removed product can be added
+                ' again.
+                Using Com As New SqlClient.SqlCommand("DELETE FROM StoreDefineProduct WHERE id IN ( SELECT Id FROM ( SELECT * FROM ( SELECT Count(Id) AS CountId ,Min(Id) AS MinId ,Idkala FROM StoreDefineProduct WHERE DeleteStat = 0 GROUP BY Idkala ) AS AllData WHERE AllData.CountId > 1 ) AS AllData2 INNER JOIN StoreDefineProduct ON StoreDefineProduct.Idkala = AllData2.Idkala AND StoreDefineProduct.DeleteStat = 0 AND id NOT IN (AllData2.MinId))", ConectionBank)
                     Com.ExecuteNonQuery()
                 End Using
             End Using
@@ -709,7 +709,7 @@ Public Class FrmStoreProducts
             Dim AllCount As Integer = 0
             Dim SendCount As Integer = 0
             Dim NoSend As Integer = 0
-            Dim SumCount As Integer = 0
+            Dim SumCount As Double = 0
 
             ' Only visible rows are counted. A simple row with IdWp 0, or a variant row with IdWpV
             ' 0, counts as not sent. On any error the form is re-enabled and the boxes keep their
@@ -1019,6 +1019,7 @@ Public Class FrmStoreProducts
                                                "from Define_City inner Join Define_Ostan On Define_City.IdOstan=Define_Ostan.Code Where Define_City.Code in (Select top 1 CityPriceId From StoreSetting)", DataSource)
                 ' Fills the form field in place and returns it. On error Nothing is returned and
                 ' assigned back to DtCostCity.
+                If DtCostCity Is Nothing Then DtCostCity = New DataTable
                 ade.Fill(DtCostCity)
             End Using
 
@@ -1031,8 +1032,8 @@ Public Class FrmStoreProducts
         Try
             Dim Dt As New DataTable
             ' Takes catalog products with no StoreDefineProduct row of any DeleteStat, and whose
-            ' Define_Kala row is not Activ = 1.
-            Using SDA As New SqlClient.SqlDataAdapter("Select Distinct Idkala From CatalogKalaCategoryR where Idkala Not in (Select Idkala From StoreDefineProduct) And Idkala Not in (Select Id From Define_Kala where Activ = 1)", DataSource)
+            ' Define_Kala row exists and is active (Activ = 0, as in Kala_List).
+            Using SDA As New SqlClient.SqlDataAdapter("Select Distinct Idkala From CatalogKalaCategoryR where Idkala Not in (Select Idkala From StoreDefineProduct) And Idkala in (Select Id From Define_Kala where Activ = 0)", DataSource)
                 SDA.Fill(Dt)
             End Using
 
