@@ -257,7 +257,7 @@ Public Class FrmStoreWebProduct
                 End Using
             End If
             If DtUpdate.Rows.Count > 0 Then
-                Using cmd As New SqlCommand("CREATE TABLE #TblTmpWebProduct ([Id] [bigint] IDENTITY(1, 1) NOT NULL PRIMARY KEY ,[IdKala] [bigint] REFERENCES Define_Kala(Id) ,[IdWp] [bigint] ,[SyncDate] Date);", ConectionBank)
+                Using cmd As New SqlCommand("CREATE TABLE #TblTmpWebProduct ([Id] [bigint] NOT NULL PRIMARY KEY ,[IdKala] [bigint] REFERENCES Define_Kala(Id) ,[IdWp] [bigint] ,[SyncDate] Date);", ConectionBank)
                     cmd.ExecuteNonQuery()
                 End Using
                 Using SBC As New Data.SqlClient.SqlBulkCopy(ConectionBank)
@@ -323,6 +323,7 @@ Public Class FrmStoreWebProduct
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
         Catch ex As Exception
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            Throw
         End Try
     End Sub
 
@@ -366,7 +367,7 @@ Public Class FrmStoreWebProduct
     Private Sub DGV_SortCompare(sender As Object, e As System.Windows.Forms.DataGridViewSortCompareEventArgs) Handles DGV.SortCompare
         Try
             If e.Column.Name = "ClnIdLordabex" Then
-                e.SortResult = If(CInt(If(String.IsNullOrEmpty(e.CellValue1), 0, e.CellValue1)) < CInt(If(String.IsNullOrEmpty(e.CellValue2), 0, e.CellValue2)), -1, 1)
+                e.SortResult = CInt(If(String.IsNullOrEmpty(e.CellValue1), 0, e.CellValue1)).CompareTo(CInt(If(String.IsNullOrEmpty(e.CellValue2), 0, e.CellValue2)))
                 e.Handled = True
             End If
         Catch ex As Exception
