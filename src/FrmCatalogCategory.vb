@@ -503,8 +503,8 @@ Public Class FrmCatalogCategory
                 opf.Dispose() : Exit Sub
             End If
             PCImage.Image = Nothing
-            ' Image.FromFile keeps the file open for as long as the image is alive.
-            img = Image.FromFile(opf.FileName)
+            ' Read into memory so the picked file is not kept locked while the image is in use.
+            img = Image.FromStream(New MemoryStream(File.ReadAllBytes(opf.FileName)))
             PCImage.Image = img
             ' Pictures shown from the grid still belong to it; only a replaced picked file is released.
             If OldImage IsNot Nothing AndAlso Not DGV.Rows.Cast(Of DataGridViewRow)().Any(Function(R) R.Cells("ClnImage").Value Is OldImage) Then OldImage.Dispose()

@@ -48,7 +48,7 @@ Public Class FrmStoreCategory
 
             ' The Isnull defaults keep DBNull out of the String and Integer arguments used when
             ' building rows. Image is left nullable and is checked explicitly.
-            Using Cmd As New SqlCommand("Select Id,[Name],Slug,Isnull(ImageUrl,'') As ImageUrl,Isnull([Count],0) As [Count],Parent,[Image],Isnull([Description],0) As [Description],Isnull(IdWp,0) As IdWp From StoreDefineCategory Where DeleteStat = 0", ConectionBank)
+            Using Cmd As New SqlCommand("Select Id,[Name],Slug,Isnull(ImageUrl,'') As ImageUrl,Isnull([Count],0) As [Count],Parent,[Image],Isnull([Description],'') As [Description],Isnull(IdWp,0) As IdWp From StoreDefineCategory Where DeleteStat = 0", ConectionBank)
                 Dt.Load(Cmd.ExecuteReader())
             End Using
 
@@ -351,7 +351,8 @@ Public Class FrmStoreCategory
             ' A cancelled dialog leaves FileName empty, so the current picture stays.
             If FileDialog.FileName = "" Then Exit Sub
             PCImage.Image = Nothing
-            img = Image.FromFile(FileDialog.FileName)
+            ' Read into memory so the picked file is not kept locked while the image is in use.
+            img = Image.FromStream(New MemoryStream(File.ReadAllBytes(FileDialog.FileName)))
             PCImage.Image = img
             ' Pictures shown from the grid still belong to it; only a replaced picked file is released.
             If CurrentImage IsNot Nothing AndAlso Not DGV.Rows.Cast(Of DataGridViewRow)().Any(Function(R) R.Cells("ClnImage").Value Is CurrentImage) Then CurrentImage.Dispose()
@@ -482,7 +483,10 @@ Public Class FrmStoreCategory
                 End If
                 SaveCategory(TxtName.Text.Trim, TxtDesc.Text.Trim, CInt(CbCategory.SelectedValue), PCImage.Image)
             Else
-                UpdateCategory(CInt(DGV.CurrentRow.Cells("ClnId").Value), CInt(DGV.CurrentRow.Cells("ClnIdWp").Value), TxtName.Text.Trim, TxtDesc.Text.Trim, CInt(CbCategory.SelectedValue), PCImage.Image)
+                ' "Uncategorized" is translated for display only, so its real name is saved back.
+                Dim EditName As String = TxtName.Text.Trim
+                If EditName = "دسته بندی نشده" AndAlso (From R1 As DataRow In Dt Where R1("Id").ToString = DGV.CurrentRow.Cells("ClnId").Value.ToString AndAlso R1("Name").ToString = "Uncategorized").Any Then EditName = "Uncategorized"
+                UpdateCategory(CInt(DGV.CurrentRow.Cells("ClnId").Value), CInt(DGV.CurrentRow.Cells("ClnIdWp").Value), EditName, TxtDesc.Text.Trim, CInt(CbCategory.SelectedValue), PCImage.Image)
             End If
             BtnNew.Enabled = True
             BtnEdite.Enabled = True
@@ -548,14 +552,14 @@ Public Class FrmStoreCategory
                 ' Each tblOneCategory row becomes a top-level category, and its tblTwoCategory
                 ' rows become children of the new Id. If SaveCategory returns 0, those children
                 ' land at top level. No duplicate check is made here.
-                newCatId = SaveCategory(dr1("Name").ToString, "", 0, StringToImage(dr1("Image")))
+                newCatId = SaveCategory(dr1("Name").ToString, "", 0, StringToImage(dr1("Image").ToString))
                 dtTwoCategory.Clear()
                 sdaTwoCategory = New SqlClient.SqlDataAdapter("select [Name],[Image] from tblTwoCategory Where IdOneCategory=@IdOneCategory", ConectionBank)
                 sdaTwoCategory.SelectCommand.Parameters.AddWithValue("@IdOneCategory", dr1("Id"))
                 sdaTwoCategory.Fill(dtTwoCategory)
                 Dim dr2 As DataRow
                 For Each dr2 In dtTwoCategory.Rows
-                    SaveCategory(dr2("Name").ToString, "", newCatId, StringToImage(dr2("Image")))
+                    SaveCategory(dr2("Name").ToString, "", newCatId, StringToImage(dr2("Image").ToString))
                 Next
             Next
 
@@ -613,9 +617,8 @@ Public Class FrmStoreCategory
         ' A '+' that was turned into a space is restored before base64 decoding.
         Dim str1str As String = base64string.Replace(" ", "+")
         Dim Binart() As Byte = Convert.FromBase64String(str1str)
+        ' The stream stays open because the image reads from it while it is in use.
         Dim MemeSt As New MemoryStream(Binart)
-        Using MemeSt
-            Return Image.FromStream(MemeSt)
-        End Using
+        Return Image.FromStream(MemeSt)
     End Function
 End Class
