@@ -78,7 +78,7 @@ Public Class FrmSubSystemList
             If String.IsNullOrEmpty(TxtSearch.Text) Then
                 dv.RowFilter = ""
             Else
-                dv.RowFilter = "Name" & " Like '%" & TxtSearch.Text.Trim & "%'"
+                dv.RowFilter = "Name" & " Like '%" & TxtSearch.Text.Trim.Replace("'", "''") & "%'"
                 DGV.Sort(DGV.Columns(0), ListSortDirection.Ascending)
             End If
 

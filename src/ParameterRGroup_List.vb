@@ -107,9 +107,9 @@ Public Class ParameterRGroup_List
                 dv.RowFilter = ""
             Else
                 If RdoAval.Checked Then
-                    dv.RowFilter = "ParameterName Like '" & TxtSearch.Text.Trim & "%'"
+                    dv.RowFilter = "ParameterName Like '" & TxtSearch.Text.Trim.Replace("'", "''") & "%'"
                 ElseIf RdoAll.Checked Then
-                    dv.RowFilter = "ParameterName Like '%" & TxtSearch.Text.Trim & "%'"
+                    dv.RowFilter = "ParameterName Like '%" & TxtSearch.Text.Trim.Replace("'", "''") & "%'"
                 End If
                 DGV.Sort(DGV.Columns(0), ListSortDirection.Ascending)
             End If

@@ -134,9 +134,9 @@ Public Class PersonnelRGroup
                     ' RdoAval matches from the start of the name and RdoAll matches anywhere in
                     ' it. If the filter expression cannot be parsed, the catch clears the filter
                     ' and all rows are shown.
-                    dv.RowFilter = "ParameterName Like '" & TxtSearch.Text.Trim & "%'"
+                    dv.RowFilter = "ParameterName Like '" & TxtSearch.Text.Trim.Replace("'", "''") & "%'"
                 ElseIf RdoAll.Checked Then
-                    dv.RowFilter = "ParameterName Like '%" & TxtSearch.Text.Trim & "%'"
+                    dv.RowFilter = "ParameterName Like '%" & TxtSearch.Text.Trim.Replace("'", "''") & "%'"
                 End If
                 DGV.Sort(DGV.Columns.Item(0), System.ComponentModel.ListSortDirection.Ascending)
             End If
