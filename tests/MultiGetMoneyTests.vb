@@ -31,4 +31,37 @@ Public Class MultiGetMoneyTests
         Assert.Contains("WHERE idlist = @IdList", Query.CommandText)
         Assert.Equal("57", Query.Parameters("@IdList").Value)
     End Sub
+
+    ' Closing a new receipt with unsaved rows asks first: answered No, no row's receipt is made or
+    ' removed (no receipt id is written into the row and no other box opens).
+    <Fact>
+    Public Sub CloseAnsweredNo_LeavesTheReceipts()
+        Dim Asked As New List(Of String), IdSanad As Object = "unread"
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmMultiGetMoney)("FrmMultiGetMoney",
+            Sub(F)
+                F.DGV.Rows.Add(2)
+                F.LEdit.Text = "0"
+                Asked = Modal.Run(Sub() F.Close())
+                IdSanad = F.DGV("Cln_IdSanad", 0).Value
+                F.LEdit.Text = ""
+            End Sub)
+        Assert.Equal({"MessageBoxForm:سئوال:سند موردنظر ثبت نشده است آیا برای خروج مطمئن هستید؟"}, Asked)
+        Assert.Null(IdSanad)
+    End Sub
+
+    ' A row's balance counts an empty (DBNull) amount cell as 0: 1,000,000 remaining with 300,000
+    ' cash and no transfer, discount or cheque leaves 700,000.
+    <Fact>
+    Public Sub EmptyAmountCell_CountsAsZeroInTheBalance()
+        Using F As New CYVOVO.FrmMultiGetMoney
+            F.DGV.Rows.Add()
+            F.DGV("Cln_Remain", 0).Value = "1000000"
+            F.DGV("Cln_MonCash", 0).Value = "300000"
+            For Each C As String In {"Cln_MonHavaleh", "Cln_MonDiscount", "Cln_MonChk"}
+                F.DGV(C, 0).Value = DBNull.Value
+            Next
+            Modal.Invoke(F, "CalculateRow")
+            Assert.Equal({"300000", "700000"}, {CStr(F.DGV("Cln_SumMonGet", 0).Value), CStr(F.DGV("Cln_Mandeh", 0).Value)})
+        End Using
+    End Sub
 End Class

@@ -159,4 +159,18 @@ Public Class OperationTests
             Assert.Equal({"ثبت وضعیت جدید", "تغییر وضعیت به: [برگشتی] در تاریخ 1403/05/02", ""}, Texts)
         End Using
     End Sub
+
+    ' Opening and closing documents (FrmSodorPrimaryAndEnd, whose Load's user trace needs the
+    ' server): when the check for an opening document already issued fails, "صدور" stops at that
+    ' check's error box and issues nothing over an opening document that may be on record.
+    <Fact>
+    Public Sub SodorPrimary_FailedCheckIssuesNothing()
+        Dim Seen As List(Of String)
+        Using F As New CYVOVO.FrmSodorPrimaryAndEnd
+            F.RdBtnPrimary.Checked = True
+            Seen = Modal.Run(Sub() Modal.Invoke(F, "BtnSodor_Click", F.BtnSodor, EventArgs.Empty))
+        End Using
+        Assert.Contains(Seen, Function(S) S.StartsWith("MessageBoxForm:خطا:") AndAlso S.Contains("AreYouEditPrim"))
+        Assert.DoesNotContain(Seen, Function(S) S.Contains("ActionPrimaryAndEndSand"))
+    End Sub
 End Class

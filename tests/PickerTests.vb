@@ -187,4 +187,17 @@ Public Class PickerTests
         End Using
         Assert.Equal({"3", "جنس"}, {CStr(CYVOVO.IdKala), CYVOVO.Tmp_Namkala})
     End Sub
+
+    ' Activity sub-systems: a search text with an apostrophe, usual in names, filters the list as
+    ' any other text does.
+    <Fact>
+    Public Sub SubSystemList_ApostropheInSearchFilters()
+        Using F As New CYVOVO.FrmSubSystemList
+            Dim V As New DataView(Table("Id Name MoeinRefrence MoeinName", {1, "O'Neil", 101001, "صندوق"}, {2, "Cash", 101002, "بانک"}))
+            F.GetType().GetField("dv", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F, V)
+            F.DGV.DataSource = V
+            F.TxtSearch.Text = "O'N"
+            Assert.Equal({"O'Neil"}, V.Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))))
+        End Using
+    End Sub
 End Class

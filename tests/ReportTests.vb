@@ -1,7 +1,7 @@
 Imports CrystalDecisions.CrystalReports.Engine
 
 ' Reports: the Cached* wrappers hand out their report class, and a form of the program hands its
-' figures to FrmPrint, whose viewer shows them.
+' figures to FrmPrint, whose viewer shows them; the trial-balance forms build their queries.
 Public Class ReportTests
     <Fact>
     Public Sub CachedWrapper_CreateReport_GivesItsOwnReport()
@@ -91,6 +91,60 @@ Public Class ReportTests
             Assert.Equal({"MessageBoxForm:هشدار:گزارش انتخاب شده تعریف نشده است"}, Modal.Run(Sub() P.Show()))
             Assert.Null(P.CRV.ReportSource)
             P.Close()
+        End Using
+    End Sub
+
+    ' FrmReportReciver's per-driver report counts each driver's exits by ExitFactor.IdDriver and
+    ' keeps only the invoices holding the goods ticked in the list.
+    <Fact>
+    Public Sub ReportReciver_DriverReport_CountsByDriverAndTickedGoods()
+        Dim Sql As String = ""
+        Using F As New CYVOVO.FrmReportReciver
+            F.DGV.Rows.Add("گروه", "چای", 5, False, True)
+            F.DGV.Rows.Add("گروه", "قند", 6, False, False)
+            F.RdoDriver.Checked = True
+            F.TxtDriver.Text = "حسین" : F.TxtIdDriver.Text = "3"
+            Modal.Run(Sub() Modal.Invoke(F, "BtnReport_Click", F.BtnReport, EventArgs.Empty), Sub(W) If TypeOf W Is CYVOVO.FrmPrint Then Sql = CType(W, CYVOVO.FrmPrint).PrintSQl)
+        End Using
+        Assert.Contains("FROM ExitFactor WHERE ExitFactor.IdDriver = AllData.Id ) AS CountExit", Sql)
+        Assert.Contains("From KalaFactorSell Where 1 = 1  And IdKala in (5) ))", Sql)
+    End Sub
+
+    ' FrmNewDaftarKol's "کل / معین" level: the four-column query keeps the chosen date, and the
+    ' six-column query's outer account filter names only the columns its derived table has.
+    <Fact>
+    Public Sub NewDaftarKol_KolMoeinLevelKeepsItsFilters()
+        Using F As New CYVOVO.FrmNewDaftarKol
+            F.ChkDouble.Checked = True : F.ChkGroupCoding.Checked = True : F.ChkKolCoding.Checked = True : F.ChkMoeinCoding.Checked = True
+            F.TxtIdGroupDouble.Text = "1" : F.TxtIdkol.Text = "2" : F.TxtIdmoein.Text = "3"
+            F.ChkDate.Checked = True : F.ChkAzDate.Checked = True : F.FarsiDateaz.ThisText = "1403/01/01"
+            F.CmbSarFasl.Text = F.CmbSarFasl.Items(4)
+            F.RBtTaraz4.Checked = True
+            Dim Four As String = Modal.Invoke(F, "GetQuery", 0, 0)
+            F.RBtTaraz6.Checked = True
+            Dim Six As String = Modal.Invoke(F, "GetQuery", 0, 0)
+            Assert.Contains("D_Date>=N'1403/01/01'", Four)
+            Assert.DoesNotContain("define_coding.Idmoein=", Six.Substring(Six.LastIndexOf(") AS d ")))
+        End Using
+    End Sub
+
+    ' FrmPilotTaraz at "کل / معین", six columns: every posting line it sums is of a posted
+    ' document, and a from-date ticked without the date filter is not put in the header.
+    <Fact>
+    Public Sub PilotTaraz_KolMoeinSixColumnsPostedOnlyAndHeaderDate()
+        Using F As New CYVOVO.FrmPilotTaraz
+            F.CmbSarFasl.Text = F.CmbSarFasl.Items(4)
+            F.RBtTaraz6.Checked = True
+            F.ChkDate.Checked = False : F.ChkAzDate.Checked = True : F.FarsiDateaz.ThisText = "1403/01/01"
+            Dim Sql As String = Nothing, Str1 As String = Nothing
+            Modal.Run(Sub() Modal.Invoke(F, "BtnSave_Click", F.BtnSave, EventArgs.Empty),
+                Sub(W)
+                    Dim P As CYVOVO.FrmPrint = TryCast(W, CYVOVO.FrmPrint)
+                    If P IsNot Nothing Then Sql = P.PrintSQl : Str1 = P.Str1
+                End Sub)
+            Dim Count = Function(S As String) (Sql.Length - Sql.Replace(S, "").Length) \ S.Length
+            Assert.Equal(Count("INNER JOIN ItemSanadDouble"), Count("SanadState>0"))
+            Assert.Equal("", Str1)
         End Using
     End Sub
 End Class

@@ -52,4 +52,36 @@ Public Class SodTests
         Assert.Equal({"Str1=" & Today, "State=" & Today}, Shown.Skip(2))
         Assert.StartsWith("101|1403/05/01|12|چای|", Shown(0))
     End Sub
+
+    ' FrmSodPart ("سود بچ کالا") hands FrmPrint a query that runs for each choice: the dated one is
+    ' not a comment, a time limit with both date boxes off is the undated query (not the previous
+    ' run's), and with no result box ticked no row passes. Without a server the trace write after
+    ' the query is set fails, so the query is read from FrmPrint's default instance.
+    <Fact>
+    Public Sub SodPart_ReportQueryForEachChoice()
+        Dim Sqls As New List(Of String)
+        Using F As New CYVOVO.FrmSodPart
+            F.TxtName.Text = "شربت" : F.TxtIdName.Text = "21"
+            Dim Report = Sub()
+                             Try
+                                 Modal.Run(Sub() Modal.Invoke(F, "BtnReport_Click", F.BtnReport, EventArgs.Empty))
+                             Catch ex As Reflection.TargetInvocationException When ex.InnerException.StackTrace.Contains("PublicFunction.TraceUser")
+                             End Try
+                             Sqls.Add(CYVOVO.My.MyProject.Forms.FrmPrint.PrintSQl)
+                         End Sub
+            F.ChkTime.Checked = True
+            Report()
+            F.ChkAzDate.Checked = False : F.ChkTaDate.Checked = False
+            Report()
+            F.ChkTime.Checked = False
+            Report()
+            F.ChkSod.Checked = False : F.ChkZyan.Checked = False : F.ChkZ.Checked = False
+            Report()
+        End Using
+        Assert.Equal(4, Sqls.Count)
+        Assert.StartsWith(" SELECT * FROM ", Sqls(0))
+        Assert.NotEqual(Sqls(0), Sqls(1))
+        Assert.Equal(Sqls(2), Sqls(1))
+        Assert.Contains(" AS Sod  WHERE 1 = 0 GROUP BY ", Sqls(3))
+    End Sub
 End Class
