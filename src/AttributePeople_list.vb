@@ -448,7 +448,7 @@ Public Class AttributePeople_list
             Else
                 ' Quotes are doubled for the RowFilter syntax. For example, ab'c becomes 'ab''c%'.
                 ' Wildcards and brackets are bracketed so they match as plain characters.
-                Dim searchText As String = TxtSearch.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("*", "[*]")
+                Dim searchText As String = FrmFloatingCodingList.EscapeLike(TxtSearch.Text.Trim)
 
                 ' RdoAval matches the start of the attribute or value name, and RdoAll matches
                 ' anywhere in it.

@@ -26,7 +26,8 @@ Public Class FrmStoreAttributeList
                 Dt.DefaultView.RowFilter = ""
             Else
                 ' Quotes are doubled so the RowFilter literal stays valid: O'Neil becomes O''Neil.
-                Dim SearchText As String = EscapeLikeValue(TxtVriableName.Text.Replace("'", "''"))
+                ' Wildcards and brackets are bracketed so they match as plain characters.
+                Dim SearchText As String = FrmFloatingCodingList.EscapeLike(TxtVriableName.Text)
                 Dt.DefaultView.RowFilter = "AttributeName Like '%" & SearchText & "%' or ValueName Like '%" & SearchText & "%'"
             End If
 
@@ -34,17 +35,6 @@ Public Class FrmStoreAttributeList
             GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmStoreAttributeList", "TxtVriableName_TextChanged")
         End Try
     End Sub
-    Private Function EscapeLikeValue(ByVal Value As String) As String
-        Dim Sb As New System.Text.StringBuilder(Value.Length)
-        For Each C As Char In Value
-            If C = "*"c Or C = "%"c Or C = "["c Or C = "]"c Then
-                Sb.Append("[").Append(C).Append("]")
-            Else
-                Sb.Append(C)
-            End If
-        Next
-        Return Sb.ToString()
-    End Function
     Private Sub BtnSelect_Click(sender As Object, e As EventArgs) Handles BtnSelect.Click
 
         Try
