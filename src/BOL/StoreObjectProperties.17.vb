@@ -45,23 +45,7 @@ Partial Public Class StoreObjectProperties
                 ServicePointManager.DefaultConnectionLimit = 9999
             End If
             Using client As New HttpClient()
-                ' Pages are requested one after another until the API returns an empty page.
-                Dim allCustomers As New List(Of CustomerProperties)
-                Dim page As Integer = 1
-                Do
-                    Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/customers/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass & "&page=" & page)
-                        If Not Response.IsSuccessStatusCode Then
-                            Return Nothing
-                        End If
-                        Dim responseContent = Await Response.Content.ReadAsStringAsync()
-                        Dim pageItems = JsonConvert.DeserializeObject(Of List(Of CustomerProperties))(responseContent)
-                        If pageItems Is Nothing OrElse pageItems.Count = 0 Then
-                            Return allCustomers
-                        End If
-                        allCustomers.AddRange(pageItems)
-                    End Using
-                    page += 1
-                Loop
+                Return Await GetAllPages(Of CustomerProperties)(client, SiteName & "/wp-json/wc/" & WoVer & "/customers/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass)
             End Using
         Catch ex As Exception
             Return Nothing
@@ -97,26 +81,33 @@ Partial Public Class StoreObjectProperties
                 ServicePointManager.DefaultConnectionLimit = 9999
             End If
             Using client As New HttpClient()
-                Dim allVariations As New List(Of ProductVariationPropertiesUpdate)
-                Dim page As Integer = 1
-                Do
-                    Using Response = Await client.GetAsync(SiteName & "/wp-json/wc/" & WoVer & "/products/" & _Pr & "/variations/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass & "&page=" & page)
-                        If Not Response.IsSuccessStatusCode Then
-                            Return Nothing
-                        End If
-                        Dim responseContent = Await Response.Content.ReadAsStringAsync()
-                        Dim pageItems = JsonConvert.DeserializeObject(Of List(Of ProductVariationPropertiesUpdate))(responseContent)
-                        If pageItems Is Nothing OrElse pageItems.Count = 0 Then
-                            Return allVariations
-                        End If
-                        allVariations.AddRange(pageItems)
-                    End Using
-                    page += 1
-                Loop
+                Return Await GetAllPages(Of ProductVariationPropertiesUpdate)(client, SiteName & "/wp-json/wc/" & WoVer & "/products/" & _Pr & "/variations/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass)
             End Using
         Catch ex As Exception
             Return Nothing
         End Try
+    End Function
+    ''' <summary>
+    ''' Requests Url's pages one after another until the API returns an empty page, and returns
+    ''' all their items. A failed page gives Nothing.
+    ''' </summary>
+    Private Shared Async Function GetAllPages(Of T)(ByVal client As HttpClient, ByVal Url As String) As Task(Of List(Of T))
+        Dim allItems As New List(Of T)
+        Dim page As Integer = 1
+        Do
+            Using Response = Await client.GetAsync(Url & "&page=" & page)
+                If Not Response.IsSuccessStatusCode Then
+                    Return Nothing
+                End If
+                Dim responseContent = Await Response.Content.ReadAsStringAsync()
+                Dim pageItems = JsonConvert.DeserializeObject(Of List(Of T))(responseContent)
+                If pageItems Is Nothing OrElse pageItems.Count = 0 Then
+                    Return allItems
+                End If
+                allItems.AddRange(pageItems)
+            End Using
+            page += 1
+        Loop
     End Function
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''Product
 End Class
