@@ -142,7 +142,7 @@ Partial Public Class FrmTTMSExport
             Dim Da As SqlDataAdapter
             Da =
                 New SqlClient.SqlDataAdapter(
-                    "SELECT IdFactor , PName , ISNULL(TypePeople ,N'تعیین نشده') AS TypePeople , ISNULL( TypeTTMS ,N'تعیین نشده') AS TypeTTMS , IdName , Kind , (MonFac-MonAdd +MonDec )AS MonFac , Discount , MonAddedValue , D_date " &
+                    "SELECT IdFactor , PName , ISNULL(TypePeople ,N'تعیین نشده') AS TypePeople , ISNULL( TypeTTMS ,N'تعیین نشده') AS TypeTTMS , IdName , Kind , (MonFac-MonAdd +MonDec+ISNULL(MonAddedValue, 0))AS MonFac , Discount , MonAddedValue , D_date " &
                     "FROM ( SELECT ListFactorBackSell.MonAdd , ListFactorBackSell.MonAddedValue , ListFactorBackSell.MonDec , ListFactorBackSell.IdName , ListFactorBackSell.IdFactor , Kind=N'برگشت از فروش' , TypePeople , TypeTTMS , ListFactorBackSell.D_date ," &
                     " Define_People.Nam AS Pname , ( ( SELECT ISNULL(SUM(KalaFactorBackSell.Mon ),0) FROM KalaFactorBackSell WHERE IdFactor =ListFactorBackSell.IdFactor)+ListFactorBackSell.MonAdd -ListFactorBackSell.MonDec)AS MonFac, " &
                     "( SELECT ISNULL(SUM(KalaFactorBackSell.DarsadMon ),0) FROM KalaFactorBackSell WHERE KalaFactorBackSell.IdFactor =ListFactorBackSell.IdFactor)AS Discount FROM ListFactorBackSell INNER JOIN Define_People ON ListFactorBackSell.IdName = Define_People.ID LEFT JOIN TblTtmsSelPeople ON TblTtmsSelPeople.IdPeople = ListFactorBackSell.IdName WHERE ListFactorBackSell.Activ =1) As AllBSell WHERE ( D_Date>=@Date1 AND D_Date<=@Date2)", DataSource)
