@@ -38,14 +38,15 @@ Partial Public Class FrmTTMSExport
         If insertToTTMSDataBase(Validation()) = True Then
             Using sfd As New SaveFileDialog
                 sfd.Title = "مسیر ذخیره سازی فایل"
-                sfd.ShowDialog()
-                If sfd.FileName <> "" Then
+                If sfd.ShowDialog() = DialogResult.OK AndAlso sfd.FileName <> "" Then
                     ' Only the folder of the chosen path is used. Picking D:\Out\x.mdb writes
                     ' D:\Out/TTMS_96_New.mdb.
-                    My.Computer.FileSystem.MoveFile(Application.StartupPath & "/TTMS_Temp.mdb", Path.GetDirectoryName(sfd.FileName) & "/TTMS_96_New.mdb")
+                    My.Computer.FileSystem.MoveFile(Application.StartupPath & "/TTMS_Temp.mdb", Path.GetDirectoryName(sfd.FileName) & "/TTMS_96_New.mdb", True)
+                    MessageBox.Show("اطلاعات با موفقیت در فایل ذخیره شد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ElseIf File.Exists(Application.StartupPath & "/TTMS_Temp.mdb") Then
+                    My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/TTMS_Temp.mdb")
                 End If
             End Using
-            MessageBox.Show("اطلاعات با موفقیت در فایل ذخیره شد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
         Me.BtnExport.Enabled = True
