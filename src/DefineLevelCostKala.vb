@@ -554,9 +554,9 @@ Public Class DefineLevelCostKala
     ''' Writes Dt1 to a new workbook through Excel COM interop, so Excel must be installed.
     ''' </summary>
     Sub ExportDTToExcelTow(ByVal Dt1 As DataTable)
+        Dim oXL As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim oWB As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Try
-            Dim oXL As Microsoft.Office.Interop.Excel.Application
-            Dim oWB As Microsoft.Office.Interop.Excel.Workbook
             Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
             Dim oMissing As Object
             Dim LastCellRow As Integer
@@ -645,6 +645,12 @@ Public Class DefineLevelCostKala
             End If
             DisableOREnable_BTN(True)
         Catch ex As Exception
+            Try
+                If oWB IsNot Nothing Then oWB.Close(False)
+                If oXL IsNot Nothing Then oXL.Quit()
+            Catch
+            End Try
+            If oXL IsNot Nothing Then releaseObject(oXL)
             DisableOREnable_BTN(True)
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "DefineLevelCostKala", "ExportDTToExcelTow")
         End Try

@@ -9,9 +9,10 @@ Partial Public Class FrmTTMSExport
 
 #Region "ExportExcel"
     Private Sub ExportExcel(ByVal DtBuy As DataTable, ByVal DtBackBuy As DataTable, ByVal DtSell As DataTable, ByVal DtBackSell As DataTable)
+        Dim app As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim wb As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Try
-            Dim app As New Microsoft.Office.Interop.Excel.Application()
-            Dim wb As Microsoft.Office.Interop.Excel.Workbook
+            app = New Microsoft.Office.Interop.Excel.Application()
             Dim ws1 As Microsoft.Office.Interop.Excel.Worksheet
             Dim ws2 As Microsoft.Office.Interop.Excel.Worksheet
             Dim ws3 As Microsoft.Office.Interop.Excel.Worksheet
@@ -24,11 +25,13 @@ Partial Public Class FrmTTMSExport
             ' too.
             Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
             If SaveFileD.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+                app.Quit()
+                releaseObject(app)
                 Exit Sub
             End If
 
             ' Stops when the dialog returns no file name, so no Excel work is done.
-            If SaveFileD.FileName = "" Then Exit Sub
+            If SaveFileD.FileName = "" Then app.Quit() : releaseObject(app) : Exit Sub
 
             wb = app.Workbooks.Add(misValue)
             ' Each sheet is added after the current last sheet, so ws1 to ws4 appear in that order
@@ -161,6 +164,20 @@ Partial Public Class FrmTTMSExport
                 Process.Start(Address11)
             End If
         Catch ex As Exception
+            If wb IsNot Nothing Then
+                Try
+                    wb.Close(False)
+                Catch
+                End Try
+                releaseObject(wb)
+            End If
+            If app IsNot Nothing Then
+                Try
+                    app.Quit()
+                Catch
+                End Try
+                releaseObject(app)
+            End If
             PublicFunction.GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, "FrmTTMSExport", "ExportExcel")
         End Try
     End Sub

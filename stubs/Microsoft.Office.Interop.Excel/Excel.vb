@@ -50,7 +50,7 @@ Namespace Microsoft.Office.Interop.Excel
             _Sheets.Add()
         End Sub
 
-        Public Sub Close()
+        Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
             Xl.Dispose()
         End Sub
     End Class
