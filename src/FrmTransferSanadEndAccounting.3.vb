@@ -117,7 +117,7 @@ Partial Public Class FrmTransferSanadEndAccounting
                                         UNION ALL 
                                         SELECT Type = 22 ,Sanad_AddDecBank.Id AS AutoId ,Sanad_AddDecBank.D_date 
                                         FROM Sanad_AddDecBank 
-                                        LEFT JOIN TransferListToTaxPeriod ON Sanad_AddDecBank.Id = TransferListToTaxPeriod.IdInCurrentPeriod AND TransferListToTaxPeriod.TypeSanad =22 
+                                        LEFT JOIN TransferListToTaxPeriod ON Sanad_AddDecBank.Id = TransferListToTaxPeriod.IdInCurrentPeriod AND TransferListToTaxPeriod.TypeSanad =22 AND TRIM(TransferListToTaxPeriod.IPAddress) = TRIM(@IpAddress) AND TransferListToTaxPeriod.DbNameNewPeriod = @DbNameNewPeriod 
                                         INNER JOIN Define_User ON Sanad_AddDecBank.IdUser = Define_User.Id 
                                         WHERE Sanad_AddDecBank.Flag = 0 
                                         AND NOT EXISTS ( SELECT 1 FROM TransferListToTaxPeriod T WHERE T.IdInCurrentPeriod = Sanad_AddDecBank.Id AND T.TypeSanad = 22 AND TRIM(T.IPAddress) = TRIM(@IpAddress) AND T.DbNameNewPeriod = @DbNameNewPeriod ) 
@@ -152,7 +152,7 @@ Partial Public Class FrmTransferSanadEndAccounting
                                         UNION ALL 
                                         SELECT Type = 19 ,Sanad_Translate_BoxBank.Id AS AutoId ,Sanad_Translate_BoxBank.D_date 
                                         FROM Sanad_Translate_BoxBank 
-                                        LEFT JOIN TransferListToTaxPeriod ON Sanad_Translate_BoxBank.Id = TransferListToTaxPeriod.IdInCurrentPeriod AND TransferListToTaxPeriod.TypeSanad = 19 
+                                        LEFT JOIN TransferListToTaxPeriod ON Sanad_Translate_BoxBank.Id = TransferListToTaxPeriod.IdInCurrentPeriod AND TransferListToTaxPeriod.TypeSanad = 19 AND TRIM(TransferListToTaxPeriod.IPAddress) = TRIM(@IpAddress) AND TransferListToTaxPeriod.DbNameNewPeriod = @DbNameNewPeriod 
                                         INNER JOIN Define_User ON Sanad_Translate_BoxBank.IdUser = Define_User.Id 
                                         WHERE Sanad_Translate_BoxBank.Stat = 1 
                                         AND NOT EXISTS ( SELECT 1 FROM TransferListToTaxPeriod T WHERE T.IdInCurrentPeriod = Sanad_Translate_BoxBank.Id AND T.TypeSanad = 19 AND TRIM(T.IPAddress) = TRIM(@IpAddress) AND T.DbNameNewPeriod = @DbNameNewPeriod ) 
@@ -217,6 +217,7 @@ Partial Public Class FrmTransferSanadEndAccounting
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            Throw
         End Try
     End Sub
 

@@ -9,10 +9,15 @@ Partial Public Class FrmTransferSanadEndAccounting
 
 
             InitTransferGrid()
-            GetCountList()
+            ' A failed count is reported and keeps every row, and loading continues.
+            Try
+                GetCountList()
 
-            ' Empty rows are removed only on the first entry.
-            If First_Entry Then RemoveEmptyRows()
+                ' Empty rows are removed only on the first entry.
+                If First_Entry Then RemoveEmptyRows()
+            Catch ex As Exception
+                GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmTransferSanadEndAccounting", "GetCountList")
+            End Try
 
 
             RefreshTransferGrid()
