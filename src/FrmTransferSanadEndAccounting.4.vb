@@ -386,7 +386,12 @@ Partial Public Class FrmTransferSanadEndAccounting
                     Dr("IsDelete") = 1
                     ' The transfer list is flagged only after a successful delete of this
                     ' document.
-                    UpdateStDel_SourceEndAccounting(CStr(CInt(Dr("AutoId"))), Type)
+                    If Not UpdateStDel_SourceEndAccounting(CStr(CInt(Dr("AutoId"))), Type) Then
+                        Result.Success = False
+                        Result.ErrorMessage = " ثبت وضعیت حذف در لیست انتقال انجام نشد."
+                    End If
+                End If
+                If Result.Success Then
                     LogMessage("حذف سند " & Dr("TypeSanad") & " شماره " & Dr("AutoId") & " انجام شد.", True)
                     SuccessCounter += 1
                     LblCount_Deleted.Text = SuccessCounter.ToString
@@ -540,10 +545,13 @@ Partial Public Class FrmTransferSanadEndAccounting
                 End If
                 res = Del.DeleteFactor(IdSanadCurrentPeriod, TypeSanad, DbNameCurrentPeriod, BankName, D_Date)
                 ' The linked factor is deleted only after the main delete succeeds and an id above
-                ' zero was found. res then holds the second result, so if that delete fails the
-                ' row is reported as failed although the main factor is already gone.
+                ' zero was found. res keeps the main result, and a failed linked delete is logged
+                ' on its own.
                 If res.Success And IdSanadBeforClosing > 0 Then
-                    res = Del.DeleteFactor(IdSanadBeforClosing, TypeSanadBeforClosing, DbNameCurrentPeriod, BankName, D_Date)
+                    Dim ResBefore As TransferResult = Del.DeleteFactor(IdSanadBeforClosing, TypeSanadBeforClosing, DbNameCurrentPeriod, BankName, D_Date)
+                    If Not ResBefore.Success Then
+                        LogMessage("خطا: حذف سند قبلی با شماره  " & IdSanadBeforClosing & ResBefore.ErrorMessage, False)
+                    End If
                 End If
             ElseIf TypeSanad = 9 Or TypeSanad = 10 Then
                 res = Del.DeleteFactorChargeSanad(IdSanadCurrentPeriod, TypeSanad, DbNameCurrentPeriod)
