@@ -211,7 +211,9 @@ Partial Public Class FrmTransferSanadEndAccounting
                 Else
                     result.ErrorMessage = ""
                 End If
+                Dim warnChk As String = result.ErrorMessage
                 result = ins.InsertGetPay(autoId, If(idType = 11, 0, 1), DbNameTaxPeriod, DbNameCurrentPeriod, idType, insertType)
+                result.ErrorMessage = result.ErrorMessage & warnChk
             ElseIf idType >= 0 And idType <= 8 Or idType = 27 Or idType = 28 Or idType = 29 Then
                 ' insertType is always 2 here, so this check depends only on the type.
                 If insertType = 2 And (idType = 7 Or idType = 27 Or idType = 28) Then
@@ -244,7 +246,9 @@ Partial Public Class FrmTransferSanadEndAccounting
                 Else
                     result.ErrorMessage = ""
                 End If
+                Dim warnExit As String = result.ErrorMessage
                 result = ins.InsertExitfactor(autoId, DbNameTaxPeriod, DbNameCurrentPeriod, idType, insertType)
+                result.ErrorMessage = result.ErrorMessage & warnExit
             Else
                 result.Success = False
                 result.ErrorMessage = GetNameSanad_Farsi(idType) & " به شماره " & autoId & " و نوع  " & idType & " ناشناخته است و امکان ارسال آن نیست."
@@ -254,7 +258,6 @@ Partial Public Class FrmTransferSanadEndAccounting
         Catch ex As Exception
             ' Any exception becomes a failed result, so StartTransfer records it in DTError and
             ' moves to the next row.
-            Enable_DiableFrm(True)
             result.Success = False
             result.ErrorMessage = ex.Message
             Return result
