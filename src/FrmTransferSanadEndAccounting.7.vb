@@ -72,7 +72,7 @@ FROM (
 			SELECT 1
 			FROM TransferListToTaxPeriod T
 			WHERE T.IdInCurrentPeriod = ListFactorBuy.IdFactor
-				AND T.TypeSanad = 0
+				AND T.TypeSanad = ListFactorBuy.Stat
 				AND T.DbNameNewPeriod = @DbNameNewPeriod
 			)
 	
@@ -134,7 +134,7 @@ FROM (
 			SELECT 1
 			FROM TransferListToTaxPeriod T
 			WHERE T.IdInCurrentPeriod = ListFactorSell.IdFactor
-				AND T.TypeSanad = 3
+				AND T.TypeSanad = ListFactorSell.Stat
 				AND T.DbNameNewPeriod = @DbNameNewPeriod
 			)
 	
@@ -628,6 +628,7 @@ FROM (
 	FROM Sanad_AddDecBank
 	LEFT JOIN TransferListToTaxPeriod ON Sanad_AddDecBank.Id = TransferListToTaxPeriod.IdInCurrentPeriod
 		AND TransferListToTaxPeriod.TypeSanad = 22
+		AND TransferListToTaxPeriod.DbNameNewPeriod = @DbNameNewPeriod
 	INNER JOIN Define_User ON Sanad_AddDecBank.IdUser = Define_User.Id
 	WHERE Sanad_AddDecBank.Flag = 0
 		AND NOT EXISTS (
@@ -809,6 +810,7 @@ FROM (
 	FROM Sanad_Translate_BoxBank
 	LEFT JOIN TransferListToTaxPeriod ON Sanad_Translate_BoxBank.Id = TransferListToTaxPeriod.IdInCurrentPeriod
 		AND TransferListToTaxPeriod.TypeSanad = 19
+		AND TransferListToTaxPeriod.DbNameNewPeriod = @DbNameNewPeriod
 	INNER JOIN Define_User ON Sanad_Translate_BoxBank.IdUser = Define_User.Id
 	WHERE Sanad_Translate_BoxBank.Stat = 1
 		AND NOT EXISTS (
@@ -844,7 +846,7 @@ FROM (
 		AND NOT EXISTS (
 			SELECT 1
 			FROM TransferListToTaxPeriod T
-			WHERE T.IdInCurrentPeriod = ListsanadDouble.Id
+			WHERE T.IdInCurrentPeriod = ListsanadDouble.IdManualSanad
 				AND T.TypeSanad = 26
 				AND T.DbNameNewPeriod = @DbNameNewPeriod
 			)
@@ -1520,11 +1522,11 @@ SELECT StDel_SourceEndAccounting, IdName,IdFactor AS AutoId
                 If PublicFunction.ConectionBank.State <> ConnectionState.Closed Then PublicFunction.ConectionBank.Close()
 
                 ' DoneText, DeletePriority and IsDelete are not returned by the query. They are
-                ' added after Fill and start as DBNull in every row, so the query must not return
-                ' columns with these names.
-                DTDone.Columns.Add("DoneText", GetType(String))
-                DTDone.Columns.Add("DeletePriority", GetType(Integer))
-                DTDone.Columns.Add("IsDelete", GetType(Integer))
+                ' added after Fill when missing and start as DBNull in every row, so the query must
+                ' not return columns with these names.
+                If Not DTDone.Columns.Contains("DoneText") Then DTDone.Columns.Add("DoneText", GetType(String))
+                If Not DTDone.Columns.Contains("DeletePriority") Then DTDone.Columns.Add("DeletePriority", GetType(Integer))
+                If Not DTDone.Columns.Contains("IsDelete") Then DTDone.Columns.Add("IsDelete", GetType(Integer))
             Else
                 ' On first entry, DTDone becomes a new, empty table with DTTransfer's columns,
                 ' replacing the earlier table object. Later code can then treat both lists alike.
