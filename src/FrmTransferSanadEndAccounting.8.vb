@@ -160,7 +160,10 @@ Partial Public Class FrmTransferSanadEndAccounting
             EditState = ds_U.Rows(0)("EditState")
             StCheckPic = ds_U.Rows(0)("StCheckPic")
         Catch ex As Exception
-
+            If ConectionBank.State <> 0 Then
+                ConectionBank.Close()
+            End If
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmTransferSanadEndAccounting", "GetPrimInfo")
         End Try
     End Sub
     Private Sub CheckSettingToTaxPeriod()
