@@ -84,7 +84,7 @@ Partial Public Class FrmTransferSanadToTaxPeriod
                     S += " And OficialFactor=1 "
                 End If
             End If
-            If ChkPeople.Checked And TxtPeople.Text >= "" Then
+            If ChkPeople.Checked And TxtIdPeople.Text.Trim <> "" Then
                 If S = "" Then
                     S = "IdName=" & TxtIdPeople.Text
                 Else
@@ -187,8 +187,8 @@ Partial Public Class FrmTransferSanadToTaxPeriod
                 ds_U.Load(Cmd.ExecuteReader)
             End Using
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
-            ' With no row where StateEndAccounting=0, Rows(0) throws and the empty Catch leaves
-            ' IpAddress, DB and the other fields at their previous values.
+            ' With no row where StateEndAccounting=0, Rows(0) throws and the Catch reports it and
+            ' leaves IpAddress, DB and the other fields at their previous values.
             IpAddress = CStr(ds_U.Rows(0)("IpAddress"))
             DB = CStr(ds_U.Rows(0)("DbName"))
             ' The tax connection is built from this DbName, so DB and DbNameTaxPeriod always start
@@ -197,7 +197,8 @@ Partial Public Class FrmTransferSanadToTaxPeriod
             EditState = CInt(ds_U.Rows(0)("EditState"))
             StCheckPic = CBool(ds_U.Rows(0)("StCheckPic"))
         Catch ex As Exception
-
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmTransferSanadToTaxPeriod", "GetPrimInfo")
         End Try
     End Sub
 
@@ -244,8 +245,10 @@ Partial Public Class FrmTransferSanadToTaxPeriod
 
             End If
             If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         Catch ex As Exception
             If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         End Try
         Return exist
     End Function
