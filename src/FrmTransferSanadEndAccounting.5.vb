@@ -150,8 +150,8 @@ Partial Public Class FrmTransferSanadEndAccounting
             ' failed check also blocks it instead of letting a duplicate through.
             Dim cnt As Long = CntSanad(autoId, DbNameTaxPeriod, DbNameCurrentPeriod, idType, insertType, IpAddress.Trim)
             If cnt = 0 Then
-                ' FindSanad_Maghsad returns 0 on any error, so a failed lookup here does not block
-                ' the transfer.
+                ' FindSanad_Maghsad returns the document's own id on any error, so a failed lookup
+                ' blocks the transfer instead of letting a duplicate through.
                 Dim IdInMaghsad As Long = FindSanad_Maghsad(autoId, DbNameTaxPeriod, DbNameCurrentPeriod, idType, insertType, IpAddress.Trim, PublicFunction.GetTableNameSanad(idType))
                 If IdInMaghsad > 0 Then
                     result.Success = False
@@ -281,7 +281,7 @@ Partial Public Class FrmTransferSanadEndAccounting
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             Return CntRecord
         Catch ex As Exception
-            Return 0
+            Return PrimIdSanad
         End Try
     End Function
     Private Function Find_FactorInExitFactor_NotSend(PrimIdSanad As Long, DbNameTaxPeriod As String) As String
@@ -300,7 +300,7 @@ Partial Public Class FrmTransferSanadEndAccounting
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             Return AllChk
         Catch ex As Exception
-            Return ""
+            Return ex.Message
         End Try
     End Function
     Private Function Find_FactorInExitFactor_Date_EndAccounting(PrimIdSanad As Long, Date_EndAccounting As String) As Integer

@@ -158,9 +158,9 @@ Partial Public Class FrmTransferSanadToTaxPeriod
             Return monadi_IdSanad
 
         Catch ex As Exception
-            ' Any exception returns 0, which the caller reads as "no copy and no linked document
-            ' in the destination", so the transfer goes ahead.
-            Return 0
+            ' Any exception returns PrimIdSanad, which the caller reads as "the same document
+            ' already exists in the destination", so the transfer does not go ahead.
+            Return PrimIdSanad
         End Try
     End Function
     Private Function CntSanad(ByVal PrimIdSanad As Long, ByVal DBNameNewPeriod As String, ByVal OldDbname As String, ByVal TypeSanad As String, ByVal InsertType As Integer, ByVal CurrentipCnt As String)
@@ -432,6 +432,7 @@ Partial Public Class FrmTransferSanadToTaxPeriod
             Me.Enabled = True
             ProgBar.Visible = False
             RefreshBank()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmTransferSanadToTaxPeriod", "BtnTransfer_Click")
         End Try
     End Sub
     Private Function Find_FactorInExitFactor_NotSend(ByVal PrimIdSanad As Long) As String
@@ -443,8 +444,10 @@ Partial Public Class FrmTransferSanadToTaxPeriod
             ' Builds a comma-separated, ascending list of sale invoice ids in exit list
             ' PrimIdSanad that have no type 3 transfer record, for example "12,15,40". STUFF
             ' removes the leading comma, and ISNULL returns "" when there are none. Transfer
-            ' records of any destination or IP count here.
-            Using AllChkName = New SqlCommand(" Select  ISNULL(STUFF(( SELECT ',' + cast(b.IdFactor AS NVARCHAR) AS Id FROM ( SELECT ListExitFactor.IdFactor FROM ListExitFactor inner join ListFactorSell on ListFactorSell.IdFactor=ListExitFactor.IdFactor where IdList=" & PrimIdSanad & If(String.IsNullOrEmpty(PublicFunction.Date_EndAccounting) = False, " and ListFactorSell.D_date>@DateEndAccounting", "") & "  and  ListFactorSell.IdFactor not in (select IdInCurrentPeriod from TransferListToTaxPeriod  where TypeSanad=3) ) AS b ORDER BY b.IdFactor FOR XML PATH('') ,TYPE ).value('.', 'NVARCHAR(MAX)'), 1, 1, ''), '') AS AllChk", PublicFunction.ConectionBank)
+            ' records count only for the current destination and IP.
+            Using AllChkName = New SqlCommand(" Select  ISNULL(STUFF(( SELECT ',' + cast(b.IdFactor AS NVARCHAR) AS Id FROM ( SELECT ListExitFactor.IdFactor FROM ListExitFactor inner join ListFactorSell on ListFactorSell.IdFactor=ListExitFactor.IdFactor where IdList=" & PrimIdSanad & If(String.IsNullOrEmpty(PublicFunction.Date_EndAccounting) = False, " and ListFactorSell.D_date>@DateEndAccounting", "") & "  and  ListFactorSell.IdFactor not in (select IdInCurrentPeriod from TransferListToTaxPeriod  where TypeSanad=3 and DbNameNewPeriod=@DbNameNewPeriod and IPAddress=@IPAddress) ) AS b ORDER BY b.IdFactor FOR XML PATH('') ,TYPE ).value('.', 'NVARCHAR(MAX)'), 1, 1, ''), '') AS AllChk", PublicFunction.ConectionBank)
+                AllChkName.Parameters.AddWithValue("@DbNameNewPeriod", If(DbNameTaxPeriod, ""))
+                AllChkName.Parameters.AddWithValue("@IPAddress", If(IpAddress, "").Trim)
                 ' When Date_EndAccounting is set, only invoices dated after it are listed.
                 If String.IsNullOrEmpty(PublicFunction.Date_EndAccounting) = False Then
                     AllChkName.Parameters.AddWithValue("@DateEndAccounting", PublicFunction.Date_EndAccounting)
@@ -457,8 +460,8 @@ Partial Public Class FrmTransferSanadToTaxPeriod
             End If
             Return AllChk
         Catch ex As Exception
-            ' An error returns "", which the caller treats as "no unsent invoices".
-            Return ""
+            ' An error returns its message, which the caller shows as the unsent invoice list.
+            Return ex.Message
         End Try
     End Function
 End Class
