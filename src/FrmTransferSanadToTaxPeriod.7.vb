@@ -185,7 +185,7 @@ Partial Public Class FrmTransferSanadToTaxPeriod
             End If
             StateSelectConvertOrPreView = 1
             maxProgressbar = 0
-            If DGVCurrent.RowCount < 1 Then
+            If DGVTransfer.RowCount < 1 Then
                 Exit Sub
             End If
             ' The form stays disabled while rows are processed so the grid selection cannot change
@@ -303,6 +303,7 @@ Partial Public Class FrmTransferSanadToTaxPeriod
             Me.Enabled = True
             ProgBar.Visible = False
             RefreshBank()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmTransferSanadToTaxPeriod", "BtnRoolBack_Click")
         End Try
 
     End Sub
