@@ -196,7 +196,7 @@ Public Class FrmTypeSanad_List
             End If
         End If
 
-        GetKey(e)
+        If e.KeyCode <> Keys.Space Then GetKey(e)
     End Sub
 
 
