@@ -542,6 +542,7 @@ Public Class FrmUpdateFe
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmUpdateFe", "Create_GetCostChargeFIFOValue")
         End Try
     End Sub
     Private Sub Create_Sp_UpdateFeEffective()
@@ -559,6 +560,7 @@ Public Class FrmUpdateFe
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmUpdateFe", "Create_Sp_UpdateFeEffective")
         End Try
     End Sub
     Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Rdokala.CheckedChanged
