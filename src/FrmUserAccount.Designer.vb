@@ -56,7 +56,7 @@ Partial Class FrmUserAccount
         Me.txtPass.Location = New System.Drawing.Point(52, 22)
         Me.txtPass.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtPass.MaxLength = 256
-        Me.txtPass.Multiline = True
+        Me.txtPass.Multiline = False
         Me.txtPass.Name = "txtPass"
         Me.txtPass.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtPass.RightToLeft = System.Windows.Forms.RightToLeft.Yes
