@@ -228,24 +228,24 @@ Partial Public Class FrmWebSetting
             If Not Dt.Rows(0)("ForceUpdateVersion") Is DBNull.Value Then _
                 TxtForceUpdateVersion.Text = CStr(Dt.Rows(0)("ForceUpdateVersion"))
 
+            ' This relies on ChkActiveSplash having been set from ActiveSplash above.
+            If ChkActiveSplash.Checked = True Then BtnSplash.Enabled = True Else BtnSplash.Enabled = False
             ' This inner Try keeps a failed IP lookup from undoing the fields already loaded. If
-            ' GetMyIP throws, the splash button line is skipped and the button keeps its current
-            ' state.
+            ' GetMyIP throws, the error is shown and the other fields keep their loaded values.
             Try
                 ' The stored IP is used when there is one. Otherwise the machine's own address
                 ' fills the field.
                 If txtIP.Text = "" Then
                     txtIP.Text = GetMyIP().ToString
                 End If
-                ' This relies on ChkActiveSplash having been set from ActiveSplash above.
-                If ChkActiveSplash.Checked = True Then BtnSplash.Enabled = True Else BtnSplash.Enabled = False
             Catch ex As Exception
-
+                GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmWebSetting", "GetInfo")
             End Try
         Catch ex As Exception
-            ' The error is discarded here. Controls filled before the failure keep their new
+            ' The error is shown here. Controls filled before the failure keep their new
             ' values.
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmWebSetting", "GetInfo")
         End Try
     End Sub
 
