@@ -87,7 +87,8 @@ Partial Public Class FrmWebSetting
         Catch ex As Exception
             If ManageCyvovoConectionBank.State <> ConnectionState.Closed Then ManageCyvovoConectionBank.Close()
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmInfoCompany", "GetCompanyId")
-            Return (IdCompany = "0")
+            IdCompany = "0"
+            Return IdCompany
         End Try
     End Function
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
@@ -291,7 +292,7 @@ Partial Public Class FrmWebSetting
     End Sub
 
     Private Sub TxtkalaCountPerPage_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtkalaCountPerPage.KeyPress
-        If Char.IsNumber(e.KeyChar) = False Then
+        If Char.IsNumber(e.KeyChar) = False AndAlso e.KeyChar <> Chr(Keys.Back) Then
             e.Handled = True
         End If
     End Sub

@@ -229,7 +229,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
 
     Private Sub TxtCustomerGeo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtCustomerGeo.KeyPress
         ' Char.IsNumber also accepts non-Latin digits, for example Arabic-Indic ones.
-        If Char.IsNumber(e.KeyChar) = False Then
+        If Char.IsNumber(e.KeyChar) = False AndAlso e.KeyChar <> Chr(Keys.Back) Then
             e.Handled = True
         End If
     End Sub

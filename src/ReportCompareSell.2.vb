@@ -67,7 +67,7 @@ Partial Public Class ReportCompareSell
     End Sub
 
     Private Sub TxtRoundNumber_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtRoundNumber.KeyPress
-        If Char.IsNumber(e.KeyChar) = False Then
+        If Char.IsNumber(e.KeyChar) = False AndAlso e.KeyChar <> Chr(Keys.Back) Then
             e.Handled = True
 
         End If
