@@ -8,6 +8,11 @@ Public Class FrmWhatsappSetting
     ''' </summary>
     Dim exit_OK As Boolean = True
 
+    ''' <summary>
+    ''' False when the user's rights do not allow saving, so edits never re-enable the save button.
+    ''' </summary>
+    Dim save_Allowed As Boolean = True
+
     Private Sub FrmWhatsappSetting_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         GetKey(e)
     End Sub
@@ -32,9 +37,10 @@ Public Class FrmWhatsappSetting
                         ' The rights string may be shorter than three characters. Substring then
                         ' throws, and save is disabled instead.
                         Try
-                            If Access_Form.Substring(2, 1) = 0 Then Me.Button1.Enabled = False
+                            If Access_Form.Substring(2, 1) = 0 Then Me.Button1.Enabled = False : save_Allowed = False
                         Catch ex As Exception
                             Me.Button1.Enabled = False
+                            save_Allowed = False
                         End Try
 
                         ' Same rule for the fourth character and the cancel button.
@@ -151,22 +157,22 @@ Public Class FrmWhatsappSetting
     End Sub
 
     Private Sub ChkSendCompanyName_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSendCompanyName.CheckedChanged
-        Button1.Enabled = True
+        If save_Allowed Then Button1.Enabled = True
         exit_OK = False
     End Sub
 
     Private Sub ChkSendPeopleName_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSendPeopleName.CheckedChanged
-        Button1.Enabled = True
+        If save_Allowed Then Button1.Enabled = True
         exit_OK = False
     End Sub
 
     Private Sub txtDesc_TextChanged(sender As Object, e As EventArgs) Handles txtDesc.TextChanged
-        Button1.Enabled = True
+        If save_Allowed Then Button1.Enabled = True
         exit_OK = False
     End Sub
 
     Private Sub txtDelay_TextChanged(sender As Object, e As EventArgs) Handles txtDelay.TextChanged
-        Button1.Enabled = True
+        If save_Allowed Then Button1.Enabled = True
         ' Any text that fails the digit check is replaced with 20000, for example "12a" becomes
         ' "20000". Setting Text raises this handler again, and the new value passes.
         If CheckDigitWithOutpoint(txtDelay.Text) = False Then
@@ -176,7 +182,7 @@ Public Class FrmWhatsappSetting
     End Sub
 
     Private Sub ChkUseUltraMsg_CheckedChanged(sender As Object, e As EventArgs) Handles ChkUseUltraMsg.CheckedChanged
-        Button1.Enabled = True
+        If save_Allowed Then Button1.Enabled = True
         ' Token and instance ID can only be edited while UltraMsg is checked.
         txtToken.Enabled = ChkUseUltraMsg.Checked
         txtInstanceId.Enabled = ChkUseUltraMsg.Checked
