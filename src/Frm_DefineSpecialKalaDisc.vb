@@ -21,6 +21,7 @@ Public Class Frm_DefineSpecialKalaDisc
             Txt_Count.Text = "0"
             Txt_Mon.Text = "0"
 
+            Txt_IdKala.Clear()
             Txt_IdCodeOne.Clear()
             Txt_IdCodeTwo.Clear()
             Txt_NamKala.Focus()
@@ -113,6 +114,7 @@ Public Class Frm_DefineSpecialKalaDisc
                     For i As Integer = 0 To DGV1.Rows.Count - 1 Step 1
                         If IIf(DGV1.Item("Cln_IdKala", i).Value Is DBNull.Value, 0, CLng(DGV1.Item("Cln_IdKala", i).Value)) = IdKala Then
                             MessageBox.Show("  کالای {" & Tmp_Namkala & "} قبلا وارد شده است ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                             Exit Sub
                         End If
                     Next
@@ -160,11 +162,12 @@ Public Class Frm_DefineSpecialKalaDisc
                     ' A server-side duplicate check, since the grid may be stale. A positive count
                     ' stops the insert.
                     Using cm As New SqlCommand("select count(idkala) from Define_KalaSpecialDisc where idkala=@IdKala", ConectionBank)
-                        cm.Parameters.AddWithValue("@IdKala", IdKala)
+                        cm.Parameters.AddWithValue("@IdKala", Txt_IdKala.Text)
                         Count = cm.ExecuteScalar
                     End Using
                     If Count > 0 Then
                         MessageBox.Show("کالای مورد نظر قبلا ثبت شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                        If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                         Exit Sub
                     End If
                     If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
@@ -172,15 +175,14 @@ Public Class Frm_DefineSpecialKalaDisc
                     If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                 End Try
                 If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
-                ' The insert takes the name, IdKala and IdCodeOne from the shared lookup values
-                ' rather than the text boxes, so it depends on the last product picked in the
-                ' lookup.
+                ' The insert takes the name, IdKala and IdCodeOne from the text boxes, so it
+                ' stores the product shown in the inputs.
                 Using cm As New SqlCommand("INSERT INTO Define_KalaSpecialDisc(NameKala,IdKala,IdCodeOne,IdCodeTwo,DarsadDisc,FeKolKala,KolCountKala) Values(@NameKala,@IdKala,@IdCodeOne,@IdCodeTwo,@DarsadDisc,@FeKolKala,@KolCountKala);SELECT @@IDENTITY", ConectionBank)
                     ' The SqlDbType passed here is only the first value. Setting Value replaces
                     ' it, and the parameter type is then inferred from that value.
-                    cm.Parameters.AddWithValue("@NameKala", SqlDbType.NVarChar).Value = Tmp_Namkala
-                    cm.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = IdKala
-                    cm.Parameters.AddWithValue("@IdCodeOne", SqlDbType.BigInt).Value = IdcodeOne_Kala
+                    cm.Parameters.AddWithValue("@NameKala", SqlDbType.NVarChar).Value = Txt_NamKala.Text
+                    cm.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = Txt_IdKala.Text
+                    cm.Parameters.AddWithValue("@IdCodeOne", SqlDbType.BigInt).Value = Txt_IdCodeOne.Text
                     cm.Parameters.AddWithValue("@IdCodeTwo", SqlDbType.BigInt).Value = Txt_IdCodeTwo.Text
                     cm.Parameters.AddWithValue("@DarsadDisc", SqlDbType.Float).Value = Txt_Darsad.Text
                     ' Txt_Mon shows grouped digits such as 1,250,000, so it is converted to a
@@ -209,6 +211,7 @@ Public Class Frm_DefineSpecialKalaDisc
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Frm_DefineSpecialKalaDisc", "Btn_Save_Click")
         End Try
     End Sub
 #End Region
@@ -362,14 +365,14 @@ Public Class Frm_DefineSpecialKalaDisc
     End Sub
 
     ''' <summary>
-    ''' Same filter as Txt_Darsad, but the single-dot test reads Txt_Darsad's text.
+    ''' Same filter as Txt_Darsad, with the single-dot test reading Txt_Count's text.
     ''' </summary>
     Private Sub Txt_Count_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Txt_Count.KeyPress
         If Char.IsNumber(e.KeyChar) = False Then e.Handled = True
         If e.KeyChar = vbBack Then e.Handled = False
         If e.KeyChar = vbTab Then e.Handled = False
         If e.KeyChar = "." Then
-            If InStr(Txt_Darsad.Text, ".") = 0 Then e.Handled = False
+            If InStr(Txt_Count.Text, ".") = 0 Then e.Handled = False
         End If
     End Sub
 
