@@ -163,7 +163,7 @@ Public Class Frm_DefineUserGroup
                 ' meant to give no id and show the duplicate-name message.
                 cmd_text = "if not exists(select Define_UserGroup.GroupName from Define_UserGroup where GroupName=@GroupName) insert into Define_UserGroup(GroupName , CreatorId ,ParentId ) values" & _
            "(@GroupName," & Id_User.ToString & "," & selectedGroupType.ToString & ");" & _
-           "SELECT @@IDENTITY"
+           "SELECT SCOPE_IDENTITY()"
             Else
                 ' Rows with CreatorId = 0 are never updated. @@ROWCOUNT is then 0, and the save is
                 ' reported as failed.
