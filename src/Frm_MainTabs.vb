@@ -148,9 +148,9 @@ Public Class Frm_MainTabs
                 System.Diagnostics.Process.Start("WebSetting.exe", ConectionBank.DataSource.Trim & ";" & ConectionBank.Database.Trim & ";" & "Persian;" & Id_User.ToString & ";" & strPassInZ4)
 
             Catch ex As Exception
-                ' Only this English message text is treated as "already running". Any other
-                ' failure is silently dropped.
-                If ex.Message.ToString.Contains("because it is being used by another process") = True Then
+                ' A file lock while the helper is running is treated as "already running". Any
+                ' other failure is reported.
+                If TypeOf ex Is IOException AndAlso System.Diagnostics.Process.GetProcessesByName("WebSetting").Length > 0 Then
                     Try
                         If System.Diagnostics.Process.GetProcessesByName("WebSetting").Length > 0 Then
                             Dim handle As IntPtr = System.Diagnostics.Process.GetProcessesByName("WebSetting")(0).MainWindowHandle
@@ -160,6 +160,8 @@ Public Class Frm_MainTabs
                     Catch
 
                     End Try
+                Else
+                    GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "Frm_MainTabs", "FormRequiresAnInputParameter")
                 End If
             End Try
         ElseIf FormName.Contains("FrmCatalogMaker") Then
@@ -171,7 +173,7 @@ Public Class Frm_MainTabs
                 System.Diagnostics.Process.Start("LordabexCatalogMaker.exe", ConectionBank.DataSource.Trim & ";" & ConectionBank.Database.Trim & ";" & "Persian")
 
             Catch ex As Exception
-                If ex.Message.ToString.Contains("because it is being used by another process") = True Then
+                If TypeOf ex Is IOException AndAlso System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker").Length > 0 Then
                     Try
                         If System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker").Length > 0 Then
                             Dim handle As IntPtr = System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker")(0).MainWindowHandle
@@ -181,6 +183,8 @@ Public Class Frm_MainTabs
                     Catch
 
                     End Try
+                Else
+                    GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "Frm_MainTabs", "FormRequiresAnInputParameter")
                 End If
             End Try
         ElseIf FormName = "FrmTaxsystem" Then
