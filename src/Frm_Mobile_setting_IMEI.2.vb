@@ -16,7 +16,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
             LstpathArr = dbpath.Split(";")
             Dim DatasourceStr As String = LstpathArr(1)
             ' Throws if the second segment is shorter than 25 characters; the Catch below then
-            ' returns 0.
+            ' closes the connection and passes the error on.
             Dim DBName As String = DatasourceStr.Substring(25)
 
 
@@ -75,7 +75,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
             If Not ConectionBank.State = ConnectionState.Closed Then
                 ConectionBank.Close()
             End If
-            Return Cnt
+            Throw
 
         End Try
     End Function
