@@ -64,6 +64,12 @@ Partial Public Class Frm_Mobile_setting_IMEI
 
             End If
 
+            If ChkMinOrderAmount.Checked = True And Not IsNumeric(TxtMinOrderAmount.Text) Then
+                MessageBox.Show("مقدار حداقل مبلغ سفارش باید عددی باشد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                TxtMinOrderAmount.Focus()
+                Exit Sub
+            End If
+
             Dim DES As New DESCryptoServiceProvider
             Dim SecurityL As New Security
             DES.IV = SecurityL.Kiv
@@ -124,13 +130,15 @@ Partial Public Class Frm_Mobile_setting_IMEI
 
                         If Not String.IsNullOrEmpty(str_type) Then
                             cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
+                        Else
+                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
                         End If
                         cmd.CommandTimeout = 0
                         cmd.ExecuteNonQuery()
                     End Using
 
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
             Else
@@ -170,6 +178,8 @@ Partial Public Class Frm_Mobile_setting_IMEI
                         cmd.Parameters.AddWithValue("@Pass", SqlDbType.Bit).Value = SecurityL.StringEncrypt(Pass2, DES.CreateEncryptor)
                         If Not String.IsNullOrEmpty(str_type) Then
                             cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
+                        Else
+                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
                         End If
                         cmd.CommandTimeout = 0
                         cmd.ExecuteNonQuery()
@@ -217,6 +227,8 @@ Partial Public Class Frm_Mobile_setting_IMEI
 
                         If Not String.IsNullOrEmpty(str_type) Then
                             cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
+                        Else
+                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
                         End If
                         cmd.CommandTimeout = 0
                         cmd.ExecuteNonQuery()
@@ -261,6 +273,8 @@ Partial Public Class Frm_Mobile_setting_IMEI
                         cmd.Parameters.AddWithValue("@Pass", SqlDbType.Bit).Value = SecurityL.StringEncrypt(Pass3, DES.CreateEncryptor)
                         If Not String.IsNullOrEmpty(str_type) Then
                             cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
+                        Else
+                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
                         End If
                         cmd.CommandTimeout = 0
                         cmd.ExecuteNonQuery()
@@ -454,7 +468,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
             Catch ex As Exception
             End Try
 
-            If Act_Type = "EDIT" And UpdImeiInOthTbl = True And HasGPS Then
+            If Act_Type = "EDIT" And UpdImeiInOthTbl = True Then
 
                 Using cmd As New SqlCommand("update Mobile_ListFactorSell " & _
                                 " set IMEI=@NewImei where IMEI=@OldImei; " & _
@@ -462,12 +476,12 @@ Partial Public Class Frm_Mobile_setting_IMEI
                                 " set IMEI=@NewImei where IMEI=@OldImei; " & _
                                 "update Mobile_ListFactorDamage" & _
                                 " set IMEI=@NewImei where IMEI=@OldImei;" & _
-                                  "Update [Manage_Cyvovo].[dbo].tblGPSDeviceSetting " & _
+                                  If(HasGPS, "Update [Manage_Cyvovo].[dbo].tblGPSDeviceSetting " & _
                                   " set Imei=@NewImei where Imei=@OldImei and Imei COLLATE SQL_Latin1_General_CP1_CI_AS in (select MAC_Address 	COLLATE SQL_Latin1_General_CP1_CI_AS From [" & GPS_DB_Name & "].dbo.Mobile_Define_GPS); " & _
                                 "Update [" & GPS_DB_Name & "].dbo.Mobile_GPS" & _
                                 " set MAC_Address=@NewImei where MAC_Address=@OldImei ; " & _
                                 "Update [" & GPS_DB_Name & "].dbo.Mobile_log_state" & _
-                                " set IMEI=@NewImei where IMEI=@OldImei;", ConectionBank)
+                                " set IMEI=@NewImei where IMEI=@OldImei;", ""), ConectionBank)
 
                     cmd.Parameters.AddWithValue("@NewImei", SqlDbType.NVarChar).Value = TxtImei.Text.Trim
                     cmd.Parameters.AddWithValue("@OldImei", SqlDbType.NVarChar).Value = TxtOldImei.Text.Trim
