@@ -61,7 +61,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
     End Sub
 
 
-    Private Sub Frm_Mobile_setting_IMEI_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Mobile_setting_IMEI_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadDataFromImeiRelation()
         Try
             ' These form-level ids keep the loaded links after the text boxes are cleared or
@@ -93,7 +93,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
         Else
             Chk_User.Checked = True
         End If
-        If String.IsNullOrEmpty(TxtDriver.Text) Or TxtIdDriver.Text = "0" Then
+        If String.IsNullOrEmpty(TxtIdDriver.Text) Or TxtIdDriver.Text = "0" Then
             Chk_Driver.Checked = False
         Else
             Chk_Driver.Checked = True
