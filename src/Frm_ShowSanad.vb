@@ -77,10 +77,11 @@ Public Class Frm_ShowSanad
             End If
 
         Catch ex As Exception
-            ' The exception is swallowed, so on failure the grid keeps whatever it showed before.
+            ' On failure the grid keeps whatever it showed before, and the error is shown to the user.
             If ConectionBank.State = ConnectionState.Closed = False Then
                 ConectionBank.Close()
             End If
+            GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "Frm_ShowSanad", "FillDgv1")
         End Try
     End Sub
     ''' <summary>
