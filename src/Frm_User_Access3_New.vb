@@ -64,11 +64,11 @@ Public Class Frm_User_Access3_New
 
             ' This needs at least two root nodes. With fewer, the exception is logged and the tree
             ' stays as built.
-            TV.Nodes(0).Expand()
-            TV.Nodes(1).Expand()
             ' Loading the ticks fired AfterCheck, which enabled save, so it is turned off again
             ' until the user makes a change.
             btn_save.Enabled = False
+            TV.Nodes(0).Expand()
+            TV.Nodes(1).Expand()
         Catch ex As Exception
             GetError(ex.ToString, "Frm_PermissionList", "GetAccess")
         End Try
@@ -152,11 +152,12 @@ Public Class Frm_User_Access3_New
             checkParent = False
             goCheckChild = False
         Catch ex As Exception
+            goCheckChild = False
         End Try
     End Sub
     Private Sub TV_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TV.KeyUp
         ' Key 32 is Space, which toggles the selected node's checkbox.
-        If e.KeyValue = 32 And TV.SelectedNode.IsSelected Then
+        If e.KeyValue = 32 AndAlso TV.SelectedNode IsNot Nothing AndAlso TV.SelectedNode.IsSelected Then
             TV_MouseClick_KeyUp(TV.SelectedNode)
         End If
     End Sub
