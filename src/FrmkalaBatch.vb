@@ -369,7 +369,7 @@ FROM
     ) AS AllKalaAnbar2
 WHERE ((Dk = 0 AND KolCount1 > 0) OR (Dk = 1 AND jozCount > 0))
 
-UNION ALL
+UNION
 
 SELECT DISTINCT Id AS Idkala ,namKala ,DK ,DK_KOL = CASE 
        WHEN dk = 1
