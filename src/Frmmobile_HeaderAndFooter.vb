@@ -110,7 +110,11 @@ Public Class Frmmobile_HeaderAndFooter
 
             ' An image is oversized when its width is over 600 or its height is over 400.
             ' Answering No keeps the current preview.
-            If Image.FromFile(opnDlg.FileName).Width > 600 Or Image.FromFile(opnDlg.FileName).Height > 400 Then
+            Dim srcImg As Image = Image.FromFile(opnDlg.FileName)
+            Dim srcWidth As Integer = srcImg.Width
+            Dim srcHeight As Integer = srcImg.Height
+            srcImg.Dispose()
+            If srcWidth > 600 Or srcHeight > 400 Then
 
                 If MessageBox.Show("ابعاد تصویر انتخاب بیشتر از حد مجاز است برای استاندارد سازی ابعاد مایل اید ؟", "کاربر گرامی", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                     Return
@@ -122,12 +126,12 @@ Public Class Frmmobile_HeaderAndFooter
                 ' is not kept.
                 Dim newimg As Bitmap
                 Dim oldimg As Image = Image.FromFile(opnDlg.FileName)
-                If Image.FromFile(opnDlg.FileName).Height > 400 Then
+                If oldimg.Height > 400 Then
                     newimg = reduce(oldimg, 600, 400)
-                ElseIf Image.FromFile(opnDlg.FileName).Height > 300 Then
+                ElseIf oldimg.Height > 300 Then
                     newimg = reduce(oldimg, 600, 300)
                 Else
-                    newimg = reduce(oldimg, 600, Image.FromFile(opnDlg.FileName).Height)
+                    newimg = reduce(oldimg, 600, oldimg.Height)
                 End If
                 oldimg.Dispose()
                 oldimg = newimg
@@ -137,6 +141,7 @@ Public Class Frmmobile_HeaderAndFooter
                 oldimg.Save(stream, Drawing.Imaging.ImageFormat.Jpeg)
                 Dim arr() As Byte = stream.GetBuffer()
                 stream.Close()
+                oldimg.Dispose()
 
                 PCImageHeader.Image = byteArrayToImage(arr)
             Else
@@ -206,7 +211,11 @@ Public Class Frmmobile_HeaderAndFooter
                 Return
             End If
 
-            If Image.FromFile(opnDlg.FileName).Width > 600 Or Image.FromFile(opnDlg.FileName).Height > 400 Then
+            Dim srcImg As Image = Image.FromFile(opnDlg.FileName)
+            Dim srcWidth As Integer = srcImg.Width
+            Dim srcHeight As Integer = srcImg.Height
+            srcImg.Dispose()
+            If srcWidth > 600 Or srcHeight > 400 Then
 
                 If MessageBox.Show("ابعاد تصویر انتخاب بیشتر از حد مجاز است برای استاندارد سازی ابعاد مایل اید ؟", "کاربر گرامی", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                     Return
@@ -214,12 +223,12 @@ Public Class Frmmobile_HeaderAndFooter
 
                 Dim newimg As Bitmap
                 Dim oldimg As Image = Image.FromFile(opnDlg.FileName)
-                If Image.FromFile(opnDlg.FileName).Height > 400 Then
+                If oldimg.Height > 400 Then
                     newimg = reduce(oldimg, 600, 400)
-                ElseIf Image.FromFile(opnDlg.FileName).Height > 300 Then
+                ElseIf oldimg.Height > 300 Then
                     newimg = reduce(oldimg, 600, 300)
                 Else
-                    newimg = reduce(oldimg, 600, Image.FromFile(opnDlg.FileName).Height)
+                    newimg = reduce(oldimg, 600, oldimg.Height)
                 End If
                 oldimg.Dispose()
                 oldimg = newimg
@@ -227,6 +236,7 @@ Public Class Frmmobile_HeaderAndFooter
                 oldimg.Save(stream, Drawing.Imaging.ImageFormat.Jpeg)
                 Dim arr() As Byte = stream.GetBuffer()
                 stream.Close()
+                oldimg.Dispose()
 
                 PCImageFooter.Image = byteArrayToImage(arr)
             Else
