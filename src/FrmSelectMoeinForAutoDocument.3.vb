@@ -42,7 +42,7 @@ Partial Public Class FrmSelectMoeinForAutoDocument
  INNER JOIN Define_Charge ON Get_Pay_Sarmayeh .LendCharge = Define_Charge.ID 
  INNER JOIN Define_OneCharge ON Define_Charge.IdOne = Define_OneCharge.Id 
  inner join Define_FloatingCoding on Define_Charge.ID=Define_FloatingCoding.AutoId and Define_FloatingCoding.stauto=8
- WHERE (Lend >0 AND LendCharge IS NOT NULL) AND Get_Pay_Sarmayeh.Active =@IdSanad AND (Define_Charge.ID=(select LendCharge from Get_Pay_Sarmayeh where id=@IdSanad)) and Get_Pay_Sarmayeh.id=@IdSanad) as d order by State", DataSource)
+ WHERE (Lend >0 AND LendCharge IS NOT NULL) AND Get_Pay_Sarmayeh.Active =1 AND (Define_Charge.ID=(select LendCharge from Get_Pay_Sarmayeh where id=@IdSanad)) and Get_Pay_Sarmayeh.id=@IdSanad) as d order by State", DataSource)
             ' One named parameter serves every branch of the UNION; SQL Server binds each @IdSanad
             ' occurrence to this value.
             Dta.SelectCommand.Parameters.AddWithValue("@IdSanad", IdSanad)
@@ -64,11 +64,11 @@ Partial Public Class FrmSelectMoeinForAutoDocument
             ' so counter ends equal to the row count.
             For i = 0 To Ds.Tables("sarmayeh").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("sarmayeh").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("sarmayeh").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("sarmayeh").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("moeinName")), "", Ds.Tables("sarmayeh").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("sarmayeh").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("sarmayeh").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("sarmayeh").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("TafsilName")), "", Ds.Tables("sarmayeh").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("sarmayeh").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("sarmayeh").Rows(i)("Disc") Is Nothing, "", Ds.Tables("sarmayeh").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("Disc")), "", Ds.Tables("sarmayeh").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("sarmayeh").Rows(i)("State")
                 ' State 1 puts mon in Bes and 0 in Bed; any other State does the reverse. For
                 ' example, mon 500 with State 1 gives Bed 0 and Bes 500.

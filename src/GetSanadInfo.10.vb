@@ -63,6 +63,7 @@ Partial Class GetSanadInfo
             Dta = New SqlDataAdapter("SELECT d.Idmoein
 	,moeinName
 	,d.IdTafsil
+	,d.refrence
 	,TafsilName
 	,d.disc
 	,d.mon
@@ -73,6 +74,7 @@ FROM (
 	SELECT (5) as Idmoein
 		,N'سرمایه' as MoeinName
 		,Define_Coding.Nam
+		,Define_Coding.refrence
 		,Define_FloatingCoding.FloatingCoding as IdTafsil
 		,Define_FloatingCoding.tafsilname as tafsilname
 		,Get_Pay_Sarmayeh.AllDisc AS disc
@@ -91,6 +93,7 @@ FROM (
 	SELECT (101001) as Idmoein
 		,N'موجودی نزد صندوق' as MoeinName
 		,Define_Coding.Nam
+		,Define_Coding.refrence
 		,Define_FloatingCoding.FloatingCoding as IdTafsil
 		,Define_FloatingCoding.tafsilname as tafsilname
 		,Moein_Box.disc
@@ -110,6 +113,7 @@ FROM (
 	SELECT (101002) as Idmoein
 		,N'موجودی نزد بانک ها' as MoeinName
 		,Define_Coding.Nam
+		,Define_Coding.refrence
 		,Define_FloatingCoding.FloatingCoding as IdTafsil
 		,Define_FloatingCoding.tafsilname as tafsilname
 		,Moein_Bank.disc
@@ -129,6 +133,7 @@ FROM (
 	SELECT (104001) as Idmoein
 		,N'حسابهای دریافتنی ازمشتریان ' as MoeinName
 		,Define_Coding.Nam
+		,Define_Coding.refrence
 		,Define_FloatingCoding.FloatingCoding as IdTafsil
 		,Define_FloatingCoding.tafsilname as tafsilname
 		,Moein_people.disc
@@ -148,6 +153,7 @@ FROM (
 	SELECT (8) as Idmoein
 		,N'هزینه' as MoeinName
 		,Define_Coding.Nam
+		,Define_Coding.refrence
 		,Define_FloatingCoding.FloatingCoding as IdTafsil
 		,Define_FloatingCoding.tafsilname as tafsilname
 		,'' AS disc
@@ -164,7 +170,7 @@ FROM (
 			Lend > 0
 			AND LendCharge IS NOT NULL
 			)
-		AND Get_Pay_Sarmayeh.Active = @id
+		AND Get_Pay_Sarmayeh.Active = 1
 		AND (
 			Define_Charge.ID = (
 				SELECT LendCharge
@@ -185,11 +191,11 @@ ORDER BY STATE", DataSource)
             Dim sumbes As Long = 0
             For i = 0 To Ds.Tables("sarmayeh").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("sarmayeh").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("sarmayeh").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("sarmayeh").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("moeinName")), "", Ds.Tables("sarmayeh").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("sarmayeh").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = 0
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("TafsilName")), "", Ds.Tables("sarmayeh").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("sarmayeh").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("sarmayeh").Rows(i)("Disc") Is Nothing, "", Ds.Tables("sarmayeh").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("Disc")), "", Ds.Tables("sarmayeh").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("sarmayeh").Rows(i)("State")
                 ' State 1 puts the amount in Bes (credit) and anything else in Bed (debit). The
                 ' capital row keeps the transaction's State, while box, bank, customer and expense
@@ -209,10 +215,10 @@ ORDER BY STATE", DataSource)
             If isPreview Then Return
             ' The header description and date come from row 0, because every row carries the same
             ' AllDisc and D_date. With no rows, both sums are 0 and pass the check, then Rows(0)
-            ' throws and the empty Catch swallows it.
+            ' throws and the Catch logs it.
             ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("sarmayeh").Rows(0)("AllDisc"), Ds.Tables("sarmayeh").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "سرمایه", IdUserAuto)
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetSarmayeh")
         End Try
     End Sub
     ''' <summary>
@@ -274,11 +280,11 @@ ORDER BY STATE", DataSource)
             ' Because the array was sized to the row count, counter never passes its upper bound.
             For i = 0 To Ds.Tables("sarmayeh").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("sarmayeh").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("sarmayeh").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("sarmayeh").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("moeinName")), "", Ds.Tables("sarmayeh").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("sarmayeh").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("sarmayeh").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("sarmayeh").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("TafsilName")), "", Ds.Tables("sarmayeh").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("sarmayeh").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("sarmayeh").Rows(i)("Disc") Is Nothing, "", Ds.Tables("sarmayeh").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("sarmayeh").Rows(i)("Disc")), "", Ds.Tables("sarmayeh").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("sarmayeh").Rows(i)("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("sarmayeh").Rows(i)("State") = 1, 0, Ds.Tables("sarmayeh").Rows(i)("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("sarmayeh").Rows(i)("State") = 1, Ds.Tables("sarmayeh").Rows(i)("mon"), 0)
@@ -291,7 +297,7 @@ ORDER BY STATE", DataSource)
             If isPreview Then Return
             ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("sarmayeh").Rows(0)("AllDisc"), Ds.Tables("sarmayeh").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "سرمایه", IdUserAuto)
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getSarmayeh")
         End Try
     End Sub
 End Class
