@@ -10,28 +10,28 @@ Partial Friend Class GetSanadInfo
   Private Sub NewgetAmval(id As Int32, typeSanad As String)
     Try
       Dta.Dispose()
-      Dta = New SqlDataAdapter("SELECT d.Idmoein ,moeinName ,d.IdTafsil ,TafsilName ,d.disc ,d.mon ,d.STATE ,AllDisc ,D_date FROM ( " &
-      "SELECT (6) as Idmoein ,N'اموال' as MoeinName ,Define_Coding.Nam ,define_floatingcoding.FloatingCoding as IdTafsil ,define_floatingcoding.TafsilName as TafsilName ,Get_Pay_Amval.AllDisc AS disc ,(Cash + MonHavaleh + Lend) AS mon ,Get_Pay_Amval.STATE ,Get_Pay_Amval.AllDisc ,Get_Pay_Amval.D_date FROM Get_Pay_Amval " &
+      Dta = New SqlDataAdapter("SELECT d.Idmoein ,moeinName ,d.IdTafsil ,TafsilName ,d.refrence ,d.disc ,d.mon ,d.STATE ,AllDisc ,D_date FROM ( " &
+      "SELECT (6) as Idmoein ,N'اموال' as MoeinName ,Define_Coding.Nam ,define_floatingcoding.FloatingCoding as IdTafsil ,define_floatingcoding.TafsilName as TafsilName ,Define_Coding.refrence ,Get_Pay_Amval.AllDisc AS disc ,(Cash + MonHavaleh + Lend) AS mon ,Get_Pay_Amval.STATE ,Get_Pay_Amval.AllDisc ,Get_Pay_Amval.D_date FROM Get_Pay_Amval " &
       "INNER JOIN Define_Amval ON Get_Pay_Amval.IdAmval = Define_Amval.ID " &
       "INNER JOIN Define_Coding ON Define_Amval.refrence = Define_Coding.refrence " &
       "left join define_floatingcoding on define_floatingcoding.AutoId=Define_Amval.ID and StAuto=6 " &
       "WHERE Get_Pay_Amval.id = " & id.ToString() & " " &
       "UNION ALL " &
-      "SELECT (101001) as Idmoein ,N'موجودی نزد صندوق' as MoeinName ,Define_Coding.Nam ,define_floatingcoding.FloatingCoding as IdTafsil ,define_floatingcoding.TafsilName as TafsilName ,Moein_Box.disc ,Moein_Box.mon ,abs(Get_Pay_Amval.STATE - 1) AS STATE ,Get_Pay_Amval.AllDisc ,Get_Pay_Amval.D_date FROM Get_Pay_Amval " &
+      "SELECT (101001) as Idmoein ,N'موجودی نزد صندوق' as MoeinName ,Define_Coding.Nam ,define_floatingcoding.FloatingCoding as IdTafsil ,define_floatingcoding.TafsilName as TafsilName ,Define_Coding.refrence ,Moein_Box.disc ,Moein_Box.mon ,abs(Get_Pay_Amval.STATE - 1) AS STATE ,Get_Pay_Amval.AllDisc ,Get_Pay_Amval.D_date FROM Get_Pay_Amval " &
       "INNER JOIN Moein_Box ON Get_Pay_Amval.IdBoxMoein = Moein_Box.ID " &
       "INNER JOIN Define_Box ON Moein_Box.IDBox = Define_Box.ID " &
       "INNER JOIN Define_Coding ON Define_Box.refrence = Define_Coding.refrence " &
       "left join define_floatingcoding on define_floatingcoding.AutoId=Define_Box.ID and StAuto=1 " &
       "WHERE Get_Pay_Amval.id = " & id.ToString() & " " &
       "UNION ALL " &
-      "SELECT (101002) as Idmoein ,N'موجودی نزد بانک ها' as MoeinName ,Define_Coding.Nam ,define_floatingcoding.FloatingCoding as IdTafsil ,define_floatingcoding.TafsilName as TafsilName ,Moein_Bank.disc ,Moein_Bank.mon ,abs(Get_Pay_Amval.STATE - 1) AS STATE ,Get_Pay_Amval.AllDisc ,Get_Pay_Amval.D_date FROM Get_Pay_Amval " &
+      "SELECT (101002) as Idmoein ,N'موجودی نزد بانک ها' as MoeinName ,Define_Coding.Nam ,define_floatingcoding.FloatingCoding as IdTafsil ,define_floatingcoding.TafsilName as TafsilName ,Define_Coding.refrence ,Moein_Bank.disc ,Moein_Bank.mon ,abs(Get_Pay_Amval.STATE - 1) AS STATE ,Get_Pay_Amval.AllDisc ,Get_Pay_Amval.D_date FROM Get_Pay_Amval " &
       "INNER JOIN Moein_Bank ON Get_Pay_Amval.IdBankMoein = Moein_Bank.ID " &
       "INNER JOIN Define_Bank ON Moein_Bank.IDBank = Define_Bank.ID " &
       "INNER JOIN Define_Coding ON Define_Bank.refrence = Define_Coding.refrence " &
       "left join define_floatingcoding on define_floatingcoding.AutoId=Define_Bank.ID and StAuto=2 " &
       "WHERE Get_Pay_Amval.id = " & id.ToString() & " " &
       "UNION ALL " &
-      "SELECT (104001) as Idmoein ,N'حسابهای دریافتنی ازمشتریان ' as MoeinName ,Define_Coding.Nam ,define_floatingcoding.FloatingCoding as IdTafsil ,define_floatingcoding.TafsilName as TafsilName ,Moein_people.disc ,Moein_people.mon ,abs(Get_Pay_Amval.STATE - 1) AS STATE ,Get_Pay_Amval.AllDisc ,Get_Pay_Amval.D_date FROM Get_Pay_Amval " &
+      "SELECT (104001) as Idmoein ,N'حسابهای دریافتنی ازمشتریان ' as MoeinName ,Define_Coding.Nam ,define_floatingcoding.FloatingCoding as IdTafsil ,define_floatingcoding.TafsilName as TafsilName ,Define_Coding.refrence ,Moein_people.disc ,Moein_people.mon ,abs(Get_Pay_Amval.STATE - 1) AS STATE ,Get_Pay_Amval.AllDisc ,Get_Pay_Amval.D_date FROM Get_Pay_Amval " &
       "INNER JOIN Moein_people ON Get_Pay_Amval.IdSanadLendP = Moein_people.ID " &
       "INNER JOIN Define_people ON Moein_people.IDpeople = Define_people.ID " &
       "INNER JOIN Define_Coding ON Define_people.refrence = Define_Coding.refrence " &
@@ -47,11 +47,11 @@ Partial Friend Class GetSanadInfo
       ' Rows arrive ordered by STATE, so debit lines (0) are written before credit lines (1).
       For i As Int32 = 0 To Ds.Tables("Amval").Rows.Count - 1
         ItemAutoSanad(counter).IdMoein = Ds.Tables("Amval").Rows(i)("IdMoein")
-        ItemAutoSanad(counter).MoeinName = If(Ds.Tables("Amval").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("Amval").Rows(i)("moeinName"))
-        ItemAutoSanad(counter).IdTafsil = Ds.Tables("Amval").Rows(i)("IdTafsil")
-        ItemAutoSanad(counter).TafsilName = If(Ds.Tables("Amval").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("Amval").Rows(i)("TafsilName"))
+        ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("Amval").Rows(i)("moeinName")), "", Ds.Tables("Amval").Rows(i)("moeinName"))
+        ItemAutoSanad(counter).IdTafsil = If(IsDBNull(Ds.Tables("Amval").Rows(i)("IdTafsil")), 0, Ds.Tables("Amval").Rows(i)("IdTafsil"))
+        ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("Amval").Rows(i)("TafsilName")), "", Ds.Tables("Amval").Rows(i)("TafsilName"))
         ItemAutoSanad(counter).Refrence = Ds.Tables("Amval").Rows(i)("Refrence")
-        ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("Amval").Rows(i)("Disc") Is Nothing, "", Ds.Tables("Amval").Rows(i)("Disc"))
+        ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("Amval").Rows(i)("Disc")), "", Ds.Tables("Amval").Rows(i)("Disc"))
         ItemAutoSanad(counter).State = Ds.Tables("Amval").Rows(i)("State")
         ' Only STATE = 1 goes to credit; any other value, not just 0, goes to debit.
         ItemAutoSanad(counter).Bed = If(Ds.Tables("Amval").Rows(i)("State") = 1, 0, Ds.Tables("Amval").Rows(i)("mon"))
@@ -131,11 +131,11 @@ Partial Friend Class GetSanadInfo
       Dim SumC As Long = 0
       For i As Int32 = 0 To Ds.Tables("Amval").Rows.Count - 1
         ItemAutoSanad(counter).IdMoein = Ds.Tables("Amval").Rows(i)("IdMoein")
-        ItemAutoSanad(counter).MoeinName = If(Ds.Tables("Amval").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("Amval").Rows(i)("moeinName"))
+        ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("Amval").Rows(i)("moeinName")), "", Ds.Tables("Amval").Rows(i)("moeinName"))
         ItemAutoSanad(counter).IdTafsil = Ds.Tables("Amval").Rows(i)("IdTafsil")
-        ItemAutoSanad(counter).TafsilName = If(Ds.Tables("Amval").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("Amval").Rows(i)("TafsilName"))
+        ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("Amval").Rows(i)("TafsilName")), "", Ds.Tables("Amval").Rows(i)("TafsilName"))
         ItemAutoSanad(counter).Refrence = Ds.Tables("Amval").Rows(i)("Refrence")
-        ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("Amval").Rows(i)("Disc") Is Nothing, "", Ds.Tables("Amval").Rows(i)("Disc"))
+        ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("Amval").Rows(i)("Disc")), "", Ds.Tables("Amval").Rows(i)("Disc"))
         ItemAutoSanad(counter).State = Ds.Tables("Amval").Rows(i)("State")
         ItemAutoSanad(counter).Bed = If(Ds.Tables("Amval").Rows(i)("State") = 1, 0, Ds.Tables("Amval").Rows(i)("mon"))
         ItemAutoSanad(counter).Bes = If(Ds.Tables("Amval").Rows(i)("State") = 1, Ds.Tables("Amval").Rows(i)("mon"), 0)
@@ -154,6 +154,7 @@ Partial Friend Class GetSanadInfo
       ' the Catch without saving.
       ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("Amval").Rows(0)("AllDisc"), Ds.Tables("Amval").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "اموال", IdUserAuto)
     Catch ex As Exception
+      GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getAmval")
     End Try
   End Sub
   ''' <summary>
@@ -202,11 +203,11 @@ Partial Friend Class GetSanadInfo
       ' call left it.
       For i As Int32 = 0 To Ds.Tables("FactorCharge").Rows.Count - 1
         ItemAutoSanad(counter).IdMoein = Ds.Tables("FactorCharge").Rows(i)("IdMoein")
-        ItemAutoSanad(counter).MoeinName = If(Ds.Tables("FactorCharge").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("FactorCharge").Rows(i)("moeinName"))
+        ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("FactorCharge").Rows(i)("moeinName")), "", Ds.Tables("FactorCharge").Rows(i)("moeinName"))
         ItemAutoSanad(counter).IdTafsil = Ds.Tables("FactorCharge").Rows(i)("IdTafsil")
-        ItemAutoSanad(counter).TafsilName = If(Ds.Tables("FactorCharge").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("FactorCharge").Rows(i)("TafsilName"))
+        ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("FactorCharge").Rows(i)("TafsilName")), "", Ds.Tables("FactorCharge").Rows(i)("TafsilName"))
         ItemAutoSanad(counter).Refrence = Ds.Tables("FactorCharge").Rows(i)("Refrence")
-        ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("FactorCharge").Rows(i)("Disc") Is Nothing, "", Ds.Tables("FactorCharge").Rows(i)("Disc"))
+        ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("FactorCharge").Rows(i)("Disc")), "", Ds.Tables("FactorCharge").Rows(i)("Disc"))
         ItemAutoSanad(counter).State = Ds.Tables("FactorCharge").Rows(i)("State")
         ItemAutoSanad(counter).Bed = If(Ds.Tables("FactorCharge").Rows(i)("State") = 1, 0, Ds.Tables("FactorCharge").Rows(i)("mon"))
         ItemAutoSanad(counter).Bes = If(Ds.Tables("FactorCharge").Rows(i)("State") = 1, Ds.Tables("FactorCharge").Rows(i)("mon"), 0)
@@ -224,6 +225,7 @@ Partial Friend Class GetSanadInfo
       ' header.
       ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("FactorCharge").Rows(0)("AllDisc"), Ds.Tables("FactorCharge").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "هزینه فاکتور خرید", IdUserAuto)
     Catch ex As Exception
+      GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetFactorCharge")
     End Try
   End Sub
 End Class
