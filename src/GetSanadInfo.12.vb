@@ -9,7 +9,7 @@ Partial Friend Class GetSanadInfo
     ''' <summary>
     ''' Builds the purchase-invoice charge voucher for ListFactorCharge row id and saves it, unless
     ''' an active type 9 voucher already points at this id, the lines do not balance, or isPreview
-    ''' is set. Any exception is swallowed, so a failure simply leaves no voucher.
+    ''' is set. Any exception is shown through GetError, and no voucher is saved.
     ''' </summary>
     Friend Sub getFactorCharge(ByVal id As Integer, ByVal typeSanad As String)
         Try
@@ -115,12 +115,13 @@ Partial Friend Class GetSanadInfo
                 If isPreview Then Exit Sub
                 ' The voucher description and date come from row 0; every row carries the same
                 ' AllDisc and D_date. With no rows, both sums are 0 and Rows(0) throws into the
-                ' empty Catch.
+                ' Catch, which shows it.
                 ManualSanad.SaveManualsanad(0, PublicFunction.Id_User, "", Ds.Tables("FactorCharge").Rows(0)("AllDisc"),
                                         Ds.Tables("FactorCharge").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "هزینه فاکتور خرید", IdUserAuto)
             End If
 
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getFactorCharge")
         End Try
     End Sub
 
@@ -139,8 +140,8 @@ Partial Friend Class GetSanadInfo
                 ' tbl_Production_Cost; otherwise isnull turns the missing row into 0.
                 Using cmd As New SqlCommand("select IdUser,isTawlidSarbar = isnull((select top 1 1 from tbl_Production_Cost C inner join KalaOtherCharge K on C.IdSanadCharge = K.Id where K.IdSanad = L.Id),0) from ListOtherCharge L where L.Id=" & id, PublicFunction.ConectionBank)
                     di.Load(cmd.ExecuteReader)
-                    ' If no ListOtherCharge row has this id, Rows(0) throws and the method ends in
-                    ' the empty Catch.
+                    ' If no ListOtherCharge row has this id, Rows(0) throws and the Catch
+                    ' shows it.
                     IdUserAuto = di.Rows(0)("IdUser")
                     isTawlidSarbar = di.Rows(0)("isTawlidSarbar")
                 End Using
@@ -212,6 +213,7 @@ Partial Friend Class GetSanadInfo
             End If
 
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getOtherCharge")
         End Try
     End Sub
 
