@@ -89,7 +89,7 @@ Partial Class GetSanadInfo
                                       & "INNER JOIN Moein_people ON Get_Daramad.IdSanadLend = Moein_people.ID " _
                                       & "INNER JOIN Define_people ON Moein_people.IDpeople = Define_people.ID " _
                                       & "INNER JOIN Define_Coding ON Define_people.refrence = Define_Coding.refrence " _
-                                      & "Left join define_floatingcoding on define_floatingcoding.AutoId=Define_people.ID and StAuto=1 " _
+                                      & "Left join define_floatingcoding on define_floatingcoding.AutoId=Define_people.ID and StAuto=0 " _
                                       & "WHERE Get_Daramad.id = " & id.ToString() _
                                       & " ) " _
                                       & "AS d ORDER BY STATE", DataSource)
@@ -110,9 +110,9 @@ Partial Class GetSanadInfo
 
 
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("Daramad").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("Daramad").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("Daramad").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("Daramad").Rows(i)("moeinName")), "", Ds.Tables("Daramad").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("Daramad").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("Daramad").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("Daramad").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("Daramad").Rows(i)("TafsilName")), "", Ds.Tables("Daramad").Rows(i)("TafsilName"))
 
                 ItemAutoSanad(counter).Refrence = 0
                 ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("Daramad").Rows(i)("Disc") Is Nothing, "", Ds.Tables("Daramad").Rows(i)("Disc"))
@@ -147,6 +147,7 @@ Partial Class GetSanadInfo
             End If
 
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetDaramad")
         End Try
     End Sub
     ''' <summary>
@@ -204,14 +205,14 @@ Partial Class GetSanadInfo
 
 
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("Daramad").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("Daramad").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("Daramad").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("Daramad").Rows(i)("moeinName")), "", Ds.Tables("Daramad").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("Daramad").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("Daramad").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("Daramad").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("Daramad").Rows(i)("TafsilName")), "", Ds.Tables("Daramad").Rows(i)("TafsilName"))
 
                 ' Unlike NewgetDaramad, which always writes 0, this keeps the coding row's
                 ' refrence on each line.
                 ItemAutoSanad(counter).Refrence = Ds.Tables("Daramad").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("Daramad").Rows(i)("Disc") Is Nothing, "", Ds.Tables("Daramad").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("Daramad").Rows(i)("Disc")), "", Ds.Tables("Daramad").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("Daramad").Rows(i)("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("Daramad").Rows(i)("State") = 1, 0, Ds.Tables("Daramad").Rows(i)("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("Daramad").Rows(i)("State") = 1, Ds.Tables("Daramad").Rows(i)("mon"), 0)
@@ -231,6 +232,8 @@ Partial Class GetSanadInfo
             End If
 
         Catch ex As Exception
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getDaramad")
         End Try
     End Sub
     ''' <summary>
@@ -307,7 +310,7 @@ Partial Class GetSanadInfo
                 ItemAutoSanad(counter).MoeinName = If(Ds.Tables("EditPeople").Rows(i)("NameMoein") Is Nothing, "", Ds.Tables("EditPeople").Rows(i)("NameMoein"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("EditPeople").Rows(i)("IdTafsil")
                 ItemAutoSanad(counter).TafsilName = If(Ds.Tables("EditPeople").Rows(i)("NameTafsil") Is Nothing, "", Ds.Tables("EditPeople").Rows(i)("NameTafsil"))
-                ItemAutoSanad(counter).Refrence = Ds.Tables("EditPeople").Rows(i)("Refrence")
+                ItemAutoSanad(counter).Refrence = 0
                 ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("EditPeople").Rows(i)("Disc") Is Nothing, "", Ds.Tables("EditPeople").Rows(i)("Disc"))
                 ' State is derived from the amounts here, not read from the query. Any row with
                 ' bed = 0, including one where both bed and bes are 0, counts as State 1.
@@ -335,6 +338,7 @@ Partial Class GetSanadInfo
             End If
 
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewEditPeople")
         End Try
     End Sub
 
