@@ -76,11 +76,11 @@ Partial Friend Class GetSanadInfo
                 ' Rows are written into ItemAutoSanad starting at the current counter rather than
                 ' at 0. counter moves past every row, even in preview.
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("EditPeople").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("EditPeople").Rows(i)("NameMoein") Is Nothing, "", Ds.Tables("EditPeople").Rows(i)("NameMoein"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("EditPeople").Rows(i)("NameMoein")), "", Ds.Tables("EditPeople").Rows(i)("NameMoein"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("EditPeople").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("EditPeople").Rows(i)("NameTafsil") Is Nothing, "", Ds.Tables("EditPeople").Rows(i)("NameTafsil"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("EditPeople").Rows(i)("NameTafsil")), "", Ds.Tables("EditPeople").Rows(i)("NameTafsil"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("EditPeople").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("EditPeople").Rows(i)("Disc") Is Nothing, "", Ds.Tables("EditPeople").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("EditPeople").Rows(i)("Disc")), "", Ds.Tables("EditPeople").Rows(i)("Disc"))
                 ' A row with 0 in both bed and bes gets State 1, the credit side.
                 ItemAutoSanad(counter).State = If(Ds.Tables("EditPeople").Rows(i)("bed") > 0, 0, 1)
                 ItemAutoSanad(counter).Bed = Ds.Tables("EditPeople").Rows(i)("bed")
@@ -90,8 +90,8 @@ Partial Friend Class GetSanadInfo
                 MonBed += Ds.Tables("EditPeople").Rows(i)("bed")
                 MonBes += Ds.Tables("EditPeople").Rows(i)("bes")
             Next
-            ' With no rows both totals are 0, but Rows(0) then throws and the empty Catch swallows
-            ' it, so nothing is saved. An unbalanced result is also dropped without any message.
+            ' With no rows both totals are 0, but Rows(0) then throws and the Catch reports it, so
+            ' nothing is saved. An unbalanced result is also dropped without any message.
             If MonBed = MonBes Then
                 ' A preview still fills ItemAutoSanad but skips the save.
                 If isPreview Then
@@ -102,7 +102,8 @@ Partial Friend Class GetSanadInfo
                 End If
             End If
         Catch ex As Exception
-
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "EditPeople")
         End Try
     End Sub
     Private Sub NewgetGetMoney(ByVal id As Integer, ByVal typeSanad As String)
@@ -232,13 +233,13 @@ Partial Friend Class GetSanadInfo
             Dim MonDebtor As Long = 0
             For i As Integer = 0 To Ds.Tables("getMoney").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("getMoney").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("getMoney").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("getMoney").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("getMoney").Rows(i)("moeinName")), "", Ds.Tables("getMoney").Rows(i)("moeinName"))
 
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("getMoney").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("getMoney").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("getMoney").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("getMoney").Rows(i)("TafsilName")), "", Ds.Tables("getMoney").Rows(i)("TafsilName"))
                 ' Unlike EditPeople, every row here is saved with Refrence 0.
                 ItemAutoSanad(counter).Refrence = 0
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("getMoney").Rows(i)("Disc") Is Nothing, "", Ds.Tables("getMoney").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("getMoney").Rows(i)("Disc")), "", Ds.Tables("getMoney").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("getMoney").Rows(i)("State")
                 ' State 1 puts mon on the credit side and any other value puts it on the debit
                 ' side. The totals below use the same test, so the lines and the totals always
@@ -263,7 +264,7 @@ Partial Friend Class GetSanadInfo
                 End If
             End If
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetGetMoney")
         End Try
     End Sub
 End Class
