@@ -77,11 +77,11 @@ Partial Friend Class GetSanadInfo
             ' counter is not reset here, so rows are written from its current value onward.
             For i = 0 To Ds.Tables("getMoney").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("getMoney").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("getMoney").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("getMoney").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("getMoney").Rows(i)("moeinName")), "", Ds.Tables("getMoney").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("getMoney").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("getMoney").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("getMoney").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("getMoney").Rows(i)("TafsilName")), "", Ds.Tables("getMoney").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("getMoney").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("getMoney").Rows(i)("Disc") Is Nothing, "", Ds.Tables("getMoney").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("getMoney").Rows(i)("Disc")), "", Ds.Tables("getMoney").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("getMoney").Rows(i)("State")
                 ' State 1 goes to Bes (credit) and anything else to Bed (debit). The totals below
                 ' use the same rule, so they always match the items.
@@ -106,6 +106,7 @@ Partial Friend Class GetSanadInfo
                 End If
             End If
         Catch ex As Exception
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         End Try
     End Sub
 #End Region
@@ -139,7 +140,7 @@ Partial Friend Class GetSanadInfo
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("payMoney").Rows(i)("IdMoein")
                 ItemAutoSanad(counter).MoeinName = If(Ds.Tables("payMoney").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("payMoney").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("payMoney").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("payMoney").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("payMoney").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("payMoney").Rows(i)("TafsilName")), "", Ds.Tables("payMoney").Rows(i)("TafsilName"))
                 ' The payment query returns no refrence column, so reading one here would throw.
                 ItemAutoSanad(counter).Refrence = 0
                 ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("payMoney").Rows(i)("Disc") Is Nothing, "", Ds.Tables("payMoney").Rows(i)("Disc"))
@@ -162,6 +163,7 @@ Partial Friend Class GetSanadInfo
                 Call ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("payMoney").Rows(0)("AllDisc"), Ds.Tables("payMoney").Rows(0)("D_date"), "", "1", "1", ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "پرداخت به طرف حساب", IdUserAuto)
             End If
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetPayMoney")
         End Try
     End Sub
 #End Region
