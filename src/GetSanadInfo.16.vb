@@ -1,8 +1,8 @@
 Partial Class GetSanadInfo
     ''' <summary>
     ''' Builds voucher lines for the Get_Pay_Sanad document id and saves them under typeSanad when
-    ''' debits equal credits and this is not a preview. Any exception is caught and dropped, so
-    ''' callers get no sign of failure.
+    ''' debits equal credits and this is not a preview. Any exception is caught and reported
+    ''' through GetError.
     ''' </summary>
     Friend Sub getPayMoney(id As Integer, typeSanad As String)
         Try
@@ -20,14 +20,17 @@ Partial Class GetSanadInfo
             If ConectionBank.State <> ConnectionState.Open Then
                 ConectionBank.Open()
             End If
-            ' If no row matches, ExecuteScalar returns Nothing and IdUserAuto becomes 0.
-            Using cmd As New SqlClient.SqlCommand("select iduser from Get_Pay_Sanad where Id=" & id, ConectionBank)
-                IdUserAuto = cmd.ExecuteScalar
-            End Using
-            ' The connection is closed here even if it was already open on entry.
-            If ConectionBank.State <> ConnectionState.Closed Then
-                ConectionBank.Close()
-            End If
+            Try
+                ' If no row matches, ExecuteScalar returns Nothing and IdUserAuto becomes 0.
+                Using cmd As New SqlClient.SqlCommand("select iduser from Get_Pay_Sanad where Id=" & id, ConectionBank)
+                    IdUserAuto = cmd.ExecuteScalar
+                End Using
+            Finally
+                ' The connection is closed here even if it was already open on entry.
+                If ConectionBank.State <> ConnectionState.Closed Then
+                    ConectionBank.Close()
+                End If
+            End Try
 
 
             ' Only with MultiHavaleh, this adds one credit line per bank entry linked through
@@ -61,11 +64,11 @@ Partial Class GetSanadInfo
             ' ItemAutoSanad.
             For j = 0 To Ds.Tables("payMoney").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("payMoney").Rows(j).Item("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("payMoney").Rows(j).Item("moeinName") Is Nothing, "", Ds.Tables("payMoney").Rows(j).Item("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("payMoney").Rows(j).Item("moeinName")), "", Ds.Tables("payMoney").Rows(j).Item("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("payMoney").Rows(j).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("payMoney").Rows(j).Item("TafsilName") Is Nothing, "", Ds.Tables("payMoney").Rows(j).Item("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("payMoney").Rows(j).Item("TafsilName")), "", Ds.Tables("payMoney").Rows(j).Item("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("payMoney").Rows(j).Item("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("payMoney").Rows(j).Item("Disc") Is Nothing, "", Ds.Tables("payMoney").Rows(j).Item("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("payMoney").Rows(j).Item("Disc")), "", Ds.Tables("payMoney").Rows(j).Item("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("payMoney").Rows(j).Item("State")
                 ' A State of 1 puts mon on the credit side, and any other State puts it on the
                 ' debit side. The totals below follow the same rule.
@@ -90,6 +93,7 @@ Partial Class GetSanadInfo
             ' reached and Rows(0) throws; the Catch then ends the sub without saving.
             SaveManualsanad(0, Id_User, "", Ds.Tables("payMoney").Rows(0).Item("AllDisc"), Ds.Tables("payMoney").Rows(0).Item("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "پرداخت به طرف حساب", IdUserAuto)
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getPayMoney")
         End Try
     End Sub
 
@@ -116,7 +120,7 @@ Partial Class GetSanadInfo
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("BoxToBox").Rows(j).Item("IdMoein")
                 ItemAutoSanad(counter).MoeinName = If(Ds.Tables("BoxToBox").Rows(j).Item("moeinName") Is Nothing, "", Ds.Tables("BoxToBox").Rows(j).Item("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("BoxToBox").Rows(j).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("BoxToBox").Rows(j).Item("TafsilName") Is Nothing, "", Ds.Tables("BoxToBox").Rows(j).Item("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("BoxToBox").Rows(j).Item("TafsilName")), "", Ds.Tables("BoxToBox").Rows(j).Item("TafsilName"))
                 ' Refrence is always 0 for these lines, whereas getPayMoney takes it from the
                 ' query.
                 ItemAutoSanad(counter).Refrence = 0
