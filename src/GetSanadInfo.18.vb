@@ -6,8 +6,8 @@ Imports System.Data.SqlClient
 Partial Class GetSanadInfo
 
     ''' <summary>
-    ''' Builds a voucher for a transfer between two counterparties. Any error ends the call without
-    ''' a message, and nothing is saved.
+    ''' Builds a voucher for a transfer between two counterparties. Any error ends the call with a
+    ''' message from GetError, and nothing is saved.
     ''' </summary>
     Friend Sub getPTP(ByVal id As Integer, ByVal typeSanad As String)
         Try
@@ -18,13 +18,16 @@ Partial Class GetSanadInfo
                 ConectionBank.Open()
             End If
 
-            Using cmd2 As SqlCommand = New SqlCommand("select iduser from Sanad_PTP where Id=" & id, ConectionBank)
-                ' If no row matches id, ExecuteScalar returns Nothing and the field becomes 0.
-                IdUserAuto = cmd2.ExecuteScalar
-            End Using
-            If ConectionBank.State <> ConnectionState.Closed Then
-                ConectionBank.Close()
-            End If
+            Try
+                Using cmd2 As SqlCommand = New SqlCommand("select iduser from Sanad_PTP where Id=" & id, ConectionBank)
+                    ' If no row matches id, ExecuteScalar returns Nothing and the field becomes 0.
+                    IdUserAuto = cmd2.ExecuteScalar
+                End Using
+            Finally
+                If ConectionBank.State <> ConnectionState.Closed Then
+                    ConectionBank.Close()
+                End If
+            End Try
 
             ' The adapter from the previous call is disposed before a new one replaces it.
             Dta.Dispose()
@@ -90,6 +93,7 @@ Partial Class GetSanadInfo
             End If
 
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getPTP")
         End Try
     End Sub
 
@@ -104,11 +108,11 @@ Partial Class GetSanadInfo
 
             ' Left joins keep a box or bank row even when it has no floating coding. Box rows
             ' match StAuto=1 and bank rows match StAuto=2.
-            Dta = New SqlClient.SqlDataAdapter("SELECT d.Idmoein , moeinName ,d.IdTafsil , TafsilName ,d.disc ,d.mon ," &
+            Dta = New SqlClient.SqlDataAdapter("SELECT d.Idmoein , moeinName ,d.IdTafsil , TafsilName ,d.refrence ,d.disc ,d.mon ," &
                  "d.STATE ,AllDisc ,D_date " &
                  "FROM ( SELECT (101001) as Idmoein ," &
                  "N'موجودی نزد صندوق' as MoeinName ," &
-                 "Define_Coding.Nam ,Define_FloatingCoding.FloatingCoding as Idtafsil ," &
+                 "Define_Coding.Nam ,Define_Coding.refrence ,Define_FloatingCoding.FloatingCoding as Idtafsil ," &
                  "Define_FloatingCoding.TafsilName as TafsilName ,Moein_Box.disc ," &
                  "Moein_Box.mon ,Moein_Box.T AS STATE ,Sanad_Translate_BoxBank.Disc AS AllDisc ," &
                  "Sanad_Translate_BoxBank.D_date FROM Sanad_Translate_BoxBank INNER JOIN Moein_Box " &
@@ -116,7 +120,7 @@ Partial Class GetSanadInfo
                  "= Define_Box.ID INNER JOIN Define_Coding ON Define_Box.refrence = Define_Coding.refrence left join Define_FloatingCoding on Define_FloatingCoding.AutoId=Define_Box.ID and StAuto=1 WHERE Sanad_Translate_BoxBank.id = " & id.ToString & " UNION ALL SELECT (101002) as Idmoein " &
                  "," &
                  "N'موجودی نزد بانک ها' as MoeinName ," &
-                 "Define_Coding.Nam ,Define_FloatingCoding.FloatingCoding as Idtafsil ," &
+                 "Define_Coding.Nam ,Define_Coding.refrence ,Define_FloatingCoding.FloatingCoding as Idtafsil ," &
                  "Define_FloatingCoding.TafsilName as TafsilName ,Moein_Bank.disc ,Moein_Bank.mon ,Moein_Bank.T STATE ," &
                  "Sanad_Translate_BoxBank.Disc AS AllDisc ,Sanad_Translate_BoxBank.D_date FROM Sanad_Translate_BoxBank " &
                  "INNER JOIN Moein_Bank ON Sanad_Translate_BoxBank.IdBankMoein = Moein_Bank.ID " &
@@ -162,7 +166,7 @@ Partial Class GetSanadInfo
 
     ''' <summary>
     ''' Builds a voucher for a transfer between the cash box and a bank. Any error ends the call
-    ''' without a message, and nothing is saved.
+    ''' with a message from GetError, and nothing is saved.
     ''' </summary>
     Friend Sub getBoxToBank(ByVal id As Integer, ByVal typeSanad As String)
         Try
@@ -171,12 +175,15 @@ Partial Class GetSanadInfo
                 ConectionBank.Open()
             End If
 
-            Using cmd2 As SqlCommand = New SqlCommand("select iduser from Sanad_Translate_BoxBank where Id=" & id, ConectionBank)
-                IdUserAuto = cmd2.ExecuteScalar
-            End Using
-            If ConectionBank.State <> ConnectionState.Closed Then
-                ConectionBank.Close()
-            End If
+            Try
+                Using cmd2 As SqlCommand = New SqlCommand("select iduser from Sanad_Translate_BoxBank where Id=" & id, ConectionBank)
+                    IdUserAuto = cmd2.ExecuteScalar
+                End Using
+            Finally
+                If ConectionBank.State <> ConnectionState.Closed Then
+                    ConectionBank.Close()
+                End If
+            End Try
 
             Dta.Dispose()
 
@@ -228,6 +235,7 @@ Partial Class GetSanadInfo
             End If
 
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getBoxToBank")
         End Try
     End Sub
 
