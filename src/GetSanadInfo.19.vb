@@ -18,6 +18,7 @@ Partial Friend Class GetSanadInfo
                                                    ",moeinName " &
                                                    ",d.IdTafsil " &
                                                    ",TafsilName " &
+                                                   ",d.refrence " &
                                                    ",d.disc " &
                                                    ",d.mon " &
                                                    ",d.STATE " &
@@ -27,24 +28,26 @@ Partial Friend Class GetSanadInfo
                                                    "SELECT (101001) AS Idmoein " &
                                                    ",N'موجودی نزد صندوق' AS MoeinName " &
                                                    ",Define_Coding.Nam " &
+                                                   ",Define_Coding.refrence " &
                                                    ",Define_FloatingCoding.FloatGroupCode AS idtafsil " &
                                                    ",Define_FloatingCoding.TafsilName AS TafsilName " &
                                                    ",Moein_Box .disc " &
                                                    ",Moein_Box.mon " &
                                                    ",Moein_Box.T AS STATE " &
-                                                   ",Sanad_AddDecBank.Disc AS AllDisc " &
-                                                   ",Sanad_AddDecBank.D_date " &
-                                                   "FROM Sanad_AddDecBank " &
-                                                   "INNER JOIN Moein_Box ON Sanad_AddDecBank.IDsanadBank = Moein_Bank.ID " &
+                                                   ",Sanad_AddDecBox.Disc AS AllDisc " &
+                                                   ",Sanad_AddDecBox.D_date " &
+                                                   "FROM Sanad_AddDecBox " &
+                                                   "INNER JOIN Moein_Box ON Sanad_AddDecBox.IDsanadBox = Moein_Box.ID " &
                                                    "INNER JOIN Define_Box ON Moein_Box.IDBox = Define_Box.ID " &
                                                    "INNER JOIN Define_Coding ON Define_Box.refrence = Define_Coding.refrence " &
                                                    "LEFT JOIN Define_FloatingCoding ON Define_FloatingCoding.AutoId = Define_Box.ID " &
                                                    "AND StAuto = 1 " &
-                                                   "WHERE Sanad_AddDecBank.id = " & id.ToString &
+                                                   "WHERE Sanad_AddDecBox.id = " & id.ToString &
                                                     " UNION ALL " &
                                                    "SELECT (803031) AS Idmoein " &
                                                    ",N'اضافات' AS MoeinName " &
                                                    ",Define_Coding.Nam " &
+                                                   ",Define_Coding.refrence " &
                                                    ",0 AS idtafsil " &
                                                    ",'' AS TafsilName " &
                                                    ",Sanad_AddDecBox.disc " &
@@ -106,13 +109,13 @@ Partial Friend Class GetSanadInfo
                                      1, "اضافات صندوق", IdUserAuto)
             End If
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetAddBox")
         End Try
     End Sub
     ''' <summary>
     ''' Builds the voucher lines for one cash-box addition or deduction record, then saves them if
-    ''' debits equal credits and this is not a preview. Any exception is caught and discarded, so a
-    ''' failed lookup or save ends the call without notice.
+    ''' debits equal credits and this is not a preview. Any exception is caught and reported through
+    ''' GetError, so a failed lookup or save ends the call with a message.
     ''' </summary>
     Friend Sub getAddBox(ByVal id As Integer, ByVal typeSanad As String)
         Try
@@ -125,17 +128,20 @@ Partial Friend Class GetSanadInfo
             If ConectionBank.State <> ConnectionState.Open Then
                 ConectionBank.Open()
             End If
-            Using Command As New SqlCommand("select iduser from Sanad_AddDecBox where Id=" & id, ConectionBank)
-                ' If no record has this Id, ExecuteScalar returns Nothing and CType gives 0. A
-                ' NULL iduser comes back as DBNull, the cast throws, and nothing is built or
-                ' saved.
-                IdUserAuto = CType(Command.ExecuteScalar(), Long)
-            End Using
-            ' State 0 is ConnectionState.Closed. ConectionBank is left closed on exit even if it
-            ' was already open on entry.
-            If CType(ConectionBank.State, Integer) <> 0 Then
-                ConectionBank.Close()
-            End If
+            Try
+                Using Command As New SqlCommand("select iduser from Sanad_AddDecBox where Id=" & id, ConectionBank)
+                    ' If no record has this Id, ExecuteScalar returns Nothing and CType gives 0. A
+                    ' NULL iduser comes back as DBNull, the cast throws, and nothing is built or
+                    ' saved.
+                    IdUserAuto = CType(Command.ExecuteScalar(), Long)
+                End Using
+            Finally
+                ' State 0 is ConnectionState.Closed. ConectionBank is left closed on exit even if it
+                ' was already open on entry.
+                If CType(ConectionBank.State, Integer) <> 0 Then
+                    ConectionBank.Close()
+                End If
+            End Try
             ' Dta must already hold an adapter. It is disposed and replaced on every call.
             Dta.Dispose()
             ' ORDER BY State puts the debit rows (State 0) before the credit rows (State 1). In
@@ -165,11 +171,11 @@ Partial Friend Class GetSanadInfo
             ' State 0 plus a record row with mon 500 and State 1 give Bed 500 and Bes 500.
             For i As Integer = 0 To Ds.Tables("AddBox").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("AddBox").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("AddBox").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("AddBox").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("AddBox").Rows(i)("moeinName")), "", Ds.Tables("AddBox").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("AddBox").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("AddBox").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("AddBox").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("AddBox").Rows(i)("TafsilName")), "", Ds.Tables("AddBox").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("AddBox").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("AddBox").Rows(i)("Disc") Is Nothing, "", Ds.Tables("AddBox").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("AddBox").Rows(i)("Disc")), "", Ds.Tables("AddBox").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("AddBox").Rows(i)("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("AddBox").Rows(i)("State") = 1, 0, Ds.Tables("AddBox").Rows(i)("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("AddBox").Rows(i)("State") = 1, Ds.Tables("AddBox").Rows(i)("mon"), 0)
@@ -212,7 +218,7 @@ Partial Friend Class GetSanadInfo
                                      1, "اضافات صندوق", IdUserAuto)
             End If
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getAddBox")
         End Try
     End Sub
     ''' <summary>
@@ -227,6 +233,7 @@ Partial Friend Class GetSanadInfo
                                                   ",moeinName " &
                                                   ",d.IdTafsil " &
                                                   ",TafsilName " &
+                                                  ",d.refrence " &
                                                   ",d.disc " &
                                                   ",d.mon " &
                                                   ",d.STATE " &
@@ -236,24 +243,26 @@ Partial Friend Class GetSanadInfo
                                                   "SELECT (101001) AS Idmoein " &
                                                   ",N'موجودی نزد صندوق' AS MoeinName " &
                                                   ",Define_Coding.Nam " &
+                                                  ",Define_Coding.refrence " &
                                                   ",Define_FloatingCoding.FloatGroupCode AS idtafsil " &
                                                   ",Define_FloatingCoding.TafsilName AS TafsilName " &
                                                   ",Moein_Box .disc " &
                                                   ",Moein_Box.mon " &
                                                   ",Moein_Box.T AS STATE " &
-                                                  ",Sanad_AddDecBank.Disc AS AllDisc " &
-                                                  ",Sanad_AddDecBank.D_date " &
-                                                  "FROM Sanad_AddDecBank " &
-                                                  "INNER JOIN Moein_Box ON Sanad_AddDecBank.IDsanadBank = Moein_Bank.ID " &
+                                                  ",Sanad_AddDecBox.Disc AS AllDisc " &
+                                                  ",Sanad_AddDecBox.D_date " &
+                                                  "FROM Sanad_AddDecBox " &
+                                                  "INNER JOIN Moein_Box ON Sanad_AddDecBox.IDsanadBox = Moein_Box.ID " &
                                                   "INNER JOIN Define_Box ON Moein_Box.IDBox = Define_Box.ID " &
                                                   "INNER JOIN Define_Coding ON Define_Box.refrence = Define_Coding.refrence " &
                                                   "LEFT JOIN Define_FloatingCoding ON Define_FloatingCoding.AutoId = Define_Box.ID " &
                                                    "AND StAuto = 1 " &
-                                                  "WHERE Sanad_AddDecBank.id = " & id.ToString &
+                                                  "WHERE Sanad_AddDecBox.id = " & id.ToString &
                                                 " UNION ALL " &
                                                   "SELECT (803031) AS Idmoein " &
                                                    ",N'کسورات' AS MoeinName " &
                                                   ",Define_Coding.Nam " &
+                                                  ",Define_Coding.refrence " &
                                                   ",0 AS idtafsil " &
                                                   ",'' AS TafsilName " &
                                                   ",Sanad_AddDecBox.disc " &
@@ -314,7 +323,7 @@ Partial Friend Class GetSanadInfo
                                            1, "کسورات صندوق", IdUserAuto)
             End If
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetDecBox")
         End Try
     End Sub
 #End Region
