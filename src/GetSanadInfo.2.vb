@@ -97,7 +97,7 @@ Partial Class GetSanadInfo
     "Chk_Id.IdPeople = Define_People.ID WHERE ( Chk_Get_Pay.Kind = 0 AND Chk_Get_Pay.Current_Kind = 1 ) AND (Chk_Get_Pay.Current_Type = 12) AND " & _
     "(Chk_Get_Pay.Current_Number_Type = " & IdSanad & ") UNION ALL SELECT Chk_Get_Pay.ID FROM Chk_Get_Pay INNER JOIN " & _
     "Chk_Id ON Chk_Get_Pay.ID = Chk_Id.Id INNER JOIN Define_Daramad ON Chk_Id.IdDaramad = Define_Daramad.ID WHERE ( Chk_Get_Pay.Kind = 0" & _
-    " AND Chk_Get_Pay.Current_Kind = 1 ) AND (Chk_Get_Pay.Current_Type = 12) AND (Chk_Get_Pay.Current_Number_Type = " & IdSanad & ") ) ) ) AS List "
+    " AND Chk_Get_Pay.Current_Kind = 1 ) AND (Chk_Get_Pay.Current_Type = 12) AND (Chk_Get_Pay.Current_Number_Type = " & IdSanad & ") ) ) AS List "
 
         ' Any failure ends the method silently. Items already added to ItemAutoSanad, and the
         ' advanced counter, stay as they are.
@@ -151,7 +151,7 @@ Partial Class GetSanadInfo
     " AND Chk_Get_Pay.Activ = 1 AND ( Get_Pay_Sanad.MonPayChk > 0 OR Get_Pay_Sanad.MonSellChk > 0 ) AND Current_Type = 12 AND " & _
     "Chk_Get_Pay.Current_Number_Type = " & IdSanad & " UNION ALL SELECT Chk_Get_Pay.ID ,Chk_Get_Pay.GetDate ,Define_Coding.Nam ,define_coding.IdTafsil ,Define_Coding.Idmoein ,Define_Coding.refrence ,CONCAT ( " & _
     "Chk_Get_Pay.Disc ,' ' ,Get_Pay_Sanad.DiscChk ) AS disc ,Chk_Get_Pay.MoneyChk ,1 AS STATE ,( SELECT AllDisc FROM Get_Pay_Sanad" & _
-    " WHERE id = " & IdSanad & " ) AS AllDisc ,( SELECT D_Dat FROM Get_Pay_Sanad WHERE id = " & IdSanad & " ) AS D_Dat FROM Chk_Get_Pay INNER JOIN Chk_State ON" & _
+    " WHERE id = " & IdSanad & " ) AS AllDisc ,( SELECT D_date FROM Get_Pay_Sanad WHERE id = " & IdSanad & " ) AS D_date FROM Chk_Get_Pay INNER JOIN Chk_State ON" & _
     " Chk_Get_Pay.ID = Chk_State.Id INNER JOIN Chk_Id ON Chk_Get_Pay.ID = Chk_Id.Id INNER JOIN Define_People ON Chk_Id.IdPeople " & _
     "= Define_People.ID INNER JOIN Define_Coding ON Define_Coding.refrence = " & RefPayPeople & " LEFT JOIN Get_Pay_Sanad ON Get_Pay_Sanad.Id = " & _
     "Chk_Get_Pay.Number_Type WHERE ( Chk_Get_Pay.Current_Number_Type = " & IdSanad & " AND Chk_State.Current_State = 2 ) AND Chk_State.D_Date = ( " & _
@@ -172,11 +172,11 @@ Partial Class GetSanadInfo
             For I As Integer = 0 To Ds.Tables("payMoney").Rows.Count - 1
         ItemAutoSanad(counter).IdMoein = Ds.Tables("payMoney").Rows(I).Item("IdMoein")
 
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("payMoney").Rows(I).Item("moeinName") Is Nothing, "", Ds.Tables("payMoney").Rows(I).Item("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("payMoney").Rows(I).Item("moeinName")), "", Ds.Tables("payMoney").Rows(I).Item("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("payMoney").Rows(I).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("payMoney").Rows(I).Item("TafsilName") Is Nothing, "", Ds.Tables("payMoney").Rows(I).Item("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("payMoney").Rows(I).Item("TafsilName")), "", Ds.Tables("payMoney").Rows(I).Item("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("payMoney").Rows(I).Item("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("payMoney").Rows(I).Item("Disc") Is Nothing, "", Ds.Tables("payMoney").Rows(I).Item("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("payMoney").Rows(I).Item("Disc")), "", Ds.Tables("payMoney").Rows(I).Item("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("payMoney").Rows(I).Item("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("payMoney").Rows(I).Item("State") = 1, 0, Ds.Tables("payMoney").Rows(I).Item("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("payMoney").Rows(I).Item("State") = 1, Ds.Tables("payMoney").Rows(I).Item("mon"), 0)
@@ -188,8 +188,8 @@ Partial Class GetSanadInfo
 
         ItemAutoSanad(counter).FloatTafsilRef = Ds.Tables("payMoney").Rows(I).Item("IdTafsil")
         ItemAutoSanad(counter).FloatMoeinRef = Ds.Tables("payMoney").Rows(I).Item("Idmoein")
-        ItemAutoSanad(counter).FloatTafsilName = Ds.Tables("payMoney").Rows(I).Item("TafsilName")
-        ItemAutoSanad(counter).FloatMoeinName = Ds.Tables("payMoney").Rows(I).Item("moeinname")
+        ItemAutoSanad(counter).FloatTafsilName = If(IsDBNull(Ds.Tables("payMoney").Rows(I).Item("TafsilName")), "", Ds.Tables("payMoney").Rows(I).Item("TafsilName"))
+        ItemAutoSanad(counter).FloatMoeinName = If(IsDBNull(Ds.Tables("payMoney").Rows(I).Item("moeinname")), "", Ds.Tables("payMoney").Rows(I).Item("moeinname"))
         ItemAutoSanad(counter).idchk = 0
         counter += 1
         ' The totals use the same State test as Bed and Bes, so the balance check matches the
