@@ -21,7 +21,7 @@ Partial Friend Class GetSanadInfo
             If Not PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Open()
             ' The user stored on the source record is read first and passed on to SaveManualsanad
             ' as the last argument.
-            Using cmd2 As New SqlClient.SqlCommand("select iduser from Sanad_BOXTBOX where Id=" & id.ToString, PublicFunction.ConectionBank)
+            Using cmd2 As New SqlClient.SqlCommand("select iduser from Sanad_AddDecBox where Id=" & id.ToString, PublicFunction.ConectionBank)
                 IdUserAuto = cmd2.ExecuteScalar
             End Using
 
@@ -57,11 +57,11 @@ Partial Friend Class GetSanadInfo
                 ' The subquery picks the moein name from the coding row with IdTafsil = 0, that
                 ' is, the moein-level entry.
                 PublicFunction.ItemAutoSanad(counter).IdMoein = Ds.Tables("DecBox").Rows(i).Item("IdMoein")
-                PublicFunction.ItemAutoSanad(counter).MoeinName = If(Ds.Tables("DecBox").Rows(i).Item("moeinName") Is Nothing, "", Ds.Tables("DecBox").Rows(i).Item("moeinName"))
+                PublicFunction.ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("DecBox").Rows(i).Item("moeinName")), "", Ds.Tables("DecBox").Rows(i).Item("moeinName"))
                 PublicFunction.ItemAutoSanad(counter).IdTafsil = Ds.Tables("DecBox").Rows(i).Item("IdTafsil")
-                PublicFunction.ItemAutoSanad(counter).TafsilName = If(Ds.Tables("DecBox").Rows(i).Item("TafsilName") Is Nothing, "", Ds.Tables("DecBox").Rows(i).Item("TafsilName"))
+                PublicFunction.ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("DecBox").Rows(i).Item("TafsilName")), "", Ds.Tables("DecBox").Rows(i).Item("TafsilName"))
                 PublicFunction.ItemAutoSanad(counter).Refrence = Ds.Tables("DecBox").Rows(i).Item("Refrence")
-                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("DecBox").Rows(i).Item("Disc") Is Nothing, "", Ds.Tables("DecBox").Rows(i).Item("Disc"))
+                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("DecBox").Rows(i).Item("Disc")), "", Ds.Tables("DecBox").Rows(i).Item("Disc"))
                 PublicFunction.ItemAutoSanad(counter).State = Ds.Tables("DecBox").Rows(i).Item("State")
                 ' State 1 puts mon in Bes and anything else puts it in Bed. For example, Flag 1
                 ' with mon 500 gives a counter line of Bed 500, and box lines with T = 1 totalling
@@ -91,6 +91,8 @@ Partial Friend Class GetSanadInfo
                                            typeSanad, id, 0, 1, "کسورات صندوق", IdUserAuto)
             End If
         Catch ex As Exception
+            If Not PublicFunction.ConectionBank.State = ConnectionState.Closed Then PublicFunction.ConectionBank.Close()
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getDecBox")
         End Try
     End Sub
     ''' <summary>
@@ -110,10 +112,10 @@ Partial Friend Class GetSanadInfo
             ' The bank side uses fixed moein 101002. Tafsil comes from the bank's floating code
             ' with StAuto = 2, and the left join keeps the line even when the bank has none. The
             ' counter line uses fixed moein 603005 with tafsil 0.
-            Dta = New SqlClient.SqlDataAdapter("SELECT d.Idmoein , moeinName ,d.IdTafsil , TafsilName ,d.disc ,d.mon ,d.STATE ,AllDisc ,D_date FROM (" _
-                                                      & " SELECT (101002) as Idmoein ,N'موجودی نزد بانک ها' as MoeinName ,Define_Coding.Nam ,Define_FloatingCoding.FloatGroupCode as idtafsil ,Define_FloatingCoding.TafsilName as TafsilName ,Moein_Bank.disc ,Moein_Bank.mon ,Moein_Bank.T AS STATE ,Sanad_AddDecBank.Disc AS AllDisc ,Sanad_AddDecBank.D_date FROM Sanad_AddDecBank INNER JOIN Moein_Bank ON Sanad_AddDecBank.IDsanadBank = Moein_Bank.ID INNER JOIN Define_bank ON Moein_Bank.Idbank = Define_bank.ID INNER JOIN Define_Coding ON Define_bank.refrence = Define_Coding.refrence left join Define_FloatingCoding on Define_FloatingCoding.AutoId=Define_Bank.ID and StAuto=2 WHERE Sanad_AddDecBank.id = " & id.ToString &
-                                                      " UNION ALL SELECT (603005) as Idmoein ,N'اضافات' as MoeinName ,Define_Coding.Nam ,0 as idtafsil ,'' as TafsilName ,Sanad_AddDecBank.disc ,Sanad_AddDecBank.mon ,abs(Sanad_AddDecBank.Flag - 1) STATE ,Sanad_AddDecBank.Disc AS AllDisc ,Sanad_AddDecBank.D_date FROM Sanad_AddDecBank INNER JOIN Define_Coding ON Define_Coding.refrence = " &
-                                                      "603005 WHERE Sanad_AddDecBank.id = " & id.ToString &
+            Dta = New SqlClient.SqlDataAdapter("SELECT d.Idmoein , moeinName ,d.IdTafsil , TafsilName ,d.refrence ,d.disc ,d.mon ,d.STATE ,AllDisc ,D_date FROM (" _
+                                                      & " SELECT (101002) as Idmoein ,N'موجودی نزد بانک ها' as MoeinName ,Define_Coding.Nam ,Define_FloatingCoding.FloatGroupCode as idtafsil ,Define_FloatingCoding.TafsilName as TafsilName ,Define_Coding.refrence ,Moein_Bank.disc ,Moein_Bank.mon ,Moein_Bank.T AS STATE ,Sanad_AddDecBank.Disc AS AllDisc ,Sanad_AddDecBank.D_date FROM Sanad_AddDecBank INNER JOIN Moein_Bank ON Sanad_AddDecBank.IDsanadBank = Moein_Bank.ID INNER JOIN Define_bank ON Moein_Bank.Idbank = Define_bank.ID INNER JOIN Define_Coding ON Define_bank.refrence = Define_Coding.refrence left join Define_FloatingCoding on Define_FloatingCoding.AutoId=Define_Bank.ID and StAuto=2 WHERE Sanad_AddDecBank.id = " & id.ToString &
+                                                      " UNION ALL SELECT (603005) as Idmoein ,N'اضافات' as MoeinName ,Define_Coding.Nam ,0 as idtafsil ,'' as TafsilName ,Define_Coding.refrence ,Sanad_AddDecBank.disc ,Sanad_AddDecBank.mon ,abs(Sanad_AddDecBank.Flag - 1) STATE ,Sanad_AddDecBank.Disc AS AllDisc ,Sanad_AddDecBank.D_date FROM Sanad_AddDecBank INNER JOIN Define_Coding ON Define_Coding.refrence = " &
+                                                      refk & " WHERE Sanad_AddDecBank.id = " & id.ToString &
                                                       " ) AS d ORDER BY STATE", PublicFunction.DataSource)
             Ds.Clear()
             Dta.Fill(Ds, "AddBank")
@@ -190,11 +192,11 @@ Partial Friend Class GetSanadInfo
             Dim SumSafheBes As Long = 0
             For i As Integer = 0 To Ds.Tables("AddBank").Rows.Count - 1
                 PublicFunction.ItemAutoSanad(counter).IdMoein = Ds.Tables("AddBank").Rows(i).Item("IdMoein")
-                PublicFunction.ItemAutoSanad(counter).MoeinName = If(Ds.Tables("AddBank").Rows(i).Item("moeinName") Is Nothing, "", Ds.Tables("AddBank").Rows(i).Item("moeinName"))
+                PublicFunction.ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("AddBank").Rows(i).Item("moeinName")), "", Ds.Tables("AddBank").Rows(i).Item("moeinName"))
                 PublicFunction.ItemAutoSanad(counter).IdTafsil = Ds.Tables("AddBank").Rows(i).Item("IdTafsil")
-                PublicFunction.ItemAutoSanad(counter).TafsilName = If(Ds.Tables("AddBank").Rows(i).Item("TafsilName") Is Nothing, "", Ds.Tables("AddBank").Rows(i).Item("TafsilName"))
+                PublicFunction.ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("AddBank").Rows(i).Item("TafsilName")), "", Ds.Tables("AddBank").Rows(i).Item("TafsilName"))
                 PublicFunction.ItemAutoSanad(counter).Refrence = Ds.Tables("AddBank").Rows(i).Item("Refrence")
-                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("AddBank").Rows(i).Item("Disc") Is Nothing, "", Ds.Tables("AddBank").Rows(i).Item("Disc"))
+                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("AddBank").Rows(i).Item("Disc")), "", Ds.Tables("AddBank").Rows(i).Item("Disc"))
                 PublicFunction.ItemAutoSanad(counter).State = Ds.Tables("AddBank").Rows(i).Item("State")
                 PublicFunction.ItemAutoSanad(counter).Bed = If(Ds.Tables("AddBank").Rows(i).Item("State") = 1, 0, Ds.Tables("AddBank").Rows(i).Item("mon"))
                 PublicFunction.ItemAutoSanad(counter).Bes = If(Ds.Tables("AddBank").Rows(i).Item("State") = 1, Ds.Tables("AddBank").Rows(i).Item("mon"), 0)
@@ -213,6 +215,8 @@ Partial Friend Class GetSanadInfo
                                            typeSanad, id, 0, 1, "اضافات بانک", IdUserAuto)
             End If
         Catch ex As Exception
+            If Not PublicFunction.ConectionBank.State = ConnectionState.Closed Then PublicFunction.ConectionBank.Close()
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getAddBank")
         End Try
     End Sub
 
