@@ -4,7 +4,7 @@ Partial Class GetSanadInfo
     ''' <summary>
     ''' Builds voucher lines for one Sanad_BOXTBOX record. Its IdSanadBed entry becomes the debit
     ''' line (State 0) and its IdSanadBes entry the credit line (State 1). Any exception is
-    ''' swallowed, so a failure just ends the call with nothing saved and no signal to the caller.
+    ''' reported through GetError, so a failure ends the call with nothing saved and a message.
     ''' </summary>
     Friend Sub getBoxToBox(ByVal id As Integer, ByVal typeSanad As String)
         'tbcodeBed= idhesabBes
@@ -48,11 +48,11 @@ Partial Class GetSanadInfo
             Dim bedbes1 As Long = 0
             For index As Integer = 0 To Ds.Tables("BoxToBox").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("BoxToBox").Rows(index)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("BoxToBox").Rows(index)("moeinName") Is Nothing, "", Ds.Tables("BoxToBox").Rows(index)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("BoxToBox").Rows(index)("moeinName")), "", Ds.Tables("BoxToBox").Rows(index)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("BoxToBox").Rows(index)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("BoxToBox").Rows(index)("TafsilName") Is Nothing, "", Ds.Tables("BoxToBox").Rows(index)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("BoxToBox").Rows(index)("TafsilName")), "", Ds.Tables("BoxToBox").Rows(index)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("BoxToBox").Rows(index)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("BoxToBox").Rows(index)("Disc") Is Nothing, "", Ds.Tables("BoxToBox").Rows(index)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("BoxToBox").Rows(index)("Disc")), "", Ds.Tables("BoxToBox").Rows(index)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("BoxToBox").Rows(index)("State")
                 ' State 1 puts mon in Bes and 0 in Bed. Any other State puts mon in Bed. Each line
                 ' is one-sided.
@@ -81,7 +81,8 @@ Partial Class GetSanadInfo
                                        1, ItemAutoSanad, 0, 1, typeSanad, id,
                                        0, 1, "صندوق به صندوق", IdUserAuto)
         Catch ex As Exception
-
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getBoxToBox")
         End Try
 
     End Sub
@@ -177,11 +178,11 @@ Partial Class GetSanadInfo
             Dim bedbes1 As Long = 0
             For index As Integer = 0 To Ds.Tables("BankToBank").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("BankToBank").Rows(index)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("BankToBank").Rows(index)("moeinName") Is Nothing, "", Ds.Tables("BankToBank").Rows(index)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("BankToBank").Rows(index)("moeinName")), "", Ds.Tables("BankToBank").Rows(index)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("BankToBank").Rows(index)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("BankToBank").Rows(index)("TafsilName") Is Nothing, "", Ds.Tables("BankToBank").Rows(index)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("BankToBank").Rows(index)("TafsilName")), "", Ds.Tables("BankToBank").Rows(index)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("BankToBank").Rows(index)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("BankToBank").Rows(index)("Disc") Is Nothing, "", Ds.Tables("BankToBank").Rows(index)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("BankToBank").Rows(index)("Disc")), "", Ds.Tables("BankToBank").Rows(index)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("BankToBank").Rows(index)("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("BankToBank").Rows(index)("State") = 1, 0, Ds.Tables("BankToBank").Rows(index)("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("BankToBank").Rows(index)("State") = 1, Ds.Tables("BankToBank").Rows(index)("mon"), 0)
@@ -201,7 +202,8 @@ Partial Class GetSanadInfo
                                        1, ItemAutoSanad, 0, 1, typeSanad, id,
                                        0, 1, "بانک به بانک", IdUserAuto)
         Catch ex As Exception
-
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getBankToBank")
         End Try
 
     End Sub

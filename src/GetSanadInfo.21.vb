@@ -37,7 +37,7 @@ Partial Class GetSanadInfo
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("DecBank").Rows(i)("IdMoein")
                 ItemAutoSanad(counter).MoeinName = If(Ds.Tables("DecBank").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("DecBank").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("DecBank").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("DecBank").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("DecBank").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("DecBank").Rows(i)("TafsilName")), "", Ds.Tables("DecBank").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = 0
                 ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("DecBank").Rows(i)("Disc") Is Nothing, "", Ds.Tables("DecBank").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("DecBank").Rows(i)("State")
@@ -53,7 +53,7 @@ Partial Class GetSanadInfo
             Next
             ' Nothing is saved unless debits equal credits, and an unbalanced voucher ends here
             ' without any message. With no rows both totals are 0, so this branch is entered, and
-            ' outside preview Rows(0) throws. The empty Catch swallows that.
+            ' outside preview Rows(0) throws. The Catch logs that.
             If totalBed = totalBes Then
                 ' In preview the lines stay filled in ItemAutoSanad but are not saved.
                 If isPreview Then Exit Sub
@@ -62,6 +62,7 @@ Partial Class GetSanadInfo
                 ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("DecBank").Rows(0)("AllDisc"), Ds.Tables("DecBank").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "کسورات بانک", IdUserAuto)
             End If
         Catch ex As Exception
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, "GetSanadInfo", "NewgetDecBank")
         End Try
     End Sub
 
@@ -104,12 +105,12 @@ Partial Class GetSanadInfo
             For i As Integer = 0 To Ds.Tables("DecBank").Rows.Count - 1
 
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("DecBank").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("DecBank").Rows(i)("moeinName") Is Nothing, "", Ds.Tables("DecBank").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("DecBank").Rows(i)("moeinName")), "", Ds.Tables("DecBank").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("DecBank").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("DecBank").Rows(i)("TafsilName") Is Nothing, "", Ds.Tables("DecBank").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("DecBank").Rows(i)("TafsilName")), "", Ds.Tables("DecBank").Rows(i)("TafsilName"))
                 ' Unlike NewgetDecBank, each line keeps its coding reference from the query.
                 ItemAutoSanad(counter).Refrence = Ds.Tables("DecBank").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("DecBank").Rows(i)("Disc") Is Nothing, "", Ds.Tables("DecBank").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("DecBank").Rows(i)("Disc")), "", Ds.Tables("DecBank").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("DecBank").Rows(i)("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("DecBank").Rows(i)("State") = 1, 0, Ds.Tables("DecBank").Rows(i)("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("DecBank").Rows(i)("State") = 1, Ds.Tables("DecBank").Rows(i)("mon"), 0)
@@ -124,6 +125,8 @@ Partial Class GetSanadInfo
                 ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("DecBank").Rows(0)("AllDisc"), Ds.Tables("DecBank").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "کسورات بانک", IdUserAuto)
             End If
         Catch ex As Exception
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, "GetSanadInfo", "getDecBank")
         End Try
     End Sub
     Private Sub FindAndConvertFactorChargByFactorBuy(ByVal IdFactor As String)
@@ -142,8 +145,8 @@ Partial Class GetSanadInfo
                 getFactorCharge(dr("Id"), 9)
             Next
         Catch ex As Exception
-            ' Here errors close the shared connection and are logged, while the deduction methods
-            ' swallow theirs.
+            ' Here errors close the shared connection and are logged, as in the deduction
+            ' methods.
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, "GetSanadInfo", "FindAndConvertOtherChargByFactorBuy")
         End Try
