@@ -6,8 +6,8 @@ Partial Class GetSanadInfo
     ''' Builds voucher items for a box-to-box transfer and saves them when the two sides balance.
     ''' </summary>
     Friend Sub BoxToBox(IdSanad As Long, StateSanad As String)
-        ' Every exception is swallowed here, so the caller can't tell a saved voucher from a
-        ' failed one.
+        ' Every exception is shown through GetError, so a failed voucher can be told from a
+        ' saved one.
         Try
 
             ' The connection is opened only for the user lookup and closed right after it. The
@@ -56,11 +56,11 @@ Partial Class GetSanadInfo
             For i = 0 To Ds.Tables("BoxToBox").Rows.Count - 1
                 'تفصیل
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("BoxToBox").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(IsNothing(Ds.Tables("BoxToBox").Rows(i)("moeinName")), "", Ds.Tables("BoxToBox").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("BoxToBox").Rows(i)("moeinName")), "", Ds.Tables("BoxToBox").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("BoxToBox").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(IsNothing(Ds.Tables("BoxToBox").Rows(i)("TafsilName")), "", Ds.Tables("BoxToBox").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("BoxToBox").Rows(i)("TafsilName")), "", Ds.Tables("BoxToBox").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("BoxToBox").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(IsNothing(Ds.Tables("BoxToBox").Rows(i)("Disc")), "", Ds.Tables("BoxToBox").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("BoxToBox").Rows(i)("Disc")), "", Ds.Tables("BoxToBox").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("BoxToBox").Rows(i)("State")
                 ' State 1 puts the amount in Bes and zero in Bed; any other State puts it in Bed.
                 ' For example, mon 500 with State 0 gives Bed 500 and Bes 0.
@@ -84,10 +84,11 @@ Partial Class GetSanadInfo
             If Not isPreview Then
                 ' The voucher header (AllDisc, D_date) comes from the first row, since every union
                 ' branch selects the same header columns. With no rows, both sums are 0, this line
-                ' throws, the catch swallows it, and nothing is saved.
+                ' throws, the catch shows it, and nothing is saved.
                 ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("BoxToBox").Rows(0)("AllDisc"), Ds.Tables("BoxToBox").Rows(0)("D_date"), "", CStr(1), CStr(1), ItemAutoSanad, CStr(0), 1, StateSanad, IdSanad, CStr(0), 1, "صندوق به صندوق", IdUserAuto)
             End If
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "BoxToBox")
         End Try
 
 
@@ -138,11 +139,11 @@ Partial Class GetSanadInfo
             For i = 0 To Ds.Tables("BankToBank").Rows.Count - 1
                 'تفصیل
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("BankToBank").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(IsNothing(Ds.Tables("BankToBank").Rows(i)("moeinName")), "", Ds.Tables("BankToBank").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("BankToBank").Rows(i)("moeinName")), "", Ds.Tables("BankToBank").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("BankToBank").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(IsNothing(Ds.Tables("BankToBank").Rows(i)("TafsilName")), "", Ds.Tables("BankToBank").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("BankToBank").Rows(i)("TafsilName")), "", Ds.Tables("BankToBank").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("BankToBank").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(IsNothing(Ds.Tables("BankToBank").Rows(i)("Disc")), "", Ds.Tables("BankToBank").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("BankToBank").Rows(i)("Disc")), "", Ds.Tables("BankToBank").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("BankToBank").Rows(i)("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("BankToBank").Rows(i)("State") = 1, 0, Ds.Tables("BankToBank").Rows(i)("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("BankToBank").Rows(i)("State") = 1, Ds.Tables("BankToBank").Rows(i)("mon"), 0)
@@ -159,6 +160,7 @@ Partial Class GetSanadInfo
                 ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("BankToBank").Rows(0)("AllDisc"), Ds.Tables("BankToBank").Rows(0)("D_date"), "", CStr(1), CStr(1), ItemAutoSanad, CStr(0), 1, StateSanad, IdSanad, CStr(0), 1, "بانک به بانک", IdUserAuto)
             End If
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "BankToBank")
         End Try
 
 
@@ -207,11 +209,11 @@ Partial Class GetSanadInfo
             For i = 0 To Ds.Tables("BoxToBank").Rows.Count - 1
                 'تفصیل
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("BoxToBank").Rows(i)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(IsNothing(Ds.Tables("BoxToBank").Rows(i)("moeinName")), "", Ds.Tables("BoxToBank").Rows(i)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("BoxToBank").Rows(i)("moeinName")), "", Ds.Tables("BoxToBank").Rows(i)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("BoxToBank").Rows(i)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(IsNothing(Ds.Tables("BoxToBank").Rows(i)("TafsilName")), "", Ds.Tables("BoxToBank").Rows(i)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("BoxToBank").Rows(i)("TafsilName")), "", Ds.Tables("BoxToBank").Rows(i)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("BoxToBank").Rows(i)("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(IsNothing(Ds.Tables("BoxToBank").Rows(i)("Disc")), "", Ds.Tables("BoxToBank").Rows(i)("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("BoxToBank").Rows(i)("Disc")), "", Ds.Tables("BoxToBank").Rows(i)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("BoxToBank").Rows(i)("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("BoxToBank").Rows(i)("State") = 1, 0, Ds.Tables("BoxToBank").Rows(i)("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("BoxToBank").Rows(i)("State") = 1, Ds.Tables("BoxToBank").Rows(i)("mon"), 0)
@@ -228,6 +230,7 @@ Partial Class GetSanadInfo
                 ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("BoxToBank").Rows(0)("AllDisc"), Ds.Tables("BoxToBank").Rows(0)("D_date"), "", CStr(1), CStr(1), ItemAutoSanad, CStr(0), 1, StateSanad, IdSanad, CStr(0), 1, "انتقالات بانک و صندوق", IdUserAuto)
             End If
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "BoxToBank")
         End Try
 
 
