@@ -13,7 +13,7 @@ Partial Class GetSanadInfo
     ''' <summary>
     ''' Builds voucher lines for a cash-box addition: one default-account row plus one row per box
     ''' line. It saves them only if debits equal credits and this is not a preview. Any exception is
-    ''' swallowed.
+    ''' shown through GetError.
     ''' </summary>
     Friend Sub AddBox(ByVal IdSanad As Long, ByVal StateSanad As String)
         Try
@@ -93,11 +93,11 @@ Partial Class GetSanadInfo
                 ' counter is a class field and is not reset in this method, so rows are written
                 ' from whatever index it holds when the loop starts.
                 PublicFunction.ItemAutoSanad(counter).IdMoein = Me.Ds.Tables("AddBox").Rows(i)("IdMoein")
-                PublicFunction.ItemAutoSanad(counter).MoeinName = If(Me.Ds.Tables("AddBox").Rows(i)("moeinName") Is Nothing, "", Me.Ds.Tables("AddBox").Rows(i)("moeinName"))
+                PublicFunction.ItemAutoSanad(counter).MoeinName = If(IsDBNull(Me.Ds.Tables("AddBox").Rows(i)("moeinName")), "", Me.Ds.Tables("AddBox").Rows(i)("moeinName"))
                 PublicFunction.ItemAutoSanad(counter).IdTafsil = Me.Ds.Tables("AddBox").Rows(i)("IdTafsil")
-                PublicFunction.ItemAutoSanad(counter).TafsilName = If(Me.Ds.Tables("AddBox").Rows(i)("TafsilName") Is Nothing, "", Me.Ds.Tables("AddBox").Rows(i)("TafsilName"))
+                PublicFunction.ItemAutoSanad(counter).TafsilName = If(IsDBNull(Me.Ds.Tables("AddBox").Rows(i)("TafsilName")), "", Me.Ds.Tables("AddBox").Rows(i)("TafsilName"))
                 PublicFunction.ItemAutoSanad(counter).Refrence = Me.Ds.Tables("AddBox").Rows(i)("Refrence")
-                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(Me.Ds.Tables("AddBox").Rows(i)("Disc") Is Nothing, "", Me.Ds.Tables("AddBox").Rows(i)("Disc"))
+                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Me.Ds.Tables("AddBox").Rows(i)("Disc")), "", Me.Ds.Tables("AddBox").Rows(i)("Disc"))
                 PublicFunction.ItemAutoSanad(counter).State = Me.Ds.Tables("AddBox").Rows(i)("State")
                 ' State 1 makes the line a credit (Bes), and any other State makes it a debit
                 ' (Bed). For example, mon 500 with State 1 gives Bed 0 and Bes 500.
@@ -122,9 +122,10 @@ Partial Class GetSanadInfo
             End If
             ' Rows(0) works whichever branch comes first, because every row reads AllDisc and
             ' D_date from the same Sanad_AddDecBox row. With no rows, both sums are 0 and pass the
-            ' balance check, but Rows(0) then throws, and the Catch swallows it.
+            ' balance check, but Rows(0) then throws, and the Catch shows it through GetError.
             ManualSanad.SaveManualsanad(0, PublicFunction.Id_User, "", Me.Ds.Tables("AddBox").Rows(0)("AllDisc"), Ds.Tables("AddBox").Rows(0)("D_date"), "", 1, 1, PublicFunction.ItemAutoSanad, 0, 1, StateSanad, IdSanad, 0, 1, "اضافات صندوق", Me.IdUserAuto)
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "AddBox")
 
         End Try
 
@@ -151,7 +152,7 @@ Partial Class GetSanadInfo
         End Using
 
         ' The lookup above runs outside the Try, so a missing first row or a failed query reaches
-        ' the caller here. In AddBox the same failure is swallowed.
+        ' the caller here. In AddBox the same failure is shown by its Catch.
         If PublicFunction.ConectionBank.State = ConnectionState.Open = False Then PublicFunction.ConectionBank.Open()
 
         NewRef = dta_.Rows.Item(0)("NewRef")
@@ -197,11 +198,11 @@ Partial Class GetSanadInfo
             Dim sumbes As Long = 0
             For i As Integer = 0 To Me.Ds.Tables("DecBox").Rows.Count - 1
                 PublicFunction.ItemAutoSanad(counter).IdMoein = Me.Ds.Tables("DecBox").Rows(i)("IdMoein")
-                PublicFunction.ItemAutoSanad(counter).MoeinName = If(Me.Ds.Tables("DecBox").Rows(i)("moeinName") Is Nothing, "", Me.Ds.Tables("DecBox").Rows(i)("moeinName"))
+                PublicFunction.ItemAutoSanad(counter).MoeinName = If(IsDBNull(Me.Ds.Tables("DecBox").Rows(i)("moeinName")), "", Me.Ds.Tables("DecBox").Rows(i)("moeinName"))
                 PublicFunction.ItemAutoSanad(counter).IdTafsil = Me.Ds.Tables("DecBox").Rows(i)("IdTafsil")
-                PublicFunction.ItemAutoSanad(counter).TafsilName = If(Me.Ds.Tables("DecBox").Rows(i)("TafsilName") Is Nothing, "", Me.Ds.Tables("DecBox").Rows(i)("TafsilName"))
+                PublicFunction.ItemAutoSanad(counter).TafsilName = If(IsDBNull(Me.Ds.Tables("DecBox").Rows(i)("TafsilName")), "", Me.Ds.Tables("DecBox").Rows(i)("TafsilName"))
                 PublicFunction.ItemAutoSanad(counter).Refrence = Me.Ds.Tables("DecBox").Rows(i)("Refrence")
-                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(Me.Ds.Tables("DecBox").Rows(i)("Disc") Is Nothing, "", Me.Ds.Tables("DecBox").Rows(i)("Disc"))
+                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Me.Ds.Tables("DecBox").Rows(i)("Disc")), "", Me.Ds.Tables("DecBox").Rows(i)("Disc"))
                 PublicFunction.ItemAutoSanad(counter).State = Me.Ds.Tables("DecBox").Rows(i)("State")
                 PublicFunction.ItemAutoSanad(counter).Bed = If(Me.Ds.Tables("DecBox").Rows(i)("State") = 1, 0, Me.Ds.Tables("DecBox").Rows(i)("mon"))
                 PublicFunction.ItemAutoSanad(counter).Bes = If(Me.Ds.Tables("DecBox").Rows(i)("State") = 1, Me.Ds.Tables("DecBox").Rows(i)("mon"), 0)
@@ -224,6 +225,7 @@ Partial Class GetSanadInfo
             ' are used comes from ReturnQuery with StateSanad.
             ManualSanad.SaveManualsanad(0, PublicFunction.Id_User, "", Me.Ds.Tables("DecBox").Rows(0)("AllDisc"), Ds.Tables("DecBox").Rows(0)("D_date"), "", 1, 1, PublicFunction.ItemAutoSanad, 0, 1, StateSanad, IdSanad, 0, 1, "کسورات صندوق", Me.IdUserAuto)
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "DecBox")
 
         End Try
 
@@ -295,11 +297,11 @@ Partial Class GetSanadInfo
             Dim sumbes As Long = 0
             For i As Integer = 0 To Me.Ds.Tables("AddBank").Rows.Count - 1
                 PublicFunction.ItemAutoSanad(counter).IdMoein = Me.Ds.Tables("AddBank").Rows(i)("IdMoein")
-                PublicFunction.ItemAutoSanad(counter).MoeinName = If(Me.Ds.Tables("AddBank").Rows(i)("moeinName") Is Nothing, "", Me.Ds.Tables("AddBank").Rows(i)("moeinName"))
+                PublicFunction.ItemAutoSanad(counter).MoeinName = If(IsDBNull(Me.Ds.Tables("AddBank").Rows(i)("moeinName")), "", Me.Ds.Tables("AddBank").Rows(i)("moeinName"))
                 PublicFunction.ItemAutoSanad(counter).IdTafsil = Me.Ds.Tables("AddBank").Rows(i)("IdTafsil")
-                PublicFunction.ItemAutoSanad(counter).TafsilName = If(Me.Ds.Tables("AddBank").Rows(i)("TafsilName") Is Nothing, "", Me.Ds.Tables("AddBank").Rows(i)("TafsilName"))
+                PublicFunction.ItemAutoSanad(counter).TafsilName = If(IsDBNull(Me.Ds.Tables("AddBank").Rows(i)("TafsilName")), "", Me.Ds.Tables("AddBank").Rows(i)("TafsilName"))
                 PublicFunction.ItemAutoSanad(counter).Refrence = Me.Ds.Tables("AddBank").Rows(i)("Refrence")
-                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(Me.Ds.Tables("AddBank").Rows(i)("Disc") Is Nothing, "", Me.Ds.Tables("AddBank").Rows(i)("Disc"))
+                PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Me.Ds.Tables("AddBank").Rows(i)("Disc")), "", Me.Ds.Tables("AddBank").Rows(i)("Disc"))
                 PublicFunction.ItemAutoSanad(counter).State = Me.Ds.Tables("AddBank").Rows(i)("State")
                 PublicFunction.ItemAutoSanad(counter).Bed = If(Me.Ds.Tables("AddBank").Rows(i)("State") = 1, 0, Me.Ds.Tables("AddBank").Rows(i)("mon"))
                 PublicFunction.ItemAutoSanad(counter).Bes = If(Me.Ds.Tables("AddBank").Rows(i)("State") = 1, Me.Ds.Tables("AddBank").Rows(i)("mon"), 0)
@@ -321,6 +323,7 @@ Partial Class GetSanadInfo
             ManualSanad.SaveManualsanad(0, PublicFunction.Id_User, "", Me.Ds.Tables("AddBank").Rows(0)("AllDisc"), Ds.Tables("AddBank").Rows(0)("D_date"), "", 1, 1, PublicFunction.ItemAutoSanad, 0, 1, StateSanad,
                                         IdSanad, 0, 1, "اضافات بانک", Me.IdUserAuto)
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "AddBank")
 
         End Try
 
