@@ -66,11 +66,11 @@ Partial Class GetSanadInfo
             ' Lines are written from the current value of counter, which this method never resets.
             For index = 0 To Ds.Tables("DecBank").Rows.Count - 1 Step 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("DecBank").Rows(index).Item("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("DecBank").Rows(index).Item("moeinName") Is Nothing, "", Ds.Tables("DecBank").Rows(index).Item("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("DecBank").Rows(index).Item("moeinName")), "", Ds.Tables("DecBank").Rows(index).Item("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("DecBank").Rows(index).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("DecBank").Rows(index).Item("TafsilName") Is Nothing, "", Ds.Tables("DecBank").Rows(index).Item("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("DecBank").Rows(index).Item("TafsilName")), "", Ds.Tables("DecBank").Rows(index).Item("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("DecBank").Rows(index).Item("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("DecBank").Rows(index).Item("Disc") Is Nothing, "", Ds.Tables("DecBank").Rows(index).Item("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("DecBank").Rows(index).Item("Disc")), "", Ds.Tables("DecBank").Rows(index).Item("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("DecBank").Rows(index).Item("State")
                 ' State 1 puts mon in Bes and anything else puts it in Bed. For example, mon 500
                 ' with State 1 gives Bed 0 and Bes 500.
@@ -133,11 +133,11 @@ Partial Class GetSanadInfo
             ' else goes to Bed.
             For index = 0 To Ds.Tables("PTP").Rows.Count - 1 Step 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("PTP").Rows(index).Item("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("PTP").Rows(index).Item("moeinName") Is Nothing, "", Ds.Tables("PTP").Rows(index).Item("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("PTP").Rows(index).Item("moeinName")), "", Ds.Tables("PTP").Rows(index).Item("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("PTP").Rows(index).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("PTP").Rows(index).Item("TafsilName") Is Nothing, "", Ds.Tables("PTP").Rows(index).Item("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("PTP").Rows(index).Item("TafsilName")), "", Ds.Tables("PTP").Rows(index).Item("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("PTP").Rows(index).Item("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("PTP").Rows(index).Item("Disc") Is Nothing, "", Ds.Tables("PTP").Rows(index).Item("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("PTP").Rows(index).Item("Disc")), "", Ds.Tables("PTP").Rows(index).Item("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("PTP").Rows(index).Item("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("PTP").Rows(index).Item("State") = 1, 0, Ds.Tables("PTP").Rows(index).Item("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("PTP").Rows(index).Item("State") = 1, Ds.Tables("PTP").Rows(index).Item("mon"), 0)
@@ -155,10 +155,11 @@ Partial Class GetSanadInfo
             If isPreview Then
                 Exit Sub
             End If
-            ' Any exception in this block is swallowed, so the caller gets no signal that the
-            ' voucher was not saved.
+            ' Any exception in this block is shown through GetError, so a voucher that was not
+            ' saved is signalled.
             SaveManualsanad(0, Id_User, "", Ds.Tables("PTP").Rows(0).Item("AllDisc"), Ds.Tables("PTP").Rows(0).Item("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, StateSanad, IdSanad, 0, 1, "طرف حساب به طرف حساب", IdUserAuto)
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "PTP")
         End Try
     End Sub
 
