@@ -36,7 +36,7 @@ Partial Class GetSanadInfo
             ' State 0 rows are debits from the charge items. A missing box, bank or person drops
             ' that branch because of the inner joins. With MojodyKalaOnFactorCharge set, items go
             ' to the RefCode account with IdTafsil 0. Its GROUP BY merges items that share
-            ' description and amount into one row. Without the flag, each item keeps its stauto 8
+            ' description into one row and sums their amounts. Without the flag, each item keeps its stauto 8
             ' floating code.
             Dta = New SqlDataAdapter("select d.Idmoein,(select Nam from Define_Coding where Idgroup=d.Idgroup and idKol=d.idKol and Idmoein=d.Idmoein and IdTafsil=0) as moeinName,
        d.IdTafsil,(select Nam from Define_Coding where Idgroup=d.Idgroup and idKol=d.idKol and Idmoein=d.Idmoein and IdTafsil=d.IdTafsil) as TafsilName,
@@ -66,7 +66,7 @@ Partial Class GetSanadInfo
        inner Join Define_Charge on kalaFactorCharge.IdCharge=Define_Charge.ID 
  inner join Define_FloatingCoding on Define_Charge.id=Define_FloatingCoding.AutoId And Define_FloatingCoding.stauto=8 where ListFactorCharge.Id=" & IdSanad & " ") & " 
         
-) As d " & IIf(MojodyKalaOnFactorCharge, " union all SELECT Idmoein ,Nam As MoeinName , IdTafsil ,'' As TafsilName ,refrence ,CDisc AS disc ,mon ,STATE ,AllDisc ,D_date FROM ( SELECT Define_Coding.Nam ,Define_Coding.Refrence AS Idmoein ,0 As IdTafsil ,0 AS refrence ,kalaFactorCharge.CDisc ,kalaFactorCharge.mon ,0 AS STATE ,ListFactorCharge.Disc AS AllDisc ,ListFactorCharge.D_date FROM ListFactorCharge INNER JOIN kalaFactorCharge ON ListFactorCharge.Id = kalaFactorCharge.IdSanad INNER JOIN Define_Charge ON kalaFactorCharge.IdCharge = Define_Charge.ID INNER JOIN define_coding ON " & RefCode & " = Define_Coding.refrence WHERE ListFactorCharge.Id = " & IdSanad & " ) AS List GROUP BY Nam ,Idmoein ,IdTafsil ,refrence ,CDisc ,mon ,STATE ,AllDisc ,D_date ", ""), PublicFunction.DataSource)
+) As d " & IIf(MojodyKalaOnFactorCharge, " union all SELECT Idmoein ,Nam As MoeinName , IdTafsil ,'' As TafsilName ,refrence ,CDisc AS disc ,SUM(mon) AS mon ,STATE ,AllDisc ,D_date FROM ( SELECT Define_Coding.Nam ,Define_Coding.Refrence AS Idmoein ,0 As IdTafsil ,0 AS refrence ,kalaFactorCharge.CDisc ,kalaFactorCharge.mon ,0 AS STATE ,ListFactorCharge.Disc AS AllDisc ,ListFactorCharge.D_date FROM ListFactorCharge INNER JOIN kalaFactorCharge ON ListFactorCharge.Id = kalaFactorCharge.IdSanad INNER JOIN Define_Charge ON kalaFactorCharge.IdCharge = Define_Charge.ID INNER JOIN define_coding ON " & RefCode & " = Define_Coding.refrence WHERE ListFactorCharge.Id = " & IdSanad & " ) AS List GROUP BY Nam ,Idmoein ,IdTafsil ,refrence ,CDisc ,STATE ,AllDisc ,D_date ", ""), PublicFunction.DataSource)
             ' Fill appends to an existing table, so rows from an earlier run must be cleared
             ' first. Clear empties every table in Ds.
             Ds.Clear()
@@ -80,11 +80,11 @@ Partial Class GetSanadInfo
             MojodyBank2AllCharge = 0
             For i As Integer = 0 To Ds.Tables("FactorCharge").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("FactorCharge").Rows(i).Item("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("FactorCharge").Rows(i).Item("moeinName") Is Nothing, "", Ds.Tables("FactorCharge").Rows(i).Item("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("FactorCharge").Rows(i).Item("moeinName")), "", Ds.Tables("FactorCharge").Rows(i).Item("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("FactorCharge").Rows(i).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("FactorCharge").Rows(i).Item("TafsilName") Is Nothing, "", Ds.Tables("FactorCharge").Rows(i).Item("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("FactorCharge").Rows(i).Item("TafsilName")), "", Ds.Tables("FactorCharge").Rows(i).Item("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("FactorCharge").Rows(i).Item("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("FactorCharge").Rows(i).Item("Disc") Is Nothing, "", Ds.Tables("FactorCharge").Rows(i).Item("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("FactorCharge").Rows(i).Item("Disc")), "", Ds.Tables("FactorCharge").Rows(i).Item("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("FactorCharge").Rows(i).Item("State")
                 ' State 1 goes to Bes and State 0 to Bed. For example, items of 300 and 200 give
                 ' Bed 500, and a box payment of 400 plus a discount of 100 gives Bes 500.
@@ -121,9 +121,9 @@ Partial Class GetSanadInfo
                 ConectionBank.Open()
             End If
             Dim MojodyBankAllCharge, MojodyBank2AllCharge As Long
-            ' The user id is read from ListFactorCharge, while every line below comes from
-            ' ListOtherCharge.
-            Using CMd As New SqlCommand("select iduser from ListFactorCharge where id=" & IdSanad, ConectionBank)
+            ' The user id is read from ListOtherCharge, the same table every line below comes
+            ' from.
+            Using CMd As New SqlCommand("select iduser from ListOtherCharge where id=" & IdSanad, ConectionBank)
                 IdUserAuto = CMd.ExecuteScalar
             End Using
 
@@ -148,11 +148,11 @@ Partial Class GetSanadInfo
             MojodyBank2AllCharge = 0
             For i As Integer = 0 To Ds.Tables("OtherCharge").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("OtherCharge").Rows(i).Item("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("OtherCharge").Rows(i).Item("moeinName") Is Nothing, "", Ds.Tables("OtherCharge").Rows(i).Item("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("OtherCharge").Rows(i).Item("moeinName")), "", Ds.Tables("OtherCharge").Rows(i).Item("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("OtherCharge").Rows(i).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("OtherCharge").Rows(i).Item("TafsilName") Is Nothing, "", Ds.Tables("OtherCharge").Rows(i).Item("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("OtherCharge").Rows(i).Item("TafsilName")), "", Ds.Tables("OtherCharge").Rows(i).Item("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("OtherCharge").Rows(i).Item("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("OtherCharge").Rows(i).Item("Disc") Is Nothing, "", Ds.Tables("OtherCharge").Rows(i).Item("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("OtherCharge").Rows(i).Item("Disc")), "", Ds.Tables("OtherCharge").Rows(i).Item("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("OtherCharge").Rows(i).Item("State")
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("OtherCharge").Rows(i).Item("State") = 1, 0, Ds.Tables("OtherCharge").Rows(i).Item("mon"))
                 ItemAutoSanad(counter).Bes = If(Ds.Tables("OtherCharge").Rows(i).Item("State") = 1, Ds.Tables("OtherCharge").Rows(i).Item("mon"), 0)
