@@ -145,13 +145,15 @@ Partial Class GetSanadInfo
             If ConectionBank.State = ConnectionState.Open = False Then
                 ConectionBank.Open()
             End If
-            Using cmd As New SqlCommand("select iduser from " & strMasterList & " where IdFactor=" & idFactor, ConectionBank)
-                IdUserAuto = cmd.ExecuteScalar
-            End Using
-
-            If ConectionBank.State <> ConnectionState.Closed Then
-                ConectionBank.Close()
-            End If
+            Try
+                Using cmd As New SqlCommand("select iduser from " & strMasterList & " where IdFactor=" & idFactor, ConectionBank)
+                    IdUserAuto = cmd.ExecuteScalar
+                End Using
+            Finally
+                If ConectionBank.State <> ConnectionState.Closed Then
+                    ConectionBank.Close()
+                End If
+            End Try
 
             Dim strCO As String = ""
             Dim strk As String = "idkala"
@@ -873,6 +875,7 @@ Partial Class GetSanadInfo
 
             End If
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "Factor")
             Return
         End Try
     End Sub
