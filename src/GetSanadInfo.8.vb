@@ -261,10 +261,10 @@ Partial Friend Class GetSanadInfo
                 dt_Kala.Clear()
                 ' This returns one aggregate row. Cash, MonAdd, MonDec, MonHavaleh, Disc and
                 ' D_Date are header values repeated on every item line, so max() yields the header
-                ' value once. ServiceMon is filled only for types 3 and 0, from lines that have a
+                ' value once. ServiceMon is filled only for type 3, from lines that have a
                 ' service but no item. KalaListId lists the distinct item (or service) ids for the
                 ' article description.
-                Using dar As New SqlClient.SqlDataAdapter("select sum(mon) as Mon," & IIf(typeSanad = 3 Or typeSanad = 0, "(select ISNULL(sum(mon),0) from  " & TableKalaList & "  where idfactor=" & idFactor & " and idkala is null and idservice is not null) as ServiceMon,", "(0) as ServiceMon,") & IIf(typeSanad = 3 Or typeSanad = 4, " ( SELECT discount FROM " & TableList & " WHERE idfactor = " & idFactor & " ) AS discountCash,", "") & _
+                Using dar As New SqlClient.SqlDataAdapter("select sum(mon) as Mon," & IIf(typeSanad = 3, "(select ISNULL(sum(mon),0) from  " & TableKalaList & "  where idfactor=" & idFactor & " and idkala is null and idservice is not null) as ServiceMon,", "(0) as ServiceMon,") & IIf(typeSanad = 3 Or typeSanad = 4, " ( SELECT discount FROM " & TableList & " WHERE idfactor = " & idFactor & " ) AS discountCash,", "") & _
 "isnull(Sum(darsadmon),0) as darsadmon,isnull(sum(Monaddedvalue),0) as Monaddedvalue,max(Disc) as Disc,max(D_Date) as D_Date,isnull(max(Cash),0) as Cash,isnull(max(MonAdd),0) as MonAdd,isnull(max(MonDec),0) as MonDec,isnull(max(MonHavaleh), 0) AS MonHavaleh,(select N'  بابت  " & CaptionSanad & "  کالا با کد  '+ ' (' + (SELECT DISTINCT SUBSTRING(STUFF(( SELECT DISTINCT ' , ' + cast(" & IdKalaColumn & " AS NVARCHAR(max)) FROM " & TableKalaList & " a WHERE idfactor = " & idFactor & " FOR XML PATH('') ), 1, 1, '') , 2, len(STUFF(( SELECT DISTINCT ' , ' + cast(" & IdKalaColumn & " AS NVARCHAR(max)) FROM " & TableKalaList & " a WHERE idfactor = " & idFactor & " FOR XML PATH('') ), 1, 1, '')) ) ) + ') ' As KalaList) As KalaListId from(select " & TableList & ".d_date," & TableList & ".disc," & TableList & ".Cash," & TableList & ".MonAdd," & TableList & ".MonDec," & TableList & ".MonHavaleh,Mon=(" & If(typeSanad = 8, " Mon ", "Mon") & "),DarsadMon,MonAddedValue=Round(((( " & If(typeSanad = 8, "(Mon)", "(Mon)") & "-(darsadmon))*(darsad_AddedValue))/100),0) from " & TableKalaList & "  inner join " & TableList & " on " & TableList & ".IdFactor=" & TableKalaList & ".IdFactor  " & If(typeSanad = 8, " inner join Define_Service on Define_Service.Id=" & TableKalaList & ".IdService ", " Left join Define_Kala on Define_Kala.Id=" & TableKalaList & ".IdKala  left join Define_Service on Define_Service.ID=" & TableKalaList & ".IdService") & "  where " & TableList & ".IdFactor=" & idFactor & " ) as d", PublicFunction.DataSource)
                     dar.Fill(dt_Kala)
                 End Using
@@ -606,7 +606,7 @@ Partial Friend Class GetSanadInfo
                                 ",refrence1 = CASE WHEN ((kind != current_kind)  or (kind = current_kind)) and kind=0 THEN '103002' ELSE '302001' END " &
                                 ",idgroup = CASE WHEN ((kind != current_kind)  or (kind = current_kind)) and kind=0 THEN SUBSTRING('103002', 1, 1) ELSE SUBSTRING('302001', 1, 1) END " &
                                 ",idkol = CASE WHEN ((kind != current_kind)  or (kind = current_kind)) and kind=0 THEN SUBSTRING('103002', 2, 2) ELSE SUBSTRING('302001', 2, 2) END " &
-                                ",idmoein = CASE WHEN kind != current_kind THEN SUBSTRING('103002', 4, 3) ELSE SUBSTRING('302001', 4, 3) END " &
+                                ",idmoein = CASE WHEN ((kind != current_kind)  or (kind = current_kind)) and kind=0 THEN SUBSTRING('103002', 4, 3) ELSE SUBSTRING('302001', 4, 3) END " &
                                 ",idtafsil = '0000000' " &
                                 ",chk_get_pay.disc AS discChk " &
                                 ",chk_get_pay.ID " &
