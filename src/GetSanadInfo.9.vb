@@ -132,13 +132,13 @@ Partial Friend Class GetSanadInfo
                 ' Rows are written at the shared counter, not at i1. counter must be 0 on entry,
                 ' or writes go past the end of the array just sized.
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("chk").Rows(i1)("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("chk").Rows(i1)("moeinName") Is Nothing, "", Ds.Tables("chk").Rows(i1)("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("chk").Rows(i1)("moeinName")), "", Ds.Tables("chk").Rows(i1)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("chk").Rows(i1)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("chk").Rows(i1)("TafsilName") Is Nothing, "", Ds.Tables("chk").Rows(i1)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("chk").Rows(i1)("TafsilName")), "", Ds.Tables("chk").Rows(i1)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("chk").Rows(i1)("Refrence")
                 ' An empty row Disc gives ChangeStateName alone; otherwise both are joined. For
                 ' example, Disc "A" with name "B" gives "A _ B".
-                ItemAutoSanad(counter).ArticleDesc = If(If(Ds.Tables("chk").Rows(i1)("Disc") Is Nothing, "", Ds.Tables("chk").Rows(i1)("Disc")) = "", ChangeStateName, If(Ds.Tables("chk").Rows(i1)("Disc") Is Nothing, "", Ds.Tables("chk").Rows(i1)("Disc")) + " _ " + ChangeStateName)
+                ItemAutoSanad(counter).ArticleDesc = If(If(IsDBNull(Ds.Tables("chk").Rows(i1)("Disc")), "", Ds.Tables("chk").Rows(i1)("Disc")) = "", ChangeStateName, If(IsDBNull(Ds.Tables("chk").Rows(i1)("Disc")), "", Ds.Tables("chk").Rows(i1)("Disc")) + " _ " + ChangeStateName)
                 ItemAutoSanad(counter).State = Ds.Tables("chk").Rows(i1)("State")
                 ItemAutoSanad(counter).Bed = Ds.Tables("chk").Rows(i1)("MonBed")
                 ItemAutoSanad(counter).Bes = Ds.Tables("chk").Rows(i1)("MonBes")
@@ -171,7 +171,7 @@ Partial Friend Class GetSanadInfo
                 End If
             End If
         Catch ex As Exception
-
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         End Try
     End Sub
 
