@@ -180,10 +180,10 @@ Partial Friend Class GetSanadInfo
                 ItemAutoSanad(counter).MoeinName = If(Ds.Tables("EditPeople").Rows(J).Item("NameMoein") Is Nothing, "", Ds.Tables("EditPeople").Rows(J).Item("NameMoein"))
 
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("EditPeople").Rows(J).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("EditPeople").Rows(J).Item("NameTafsil") Is Nothing, "", Ds.Tables("EditPeople").Rows(J).Item("NameTafsil"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("EditPeople").Rows(J).Item("NameTafsil")), "", Ds.Tables("EditPeople").Rows(J).Item("NameTafsil"))
 
                 ItemAutoSanad(counter).Refrence = Ds.Tables("EditPeople").Rows(J).Item("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("EditPeople").Rows(J).Item("Disc") Is Nothing, "", Ds.Tables("EditPeople").Rows(J).Item("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("EditPeople").Rows(J).Item("Disc")), "", Ds.Tables("EditPeople").Rows(J).Item("Disc"))
 
                 ' State 0 marks a debit and 1 a credit; a row with bed 0 counts as a credit.
                 ItemAutoSanad(counter).State = If(Ds.Tables("EditPeople").Rows(J).Item("bed") > 0, 0, 1)
@@ -414,13 +414,13 @@ Partial Friend Class GetSanadInfo
             Dim S As Long = 0
             For J = 0 To Ds.Tables("getMoney").Rows.Count - 1
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("getMoney").Rows(J).Item("IdMoein")
-                ItemAutoSanad(counter).MoeinName = If(Ds.Tables("getMoney").Rows(J).Item("moeinName") Is Nothing, "", Ds.Tables("getMoney").Rows(J).Item("moeinName"))
+                ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("getMoney").Rows(J).Item("moeinName")), "", Ds.Tables("getMoney").Rows(J).Item("moeinName"))
 
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("getMoney").Rows(J).Item("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("getMoney").Rows(J).Item("TafsilName") Is Nothing, "", Ds.Tables("getMoney").Rows(J).Item("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("getMoney").Rows(J).Item("TafsilName")), "", Ds.Tables("getMoney").Rows(J).Item("TafsilName"))
 
                 ItemAutoSanad(counter).Refrence = Ds.Tables("getMoney").Rows(J).Item("Refrence")
-                ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("getMoney").Rows(J).Item("Disc") Is Nothing, "", Ds.Tables("getMoney").Rows(J).Item("Disc"))
+                ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("getMoney").Rows(J).Item("Disc")), "", Ds.Tables("getMoney").Rows(J).Item("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("getMoney").Rows(J).Item("State")
                 ' Any State other than 1 is treated as a debit.
                 ItemAutoSanad(counter).Bed = If(Ds.Tables("getMoney").Rows(J).Item("State") = 1, 0, Ds.Tables("getMoney").Rows(J).Item("mon"))
