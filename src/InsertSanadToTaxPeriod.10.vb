@@ -64,8 +64,10 @@ Partial Public Class InsertSanadToTaxPeriod
                 ConectionBank.Close()
             End If
             ' Both branches check their own link, so a voucher with both IdSCharge and IdSDaramad
-            ' set goes through both. Each branch then inserts its own ListEditMoein row and its
-            ' own ledger lines. IdEditSanad ends up holding the id written by the income branch.
+            ' set goes through both. Each branch then writes its own ledger lines. In new-id mode
+            ' each branch inserts its own ListEditMoein row. In keep-id mode the income branch
+            ' updates the row the charge branch inserted. IdEditSanad ends up holding the id
+            ' written by the income branch.
             If dt.Rows(0).Item("IdSCharge") IsNot DBNull.Value Then
                 If InsertType = 2 Then
                     ' The new row records the source charge id in IdSourcePeriod, so the copy can
@@ -77,7 +79,7 @@ Partial Public Class InsertSanadToTaxPeriod
                         ' Produces the prefix followed by "-" and the trimmed source description.
                         ' When the source description is empty, it produces the prefix alone. For
                         ' example, " abc " becomes the prefix followed by "-abc".
-                        cmdInsertEditCharge.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "اصلاحیه" & If(String.IsNullOrEmpty(dt.Rows(0).Item("Disc")), "", "-" & dt.Rows(0).Item("Disc").Trim)
+                        cmdInsertEditCharge.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "اصلاحیه" & If(String.IsNullOrEmpty(dt.Rows(0).Item("Disc").ToString), "", "-" & dt.Rows(0).Item("Disc").ToString.Trim)
                         ' Only Lend carries the source amount. Discount, cash, transfer and cheque
                         ' amounts are zeroed, and the row is written as active and flagged as an
                         ' edit.
@@ -103,7 +105,7 @@ Partial Public Class InsertSanadToTaxPeriod
                         cmdInsertEditCharge.Parameters.AddWithValue("@Id", SqlDbType.NVarChar).Value = dtCharge.Rows(0).Item("Id")
                         cmdInsertEditCharge.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dtCharge.Rows(0).Item("D_date")
                         cmdInsertEditCharge.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = dtCharge.Rows(0).Item("IdUser")
-                        cmdInsertEditCharge.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "اصلاحیه" & If(String.IsNullOrEmpty(dt.Rows(0).Item("Disc")), "", "-" & dt.Rows(0).Item("Disc").Trim)
+                        cmdInsertEditCharge.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "اصلاحیه" & If(String.IsNullOrEmpty(dt.Rows(0).Item("Disc").ToString), "", "-" & dt.Rows(0).Item("Disc").ToString.Trim)
                         cmdInsertEditCharge.Parameters.AddWithValue("@Activ", SqlDbType.Int).Value = 1
                         cmdInsertEditCharge.Parameters.AddWithValue("@Discount", SqlDbType.BigInt).Value = 0
                         cmdInsertEditCharge.Parameters.AddWithValue("@Cash", SqlDbType.BigInt).Value = 0
@@ -288,7 +290,7 @@ Partial Public Class InsertSanadToTaxPeriod
                         IdEditSanad = cmdInsertEditSanad.ExecuteScalar
                     End Using
                 Else
-                    Using cmdInsertEditSanad As New SqlClient.SqlCommand("SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.ListEditMoein ON;INSERT INTO  ListEditMoein (Id,D_date,IdUser,IdCharge,IdDaramad,Disc,mon,IdSCharge,IdSDaramad,EditFlag,IdSourcePeriod) VALUES(@Id,@D_date,@IdUser,@IdCharge,@IdDaramad,@Disc,@mon,@IdSCharge,@IdSDaramad,@EditFlag,@IdSourcePeriod);SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.ListEditMoein OFF;", NewConectionBankToTax)
+                    Using cmdInsertEditSanad As New SqlClient.SqlCommand(If(dt.Rows(0).Item("IdSCharge") IsNot DBNull.Value, "UPDATE ListEditMoein SET IdDaramad=@IdDaramad,IdSDaramad=@IdSDaramad WHERE Id=@Id;", "SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.ListEditMoein ON;INSERT INTO  ListEditMoein (Id,D_date,IdUser,IdCharge,IdDaramad,Disc,mon,IdSCharge,IdSDaramad,EditFlag,IdSourcePeriod) VALUES(@Id,@D_date,@IdUser,@IdCharge,@IdDaramad,@Disc,@mon,@IdSCharge,@IdSDaramad,@EditFlag,@IdSourcePeriod);SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.ListEditMoein OFF;"), NewConectionBankToTax)
                         cmdInsertEditSanad.Parameters.AddWithValue("@Id", SqlDbType.NVarChar).Value = dt.Rows(0).Item("Id")
                         cmdInsertEditSanad.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dt.Rows(0).Item("D_date")
                         cmdInsertEditSanad.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = dt.Rows(0).Item("IdUser")
@@ -358,7 +360,7 @@ Partial Public Class InsertSanadToTaxPeriod
             ' Rollback removes every row inserted in the new period, but SQL Server does not give
             ' back identity values that rolled-back inserts consumed. That is why the numbering is
             ' reseeded below.
-            oTran.Rollback()
+            If oTran.Connection IsNot Nothing Then oTran.Rollback()
             oTran.Dispose()
             ' Only the new-id mode draws numbers from the identity. The keep-id mode supplies
             ' explicit ids, so it has nothing to reseed.
