@@ -161,7 +161,7 @@ Partial Public Class InsertSanadToTaxPeriod
 
             TransferResult.Success = False
             TransferResult.ErrorMessage = ex.ToString
-            Trans.Rollback()
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
             Trans.Dispose()
             ' Identity values used by rolled-back inserts are not returned by SQL Server, so after
             ' a failed auto-numbered copy the destination numbering is reseeded. InsertType 1 kept
@@ -224,7 +224,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     ' row needs the other's id, so they cannot be inserted in one step.
                     CMD.Parameters.AddWithValue("@IDsanadBox", SqlDbType.BigInt).Value = DBNull.Value
                     ' An IdUser of 0 is stored as NULL, both here and in the ledger row.
-                    CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
+                    CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") Is DBNull.Value OrElse tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
                     CMD.Parameters.AddWithValue("@Flag", SqlDbType.Int).Value = tb_Sanad_AddDecBox.Rows(0)("Flag")
                     CMD.Parameters.AddWithValue("@IdSourcePeriod", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("ID")
                     CMD.Transaction = Trans
@@ -241,7 +241,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     CMD.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("Mon")
                     CMD.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = tb_Sanad_AddDecBox.Rows(0)("Disc")
                     CMD.Parameters.AddWithValue("@IDsanadBox", SqlDbType.BigInt).Value = DBNull.Value
-                    CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
+                    CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") Is DBNull.Value OrElse tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
                     CMD.Parameters.AddWithValue("@Flag", SqlDbType.Int).Value = tb_Sanad_AddDecBox.Rows(0)("Flag")
                     CMD.Parameters.AddWithValue("@IdSourcePeriod", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("ID")
                     CMD.Transaction = Trans
@@ -259,7 +259,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 CMD.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("Mon")
                 CMD.Parameters.AddWithValue("@T", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("Flag")
                 CMD.Parameters.AddWithValue("@IDBox", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("IDBox")
-                CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
+                CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") Is DBNull.Value OrElse tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
                 CMD.Transaction = Trans
                 MoeinBoxId = CMD.ExecuteScalar
             End Using
@@ -286,7 +286,7 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             TransferResult.Success = False
             TransferResult.ErrorMessage = listErorr(ex.ToString, "AddDecBox")
-            Trans.Rollback()
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
             Trans.Dispose()
             If InsertType = 2 Then
                 If RESEED_ListSanad(20, "Sanad_AddDecBox") Then MessageBox.Show("شماره سند اضافات و کسورات صندوق  به روز رسانی شد", "پیغام", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -188,7 +188,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     comIn.Parameters.AddWithValue("@IDBank", SqlDbType.BigInt).Value = CLng(dt.Rows(0).Item("idbankhavaleh"))
                     ' Bank and person entries take IdUser from the source voucher, while the
                     ' cash-box entry uses the current Id_User. In both cases 0 becomes NULL.
-                    comIn.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(dt.Rows(0).Item("IdUser") = 0, DBNull.Value, dt.Rows(0).Item("IdUser"))
+                    comIn.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(dt.Rows(0).Item("IdUser") Is DBNull.Value OrElse dt.Rows(0).Item("IdUser") = 0, DBNull.Value, dt.Rows(0).Item("IdUser"))
                     comIn.Transaction = tranNewPeriod
                     IdBank = comIn.ExecuteScalar
                 End Using
@@ -203,7 +203,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     comIn.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dt.Rows(0).Item("Lend"))
                     comIn.Parameters.AddWithValue("@T", SqlDbType.Int).Value = 1
                     comIn.Parameters.AddWithValue("@IdPeople", SqlDbType.BigInt).Value = CLng(dt.Rows(0).Item("IdName"))
-                    comIn.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(dt.Rows(0).Item("IdUser") = 0, DBNull.Value, dt.Rows(0).Item("IdUser"))
+                    comIn.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(dt.Rows(0).Item("IdUser") Is DBNull.Value OrElse dt.Rows(0).Item("IdUser") = 0, DBNull.Value, dt.Rows(0).Item("IdUser"))
                     ' Type 16 with Number_Type = IdCharge ties this person entry to the voucher.
                     ' The cheque updates below use the same 16 and IdCharge, so these values must
                     ' stay in step.
