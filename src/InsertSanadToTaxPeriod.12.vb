@@ -15,6 +15,7 @@ Partial Public Class InsertSanadToTaxPeriod
         If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
         If NewConectionBankToTax.State <> ConnectionState.Open Then NewConectionBankToTax.Open()
         Dim tran As SqlTransaction = NewConectionBankToTax.BeginTransaction
+        Dim Committed As Boolean = False
         Try
             Dim IdSanadBank, IdSanadMoinBank As Long
             IdSanadBank = 0
@@ -44,7 +45,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     ' UPDATE below fills it in.
                     cmd.Parameters.AddWithValue("@IDsanadBank", SqlDbType.BigInt).Value = DBNull.Value
                     ' An IdUser of 0 is stored as NULL.
-                    cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(DtSdBank.Rows(0)("IdUser") = 0, DBNull.Value, DtSdBank.Rows(0)("IdUser"))
+                    cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(IsDBNull(DtSdBank.Rows(0)("IdUser")) OrElse DtSdBank.Rows(0)("IdUser") = 0, DBNull.Value, DtSdBank.Rows(0)("IdUser"))
                     cmd.Parameters.AddWithValue("@Flag", SqlDbType.Int).Value = DtSdBank.Rows(0)("Flag")
                     ' IdSourcePeriod keeps the source row's ID so the copy can be traced back to
                     ' the old period.
@@ -61,7 +62,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     cmd.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = DtSdBank.Rows(0)("Mon")
                     cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = DtSdBank.Rows(0)("Disc")
                     cmd.Parameters.AddWithValue("@IDsanadBank", SqlDbType.BigInt).Value = DBNull.Value
-                    cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(DtSdBank.Rows(0)("IdUser") = 0, DBNull.Value, DtSdBank.Rows(0)("IdUser"))
+                    cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(IsDBNull(DtSdBank.Rows(0)("IdUser")) OrElse DtSdBank.Rows(0)("IdUser") = 0, DBNull.Value, DtSdBank.Rows(0)("IdUser"))
                     cmd.Parameters.AddWithValue("@Flag", SqlDbType.Int).Value = DtSdBank.Rows(0)("Flag")
                     cmd.Parameters.AddWithValue("@IdSourcePeriod", SqlDbType.BigInt).Value = DtSdBank.Rows(0)("ID")
                     cmd.Transaction = tran
@@ -78,7 +79,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 CmdMoinBank.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = DtSdBank.Rows(0)("Mon")
                 CmdMoinBank.Parameters.AddWithValue("@T", SqlDbType.BigInt).Value = DtSdBank.Rows(0)("Flag")
                 CmdMoinBank.Parameters.AddWithValue("@IDBank", SqlDbType.BigInt).Value = DtSdBank.Rows(0)("IDBank")
-                CmdMoinBank.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(DtSdBank.Rows(0)("IdUser") = 0, DBNull.Value, DtSdBank.Rows(0)("IdUser"))
+                CmdMoinBank.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(IsDBNull(DtSdBank.Rows(0)("IdUser")) OrElse DtSdBank.Rows(0)("IdUser") = 0, DBNull.Value, DtSdBank.Rows(0)("IdUser"))
                 CmdMoinBank.Transaction = tran
                 IdSanadMoinBank = CLng(CmdMoinBank.ExecuteScalar)
             End Using
@@ -92,6 +93,7 @@ Partial Public Class InsertSanadToTaxPeriod
             ' The transfer list and the user trace run after the commit, so they are not part of
             ' this transaction.
             tran.Commit()
+            Committed = True
             tran.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
@@ -105,7 +107,7 @@ Partial Public Class InsertSanadToTaxPeriod
             ClsResult.ErrorMessage = listErorr(ex.ToString, "AddDecBank")
             ' The rollback undoes the voucher insert, the ledger insert and the link update
             ' together.
-            tran.Rollback()
+            If Not Committed Then tran.Rollback()
             tran.Dispose()
             ' A rollback does not give back identity values, so numbering is reseeded only when a
             ' fresh identity was used.
