@@ -116,7 +116,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 cmdBox.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dtSanadBank.Rows(0)("Mon"))
                 cmdBox.Parameters.AddWithValue("@T", SqlDbType.BigInt).Value = If(TypeSanad = 18, 1, 0)
                 cmdBox.Parameters.AddWithValue("@IDBox", SqlDbType.BigInt).Value = CLng(dtSanadBank.Rows(0)("IDBox"))
-                cmdBox.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(dtSanadBank.Rows(0)("IdUser") = 0, DBNull.Value, Id_User)
+                cmdBox.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
                 cmdBox.Transaction = Tran
                 NewIdMoeinBox = CLng(cmdBox.ExecuteScalar())
             End Using
@@ -150,7 +150,9 @@ Partial Public Class InsertSanadToTaxPeriod
             TransferResult.Success = False
             ' listErorr builds the message, tagged with this method's name.
             TransferResult.ErrorMessage = listErorr(ex.ToString, "TaxBankToBoxOrBoxToBank")
-            Tran.Rollback()
+            If Tran.Connection IsNot Nothing Then
+                Tran.Rollback()
+            End If
             Tran.Dispose()
             ' Only runs for new-numbered vouchers. In SQL Server, an identity value used by a
             ' rolled-back insert is not given back, so the numbering is reseeded to avoid a gap.
