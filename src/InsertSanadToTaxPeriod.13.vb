@@ -99,7 +99,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 cmdBank.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dtSanadBank.Rows(0)("D_date")
                 ' The description embeds NewIdsanad, so the ledger inserts must run after the
                 ' voucher insert has fixed the number.
-                cmdBank.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(TypeSanad = 18, "انتقال از صندوق به بانک بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").Trim, "انتقال از بانک به صندوق بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").Trim)
+                cmdBank.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(TypeSanad = 18, "انتقال از صندوق به بانک بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").ToString.Trim, "انتقال از بانک به صندوق بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").ToString.Trim)
                 cmdBank.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dtSanadBank.Rows(0)("Mon"))
                 ' T on the bank row is always the opposite of T on the box row. For type 18 the
                 ' bank row gets 0 and the box row gets 1. For any other type these values are
@@ -112,7 +112,7 @@ Partial Public Class InsertSanadToTaxPeriod
             End Using
             Using cmdBox As New SqlClient.SqlCommand("INSERT " & DBNameNewPeriod & ".dbo.Moein_Box (D_date,disc,mon,T,IdBox,IdUser) VALUES(@D_date,@disc,@mon,@T,@IdBox,@IdUser);SELECT @@IDENTITY;", NewConectionBankToTax)
                 cmdBox.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dtSanadBank.Rows(0)("D_date")
-                cmdBox.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(TypeSanad = 18, "انتقال از صندوق به بانک بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").Trim.Trim, "انتقال از بانک به صندوق بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").Trim)
+                cmdBox.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(TypeSanad = 18, "انتقال از صندوق به بانک بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").ToString.Trim.Trim, "انتقال از بانک به صندوق بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").ToString.Trim)
                 cmdBox.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dtSanadBank.Rows(0)("Mon"))
                 cmdBox.Parameters.AddWithValue("@T", SqlDbType.BigInt).Value = If(TypeSanad = 18, 1, 0)
                 cmdBox.Parameters.AddWithValue("@IDBox", SqlDbType.BigInt).Value = CLng(dtSanadBank.Rows(0)("IDBox"))

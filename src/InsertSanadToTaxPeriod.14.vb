@@ -128,11 +128,11 @@ Partial Public Class InsertSanadToTaxPeriod
                 ' The text embeds the new voucher ID, so it has to follow the voucher insert. For
                 ' example, ID 345 with Disc "x" gives the fixed text, then "345 - x". An empty
                 ' Disc adds nothing after the ID.
-                cmdBesMoein.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "بانک به بانک بابت سند " & DB_NewSanadBankTBank & If(String.IsNullOrEmpty(dt.Rows(0)("Disc")), "", " - " & dt.Rows(0)("Disc"))
+                cmdBesMoein.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "بانک به بانک بابت سند " & DB_NewSanadBankTBank & If(dt.Rows(0)("Disc") Is DBNull.Value OrElse String.IsNullOrEmpty(dt.Rows(0)("Disc")), "", " - " & dt.Rows(0)("Disc"))
                 cmdBesMoein.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dt.Rows(0)("mon"))
                 cmdBesMoein.Parameters.AddWithValue("@T", SqlDbType.BigInt).Value = 1
                 cmdBesMoein.Parameters.AddWithValue("@IDBank", SqlDbType.BigInt).Value = CLng(dt.Rows(0)("IdBankBes"))
-                cmdBesMoein.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(dt.Rows(0)("IdUser") = 0, DBNull.Value, dt.Rows(0)("IdUser"))
+                cmdBesMoein.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
                 cmdBesMoein.Transaction = transaction
                 DB_NewSanadBankBes = CLng(cmdBesMoein.ExecuteScalar())
             End Using
@@ -161,7 +161,7 @@ Partial Public Class InsertSanadToTaxPeriod
                         cmdListcharge.Parameters.AddWithValue("@Id", SqlDbType.NVarChar).Value = dtKharj.Rows(0)("Id")
                         cmdListcharge.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dtKharj.Rows(0)("D_date")
                         cmdListcharge.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
-                        cmdListcharge.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "هزینه کارمزد بابت انتقال از بانک " & DB_Sanad_Bank.Rows(0)("Bankname") & " به بانک : " & Dis
+                        cmdListcharge.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "هزینه کارمزد بابت انتقال از بانک " & dt.Rows(0)("Bankname") & " به بانک : " & Dis
                         ' The header is first inserted inactive with zero amounts. The UPDATE
                         ' further down fills in the real values once the transfer ledger ID is
                         ' known. The order is header, item, ledger row, then update.
@@ -184,7 +184,7 @@ Partial Public Class InsertSanadToTaxPeriod
 
                         cmdListcharge.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dtKharj.Rows(0)("D_date")
                         cmdListcharge.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
-                        cmdListcharge.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "هزینه کارمزد بابت انتقال از بانک " & DB_Sanad_Bank.Rows(0)("Bankname") & " به بانک : " & Dis
+                        cmdListcharge.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "هزینه کارمزد بابت انتقال از بانک " & dt.Rows(0)("Bankname") & " به بانک : " & Dis
                         cmdListcharge.Parameters.AddWithValue("@Activ", SqlDbType.Int).Value = 0
                         cmdListcharge.Parameters.AddWithValue("@Discount", SqlDbType.BigInt).Value = 0
                         cmdListcharge.Parameters.AddWithValue("@Cash", SqlDbType.BigInt).Value = 0
@@ -206,7 +206,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     AddKharj.Parameters.AddWithValue("@IdSanad", SqlDbType.BigInt).Value = PrimIdListOtherCharge
                     AddKharj.Parameters.AddWithValue("@IdCharge", SqlDbType.BigInt).Value = CLng(dtCharge.Rows(0)("IdCharge"))
                     AddKharj.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = CDbl(dtCharge.Rows(0)("Mon"))
-                    AddKharj.Parameters.AddWithValue("@CDisc", SqlDbType.NVarChar).Value = "هزینه کارمزد بابت انتقال از بانک " & DB_Sanad_Bank.Rows(0)("Bankname") & " به بانک : " & Dis
+                    AddKharj.Parameters.AddWithValue("@CDisc", SqlDbType.NVarChar).Value = "هزینه کارمزد بابت انتقال از بانک " & dt.Rows(0)("Bankname") & " به بانک : " & Dis
                     AddKharj.Transaction = transaction
                     AddKharj.ExecuteNonQuery()
                 End Using
@@ -331,7 +331,9 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             result.Success = False
             result.ErrorMessage = listErorr(ex.ToString, "BankToBank")
-            transaction.Rollback()
+            If transaction.Connection IsNot Nothing Then
+                transaction.Rollback()
+            End If
             transaction.Dispose()
             ' The reseed runs only for InsertType 2, not for every non-1 value. SQL Server does
             ' not return identity values consumed by rolled-back inserts.

@@ -90,7 +90,7 @@ Partial Public Class InsertSanadToTaxPeriod
 
                 Cmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = Dtbl.Rows(0).Item("D_date")
                 ' Only a non-empty original Disc is appended after " - ".
-                Cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = " صندوق به صندوق بابت سند" & IdBoxToBox & If(String.IsNullOrEmpty(Dtbl.Rows(0).Item("Disc")), "", " - " & Dtbl.Rows(0).Item("Disc"))
+                Cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = " صندوق به صندوق بابت سند" & IdBoxToBox & If(Dtbl.Rows(0).Item("Disc") Is DBNull.Value OrElse String.IsNullOrEmpty(Dtbl.Rows(0).Item("Disc")), "", " - " & Dtbl.Rows(0).Item("Disc"))
                 Cmd.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(Dtbl.Rows(0).Item("Mon"))
                 ' T 0 posts the amount to the debit box. The second entry posts the same Mon with
                 ' T 1 to the credit box, so the pair balances.
@@ -109,7 +109,7 @@ Partial Public Class InsertSanadToTaxPeriod
             Using Cmd As New SqlClient.SqlCommand("INSERT Moein_Box (D_date,disc,mon,T,IdBox,IdUser) VALUES(@D_date,@disc,@mon,@T,@IdBox,@IdUser);SELECT @@IDENTITY", NewConectionBankToTax)
 
                 Cmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = Dtbl.Rows(0).Item("D_date")
-                Cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = " صندوق به صندوق بابت سند" & IdBoxToBox & If(String.IsNullOrEmpty(Dtbl.Rows(0).Item("Disc")), "", " - " & Dtbl.Rows(0).Item("Disc"))
+                Cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = " صندوق به صندوق بابت سند" & IdBoxToBox & If(Dtbl.Rows(0).Item("Disc") Is DBNull.Value OrElse String.IsNullOrEmpty(Dtbl.Rows(0).Item("Disc")), "", " - " & Dtbl.Rows(0).Item("Disc"))
                 Cmd.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(Dtbl.Rows(0).Item("Mon"))
                 Cmd.Parameters.AddWithValue("@T", SqlDbType.Int).Value = 1
                 Cmd.Parameters.AddWithValue("@IdBox", SqlDbType.BigInt).Value = CLng(Dtbl.Rows(0).Item("IdNameBes"))

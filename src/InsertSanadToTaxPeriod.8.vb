@@ -64,7 +64,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     ' overwrites it with the source voucher's D_date.
                     com.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = GetDate(0)
                     com.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
-                    com.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(dt.Rows(0).Item("Disc")), "", dt.Rows(0).Item("Disc").Trim)
+                    com.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = If(dt.Rows(0).Item("Disc") Is DBNull.Value OrElse String.IsNullOrEmpty(dt.Rows(0).Item("Disc")), "", dt.Rows(0).Item("Disc").Trim)
                     com.Parameters.AddWithValue("@Activ", SqlDbType.Int).Value = dt.Rows(0).Item("Activ")
                     com.Parameters.AddWithValue("@Discount", SqlDbType.BigInt).Value = dt.Rows(0).Item("Discount")
                     com.Parameters.AddWithValue("@Cash", SqlDbType.BigInt).Value = dt.Rows(0).Item("Cash")
@@ -92,7 +92,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 Using Command As New SqlClient.SqlCommand("INSERT INTO  " & DBNameNewPeriod & ".dbo.ListOtherCharge (D_date,IdUser,Disc,Activ,Discount,Cash,MonHavaleh,MonSellChk,MonPayChk,Lend,EditFlag,Sanad,FollowUpIdHavale,GetpaySanad_Relate,Sanad_BankTBank_Relate,SalaryState,IdSourcePeriod) VALUES(@D_date,@IdUser,@Disc,@Activ,@Discount,@Cash,@MonHavaleh,@MonSellChk,@MonPayChk,@Lend,@EditFlag,@Sanad,@FollowUpIdHavale,@GetpaySanad_Relate,@Sanad_BankTBank_Relate,@SalaryState,@IdSourcePeriod);SELECT @@IDENTITY", NewConectionBankToTax)
                     Command.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = GetDate(0)
                     Command.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
-                    Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(dt.Rows(0).Item("Disc")), "", dt.Rows(0).Item("Disc").Trim)
+                    Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = If(dt.Rows(0).Item("Disc") Is DBNull.Value OrElse String.IsNullOrEmpty(dt.Rows(0).Item("Disc")), "", dt.Rows(0).Item("Disc").Trim)
                     Command.Parameters.AddWithValue("@Activ", SqlDbType.Int).Value = dt.Rows(0).Item("Activ")
                     Command.Parameters.AddWithValue("@Discount", SqlDbType.BigInt).Value = dt.Rows(0).Item("Discount")
                     Command.Parameters.AddWithValue("@Cash", SqlDbType.BigInt).Value = dt.Rows(0).Item("Cash")
@@ -169,7 +169,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     ' The description is the fixed text plus the new IdCharge, plus " - " and
                     ' disccash when that is present. For example, IdCharge 57 with disccash "rent"
                     ' gives the fixed text followed by "57 - rent".
-                    comIn.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "پرداخت هزینه بابت سند  " & IdCharge & If(String.IsNullOrEmpty(dt.Rows(0).Item("disccash")), "", " - " & dt.Rows(0).Item("disccash").Trim)
+                    comIn.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "پرداخت هزینه بابت سند  " & IdCharge & If(dt.Rows(0).Item("disccash") Is DBNull.Value OrElse String.IsNullOrEmpty(dt.Rows(0).Item("disccash")), "", " - " & dt.Rows(0).Item("disccash").Trim)
                     comIn.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dt.Rows(0).Item("cash"))
                     comIn.Parameters.AddWithValue("@T", SqlDbType.Int).Value = 1
                     comIn.Parameters.AddWithValue("@IdBox", SqlDbType.BigInt).Value = dt.Rows(0).Item("IdBox")
@@ -182,7 +182,7 @@ Partial Public Class InsertSanadToTaxPeriod
             If CDbl(dt.Rows(0).Item("monhavaleh")) > 0 Then
                 Using comIn As New SqlClient.SqlCommand("INSERT " & DBNameNewPeriod & ".dbo.Moein_Bank (D_date,disc,mon,T,IDBank,IdUser) VALUES(@D_date,@disc,@mon,@T,@IDBank,@IdUser);SELECT @@IDENTITY", NewConectionBankToTax)
                     comIn.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dt.Rows(0).Item("D_date")
-                    comIn.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "پرداخت هزینه بابت سند  " & IdCharge & If(String.IsNullOrEmpty(dt.Rows(0).Item("dischavaleh")), "", " - " & dt.Rows(0).Item("dischavaleh").Trim)
+                    comIn.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "پرداخت هزینه بابت سند  " & IdCharge & If(dt.Rows(0).Item("dischavaleh") Is DBNull.Value OrElse String.IsNullOrEmpty(dt.Rows(0).Item("dischavaleh")), "", " - " & dt.Rows(0).Item("dischavaleh").Trim)
                     comIn.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dt.Rows(0).Item("monhavaleh"))
                     comIn.Parameters.AddWithValue("@T", SqlDbType.Int).Value = 1
                     comIn.Parameters.AddWithValue("@IDBank", SqlDbType.BigInt).Value = CLng(dt.Rows(0).Item("idbankhavaleh"))
@@ -199,7 +199,7 @@ Partial Public Class InsertSanadToTaxPeriod
 
                 Using comIn As New SqlClient.SqlCommand("INSERT " & DBNameNewPeriod & ".dbo.Moein_People (D_date,disc,mon,T,IdPeople,IdUser,Type,Number_Type,Type_Sanad) VALUES(@D_date,@disc,@mon,@T,@IdPeople,@IdUser,@Type,@Number_Type,@Type_Sanad);SELECT @@IDENTITY", NewConectionBankToTax)
                     comIn.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dt.Rows(0).Item("D_date")
-                    comIn.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "پرداخت هزینه بابت سند  " & IdCharge & If(String.IsNullOrEmpty(dt.Rows(0).Item("disclend")), "", " - " & dt.Rows(0).Item("disclend").Trim)
+                    comIn.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = "پرداخت هزینه بابت سند  " & IdCharge & If(dt.Rows(0).Item("disclend") Is DBNull.Value OrElse String.IsNullOrEmpty(dt.Rows(0).Item("disclend")), "", " - " & dt.Rows(0).Item("disclend").Trim)
                     comIn.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dt.Rows(0).Item("Lend"))
                     comIn.Parameters.AddWithValue("@T", SqlDbType.Int).Value = 1
                     comIn.Parameters.AddWithValue("@IdPeople", SqlDbType.BigInt).Value = CLng(dt.Rows(0).Item("IdName"))
