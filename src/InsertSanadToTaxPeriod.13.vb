@@ -65,7 +65,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     Else
                         command.Parameters.AddWithValue("@NumChk", SqlDbType.BigInt).Value = DBNull.Value
                     End If
-                    command.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(dtSanadBank.Rows(0)("IdUser") Is DBNull.Value OrElse dtSanadBank.Rows(0)("IdUser") = 0, DBNull.Value, dtSanadBank.Rows(0)("IdUser"))
+                    command.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(IsDBNull(dtSanadBank.Rows(0)("IdUser")) OrElse dtSanadBank.Rows(0)("IdUser") = 0, DBNull.Value, dtSanadBank.Rows(0)("IdUser"))
                     ' IdSourcePeriod stores the source voucher id, so the copy can be traced back
                     ' to the old period.
                     command.Parameters.AddWithValue("@IdSourcePeriod", SqlDbType.BigInt).Value = PrimIdSanad
@@ -88,7 +88,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     Else
                         command.Parameters.AddWithValue("@NumChk", SqlDbType.BigInt).Value = DBNull.Value
                     End If
-                    command.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(dtSanadBank.Rows(0)("IdUser") Is DBNull.Value OrElse dtSanadBank.Rows(0)("IdUser") = 0, DBNull.Value, dtSanadBank.Rows(0)("IdUser"))
+                    command.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(IsDBNull(dtSanadBank.Rows(0)("IdUser")) OrElse dtSanadBank.Rows(0)("IdUser") = 0, DBNull.Value, dtSanadBank.Rows(0)("IdUser"))
                     command.Parameters.AddWithValue("@IdSourcePeriod", SqlDbType.BigInt).Value = PrimIdSanad
                     command.Transaction = Tran
                     ' @@IDENTITY comes back as a decimal, so it is converted to Long here.

@@ -20,6 +20,7 @@ Partial Public Class InsertSanadToTaxPeriod
         ' Only writes on NewConectionBankToTax join this transaction; the source read on
         ' ConectionBank stays outside it.
         Dim Transaction As SqlClient.SqlTransaction = NewConectionBankToTax.BeginTransaction()
+        Dim Committed As Boolean = False
 
         Try
             If ConectionBank.State <> ConnectionState.Open Then
@@ -54,7 +55,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     ' ends in the rollback path.
                     Cmd.Parameters.AddWithValue("@IdNameBed", SqlDbType.BigInt).Value = CLng(Dtbl.Rows(0).Item("IdNameBed"))
                     Cmd.Parameters.AddWithValue("@IdNameBes", SqlDbType.BigInt).Value = CLng(Dtbl.Rows(0).Item("IdNameBes"))
-                    Cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Dtbl.Rows(0).Item("IdUser") = 0, DBNull.Value, Dtbl.Rows(0).Item("IdUser"))
+                    Cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(IsDBNull(Dtbl.Rows(0).Item("IdUser")) OrElse Dtbl.Rows(0).Item("IdUser") = 0, DBNull.Value, Dtbl.Rows(0).Item("IdUser"))
                     Cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = Dtbl.Rows(0).Item("Disc")
                     Cmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = Dtbl.Rows(0).Item("D_date")
                     Cmd.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = CDbl(Dtbl.Rows(0).Item("Mon"))
@@ -71,7 +72,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 Using Cmd As New SqlClient.SqlCommand("INSERT INTO Sanad_BOXTBOX (IdNameBed,IdNameBes,IdUser,Disc,D_date,Mon,IdSanadBed,IdSanadBes,IdSourcePeriod) VALUES(@IdNameBed,@IdNameBes,@IdUser,@Disc,@D_date,@Mon,@IdSanadBed,@IdSanadBes,@IdSourcePeriod);SELECT @@IDENTITY ;", NewConectionBankToTax)
                     Cmd.Parameters.AddWithValue("@IdNameBed", SqlDbType.BigInt).Value = CLng(Dtbl.Rows(0).Item("IdNameBed"))
                     Cmd.Parameters.AddWithValue("@IdNameBes", SqlDbType.BigInt).Value = CLng(Dtbl.Rows(0).Item("IdNameBes"))
-                    Cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Dtbl.Rows(0).Item("IdUser") = 0, DBNull.Value, Dtbl.Rows(0).Item("IdUser"))
+                    Cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(IsDBNull(Dtbl.Rows(0).Item("IdUser")) OrElse Dtbl.Rows(0).Item("IdUser") = 0, DBNull.Value, Dtbl.Rows(0).Item("IdUser"))
                     Cmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = Dtbl.Rows(0).Item("Disc")
                     Cmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = Dtbl.Rows(0).Item("D_date")
                     Cmd.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = CDbl(Dtbl.Rows(0).Item("Mon"))
@@ -135,6 +136,7 @@ Partial Public Class InsertSanadToTaxPeriod
 
             ' Everything after Commit runs outside the transaction.
             Transaction.Commit()
+            Committed = True
             Transaction.Dispose()
 
             If ConectionBank.State = ConnectionState.Open Then
@@ -152,8 +154,10 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             Result.Success = False
             Result.ErrorMessage = listErorr(ex.ToString(), "BoxToBox")
-            Transaction.Rollback()
-            Transaction.Dispose()
+            If Not Committed Then
+                Transaction.Rollback()
+                Transaction.Dispose()
+            End If
             ' SQL Server does not give back identity values used by a rolled-back insert. Only
             ' InsertType 2 calls RESEED_ListSanad, and the message appears only when that call
             ' returns True.
