@@ -61,6 +61,8 @@ Partial Public Class InsertSanadToTaxPeriod
             IdBox = If(ReaderMoein("IdBox") Is DBNull.Value, 0, ReaderMoein("IdBox"))
             Lend = If(ReaderMoein("Lend") Is DBNull.Value, 0, ReaderMoein("Lend"))
             DiscHavaleh = If(ReaderMoein("DiscHavaleh") Is DBNull.Value, "", ReaderMoein("DiscHavaleh"))
+            DiscChk = If(ReaderMoein("DiscChk") Is DBNull.Value, "", ReaderMoein("DiscChk"))
+            DiscCash = If(ReaderMoein("DiscCash") Is DBNull.Value, "", ReaderMoein("DiscCash"))
             DiscSellChk = If(ReaderMoein("DiscSellChk") Is DBNull.Value, "", ReaderMoein("DiscSellChk"))
             AllDisc = If(ReaderMoein("AllDisc") Is DBNull.Value, "", ReaderMoein("AllDisc"))
             DiscLend = If(ReaderMoein("DiscLend") Is DBNull.Value, "", ReaderMoein("DiscLend"))
@@ -286,7 +288,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 ' current reference to this voucher. The IdAmval of those Ids is then set in the
                 ' tax period's Chk_id. The three-part names need both databases on the same
                 ' server.
-                Using command_Chk_delete As New SqlCommand("UPDATE  " & DBNameNewPeriod & ".dbo.Chk_id SET IdAmval =@IdAmval WHERE Id In(SELECT ID From " & OldDbname & ".dbo.Chk_Get_Pay WHERE ([Type] =14 OR Current_Type =14 ) AND (Number_Type = " & NewIDSanad & " OR Current_Number_Type = " & NewIDSanad & " ))", NewConectionBankToTax)
+                Using command_Chk_delete As New SqlCommand("UPDATE  " & DBNameNewPeriod & ".dbo.Chk_id SET IdAmval =@IdAmval WHERE Id In(SELECT ID From " & OldDbname & ".dbo.Chk_Get_Pay WHERE ([Type] =14 OR Current_Type =14 ) AND (Number_Type = " & PrimIdSanad & " OR Current_Number_Type = " & PrimIdSanad & " ))", NewConectionBankToTax)
                     command_Chk_delete.Parameters.AddWithValue("@IdAmval", SqlDbType.BigInt).Value = oldIdAmval
                     command_Chk_delete.Transaction = Tr_Save
                     command_Chk_delete.ExecuteNonQuery()
@@ -309,10 +311,13 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             Result.Success = False
             Result.ErrorMessage = listErorr(ex.ToString(), "Amval")
-            Tr_Save.Rollback()
+            If Tr_Save.Connection IsNot Nothing Then Tr_Save.Rollback()
             Tr_Save.Dispose()
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()
+            End If
+            If NewConectionBankToTax.State = ConnectionState.Open Then
+                NewConectionBankToTax.Close()
             End If
             Return Result
         End Try
@@ -326,6 +331,7 @@ Partial Public Class InsertSanadToTaxPeriod
     ''' </summary>
     Public Function RoolBackDaramad(PrimIdSanad As Long, DBNameNewPeriod As String, OldDbname As String, TypeSanad As String)
         Dim CTransaction As New Transactions.CommittableTransaction
+        Dim IsCommitted As Boolean = False
         Try
             Dim BoxMoeinId As Long = 0
             Dim BankMoeinId As Long = 0
@@ -365,6 +371,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 Command.ExecuteNonQuery()
             End Using
             CTransaction.Commit()
+            IsCommitted = True
             CTransaction.Dispose()
             If ConectionBank.State <> ConnectionState.Closed Then
                 ConectionBank.Close()
@@ -374,7 +381,7 @@ Partial Public Class InsertSanadToTaxPeriod
             DeleteFromTransferList(TypeSanad, PrimIdSanad, DBNameNewPeriod)
             Return 1
         Catch ex As Exception
-            CTransaction.Rollback()
+            If Not IsCommitted Then CTransaction.Rollback()
             CTransaction.Dispose()
             If ConectionBank.State <> ConnectionState.Closed Then
                 ConectionBank.Close()
