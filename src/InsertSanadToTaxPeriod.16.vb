@@ -258,7 +258,7 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             Result.Success = False
             Result.ErrorMessage = listErorr(ex.ToString, "Daramad")
-            Trans.Rollback()
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
             Trans.Dispose()
             ' SQL Server does not return identity values consumed by a rolled-back insert. For
             ' InsertType 2 the numbering of Get_Daramad is reseeded so the next document does not

@@ -125,6 +125,7 @@ Partial Public Class InsertSanadToTaxPeriod
             If ConectionBank.State <> ConnectionState.Closed Then
                 ConectionBank.Close()
             End If
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -134,6 +135,7 @@ Partial Public Class InsertSanadToTaxPeriod
     ''' </summary>
     Public Function RoolBackCharge(PrimIdSanad As Int64, DBNameNewPeriod As String, OldDbname As String, StateCharge As Integer, TypeSanad As String)
         Dim CommittableTx As New CommittableTransaction
+        Dim Committed As Boolean = False
         Try
             Dim TblListChargeInNewPeriod As String = ""
             Dim TblKalaChargeInNewPeriod As String = ""
@@ -202,6 +204,7 @@ Partial Public Class InsertSanadToTaxPeriod
             ' From this point the charge deletion is final. Later steps run outside this
             ' transaction.
             CommittableTx.Commit()
+            Committed = True
             CommittableTx.Dispose()
 
             If ConectionBank.State <> ConnectionState.Closed Then
@@ -238,8 +241,10 @@ Partial Public Class InsertSanadToTaxPeriod
             DeleteFromTransferList(TypeSanad, PrimIdSanad, DBNameNewPeriod)
             Return 1
         Catch ex As Exception
-            CommittableTx.Rollback()
-            CommittableTx.Dispose()
+            If Not Committed Then
+                CommittableTx.Rollback()
+                CommittableTx.Dispose()
+            End If
 
             If ConectionBank.State <> ConnectionState.Closed Then
                 ConectionBank.Close()

@@ -1118,7 +1118,7 @@ Partial Public Class InsertSanadToTaxPeriod
             Transfer.Success = False
             Transfer.ErrorMessage = listErorr(ex.ToString, "ListFactor")
             ' ConectionTransaction is still Nothing when the failure came before BeginTransaction.
-            If ConectionTransaction IsNot Nothing Then
+            If ConectionTransaction IsNot Nothing AndAlso ConectionTransaction.Connection IsNot Nothing Then
                 ConectionTransaction.Rollback()
                 ConectionTransaction.Dispose()
             End If

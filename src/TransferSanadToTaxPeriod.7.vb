@@ -20,6 +20,7 @@ Partial Public Class TransferSanadToTaxPeriod
         ' Every delete up to the commit joins this one transaction, so a failure part way leaves
         ' none of them applied.
         Dim Scope As New CommittableTransaction()
+        Dim Committed As Boolean = False
         Try
             Dim TableFactor As String = ""
             Dim KalaTableFactor As String = ""
@@ -286,6 +287,7 @@ Partial Public Class TransferSanadToTaxPeriod
             ' open, outside this transaction. A failure there does not bring back the return
             ' invoice.
             Scope.Commit()
+            Committed = True
             Scope.Dispose()
             If NewConectionBankToTax.State <> ConnectionState.Closed Then
                 NewConectionBankToTax.Close()
@@ -332,7 +334,7 @@ Partial Public Class TransferSanadToTaxPeriod
         Catch ex As Exception
             ' Undoes every delete made since enlistment, as long as the failure happened before
             ' the commit.
-            Scope.Rollback()
+            If Not Committed Then Scope.Rollback()
             Scope.Dispose()
 
             If NewConectionBankToTax.State <> ConnectionState.Closed Then

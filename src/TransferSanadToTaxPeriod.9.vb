@@ -121,7 +121,7 @@ Partial Public Class TransferSanadToTaxPeriod
         Catch ex As Exception
             ' Rolls back every cheque, link and status row inserted in this call. Ledger copies
             ' only happen after the commit, so they are never part of this rollback.
-            TRAN_defin.Rollback()
+            If TRAN_defin.Connection IsNot Nothing Then TRAN_defin.Rollback()
             TRAN_defin.Dispose()
             If PublicFunction.NewConectionBankToTax.State <> ConnectionState.Closed Then
                 PublicFunction.NewConectionBankToTax.Close()

@@ -18,6 +18,7 @@ Partial Public Class TransferSanadToTaxPeriod
         ' All deletes up to the commit belong to this transaction. They join it because the
         ' connection is enlisted, not because each command's Transaction is set.
         Dim tr2 As New Transactions.CommittableTransaction()
+        Dim Committed As Boolean = False
         Try
 
             Dim ChkName As String = ""
@@ -193,6 +194,7 @@ Partial Public Class TransferSanadToTaxPeriod
             ' From here on the deletes are permanent. The later steps run outside this
             ' transaction, and a failure in them does not restore these rows.
             tr2.Commit()
+            Committed = True
             tr2.Dispose()
 
             If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
@@ -229,7 +231,7 @@ Partial Public Class TransferSanadToTaxPeriod
             Return 1
 
         Catch ex As Exception
-            tr2.Rollback()
+            If Not Committed Then tr2.Rollback()
             tr2.Dispose()
             If NewConectionBankToTax.State = ConnectionState.Open Then NewConectionBankToTax.Close()
             Return 0
