@@ -199,8 +199,10 @@ Partial Public Class InsertSanadToTaxPeriod
             Tr_Result.Success = False
             Tr_Result.ErrorMessage = ListErorr(ex.ToString, "FactorCharge")
             ' Rolling back discards the header and any lines inserted before the failure.
-            TransCharge.Rollback()
-            TransCharge.Dispose()
+            If TransCharge IsNot Nothing AndAlso TransCharge.Connection IsNot Nothing Then
+                TransCharge.Rollback()
+            End If
+            If TransCharge IsNot Nothing Then TransCharge.Dispose()
             ' A failed insert in mode 2 can still use up identity values even after rollback. The
             ' seed is reset here, and the message is shown only when the reset reports success.
             If InsertType = 2 Then
