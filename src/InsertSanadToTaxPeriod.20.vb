@@ -27,6 +27,7 @@ Partial Public Class InsertSanadToTaxPeriod
         ' One committable transaction spans every delete below, so the invoice, its items and its
         ' ledger and cheque rows are removed together or not at all.
         Dim commmitBatch As New System.Transactions.CommittableTransaction
+        Dim BatchCommitted As Boolean = False
 
         Try
             Dim Tablename As String = ""
@@ -187,33 +188,38 @@ Partial Public Class InsertSanadToTaxPeriod
             End Using
 
 
-            Using cmd3 As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo.Chk_Get_Pay Where (number_type = @PrimIdFactor Or Current_Number_Type = @PrimIdFactor) and Id not in (select Id From " + DBNameNewPeriod + ".dbo.Chk_Get_Pay) ", PublicFunction.ConectionBank)
+            Using cmd3 As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo.Chk_Get_Pay Where (Type = @StateFactor Or Current_Type = @StateFactor) And (number_type = @PrimIdFactor Or Current_Number_Type = @PrimIdFactor) ", PublicFunction.ConectionBank)
                 cmd3.Parameters.AddWithValue("@PrimIdFactor", SqlDbType.NVarChar).Value = PrimIdFactor
+                cmd3.Parameters.AddWithValue("@StateFactor", SqlDbType.Int).Value = StateFactor
                 cmd3.ExecuteNonQuery()
             End Using
 
             ' The cheque ids are looked up in the old period's Chk_Get_Pay. A cheque counts as
             ' belonging to this invoice when it is either the original invoice or the current
             ' holder.
-            Using cmd3 As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo.chk_id Where id In (Select Id From " + OldDbname + ".dbo.Chk_Get_Pay Where number_type = @PrimIdFactor Or Current_Number_Type = @PrimIdFactor) and Id not in (select Id From " + DBNameNewPeriod + ".dbo.Chk_Id)", PublicFunction.ConectionBank)
+            Using cmd3 As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo.chk_id Where id In (Select Id From " + OldDbname + ".dbo.Chk_Get_Pay Where (Type = @StateFactor Or Current_Type = @StateFactor) And (number_type = @PrimIdFactor Or Current_Number_Type = @PrimIdFactor))", PublicFunction.ConectionBank)
                 cmd3.Parameters.AddWithValue("@PrimIdFactor", SqlDbType.NVarChar).Value = PrimIdFactor
+                cmd3.Parameters.AddWithValue("@StateFactor", SqlDbType.Int).Value = StateFactor
                 cmd3.ExecuteNonQuery()
             End Using
 
 
-            Using cmd As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo.Chk_State Where id In (Select Id From " + OldDbname + ".dbo.Chk_Get_Pay Where number_type = @PrimIdFactor Or Current_Number_Type = @PrimIdFactor) and Autoid not in (select Autoid From " + DBNameNewPeriod + ".dbo.Chk_State)", PublicFunction.ConectionBank)
+            Using cmd As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo.Chk_State Where id In (Select Id From " + OldDbname + ".dbo.Chk_Get_Pay Where (Type = @StateFactor Or Current_Type = @StateFactor) And (number_type = @PrimIdFactor Or Current_Number_Type = @PrimIdFactor))", PublicFunction.ConectionBank)
                 cmd.Parameters.AddWithValue("@PrimIdFactor", SqlDbType.NVarChar).Value = PrimIdFactor
+                cmd.Parameters.AddWithValue("@StateFactor", SqlDbType.Int).Value = StateFactor
                 cmd.ExecuteNonQuery()
             End Using
 
             ' Damage invoices skip the idbank condition. For other types, the change-cheque
             ' records are removed only when the old-period header has a bank id.
-            Using cmd As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo.Sanad_ChangeChk Where IdChk In (Select Id From " + OldDbname + ".dbo.Chk_Get_Pay Where number_type =@PrimIdFactor Or Current_Number_Type =@PrimIdFactor)  " + If(Tablename = "ListFactorDamage", " ", " and (Select idbank From " + OldDbname + ".dbo." + Tablename + " Where idfactor = @PrimIdFactor) is not null ") + " and Id not in (select Id From " + DBNameNewPeriod + ".dbo.Sanad_ChangeChk)", PublicFunction.ConectionBank)
+            Using cmd As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo.Sanad_ChangeChk Where IdChk In (Select Id From " + OldDbname + ".dbo.Chk_Get_Pay Where (Type = @StateFactor Or Current_Type = @StateFactor) And (number_type =@PrimIdFactor Or Current_Number_Type =@PrimIdFactor))  " + If(Tablename = "ListFactorDamage", " ", " and (Select idbank From " + OldDbname + ".dbo." + Tablename + " Where idfactor = @PrimIdFactor) is not null "), PublicFunction.ConectionBank)
                 cmd.Parameters.AddWithValue("@PrimIdFactor", SqlDbType.NVarChar).Value = PrimIdFactor
+                cmd.Parameters.AddWithValue("@StateFactor", SqlDbType.Int).Value = StateFactor
                 cmd.ExecuteNonQuery()
             End Using
 
             commmitBatch.Commit()
+            BatchCommitted = True
             commmitBatch.Dispose()
 
             If PublicFunction.ConectionBank.State <> ConnectionState.Closed Then
@@ -273,9 +279,11 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             ' Rollback undoes the deletes that ran before the failure. The connection is then
             ' closed so the next call reopens and enlists it again.
-            commmitBatch.Rollback()
+            If Not BatchCommitted Then
+                commmitBatch.Rollback()
 
-            commmitBatch.Dispose()
+                commmitBatch.Dispose()
+            End If
             If PublicFunction.ConectionBank.State <> ConnectionState.Closed Then
                 PublicFunction.ConectionBank.Close()
             End If
