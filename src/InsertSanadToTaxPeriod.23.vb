@@ -81,6 +81,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 tran.Dispose()
             End If
             If PublicFunction.NewConectionBankToTax.State = ConnectionState.Open Then PublicFunction.NewConectionBankToTax.Close()
+            If PublicFunction.ConectionBank.State <> ConnectionState.Closed Then PublicFunction.ConectionBank.Close()
             Return False
         End Try
 
