@@ -243,9 +243,8 @@ Partial Public Class InsertSanadToTaxPeriod
                         End If
                         '------------------------------------------------------------------------------------------انتقال چک مربوط به سند دریافت و پرداخت نقدی
                         Try
-                            ' Errors from here up to the commit are caught by the empty handler
-                            ' below. The transaction then commits whatever was written before the
-                            ' failure.
+                            ' Errors from here up to the commit are passed on to the handler
+                            ' below, which undoes the transaction.
                             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
                             ' Picks old-period cheques of this voucher that have no copy yet,
                             ' found through IdSourcePeriod, so a rerun skips cheques already
@@ -292,7 +291,7 @@ Partial Public Class InsertSanadToTaxPeriod
                                         ' Current_Kind 1 and Current_Type_Chk 10 against
                                         ' PrimIdSanad.
                                         If MonSellChk > 0 And dtChk_Get_Pay.Rows(i)("st") = 0 Then
-                                            Using cmd2 As New System.Data.SqlClient.SqlCommand("Update " & DBNameNewPeriod & ".dbo.Chk_Get_Pay set Current_Number_Type=@PrimIdSanad,Current_Kind=1,Current_Type_Chk=10 where id=" & dtChk_Get_Pay.Rows(i)("Id"), NewConectionBankToTax)
+                                            Using cmd2 As New System.Data.SqlClient.SqlCommand("Update " & DBNameNewPeriod & ".dbo.Chk_Get_Pay set Current_Number_Type=@PrimIdSanad,Current_Kind=1,Current_Type_Chk=10 where id=" & IdChk, NewConectionBankToTax)
                                                 cmd2.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                                                 cmd2.Transaction = trans
                                                 cmd2.ExecuteNonQuery()
@@ -317,11 +316,15 @@ Partial Public Class InsertSanadToTaxPeriod
                                 End If
                             End Using
                         Catch ex As Exception
+                            Throw
+                        Finally
+                            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                         End Try
                         ' The commit and close come before the follow-up calls, so those calls run
                         ' outside this transaction.
                         trans.Commit()
                         trans.Dispose()
+                        trans = Nothing
                         If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
                         If dtChk_Get_Pay.Rows.Count > 0 Then
                             For i As Integer = 0 To dtChk_Get_Pay.Rows.Count - 1
@@ -335,10 +338,12 @@ Partial Public Class InsertSanadToTaxPeriod
                         Return 1
                     Catch ex As Exception
                         ' The error is logged under "GetSanad", and everything done in this
-                        ' transaction is undone.
+                        ' transaction is undone if it was not yet committed.
                         listErorr(ex.ToString, "GetSanad")
-                        trans.Rollback()
-                        trans.Dispose()
+                        If trans IsNot Nothing Then
+                            trans.Rollback()
+                            trans.Dispose()
+                        End If
                         If NewConectionBankToTax.State = ConnectionState.Open Then NewConectionBankToTax.Close()
                         Return 0
                     End Try
