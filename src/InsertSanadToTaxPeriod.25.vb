@@ -75,6 +75,7 @@ Partial Public Class InsertSanadToTaxPeriod
                         ' The first incomplete cheque ends the scan at once with 1.
                         If IdChkexist = 0 Then
                             IdChkexist = 1
+                            If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
                             Return IdChkexist
 
                         End If
