@@ -199,8 +199,9 @@ Partial Public Class InsertSanadToTaxPeriod
             ' string, and the copy continues with those.
             If DbRead.HasRows Then
                 DbRead.Read()
-                ' Null text fields fall back to the integer 0, so they arrive as the string "0".
-                PrimSanad = If(DbRead("Sanad") Is DBNull.Value, 0, DbRead("Sanad"))
+                ' Null description and ledger-number texts fall back to ""; other null text fields fall
+                ' back to the integer 0, so they arrive as the string "0".
+                PrimSanad = If(DbRead("Sanad") Is DBNull.Value, "", DbRead("Sanad"))
                 PrimMonFactor = If(DbRead("MonFactor") Is DBNull.Value, 0, DbRead("MonFactor"))
                 PrimFactorMonDiscount = If(DbRead("MonDiscount") Is DBNull.Value, 0, DbRead("MonDiscount"))
                 PrimFactorMonAdd = If(DbRead("MonAdd") Is DBNull.Value, 0, DbRead("MonAdd"))
@@ -219,19 +220,19 @@ Partial Public Class InsertSanadToTaxPeriod
                 If StateFactor <> 1 And StateFactor <> 6 And StateFactor <> 8 Then PrimStat = If(DbRead("stat") Is DBNull.Value, 0, DbRead("stat"))
                 PrimEditFlag = If(DbRead("Editflag") Is DBNull.Value, 0, DbRead("Editflag"))
                 If StateFactor <> 6 Then
-                    PrimDiscHavaleh = If(DbRead("DiscHavaleh") Is DBNull.Value, 0, DbRead("DiscHavaleh"))
-                    PrimDiscDisc = If(DbRead("DiscDisc") Is DBNull.Value, 0, DbRead("DiscDisc"))
-                    PrimDiscChk = If(DbRead("DiscChk") Is DBNull.Value, 0, DbRead("DiscChk"))
-                    PrimDiscCash = If(DbRead("DiscCash") Is DBNull.Value, 0, DbRead("DiscCash"))
+                    PrimDiscHavaleh = If(DbRead("DiscHavaleh") Is DBNull.Value, "", DbRead("DiscHavaleh"))
+                    PrimDiscDisc = If(DbRead("DiscDisc") Is DBNull.Value, "", DbRead("DiscDisc"))
+                    PrimDiscChk = If(DbRead("DiscChk") Is DBNull.Value, "", DbRead("DiscChk"))
+                    PrimDiscCash = If(DbRead("DiscCash") Is DBNull.Value, "", DbRead("DiscCash"))
                     PrimBank = If(DbRead("IdBankHavaleh") Is DBNull.Value, 0, DbRead("IdBankHavaleh"))
-                    PrimDiscDec = If(DbRead("DiscDec") Is DBNull.Value, 0, DbRead("DiscDec"))
-                    PrimDiscDisH = If(DbRead("DiscDisH") Is DBNull.Value, 0, DbRead("DiscDisH"))
-                    PrimDiscAdd = If(DbRead("DiscAdd") Is DBNull.Value, 0, DbRead("DiscAdd"))
+                    PrimDiscDec = If(DbRead("DiscDec") Is DBNull.Value, "", DbRead("DiscDec"))
+                    PrimDiscDisH = If(DbRead("DiscDisH") Is DBNull.Value, "", DbRead("DiscDisH"))
+                    PrimDiscAdd = If(DbRead("DiscAdd") Is DBNull.Value, "", DbRead("DiscAdd"))
                 End If
                 PrimIdPos = If(DbRead("IdPos") Is DBNull.Value, 0, DbRead("IdPos"))
                 PrimDate = If(DbRead("D_Date") Is DBNull.Value, 0, DbRead("D_Date"))
-                PrimDisc = If(DbRead("Disc") Is DBNull.Value, 0, DbRead("Disc"))
-                PrimSanad = If(DbRead("sanad") Is DBNull.Value, 0, DbRead("sanad"))
+                PrimDisc = If(DbRead("Disc") Is DBNull.Value, "", DbRead("Disc"))
+                PrimSanad = If(DbRead("sanad") Is DBNull.Value, "", DbRead("sanad"))
                 PrimFollowUpIdHavale = If(DbRead("FollowUpIdHavale") Is DBNull.Value, 0, DbRead("FollowUpIdHavale"))
                 PrimPreIdBox = If(DbRead("PreIdBox") Is DBNull.Value, 0, DbRead("PreIdBox"))
                 PrimDiscountH = If(DbRead("DiscountH") Is DBNull.Value, 0, DbRead("DiscountH"))

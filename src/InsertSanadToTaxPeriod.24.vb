@@ -53,16 +53,16 @@ Partial Public Class InsertSanadToTaxPeriod
             ' untouched.
             If Rdr.HasRows Then
                 Rdr.Read()
-                ' Each DBNull falls back to 0; for the String fields this becomes the text "0".
+                ' Each DBNull falls back to 0, and the description and ledger-number texts to "".
                 MonPayChk = If(Rdr("MonPayChk") Is DBNull.Value, 0, Rdr("MonPayChk"))
                 MonSellChk = If(Rdr("MonSellChk") Is DBNull.Value, 0, Rdr("MonSellChk"))
                 D_date = If(Rdr("d_date") Is DBNull.Value, 0, Rdr("d_date"))
                 idname = If(Rdr("idname") Is DBNull.Value, 0, Rdr("idname"))
                 IdUser = If(Rdr("idUser") Is DBNull.Value, 0, Rdr("idUser"))
                 state = If(Rdr("state") Is DBNull.Value, 0, Rdr("state"))
-                DiscChk = If(Rdr("DiscChk") Is DBNull.Value, 0, Rdr("DiscChk"))
-                DiscSellChk = If(Rdr("DiscSellChk") Is DBNull.Value, 0, Rdr("DiscSellChk"))
-                sanad = If(Rdr("sanad") Is DBNull.Value, 0, Rdr("sanad"))
+                DiscChk = If(Rdr("DiscChk") Is DBNull.Value, "", Rdr("DiscChk"))
+                DiscSellChk = If(Rdr("DiscSellChk") Is DBNull.Value, "", Rdr("DiscSellChk"))
+                sanad = If(Rdr("sanad") Is DBNull.Value, "", Rdr("sanad"))
                 NewIdSanadPay_Get = If(Rdr("IdInNewperiod") Is DBNull.Value, 0, Rdr("IdInNewperiod"))
             End If
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()

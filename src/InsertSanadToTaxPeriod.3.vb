@@ -70,7 +70,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 IdNameBed = IIf(IsDBNull(dr("IdNameBed")) = True, 0, dr("IdNameBed"))
                 IdNameBes = IIf(IsDBNull(dr("IdNameBes")) = True, 0, dr("IdNameBes"))
                 IdUser = IIf(IsDBNull(dr("IdUser")) = True, 0, dr("IdUser"))
-                disc = IIf(IsDBNull(dr("Disc")) = True, 0, dr("Disc"))
+                disc = IIf(IsDBNull(dr("Disc")) = True, "", dr("Disc"))
                 D_date = IIf(IsDBNull(dr("D_date")) = True, 0, dr("D_date"))
                 mon = IIf(IsDBNull(dr("Mon")) = True, 0, dr("Mon"))
 
@@ -193,6 +193,7 @@ Partial Public Class InsertSanadToTaxPeriod
 
             trns.Commit()
             trns.Dispose()
+            trns = Nothing
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()
             End If
