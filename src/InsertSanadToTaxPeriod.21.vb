@@ -727,11 +727,11 @@ Partial Public Class InsertSanadToTaxPeriod
                                     Using Command As New SqlCommand("INSERT Moein_Bank (D_date,disc,mon,T,IDBank,IdUser,Idpos) VALUES(@D_date,@disc,@mon,@T,@IDBank,@IdUser,@Idpos);SELECT @@IDENTITY", PublicFunction.NewConectionBankToTax)
                                         Command.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = PrimDate
                                         If StateFactor = "1" Then
-                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
+                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
                                         ElseIf StateFactor = "8" Then
-                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
+                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
                                         Else
-                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
+                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
 
                                         End If
                                         ' Each bank row takes its amount and bank from its own
@@ -755,8 +755,8 @@ Partial Public Class InsertSanadToTaxPeriod
                                     Using Command As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.havaleh_Id (Idbank,MonHavaleh,FollowUpId,HavalehDesc,IdMoeinBank,IdMoeinPeople,IdsanadRelation,Type_R,Idpos) VALUES(@Idbank,@MonHavaleh,@FollowUpId,@HavalehDesc,@IdMoeinBank,@IdMoeinPeople,@IdsanadRelation,@Type_R,@Idpos)", PublicFunction.NewConectionBankToTax)
                                         Command.Parameters.AddWithValue("@Idbank", SqlDbType.BigInt).Value = CLng(tmpTable51.Rows(j).Item("Idbank"))
                                         Command.Parameters.AddWithValue("@MonHavaleh", SqlDbType.Float).Value = CDbl(tmpTable51.Rows(j).Item("MonHavaleh"))
-                                        Command.Parameters.AddWithValue("@FollowUpId", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(tmpTable51.Rows(j).Item("FollowUpId")), "", tmpTable51.Rows(j).Item("FollowUpId"))
-                                        Command.Parameters.AddWithValue("@HavalehDesc", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", tmpTable51.Rows(j).Item("HavalehDesc"))
+                                        Command.Parameters.AddWithValue("@FollowUpId", SqlDbType.NVarChar).Value = If(IsDBNull(tmpTable51.Rows(j).Item("FollowUpId")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("FollowUpId")), "", tmpTable51.Rows(j).Item("FollowUpId"))
+                                        Command.Parameters.AddWithValue("@HavalehDesc", SqlDbType.NVarChar).Value = If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", tmpTable51.Rows(j).Item("HavalehDesc"))
                                         ' Each copied havaleh_Id row points at its own bank row
                                         ' and at the single party transfer entry, and its
                                         ' IdsanadRelation is set to the target id.

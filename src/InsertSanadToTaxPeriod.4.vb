@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Text.RegularExpressions
 
 Partial Public Class InsertSanadToTaxPeriod
 
@@ -247,7 +248,7 @@ Partial Public Class InsertSanadToTaxPeriod
                                 ' line for cash.
                                 Using cmd4 As New SqlCommand("INSERT " & DBNameNewPeriod & ".dbo.Moein_Bank (D_date,disc,mon,T,IDBank,IdUser,Idpos) VALUES(@D_date,@disc,@mon,@T,@IDBank,@IdUser,@Idpos);SELECT @@IDENTITY", NewConectionBankToTax)
                                     cmd4.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = d_date
-                                    cmd4.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = Title_Sanad & IdSanadNewRecived & If(String.IsNullOrEmpty(DtHavaleh.Rows(i)("HavalehDesc")), "", " - " & DtHavaleh.Rows(i)("HavalehDesc"))
+                                    cmd4.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = Title_Sanad & IdSanadNewRecived & If(IsDBNull(DtHavaleh.Rows(i)("HavalehDesc")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("HavalehDesc")), "", " - " & DtHavaleh.Rows(i)("HavalehDesc"))
                                     cmd4.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(DtHavaleh.Rows(i)("MonHavaleh"))
                                     cmd4.Parameters.AddWithValue("@T", SqlDbType.Int).Value = StateGetPay
                                     cmd4.Parameters.AddWithValue("@IDBank", SqlDbType.BigInt).Value = CLng(DtHavaleh.Rows(i)("Idbank"))
@@ -261,8 +262,8 @@ Partial Public Class InsertSanadToTaxPeriod
                                 Using cmd5 As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.havaleh_Id (Idbank,MonHavaleh,FollowUpId,HavalehDesc,IdMoeinBank,IdMoeinPeople,IdsanadRelation,Type_R,Idpos) VALUES(@Idbank,@MonHavaleh,@FollowUpId,@HavalehDesc,@IdMoeinBank,@IdMoeinPeople,@IdsanadRelation,@Type_R,@Idpos)", NewConectionBankToTax)
                                     cmd5.Parameters.AddWithValue("@Idbank", SqlDbType.BigInt).Value = CLng(DtHavaleh.Rows(i)("Idbank"))
                                     cmd5.Parameters.AddWithValue("@MonHavaleh", SqlDbType.Float).Value = CDbl(DtHavaleh.Rows(i)("MonHavaleh"))
-                                    cmd5.Parameters.AddWithValue("@FollowUpId", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(DtHavaleh.Rows(i)("FollowUpId")), "", DtHavaleh.Rows(i)("FollowUpId"))
-                                    cmd5.Parameters.AddWithValue("@HavalehDesc", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(DtHavaleh.Rows(i)("HavalehDesc")), "", DtHavaleh.Rows(i)("HavalehDesc"))
+                                    cmd5.Parameters.AddWithValue("@FollowUpId", SqlDbType.NVarChar).Value = If(IsDBNull(DtHavaleh.Rows(i)("FollowUpId")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("FollowUpId")), "", DtHavaleh.Rows(i)("FollowUpId"))
+                                    cmd5.Parameters.AddWithValue("@HavalehDesc", SqlDbType.NVarChar).Value = If(IsDBNull(DtHavaleh.Rows(i)("HavalehDesc")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("HavalehDesc")), "", DtHavaleh.Rows(i)("HavalehDesc"))
                                     ' Each havaleh_Id row points to the bank line inserted just
                                     ' above it and to the single person transfer line. A 0 id is
                                     ' stored as null.
@@ -279,7 +280,7 @@ Partial Public Class InsertSanadToTaxPeriod
                             add = True
                         End If
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 Else
 
@@ -342,6 +343,7 @@ Partial Public Class InsertSanadToTaxPeriod
                                 ' because the id is copied; otherwise it is replaced by the new
                                 ' identity.
                                 Dim NewIdChk As Long = dttt.Rows(i)("Id")
+                                Dim ChkInserted As Boolean = True
                                 If InsertType = 1 Then
 
                                     ' This branch keeps the source cheque id. The row is skipped
@@ -358,10 +360,12 @@ Partial Public Class InsertSanadToTaxPeriod
                                        & " ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ,[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser]" _
                                        & " ,[refrence],SayadiNumber,Owner_cheque,Box_Id,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting]," & dttt.Rows(i)("Id") & " FROM " & OldDbname & ".dbo.Chk_Get_Pay Old WHERE  old.Id = " & dttt.Rows(i)("Id") & If(dttt.Rows(i)("st") = 0, " and " & where_type & " = @PrimIdSanad ", " ") _
                                        & " AND NumChk COLLATE SQL_Latin1_General_CP1_CI_AS NOT IN ( SELECT NumChk FROM " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where [GetDate] COLLATE SQL_Latin1_General_CP1_CI_AS" _
-                                       & " =Old.[GetDate] and [PayDate] COLLATE SQL_Latin1_General_CP1_CI_AS =Old.[PayDate]  ) ;SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Chk_Get_Pay OFF;", NewConectionBankToTax)
+                                       & " =Old.[GetDate] and [PayDate] COLLATE SQL_Latin1_General_CP1_CI_AS =Old.[PayDate]  ) ;SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Chk_Get_Pay OFF;" _
+                                       & "SELECT COUNT(*) FROM " & DBNameNewPeriod & ".dbo.Chk_Get_Pay WHERE id = @IdChk AND IdSourcePeriod = @IdChk;", NewConectionBankToTax)
                                         cmd12ins.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
+                                        cmd12ins.Parameters.AddWithValue("@IdChk", SqlDbType.BigInt).Value = dttt.Rows(i)("Id")
                                         cmd12ins.Transaction = tran
-                                        cmd12ins.ExecuteNonQuery()
+                                        ChkInserted = CInt(cmd12ins.ExecuteScalar()) > 0
                                     End Using
                                 Else
 
@@ -386,7 +390,7 @@ Partial Public Class InsertSanadToTaxPeriod
                                 ' id equals the source cheque id to Current_Kind 1 and
                                 ' Current_Type_Chk 10 under this voucher number.
                                 If MonSellChk > 0 And dttt.Rows(i)("st") = 0 Then
-                                    Using cmd12Change As New SqlCommand("Update " & DBNameNewPeriod & ".dbo.Chk_Get_Pay set Current_Number_Type=@PrimIdSanad,Current_Kind=1,Current_Type_Chk=10 where id=" & dttt.Rows(i)("Id"), NewConectionBankToTax)
+                                    Using cmd12Change As New SqlCommand("Update " & DBNameNewPeriod & ".dbo.Chk_Get_Pay set Current_Number_Type=@PrimIdSanad,Current_Kind=1,Current_Type_Chk=10 where id=" & NewIdChk, NewConectionBankToTax)
                                         cmd12Change.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                                         cmd12Change.Transaction = tran
                                         cmd12Change.ExecuteNonQuery()
@@ -397,6 +401,7 @@ Partial Public Class InsertSanadToTaxPeriod
                                 ' The cheque's Chk_Id details and its whole chk_state history are
                                 ' copied under NewIdChk, so they stay keyed to the cheque in the
                                 ' new period.
+                                If ChkInserted Then
                                 Using cmd13 As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.Chk_Id ( [Id] ,[IdPeople] ,[Current_IdPeople] ,[IdBank] ,[D_date] ,[IdAmval] ,[IdDaramad] ,[Idsarmayeh] ,[D_date2] )" _
                                                & " SELECT " & NewIdChk & " As Id,[IdPeople] ,[Current_IdPeople] ,[IdBank] ,[D_date] ,[IdAmval] ,[IdDaramad] ,[Idsarmayeh] ,[D_date2] FROM " _
                                                & OldDbname & ".dbo.Chk_Id WHERE  id= " & dttt.Rows(i)("Id"), NewConectionBankToTax)
@@ -411,12 +416,14 @@ Partial Public Class InsertSanadToTaxPeriod
                                     cmd13.Transaction = tran
                                     cmd13.ExecuteNonQuery()
                                 End Using
+                                End If
                             Next
                         End If
                     End Using
                 Catch ex As Exception
                     tr.Success = False
                     tr.ErrorMessage = "خطا در انتقال چک سند  دریافت و پرداخت به شماره   " & PrimIdSanad & " متن خطا:  " & ex.ToString()
+                    Throw
                 End Try
             End If
             'END Insert Cheques
@@ -449,12 +456,12 @@ Partial Public Class InsertSanadToTaxPeriod
                 ' Voucher numbers inside the texts are rewritten to the new header id. For
                 ' example, with PrimIdSanad 1520 and new id 87, "ref 1520" becomes "ref 87". With
                 ' InsertType 1 both ids are equal and the text stays the same.
-                Cmd3.Parameters.AddWithValue("@DiscHavaleh", SqlDbType.NVarChar).Value = DiscHavaleh.Replace(PrimIdSanad, IdSanadNewRecived)
-                Cmd3.Parameters.AddWithValue("@DiscDiscount", SqlDbType.NVarChar).Value = DiscDiscount.Replace(PrimIdSanad, IdSanadNewRecived)
-                Cmd3.Parameters.AddWithValue("@DiscChk", SqlDbType.NVarChar).Value = DiscChk.Replace(PrimIdSanad, IdSanadNewRecived)
-                Cmd3.Parameters.AddWithValue("@DiscSellChk", SqlDbType.NVarChar).Value = DiscSellChk.Replace(PrimIdSanad, IdSanadNewRecived)
-                Cmd3.Parameters.AddWithValue("@AllDisc", SqlDbType.NVarChar).Value = AllDisc.Replace(PrimIdSanad, IdSanadNewRecived)
-                Cmd3.Parameters.AddWithValue("@DiscCash", SqlDbType.NVarChar).Value = DiscCash.Replace(PrimIdSanad, IdSanadNewRecived)
+                Cmd3.Parameters.AddWithValue("@DiscHavaleh", SqlDbType.NVarChar).Value = Regex.Replace(DiscHavaleh, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
+                Cmd3.Parameters.AddWithValue("@DiscDiscount", SqlDbType.NVarChar).Value = Regex.Replace(DiscDiscount, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
+                Cmd3.Parameters.AddWithValue("@DiscChk", SqlDbType.NVarChar).Value = Regex.Replace(DiscChk, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
+                Cmd3.Parameters.AddWithValue("@DiscSellChk", SqlDbType.NVarChar).Value = Regex.Replace(DiscSellChk, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
+                Cmd3.Parameters.AddWithValue("@AllDisc", SqlDbType.NVarChar).Value = Regex.Replace(AllDisc, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
+                Cmd3.Parameters.AddWithValue("@DiscCash", SqlDbType.NVarChar).Value = Regex.Replace(DiscCash, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
                 Cmd3.Parameters.AddWithValue("@sanad", SqlDbType.NVarChar).Value = sanad
                 Cmd3.Parameters.AddWithValue("@FollowUpIdHavale", SqlDbType.NVarChar).Value = If(add, DBNull.Value, FollowUpIdHavale)
                 Cmd3.Parameters.AddWithValue("@type_Reciver", SqlDbType.BigInt).Value = type_Reciver
@@ -476,6 +483,7 @@ Partial Public Class InsertSanadToTaxPeriod
             ' part of it. They rely on the NewId values kept in dttt.
             tran.Commit()
             tran.Dispose()
+            tran = Nothing
             If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
             Call NewInsertIntoTransferListToTaxPeriod(TypeSanad, PrimIdSanad, IdSanadNewRecived, DBNameNewPeriod, -1)
             If MonPayChk > 0 Or MonSellChk > 0 Then
@@ -507,8 +515,10 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             tr.Success = False
             tr.ErrorMessage = listErorr(ex.ToString, "GetSanad")
-            tran.Rollback()
-            tran.Dispose()
+            If tran IsNot Nothing Then
+                tran.Rollback()
+                tran.Dispose()
+            End If
             ' In the new-identity mode, RESEED_ListSanad is called for Get_Pay_Sanad with code 12.
             ' When it returns True, the user is told the voucher number was updated.
             If InsertType = 2 Then
