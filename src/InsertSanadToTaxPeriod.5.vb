@@ -188,6 +188,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     End If
                     TransB.Commit()
                     TransB.Dispose()
+                    TransB = Nothing
 
                     If PublicFunction.NewConectionBankToTax.State <> ConnectionState.Closed Then
                         PublicFunction.NewConectionBankToTax.Close()
