@@ -98,10 +98,15 @@ Label_300:
             Return True
         Catch ex As Exception
             ' The rollback undoes every insert already made for this cheque.
-            transactionchk.Rollback()
-            transactionchk.Dispose()
+            If transactionchk IsNot Nothing Then
+                transactionchk.Rollback()
+                transactionchk.Dispose()
+            End If
             If PublicFunction.NewConectionBankToTax.State = ConnectionState.Open Then
                 PublicFunction.NewConectionBankToTax.Close()
+            End If
+            If PublicFunction.ConectionBank.State = ConnectionState.Open Then
+                PublicFunction.ConectionBank.Close()
             End If
             Return False
         End Try
@@ -113,6 +118,7 @@ Label_300:
     ''' </summary>
     Public Function RoolBackAmval(ByVal PrimIdSanad As Long, ByVal DBNameNewPeriod As String, ByVal OldDbname As String, ByVal TypeSanad As String)
         Dim transaction As New CommittableTransaction
+        Dim committed As Boolean = False
         Try
             Dim IdBoxMoein As Long = 0
             Dim IdBankMoein As Long = 0
@@ -160,6 +166,7 @@ Label_300:
             End Using
 
             transaction.Commit()
+            committed = True
             transaction.Dispose()
             If PublicFunction.ConectionBank.State = ConnectionState.Closed Then
             Else
@@ -170,8 +177,10 @@ Label_300:
             DeleteFromTransferList(TypeSanad, CStr(PrimIdSanad), DBNameNewPeriod)
             Return 1
         Catch ex As Exception
-            transaction.Rollback()
-            transaction.Dispose()
+            If Not committed Then
+                transaction.Rollback()
+                transaction.Dispose()
+            End If
             If PublicFunction.ConectionBank.State = ConnectionState.Closed Then
             Else
                 PublicFunction.ConectionBank.Close()
