@@ -58,6 +58,8 @@ Partial Public Class InsertSanadToTaxPeriod
             Lend = If(Coms.Item("Lend") Is DBNull.Value, 0, Coms.Item("Lend"))
 
             DiscHavaleh = If(Coms.Item("DiscHavaleh") Is DBNull.Value, "", Coms.Item("DiscHavaleh"))
+            DiscChk = If(Coms.Item("DiscChk") Is DBNull.Value, "", Coms.Item("DiscChk"))
+            DiscCash = If(Coms.Item("DiscCash") Is DBNull.Value, "", Coms.Item("DiscCash"))
             DiscSellChk = If(Coms.Item("DiscSellChk") Is DBNull.Value, "", Coms.Item("DiscSellChk"))
             AllDisc = If(Coms.Item("AllDisc") Is DBNull.Value, "", Coms.Item("AllDisc"))
             DiscLend = If(Coms.Item("DiscLend") Is DBNull.Value, "", Coms.Item("DiscLend"))
@@ -75,6 +77,8 @@ Partial Public Class InsertSanadToTaxPeriod
         If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
         If NewConectionBankToTax.State <> ConnectionState.Open Then NewConectionBankToTax.Open()
         Dim TrncNewBank As SqlTransaction = NewConectionBankToTax.BeginTransaction
+        Dim Committed As Boolean = False
+        Try
 
         ' IDENTITY_INSERT is switched on and off inside the same batch because SQL Server allows
         ' it on only one table per session at a time. This branch keeps the source Id, so the new
@@ -122,8 +126,8 @@ Partial Public Class InsertSanadToTaxPeriod
                 ' @@IDENTITY comes back as a Decimal and is converted to Long on assignment.
                 IdNewSarmayeh = ComExSan.ExecuteScalar()
             End Using
-            ' For InsertType 2, every ledger line, description and cheque filter below uses this
-            ' new Id, not PrimIdSanad.
+            ' For InsertType 2, every ledger line, description and new-period cheque filter below
+            ' uses this new Id, not PrimIdSanad.
             IdSanad = IdNewSarmayeh
         End If
 
@@ -132,7 +136,6 @@ Partial Public Class InsertSanadToTaxPeriod
         Dim IdBoxMoein As Long = 0
         Dim IdBankMoein As Long = 0
         Dim IdPeopleMoein As Long = 0
-        Try
 
             ' Each ledger block runs only for a positive amount. A zero or negative amount writes
             ' no line for that block.
@@ -274,11 +277,10 @@ Partial Public Class InsertSanadToTaxPeriod
                     End Using
                 End If
 
-                ' The cheque ids are read from OldDbname but filtered by IdSanad. This matches the
-                ' source record only when IdSanad equals PrimIdSanad, which holds for InsertType
-                ' 1. Both databases are named with three-part names over NewConectionBankToTax, so
+                ' The cheque ids are read from OldDbname and filtered by the source Id PrimIdSanad.
+                ' Both databases are named with three-part names over NewConectionBankToTax, so
                 ' that connection must reach both of them.
-                Using UpdateChk As New SqlClient.SqlCommand("UPDATE  " & DBNameNewPeriod & ".dbo.Chk_id Set Idsarmayeh =@Idsarmayeh WHERE Id In(Select ID From " & OldDbname & ".dbo.Chk_Get_Pay WHERE ([Type] =21 Or Current_Type =21 ) And (Number_Type = " & IdSanad & " Or Current_Number_Type = " & IdSanad & " ))",
+                Using UpdateChk As New SqlClient.SqlCommand("UPDATE  " & DBNameNewPeriod & ".dbo.Chk_id Set Idsarmayeh =@Idsarmayeh WHERE Id In(Select ID From " & OldDbname & ".dbo.Chk_Get_Pay WHERE ([Type] =21 Or Current_Type =21 ) And (Number_Type = " & PrimIdSanad & " Or Current_Number_Type = " & PrimIdSanad & " ))",
                                                           NewConectionBankToTax)
                     UpdateChk.Parameters.AddWithValue("@Idsarmayeh", SqlDbType.BigInt).Value = IdSarmayeh
                     UpdateChk.Transaction = TrncNewBank
@@ -288,6 +290,7 @@ Partial Public Class InsertSanadToTaxPeriod
             ' Everything before this line joins TrncNewBank. The transfer-list entry and the trace
             ' below run after the commit, outside the transaction.
             TrncNewBank.Commit()
+            Committed = True
             TrncNewBank.Dispose()
             If NewConectionBankToTax.State = ConnectionState.Open Then NewConectionBankToTax.Close()
 
@@ -302,13 +305,15 @@ Partial Public Class InsertSanadToTaxPeriod
 
             Return result
         Catch ex As Exception
-            If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
             result.Success = False
             ' The raw exception text goes through listErorr under "Sarmayeh" before it is
             ' returned.
             result.ErrorMessage = (listErorr(ex.ToString, "Sarmayeh"))
-            TrncNewBank.Rollback()
-            TrncNewBank.Dispose()
+            If Not Committed Then
+                TrncNewBank.Rollback()
+                TrncNewBank.Dispose()
+            End If
+            If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
             ' Rolling back a transaction does not return an identity value in SQL Server.
             ' InsertType 2 let the database assign the Id, so only then is the numbering reseeded.
             ' The message appears only when RESEED_ListSanad returns True.
