@@ -127,7 +127,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     CommandInsert.Parameters.AddWithValue("@IdCharge", SqlDbType.BigInt).Value = CLng(dtKalaOtherCharge.Rows(j).Item("IdCharge"))
                     CommandInsert.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = CDbl(dtKalaOtherCharge.Rows(j).Item("Mon"))
                     ' A null or empty line description is stored as an empty string.
-                    CommandInsert.Parameters.AddWithValue("@CDisc", SqlDbType.NVarChar).Value = If(dtKalaOtherCharge.Rows(j).Item("CDisc") Is DBNull.Value Or String.IsNullOrEmpty(dtKalaOtherCharge.Rows(j).Item("CDisc")), "", dtKalaOtherCharge.Rows(j).Item("CDisc"))
+                    CommandInsert.Parameters.AddWithValue("@CDisc", SqlDbType.NVarChar).Value = If(dtKalaOtherCharge.Rows(j).Item("CDisc") Is DBNull.Value OrElse String.IsNullOrEmpty(dtKalaOtherCharge.Rows(j).Item("CDisc")), "", dtKalaOtherCharge.Rows(j).Item("CDisc"))
 
                     CommandInsert.Transaction = tranNewPeriod
                     CommandInsert.ExecuteNonQuery()
@@ -295,6 +295,16 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             res.Success = False
             res.ErrorMessage = listErorr(ex.ToString, "OtherCharge")
+            If tranNewPeriod.Connection IsNot Nothing Then
+                tranNewPeriod.Rollback()
+            End If
+            tranNewPeriod.Dispose()
+            If ConectionBank.State = ConnectionState.Open Then
+                ConectionBank.Close()
+            End If
+            If NewConectionBankToTax.State <> ConnectionState.Closed Then
+                NewConectionBankToTax.Close()
+            End If
             Return res
         End Try
     End Function
