@@ -56,6 +56,7 @@ Partial Public Class InsertSanadToTaxPeriod
 
             Return True
         Catch ex As Exception
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             ' The transaction is Nothing only if the failure came before BeginTransaction.
             If SqlTransactionNewPeriod IsNot Nothing Then
                 SqlTransactionNewPeriod.Rollback()
