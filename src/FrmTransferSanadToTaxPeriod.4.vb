@@ -37,6 +37,7 @@ Partial Public Class FrmTransferSanadToTaxPeriod
                 ' transfers at all, shows nothing.
                 If (CountCopy > 0) And (CountInsert > 0) Then
                     MessageBox.Show("در این دوره انتقال به هر دو روش درج (تعداد " & CountInsert & ") و کپی (تعداد " & CountCopy & " ) انجام گرفته", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    If ConectionBank.State = ConnectionState.Closed = False Then ConectionBank.Close()
                     Exit Sub
                 End If
             End If
