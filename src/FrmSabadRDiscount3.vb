@@ -11,12 +11,14 @@ Public Class FrmSabadRDiscount3
             If String.IsNullOrEmpty(Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
+                Exit Sub
             Else
                 ' The first character of the access string is the view right; 0 closes the form.
                 ' The value "-1" skips every access check, so all buttons stay enabled.
                 If CDbl(Access_Form.Substring(0, 1)) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If

@@ -19,12 +19,14 @@ Public Class FrmSabadRVisitor
         Else
             If String.IsNullOrEmpty(PublicFunction.Access_Form) Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' Close does not leave this handler, so the steps below still run.
+                ' Close does not leave this handler, so Exit Sub follows it.
                 Me.Close()
+                Exit Sub
             Else
                 If PublicFunction.Access_Form.Substring(0, 1) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If

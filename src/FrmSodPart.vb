@@ -515,12 +515,14 @@ Public Class FrmSodPart
         If Not Access_Form = "-1" Then
             If String.IsNullOrEmpty(Access_Form) = True Then
                 MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' Close does not leave Load, so the lines after the checks still run.
+                ' Close does not leave Load, so Exit Sub follows it.
                 Me.Close()
+                Exit Sub
             Else
                 If CType(Access_Form.Substring(0, 1), Double) = 0 Then
                     MessageBox.Show("حق دسترسی به این بخش برای شما مسدود شده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If

@@ -33,7 +33,10 @@ Partial Public Class FrmWebSetting
             Using Com As New FrmCompanyProfile
                 Com.ShowDialog()
             End Using
-            If ExistsRowInCompanyProfile() <= 0 Then Me.Close()
+            If ExistsRowInCompanyProfile() <= 0 Then
+                Me.Close()
+                Exit Sub
+            End If
         End If
 
         Fill_ChkComLanguage()

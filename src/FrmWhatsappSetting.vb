@@ -26,12 +26,14 @@ Public Class FrmWhatsappSetting
                 If String.IsNullOrEmpty(Access_Form) = True Then
                     MessageBox.Show("برای شما دسترسی به این فرم تعیین نشده است", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()
+                    Exit Sub
                 Else
                     ' Opening the form needs both of the first two rights characters to be
                     ' non-zero. Otherwise the form closes.
                     If Access_Form.Substring(0, 1) = 0 Or Access_Form.Substring(1, 1) = 0 Then
                         MessageBox.Show("دسترسی به این بخش برای شما مسدود شده است", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Me.Close()
+                        Exit Sub
                     Else
 
                         ' The rights string may be shorter than three characters. Substring then

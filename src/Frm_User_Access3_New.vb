@@ -8,6 +8,7 @@ Public Class Frm_User_Access3_New
         If UCase(NamUser) <> "ADMIN" Then
             MessageBox.Show("دسترسی برای کاربر غیر Admin امکان پذیر نیست", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
+            Exit Sub
         End If
         GetAccess()
     End Sub
