@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Screen for the NoSellReason list. The Id of the row being worked on is kept in TxtBox_NosellId,
-''' and edit and change-state act on that Id.
+''' and edit acts on that Id; change-state acts on the grid's current row.
 ''' </summary>
 Public Class Frm_NoSell_Reason
 
@@ -153,16 +153,17 @@ Public Class Frm_NoSell_Reason
 
             If Not ConectionBank.State = ConnectionState.Open Then ConectionBank.Open()
 
-            Using Add_NoSell_Reason As New SqlCommand("insert into NoSellReason (reason,Active) Values(@reason,@Active)", ConectionBank)
+            Dim New_Id As Object = Nothing
+            Using Add_NoSell_Reason As New SqlCommand("insert into NoSellReason (reason,Active) Values(@reason,@Active); SELECT SCOPE_IDENTITY()", ConectionBank)
                 Add_NoSell_Reason.Parameters.AddWithValue("@reason", SqlDbType.NVarChar).Value = TxtBox_NosellReasonName.Text
                 ' New reasons always start active.
                 Add_NoSell_Reason.Parameters.AddWithValue("@Active", SqlDbType.NVarChar).Value = True
-                Add_NoSell_Reason.ExecuteNonQuery()
+                New_Id = Add_NoSell_Reason.ExecuteScalar()
             End Using
 
-            ' Relies on the row just inserted having the highest Id, and copies that Id into
-            ' [index].
-            Using Update_NoSell_Reason_Index As New SqlCommand("Update NoSellReason Set [index]=id WHERE Id=(select max(id) from NoSellReason)", ConectionBank)
+            ' Copies the Id of the row just inserted into [index].
+            Using Update_NoSell_Reason_Index As New SqlCommand("Update NoSellReason Set [index]=id WHERE Id=@Id", ConectionBank)
+                Update_NoSell_Reason_Index.Parameters.AddWithValue("@Id", New_Id)
                 Update_NoSell_Reason_Index.ExecuteNonQuery()
             End Using
 
@@ -254,8 +255,7 @@ Public Class Frm_NoSell_Reason
             End If
 
             ' Asks to deactivate when the current row is active, and to activate it otherwise. The
-            ' update targets TxtBox_NosellId, which CellClick, KeyUp and Load keep in step with
-            ' the current row.
+            ' update targets the Id of that same current row.
             If DGV_NoSell_Reason.Rows(DGV_NoSell_Reason.CurrentRow.Index).Cells("Cln_Select").Value = True Then
                 Dim answer As DialogResult = MessageBox.Show("آيا مي خواهيد دلیل مورد نظر را غیر فعال نمایید؟", "سئوال", System.Windows.Forms.MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If answer = DialogResult.No Then
@@ -264,7 +264,7 @@ Public Class Frm_NoSell_Reason
                     If Not ConectionBank.State = ConnectionState.Open Then ConectionBank.Open()
                     Using DeActive_NoSell_Reason As New SqlCommand("Update NoSellReason Set Active=@Active WHERE Id=@Id", ConectionBank)
                         DeActive_NoSell_Reason.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = False
-                        DeActive_NoSell_Reason.Parameters.AddWithValue("@Id", TxtBox_NosellId.Text)
+                        DeActive_NoSell_Reason.Parameters.AddWithValue("@Id", DGV_NoSell_Reason.Rows(DGV_NoSell_Reason.CurrentRow.Index).Cells("Cln_IdReason").Value)
                         DeActive_NoSell_Reason.ExecuteNonQuery()
 
                     End Using
@@ -282,7 +282,7 @@ Public Class Frm_NoSell_Reason
                     If Not ConectionBank.State = ConnectionState.Open Then ConectionBank.Open()
                     Using DeActive_NoSell_Reason As New SqlCommand("Update NoSellReason Set Active=@Active WHERE Id=@Id", ConectionBank)
                         DeActive_NoSell_Reason.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = True
-                        DeActive_NoSell_Reason.Parameters.AddWithValue("@Id", TxtBox_NosellId.Text)
+                        DeActive_NoSell_Reason.Parameters.AddWithValue("@Id", DGV_NoSell_Reason.Rows(DGV_NoSell_Reason.CurrentRow.Index).Cells("Cln_IdReason").Value)
                         DeActive_NoSell_Reason.ExecuteNonQuery()
 
                     End Using
@@ -294,6 +294,7 @@ Public Class Frm_NoSell_Reason
 
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
 
         End Try
