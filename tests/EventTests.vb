@@ -32,6 +32,15 @@ Public Class EventTests
         End Using
     End Sub
 
+    ' The same form's transfer of a purchase-invoice charge (kind 9, InsertFactorCharge): when the
+    ' current period cannot be read (here no server), the failure comes back as Success False
+    ' rather than as an exception from rolling back a transaction that was never begun.
+    <Fact>
+    Public Sub TransferSanadToTaxPeriod_FactorChargeFailureComesBackAsResult()
+        Dim R As CYVOVO.TransferResult = New CYVOVO.InsertSanadToTaxPeriod().InsertFactorCharge(5, "TaxDb", "CurrentDb", "9", 1)
+        Assert.False(R.Success)
+    End Sub
+
     ' FrmNewAnbarHandling's goods search box shows a grey placeholder while empty and clears it
     ' on entry; Kardex_Kala_Exp's time limit: a ticked "from" bound starts at today, and turning
     ' the limit off unticks both bounds and empties both dates.
@@ -312,6 +321,16 @@ Public Class EventTests
             Dim Boxes As List(Of String) = Modal.Run(Sub() Modal.Invoke(F, "DGV_KeyDown", F.DGV, New KeyEventArgs(Keys.Delete)))
             Assert.Empty(Boxes)
             Assert.Equal("چای", CStr(F.DGV("Cln_Namkala", 0).Value))
+        End Using
+    End Sub
+
+    ' FrmWebSetting: the items-per-page box takes digits only, but Backspace still erases.
+    <Fact>
+    Public Sub WebSetting_CountPerPageBoxTakesBackspace()
+        Using F As New CYVOVO.FrmWebSetting
+            Dim Back As New KeyPressEventArgs(ChrW(Keys.Back))
+            Modal.Invoke(F, "TxtkalaCountPerPage_KeyPress", F.TxtkalaCountPerPage, Back)
+            Assert.False(Back.Handled)
         End Using
     End Sub
 End Class

@@ -42,4 +42,14 @@ Public Class MenuTests
         End Using
         Assert.Equal({True, False}, Closed)
     End Sub
+
+    ' "تنظیمات سفارشگیر ورژن 4": the helper it writes out (empty here) fails to start, and the
+    ' dispatcher says so in its error box instead of doing nothing.
+    <Fact>
+    Public Sub WebSettingHelperThatFailsToStartIsReported()
+        Dim Seen = OperationTests.OpenFromMenu(Of Form)("FrmWebSetting_4", Sub(F)
+                                                                            End Sub, "admin")
+        Assert.Equal({"FormRequiresAnInputParameter"},
+                     Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5).Trim()))
+    End Sub
 End Class

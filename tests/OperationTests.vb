@@ -173,4 +173,28 @@ Public Class OperationTests
         Assert.Contains(Seen, Function(S) S.StartsWith("MessageBoxForm:خطا:") AndAlso S.Contains("AreYouEditPrim"))
         Assert.DoesNotContain(Seen, Function(S) S.Contains("ActionPrimaryAndEndSand"))
     End Sub
+
+    ' Year-end transfer (FrmTransferSanadEndAccounting): when the count of pending documents fails,
+    ' Load reports it and keeps every kind's row (purchase, 0, among them) instead of clearing the
+    ' grid; a logged line goes to the end of the log and leaves the user's selection as it was.
+    <Fact>
+    Public Sub TransferSanadEndAccounting_FailedCountAndLog()
+        Dim Seen As List(Of String), Kinds As New List(Of Integer), Colors As New List(Of String), Plain As String
+        Using F As New CYVOVO.FrmTransferSanadEndAccounting
+            Seen = Modal.Run(Sub() Modal.Invoke(F, "FrmTransferSanadEndAccounting_Load", F, EventArgs.Empty))
+            Kinds.AddRange(F.DGVTransfer.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CInt(R.Cells("Cln_Type").Value)))
+            F.RichTextBox1.Clear()
+            F.RichTextBox1.AppendText("شروع" & Environment.NewLine)
+            F.RichTextBox1.Select(0, 4)
+            Plain = F.RichTextBox1.SelectionColor.Name
+            Modal.Invoke(F, "LogMessage", "سند 5", False)
+            For Each At In {0, F.RichTextBox1.Text.IndexOf("سند 5")}
+                F.RichTextBox1.Select(At, 1)
+                Colors.Add(F.RichTextBox1.SelectionColor.Name)
+            Next
+        End Using
+        Assert.Contains(Seen, Function(S) S.StartsWith("MessageBoxForm:خطا:") AndAlso S.Contains("GetCountList"))
+        Assert.Contains(0, Kinds)
+        Assert.Equal({Plain, Color.Red.Name}, Colors)
+    End Sub
 End Class

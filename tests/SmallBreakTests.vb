@@ -30,6 +30,17 @@ Public Class SmallBreakTests
         Assert.Equal("True|True", State)
     End Sub
 
+    ' FrmUpdateFe whose cost function and update procedure cannot be written at load (no server):
+    ' each failure is reported, naming its step, instead of being dropped.
+    <Fact>
+    Public Sub UpdateFe_FailedCreateAtLoadIsReported()
+        Dim Seen = OperationTests.OpenFromMenu(Of CYVOVO.FrmUpdateFe)("FrmUpdateFe",
+            Sub(F)
+            End Sub)
+        Assert.Equal({"Create_GetCostChargeFIFOValue", "Create_Sp_UpdateFeEffective"},
+                     Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5)))
+    End Sub
+
     ' FrmNewAnbar2AnbarTow's "انتخاب پیشرفته" opens the source warehouse's stock list for several
     ' picks; the ticked stock rows become transfer rows with their stock as the count.
     <Fact>
@@ -357,5 +368,107 @@ Public Class SmallBreakTests
         OperationTests.OpenFromMenu(Of CYVOVO.FrmSetStartDate)("FrmSetStartDate",
             Sub(F) State = String.Join("|", F.FarsiDateBox.Enabled, F.FarsiDateAmval.Enabled, F.FarsiDateBank.Enabled, F.FarsiDateSarmayeh.Enabled))
         Assert.Equal("False|False|False|False", State)
+    End Sub
+
+    ' The document-kind picker FrmTypeSanad_List, opened by typing in FrmConvertSanad's kind box: a
+    ' space typed in its search box, as in "فروش امانی", is text and ticks no row.
+    <Fact>
+    Public Sub TypeSanadList_SpaceInSearchTicksNoRow()
+        Dim Before As String = Nothing, After As String = Nothing, Failure As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmConvertSanad)("FrmConvertSanad",
+            Sub(F)
+                F.ChkSanad.Checked = True
+                Modal.Run(Sub() Modal.Invoke(F, "txtTypeSanad_KeyPress", F.txtTypeSanad, New KeyPressEventArgs("ف"c)),
+                    Sub(W)
+                        Dim L = TryCast(W, CYVOVO.FrmTypeSanad_List)
+                        If L Is Nothing Then Exit Sub
+                        Dim Ticks = Function() String.Join("|", L.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Cln_Select").Value)))
+                        L.TxtSearch.Text = "فروش"
+                        Before = Ticks()
+                        Try
+                            Modal.Invoke(L, "TxtSearch_KeyDown", L.TxtSearch, New KeyEventArgs(Keys.Space))
+                        Catch ex As Exception
+                            Failure = ex.InnerException.GetType().Name
+                        End Try
+                        After = Ticks()
+                    End Sub)
+            End Sub)
+        Assert.Equal("", Failure)
+        Assert.NotNull(Before)
+        Assert.Equal(Before, After)
+    End Sub
+
+    ' Frm_User_Access3_New whose permission tree could not be read (no server, so no node is
+    ' selected): a key released in the empty tree does nothing instead of throwing.
+    <Fact>
+    Public Sub UserAccess3New_KeyInEmptyTreeDoesNotThrow()
+        Dim Failure As String = Nothing
+        OperationTests.OpenFromMenu(Of CYVOVO.Frm_User_Access3_New)("Frm_User_Access3_New",
+            Sub(F)
+                Failure = ""
+                Try
+                    Modal.Invoke(F, "TV_KeyUp", F.TV, New KeyEventArgs(Keys.Down))
+                    Modal.Invoke(F, "TV_KeyUp", F.TV, New KeyEventArgs(Keys.Space))
+                Catch ex As Exception
+                    Failure = ex.InnerException.GetType().Name
+                End Try
+            End Sub, "admin")
+        Assert.Equal("", Failure)
+    End Sub
+
+    ' Frm_DefineSpecialKalaDisc: a new special discount the server does not take (none here) is
+    ' reported in the error box instead of passing for saved.
+    <Fact>
+    Public Sub DefineSpecialKalaDisc_FailedSaveIsReported()
+        Dim Seen As New List(Of String)
+        OperationTests.OpenFromMenu(Of CYVOVO.Frm_DefineSpecialKalaDisc)("Frm_DefineSpecialKalaDisc",
+            Sub(F)
+                F.Btn_New.PerformClick()
+                Seen = Modal.Run(Sub() F.Btn_Save.PerformClick())
+            End Sub)
+        Assert.Equal({"MessageBoxForm:خطا"}, Seen.Select(Function(S) String.Join(":", S.Split(":"c).Take(2))))
+    End Sub
+
+    ' FrmWebSetting without a company profile (none can be read here): once the profile dialog is
+    ' closed without one, the form closes and no later step of its Load runs and fails.
+    <Fact>
+    Public Sub WebSetting_NoCompanyProfileRunsNoLoadStep()
+        Dim Seen = OperationTests.OpenFromMenu(Of CYVOVO.FrmWebSetting)("FrmWebSetting", Sub(F)
+                                                                                       End Sub, "admin")
+        Assert.Contains(Seen, Function(S) S.StartsWith("FrmCompanyProfile:"))
+        Assert.Equal({"ExistsRowInCompanyProfile", "FrmCompanyProfile_Load", "ExistsRowInCompanyProfile"},
+                     Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5).Trim()))
+    End Sub
+
+    ' Frm_NoSell_Reason: a change of state the server does not take (none here) is reported in the
+    ' error box after the question, not dropped.
+    <Fact>
+    Public Sub NoSellReason_FailedChangeStateIsReported()
+        Dim Seen As New List(Of String)
+        Using F As New CYVOVO.Frm_NoSell_Reason
+            Dim T As New DataTable
+            T.Columns.Add("reason") : T.Columns.Add("Id", GetType(Long)) : T.Columns.Add("Active", GetType(Boolean))
+            T.Rows.Add("بسته بودن", 2L, True)
+            F.DGV_NoSell_Reason.DataSource = T
+            F.DGV_NoSell_Reason.CurrentCell = F.DGV_NoSell_Reason("Cln_Reason", 0)
+            Seen = Modal.Run(Sub() Modal.Invoke(F, "Btn_Delete_Click", F.Btn_ChangeState, EventArgs.Empty),
+                             Sub(W) If W.Text = "سئوال" Then W.DialogResult = DialogResult.Yes)
+        End Using
+        Assert.Equal({"MessageBoxForm:سئوال", "MessageBoxForm:خطا"}, Seen.Select(Function(S) String.Join(":", S.Split(":"c).Take(2))))
+    End Sub
+
+    ' Frm_Mobile_setting_IMEI: when the invoices that carry the old identifier cannot be counted
+    ' (no server), the failure goes on to Save's error path instead of counting as no invoices.
+    <Fact>
+    Public Sub MobileSettingImei_UncountedInvoicesAreNotNone()
+        Dim Failed As Exception = Nothing
+        Using F As New CYVOVO.Frm_Mobile_setting_IMEI
+            Try
+                Modal.Invoke(F, "GetFactorcount", "358240051111110")
+            Catch ex As Reflection.TargetInvocationException
+                Failed = ex.InnerException
+            End Try
+        End Using
+        Assert.NotNull(Failed)
     End Sub
 End Class
