@@ -48,7 +48,7 @@ Partial Friend Class GetSanadInfo
       For i As Int32 = 0 To Ds.Tables("Amval").Rows.Count - 1
         ItemAutoSanad(counter).IdMoein = Ds.Tables("Amval").Rows(i)("IdMoein")
         ItemAutoSanad(counter).MoeinName = If(IsDBNull(Ds.Tables("Amval").Rows(i)("moeinName")), "", Ds.Tables("Amval").Rows(i)("moeinName"))
-        ItemAutoSanad(counter).IdTafsil = If(IsDBNull(Ds.Tables("Amval").Rows(i)("IdTafsil")), 0, Ds.Tables("Amval").Rows(i)("IdTafsil"))
+        ItemAutoSanad(counter).IdTafsil = Ds.Tables("Amval").Rows(i)("IdTafsil")
         ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("Amval").Rows(i)("TafsilName")), "", Ds.Tables("Amval").Rows(i)("TafsilName"))
         ItemAutoSanad(counter).Refrence = Ds.Tables("Amval").Rows(i)("Refrence")
         ItemAutoSanad(counter).ArticleDesc = If(IsDBNull(Ds.Tables("Amval").Rows(i)("Disc")), "", Ds.Tables("Amval").Rows(i)("Disc"))
