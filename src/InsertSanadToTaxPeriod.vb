@@ -12,6 +12,7 @@ Partial Public Class InsertSanadToTaxPeriod
     Public Function RoolBackGetPay(ByVal PrimIdSanad As Long, ByVal StateGetPay As Integer, ByVal DBNameNewPeriod As String, ByVal OldDbname As String, ByVal TypeSanad As String)
         Dim IdBankMoein As Long = 0
         Dim scope As New CommittableTransaction
+        Dim Committed As Boolean = False
         Try
 
             Dim NumberType As String = ""
@@ -54,7 +55,14 @@ Partial Public Class InsertSanadToTaxPeriod
                 sCmd5.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                 sCmd5.ExecuteNonQuery()
             End Using
+            Dim IdFactorSell As Long = 0
             If StateGetPay = 0 Then
+                ' ExecuteScalar takes only the first matching invoice. When there is no row,
+                ' IdFactorSell ends up as 0 and no invoice is rolled back.
+                Using sCmdApply As New SqlClient.SqlCommand("select isnull(Idfactor,0) from " & DBNameNewPeriod & ".dbo.listfactorsell where IdFactor in (select IdFactor from " & DBNameNewPeriod & ".dbo.PayLimitFrosh where IdSanad=@PrimIdSanad)", ConectionBank)
+                    sCmdApply.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
+                    IdFactorSell = sCmdApply.ExecuteScalar
+                End Using
                 Using sCmdGet As New SqlClient.SqlCommand("Delete " & DBNameNewPeriod & ".dbo.PayLimitFrosh where IdSanad=@PrimIdSanad ", ConectionBank)
                     sCmdGet.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                     sCmdGet.ExecuteNonQuery()
@@ -75,11 +83,11 @@ Partial Public Class InsertSanadToTaxPeriod
 
             ' Chk_Id and chk_state find their rows through Chk_Get_Pay, so they must be deleted
             ' before Chk_Get_Pay itself.
-            Using sCmdApply As New SqlClient.SqlCommand("Delete " & DBNameNewPeriod & ".dbo.Chk_Id where id in (select Id from Chk_Get_Pay where " & NumberType & "=@PrimIdSanad ) ", ConectionBank)
+            Using sCmdApply As New SqlClient.SqlCommand("Delete " & DBNameNewPeriod & ".dbo.Chk_Id where id in (select Id from " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where " & NumberType & "=@PrimIdSanad ) ", ConectionBank)
                 sCmdApply.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                 sCmdApply.ExecuteNonQuery()
             End Using
-            Using sCmdApply As New SqlClient.SqlCommand("Delete " & DBNameNewPeriod & ".dbo.chk_state where id in (select Id from Chk_Get_Pay where " & NumberType & "=@PrimIdSanad ) ", ConectionBank)
+            Using sCmdApply As New SqlClient.SqlCommand("Delete " & DBNameNewPeriod & ".dbo.chk_state where id in (select Id from " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where " & NumberType & "=@PrimIdSanad ) ", ConectionBank)
                 sCmdApply.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                 sCmdApply.ExecuteNonQuery()
             End Using
@@ -90,22 +98,16 @@ Partial Public Class InsertSanadToTaxPeriod
             ' The invoice rollback below runs after this commit. If it returns 0, the voucher
             ' deletions stay committed and only the transfer-list removal is skipped.
             scope.Commit()
+            Committed = True
             scope.Dispose()
             If ConectionBank.State = ConnectionState.Closed = False Then
                 ConectionBank.Close()
             End If
             Result = 1
             If StateGetPay = 0 Then
-                Dim IdFactorSell As Long = 0
                 If ConectionBank.State = ConnectionState.Open = False Then
                     ConectionBank.Open()
                 End If
-                ' ExecuteScalar takes only the first matching invoice. When there is no row,
-                ' IdFactorSell ends up as 0 and no invoice is rolled back.
-                Using sCmdApply As New SqlClient.SqlCommand("select isnull(Idfactor,0) from listfactorsell where IdFactor in (select IdFactor from PayLimitFrosh where IdSanad=@PrimIdSanad)", ConectionBank)
-                    sCmdApply.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
-                    IdFactorSell = sCmdApply.ExecuteScalar
-                End Using
                 If IdFactorSell > 0 Then Result = RoolBackFactor(IdFactorSell, 3, DBNameNewPeriod, OldDbname, 3)
                 If ConectionBank.State = ConnectionState.Closed = False Then
                     ConectionBank.Close()
@@ -119,7 +121,7 @@ Partial Public Class InsertSanadToTaxPeriod
             Return 1
         Catch ex As Exception
             ' Any delete not yet committed is undone, and the caller gets 0.
-            scope.Rollback()
+            If Not Committed Then scope.Rollback()
             scope.Dispose()
             If ConectionBank.State = ConnectionState.Open Then
                 ConectionBank.Close()

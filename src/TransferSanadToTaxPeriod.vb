@@ -93,8 +93,13 @@ Partial Public Class TransferSanadToTaxPeriod
                 SelTrnd.ExecuteNonQuery()
             End Using
             ' Only sale receipts (StateGetPay = 0) have PayLimitFrosh rows tying the voucher to an
-            ' invoice.
+            ' invoice. The linked invoice is read before those rows are deleted.
+            Dim idfactor As Long = 0
             If StateGetPay = 0 Then
+                Using ComSelFactor As New SqlClient.SqlCommand("select isnull(Idfactor,0) from " & DBNameNewPeriod & ".dbo.listfactorsell where IdFactor in (select IdFactor from " & DBNameNewPeriod & ".dbo.PayLimitFrosh where IdSanad=@PrimIdSanad)", NewConectionBankToTax)
+                    ComSelFactor.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
+                    idfactor = ComSelFactor.ExecuteScalar
+                End Using
                 Using SelPayLimit As New SqlClient.SqlCommand("Delete " & DBNameNewPeriod & ".dbo.PayLimitFrosh where IdSanad=@PrimIdSanad ", NewConectionBankToTax)
                     SelPayLimit.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                     SelPayLimit.ExecuteNonQuery()
@@ -200,16 +205,10 @@ Partial Public Class TransferSanadToTaxPeriod
             If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
 
 
-            ' The invoice lookup reopens the connection with no transaction. Its table names carry
-            ' no database prefix, so they resolve against the connection's current database.
+            ' The linked invoice is rolled back after the commit, outside this transaction.
             Dim resultRoolBackFactor As Integer = 1
             If StateGetPay = 0 Then
-                Dim idfactor As Long = 0
                 If NewConectionBankToTax.State = ConnectionState.Open = False Then NewConectionBankToTax.Open()
-                Using ComSelFactor As New SqlClient.SqlCommand("select isnull(Idfactor,0) from listfactorsell where IdFactor in (select IdFactor from PayLimitFrosh where IdSanad=@PrimIdSanad)", NewConectionBankToTax)
-                    ComSelFactor.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
-                    idfactor = ComSelFactor.ExecuteScalar
-                End Using
                 If idfactor > 0 Then
                     resultRoolBackFactor = RoolBackFactor(idfactor, 3, DBNameNewPeriod, OldDbname, 3, -1)
                 End If
