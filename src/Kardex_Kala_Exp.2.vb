@@ -311,6 +311,7 @@ Partial Public Class Kardex_Kala_Exp
             TxtIdPart.Text = ""
             TxtPart.Enabled = False
             ChksecondaryBatch.Enabled = False
+            ChksecondaryBatch.Checked = False
             TxtBoxSecondaryBatch.Clear()
         End If
     End Sub
@@ -338,6 +339,7 @@ Partial Public Class Kardex_Kala_Exp
             Dim Frm As New FrmBatchList
             Frm.TxtIdKalaBatch.Text = TxtIdName.Text
             Frm.ShowDialog()
+            Frm.Dispose()
             e.Handled = True
             TxtPart.Focus()
             ' An empty NamBatchForKala means nothing was picked, so both batch boxes are cleared
@@ -407,14 +409,14 @@ Partial Public Class Kardex_Kala_Exp
             Frm.TxtIdKalaBatch.Text = TxtIdName.Text
             Frm.TxtBatch.Text = TxtPart.Text
             Frm.ShowDialog()
+            Frm.Dispose()
             e.Handled = True
             TxtPart.Focus()
             If secondaryIdBatchForKala <> "" Then
                 TxtBoxSecondaryBatch.Text = secondaryIdBatchForKala
                 BtnMoein_Click(Nothing, Nothing)
             Else
-                TxtPart.Text = ""
-                TxtIdPart.Text = ""
+                TxtBoxSecondaryBatch.Text = ""
             End If
         Catch ex As Exception
             Dim asd = "0"
@@ -431,6 +433,7 @@ Partial Public Class Kardex_Kala_Exp
         Dim Frm As New Anbar_List
         Frm.TxtSearch.Text = e.KeyChar
         Frm.ShowDialog()
+        Frm.Dispose()
         e.Handled = True
         TxtAnbarNam.Focus()
         If Tmp_Namkala <> "" Then
