@@ -72,7 +72,7 @@ Partial Public Class Kardex_Kala_Exp
                 " ,abs(sum(darsadmon)) AS darsadmon ,max(iduser) AS iduser ,max(IdAnbar) AS idanbar ,'' AS D_date ,N'جمع " & PublicFunction.StrLabelBatchNam &
                 " ' + isnull(Batch, '') AS Disc ,sum(InKol) inkol ,SUM(InJoz) AS injoz ,sum(OutKol) AS outkol ,sum(OutJoz) AS outjoz" &
                 " ,kolmandeh = round(CASE WHEN @Dk = 1 THEN round((sum(InJoz) - sum(Outjoz)) / @Dk_Joz, 3) ELSE (sum(InKol) - sum(OutKol)) END, 3) ,jozmandeh = round((sum(InJoz) - sum(Outjoz)), 3) ,isnull(Batch, '') AS Batch " &
-                If(PublicFunction.ExpState = 1, " ,isnull(miladi, '') AS miladi ,isnull(Shamsi, '') AS Shamsi ", " ,'' AS shamsi ,'' AS miladi ") & " " &
+                If(PublicFunction.ExpState = 1, " ,isnull(miladi, '') AS miladi ,isnull(Shamsi, '') AS Shamsi ", " ,'' AS miladi ,'' AS shamsi ") & " " &
                 If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                 " ,IdFactor = 0 ,TransId = 0 "
             ' The inner sources are unioned and grouped by batch. Any filter changed here must
@@ -140,13 +140,13 @@ Partial Public Class Kardex_Kala_Exp
                 If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                 " ,Define_PrimaryKala.Id AS Idfactor ,TransId = 0" &
                 " FROM Define_PrimaryKala WHERE IdKala = " & id & Time & " " & PartPrim & " " & Anbar & " " &
-                If(ChkAnbar.Checked = True, " UNION ALL SELECT Pre = " & preTranInput &
+                If(ChkAnbar.Checked = True, " UNION ALL SELECT Pre = " & preTranInput.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                     " ,Fe ,DarsadMon = 0 ,Iduser ,IdTwoAnbar ,Kol ,Joz ,isnull(batch, '') AS Batch ,D_date ,Disc = '' " &
                     If(PublicFunction.ExpState = 1, " ,isnull(shamsiexp, '') AS Shamsi ,isnull(miladiexp, '') AS miladi ", " ,'' AS shamsi ,'' AS miladi ") & " " &
                     If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                     " ,( CASE WHEN idsanad IS NULL THEN Tranlate_Anbar.Id ELSE Tranlate_Anbar.idsanad END ) AS Id ,Tranlate_Anbar.TransId" &
                     " FROM Tranlate_Anbar WHERE IdKala = " & id & Time & " " & PartPrim & " " & PartAnbarTran &
-                    " UNION ALL SELECT Pre = " & preTranOutput &
+                    " UNION ALL SELECT Pre = " & preTranOutput.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                     " ,Fe ,DarsadMon = 0 ,Iduser ,IdoneAnbar ,Kol ,Joz ,isnull(batch, '') AS Batch ,D_date ,Disc = '' " &
                     If(PublicFunction.ExpState = 1, " ,isnull(shamsiexp, '') AS Shamsi ,isnull(miladiexp, '') AS miladi ", " ,'' AS shamsi ,'' AS miladi ") & " " &
                     If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
@@ -193,13 +193,13 @@ Partial Public Class Kardex_Kala_Exp
                 If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                 " ,D_date ,Disc = N'موجودی اول دوره' ,id AS IdSanad ,TransId = 0" &
                 " FROM Define_PrimaryKala WHERE IdKala = " & id & Time & " " & PartPrim & " " & Anbar & " " &
-                If(ChkAnbar.Checked = True, " UNION ALL SELECT Pre = " & preTranInput &
+                If(ChkAnbar.Checked = True, " UNION ALL SELECT Pre = " & preTranInput.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                     " ,Fe ,DarsadMon = 0 ,Iduser ,IdTwoAnbar ,Kol ,Joz ,isnull(batch, '') AS batch ,isnull(MiladiExp, '') AS MiladiExp ,isnull(ShamsiExp, '') AS ShamsiExp " &
                     If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                     " ,D_date ,Disc = N'انتقالات انبار بابت سند' + Cast(( CASE WHEN idsanad IS NULL THEN Tranlate_Anbar.Id ELSE Tranlate_Anbar.idsanad END ) AS NVARCHAR(max)) + N' از ' + ( SELECT nam FROM Define_Anbar WHERE ID = IdOneAnbar ) + N' به ' + ( SELECT nam FROM Define_Anbar WHERE ID = IdTwoAnbar )" &
                     " ,( CASE WHEN idsanad IS NULL THEN Tranlate_Anbar.Id ELSE Tranlate_Anbar.idsanad END ) AS Id ,Tranlate_Anbar.TransId" &
                     " FROM Tranlate_Anbar WHERE IdKala = " & id & Time & " " & PartPrim & " " & PartAnbarTran &
-                    " UNION ALL SELECT Pre = " & preTranOutput &
+                    " UNION ALL SELECT Pre = " & preTranOutput.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                     " ,Fe ,DarsadMon = 0 ,Iduser ,IdoneAnbar ,Kol ,Joz ,isnull(batch, '') AS Batch ,isnull(MiladiExp, '') AS MiladiExp ,isnull(ShamsiExp, '') AS ShamsiExp " &
                     If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                     " ,D_date ,Disc = N'انتقالات انبار بابت سند' + Cast(( CASE WHEN idsanad IS NULL THEN Tranlate_Anbar.Id ELSE Tranlate_Anbar.idsanad END ) AS NVARCHAR(max)) + N' از ' + ( SELECT nam FROM Define_Anbar WHERE ID = IdOneAnbar ) + N' به ' + ( SELECT nam FROM Define_Anbar WHERE ID = IdTwoAnbar )" &
