@@ -70,7 +70,7 @@ Public Class LoginForm
     Private Sub GetPath(ByVal typ As String)
         Try
             If typ = "GET" Then
-                If Not System.IO.File.Exists(UCase("Provider.PTH")) Then
+                If Not System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Provider.PTH") Then
                     System.IO.File.Create(My.Application.Info.DirectoryPath & "\Provider.PTH").Close()
                     System.IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\Provider.PTH", "127.0.0.1" & vbCrLf)
                     TxtAddress.Text = "127.0.0.1"
@@ -78,7 +78,7 @@ Public Class LoginForm
                 Dim DatSource As String = ""
                 DatSource = System.IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\Provider.PTH")
                 If DatSource = "" Then DatSource = "127.0.0.1"
-                DatSource = DatSource.Substring(0, DatSource.IndexOf(vbCrLf))
+                If DatSource.IndexOf(vbCrLf) >= 0 Then DatSource = DatSource.Substring(0, DatSource.IndexOf(vbCrLf))
                 If Not (DatSource.Contains(";")) Then DatSource = DatSource.Trim & ";0;0;Admin"
                 strarry = DatSource.Split(";")
                 DatSource = strarry(0)
@@ -143,7 +143,7 @@ Public Class LoginForm
     End Function
     Private Function GetPath() As String
         Try
-            If Not System.IO.File.Exists(UCase("Provider.PTH")) Then
+            If Not System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Provider.PTH") Then
                 System.IO.File.Create(My.Application.Info.DirectoryPath & "\Provider.PTH").Close()
                 Return "127.0.0.1"
             End If
@@ -172,10 +172,12 @@ Public Class LoginForm
         If String.IsNullOrEmpty(CmbAccount.Text) Or String.IsNullOrEmpty(CmbPeriod.Text) Then
             MessageBox.Show("اطلاعات دفتر حسابداری وجود ندارد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
+            Exit Sub
         End If
         If String.IsNullOrEmpty(CmbPeriod.Text) Then
             MessageBox.Show("اطلاعات دوره مالی وجود ندارد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
+            Exit Sub
         End If
         ClosedPeriod = False
         CheckIfPeriodIsClosed()
@@ -864,9 +866,11 @@ Public Class LoginForm
         End If
     End Sub
     Private Function ConnectionTest(ByVal Con_Str As String) As Boolean
+        Dim cntOpened As SqlClient.SqlConnection = Nothing
         Try
             System.Windows.Forms.Application.DoEvents()
             Dim cntC As New SqlClient.SqlConnection(Con_Str)
+            cntOpened = cntC
             System.Windows.Forms.Application.DoEvents()
             cntC.Open()
             System.Windows.Forms.Application.DoEvents()
@@ -900,6 +904,7 @@ Public Class LoginForm
             End Using
 
         Catch ex As Exception
+            If cntOpened IsNot Nothing Then cntOpened.Dispose()
 
             Try
                 System.Windows.Forms.Application.DoEvents()
