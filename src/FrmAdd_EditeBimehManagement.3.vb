@@ -256,6 +256,7 @@ Partial Public Class FrmAdd_EditeBimehManagement
                 SalaryKala.ChkAll.Visible = True
                 SalaryKala.DGV.Columns("Cln_select").Visible = True
                 SalaryKala.ShowDialog()
+                SalaryKala.Dispose()
                 DGV.Focus()
                 ' A multi-selection in AllSelectKala takes precedence. Tmp_Namkala is used only
                 ' when nothing was multi-selected.

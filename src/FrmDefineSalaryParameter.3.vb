@@ -177,6 +177,7 @@ Partial Public Class FrmDefineSalaryParameter
         Dim Frm = New occupationalgroup_list
         Frm.TxtSearch.Text = e.KeyChar
         Frm.ShowDialog()
+        Frm.Dispose()
         ' Marks the key as handled so the character is not typed into the box; the lookup result
         ' is written instead.
         e.Handled = True
@@ -198,6 +199,7 @@ Partial Public Class FrmDefineSalaryParameter
         Frm.TxtSearch.Text = e.KeyChar
         Frm.BtnNewP.Enabled = True
         Frm.ShowDialog()
+        Frm.Dispose()
         e.Handled = True
         TxtPeopleRG.Focus()
         If Not Tmp_Namkala = "" Then
@@ -217,6 +219,7 @@ Partial Public Class FrmDefineSalaryParameter
         Frm.SalaryPersonnel_Conditon = " AND Define_People.Id  in (select distinct PersonnelId  from DefineSalaryPersonnel) "
         Frm.BtnNewP.Enabled = True
         Frm.ShowDialog()
+        Frm.Dispose()
         e.Handled = True
         TxtSearch.Focus()
         If Not Tmp_Namkala = "" Then

@@ -160,6 +160,7 @@ Public Class FrmFactorBarcodeSetting
         obj.TxtSearch.Text = e.KeyChar
         obj.BtnNewP.Enabled = True
         obj.ShowDialog()
+        obj.Dispose()
         e.Handled = True
         TxtName.Focus()
         ' An empty Tmp_Namkala clears both boxes, which removes the default customer.

@@ -47,6 +47,7 @@ Partial Public Class FrmManageFollowing_CRM
         Dim frm As New People_List
         frm.TxtSearch.Text = e.KeyChar
         frm.ShowDialog()
+        frm.Dispose()
         e.Handled = True
         TxtNam.Focus()
         If Tmp_Namkala <> "" Then

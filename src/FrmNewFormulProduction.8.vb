@@ -182,6 +182,7 @@ Partial Public Class FrmNewFormulProduction
             Dim Select_Kala As New People_List
             Select_Kala.TxtSearch.Text = e.KeyChar
             Select_Kala.ShowDialog()
+            Select_Kala.Dispose()
             ' Handled keeps the typed character out of the box; the box only takes a name picked
             ' from the list.
             e.Handled = True
@@ -332,6 +333,7 @@ Partial Public Class FrmNewFormulProduction
             Dim Select_Kala As New People_List
             Select_Kala.TxtSearch.Text = e.KeyChar
             Select_Kala.ShowDialog()
+            Select_Kala.Dispose()
             e.Handled = True
             txtNamePeopleSarbar.Focus()
             ' The pick is read from Tmp_Namkala and IdKala. An empty name clears both boxes.

@@ -150,6 +150,7 @@ Public Class FrmNewNoSell
         Objfrm.TxtSearch.Text = e.KeyChar
         Objfrm.BtnNewP.Enabled = True
         Objfrm.ShowDialog()
+        Objfrm.Dispose()
         ' Swallows the typed character, so the box text comes only from the picker.
         e.Handled = True
         TxtName.Focus()

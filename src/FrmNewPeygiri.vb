@@ -23,6 +23,7 @@ Public Class FrmNewPeygiri
         frm.TxtSearch.Text = e.KeyChar
         frm.BtnNewP.Enabled = True
         frm.ShowDialog()
+        frm.Dispose()
         e.Handled = True
         TxtNam.Focus()
         ' After the list closes, a non-empty Tmp_Namkala fills the name and IdKala fills the id.

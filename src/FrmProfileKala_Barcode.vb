@@ -205,6 +205,7 @@ Public Class FrmProfileKala_Barcode
         FrmK.TxtSearch.Text = e.KeyChar
         FrmK.BtnNewP.Enabled = True
         FrmK.ShowDialog()
+        FrmK.Dispose()
         ' This stops the key from reaching the box, since the name comes from the dialog.
         e.Handled = True
         TxtPeopleName.Focus()

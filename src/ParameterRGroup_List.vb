@@ -221,6 +221,7 @@ Public Class ParameterRGroup_List
                 Try
                     ' The current row is ticked before collecting, so Enter always includes it.
                     DGV("Cln_Select", DGV.CurrentRow.Index).Value = True
+                    dv.RowFilter = ""
                     If DGV.RowCount > 0 Then
                         ReDim AllSelectKala(-1)
                         For I As Integer = 0 To DGV.RowCount - 1 Step 1
@@ -246,8 +247,9 @@ Public Class ParameterRGroup_List
                         ' The quotes belong to the value, because it is pasted into the SQL text
                         ' as a string literal; passing Insert without them would break the batch.
                         Call ParameterRGroupActivityWithDataBase(IIf(TxtPrRGrTypeInsert.Text = 0, "'Insert'", "'Update'"), True)
+                    Else
+                        Me.Close()
                     End If
-                    Me.Close()
                 Catch ex As Exception
                     ReDim AllSelectKala(-1)
                     Me.Close()

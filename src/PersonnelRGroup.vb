@@ -250,6 +250,7 @@ Public Class PersonnelRGroup
                     ' Enter ticks the current row before the scan, so that row is always among
                     ' those saved.
                     DGV("Cln_Select", DGV.CurrentRow.Index).Value = True
+                    dv.RowFilter = ""
                     If DGV.RowCount > 0 Then
                         ReDim AllSelectKala(-1)
                         For i As Integer = 0 To DGV.RowCount - 1
@@ -267,8 +268,9 @@ Public Class PersonnelRGroup
                             AllSelectKala(AllSelectKala.Length - 1).KolCount = DGV("Cln_DefaultMon", DGV.CurrentRow.Index).Value
                         End If
                         PersonnelRGroupActivityWithDataBase(IIf(TxtPrRGrTypeInsert.Text = 0, "'Insert'", "'Update'"), True)
+                    Else
+                        Close()
                     End If
-                    Close()
                 Catch ex As Exception
                     ReDim AllSelectKala(-1)
                     Close()
@@ -425,6 +427,7 @@ Public Class PersonnelRGroup
         Dim F As New occupationalgroup_list
         F.TxtSearch.Text = e.KeyChar
         F.ShowDialog()
+        F.Dispose()
         e.Handled = True
         TxtGroup.Focus()
         If Tmp_Namkala <> "" Then
@@ -548,6 +551,7 @@ Public Class PersonnelRGroup
         F.SalaryPersonnel_Conditon = " AND Define_People.Id not in (select distinct PersonnelId  from DefineSalaryPersonnel) "
         F.BtnNewP.Enabled = True
         F.ShowDialog()
+        F.Dispose()
         e.Handled = True
         TxtPeopleRG.Focus()
         If Tmp_Namkala <> "" Then
