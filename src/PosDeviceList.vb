@@ -58,6 +58,7 @@ Module PosDeviceList
                 Else
                     PcPos.SetLan(PublicFunction.POSIpAddress)
                 End If
+                RemoveHandler PcPos.PosResultReceived, AddressOf ReturnResult
                 AddHandler PcPos.PosResultReceived, AddressOf ReturnResult
                 PcPos.Initialization(ResponseLanguage.Persian, 8, AsyncType.Sync)
                 PcPos.PcStarterPurchase(Amount, "", Str, "", Nothing, "", Nothing, 0, Nothing, -1)
@@ -67,6 +68,7 @@ Module PosDeviceList
                     Exit Sub
                 End If
 
+                RemoveHandler PcPos2.GetResponse, AddressOf GetResponse
                 AddHandler PcPos2.GetResponse, AddressOf GetResponse
 
                 Thread.Sleep(1000)
@@ -94,7 +96,7 @@ Module PosDeviceList
                     PcPos2.send_transaction()
 
                 Catch ex As Exception
-
+                    PublicFunction.GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, "PosDeviceList", "PosStart")
                 End Try
 
             End If
