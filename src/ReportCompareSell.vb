@@ -40,6 +40,7 @@ Partial Public Class ReportCompareSell
             If Access_Form <> "-1" Then
                 If String.IsNullOrEmpty(Access_Form) Then
                     MessageBox.Show("حق دسترسی برای شما تعیین نشده است", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Close()
                     Return
                 End If
                 If CDbl(Access_Form.Substring(0, 1)) = 0 Then
@@ -130,7 +131,7 @@ Partial Public Class ReportCompareSell
             If CmbIndex = 7 Then StrOrder = " DarsadBackSell " & StrAsc
             If CmbIndex = 8 Then StrOrder = " BackSellDarsadMon " & StrAsc
             If CmbIndex = 9 Then StrOrder = " BackSellMon " & StrAsc
-            If CmbIndex = 10 Then StrOrder = " ResultKol,ResultJoz " & StrAsc
+            If CmbIndex = 10 Then StrOrder = " ResultKol " & StrAsc & ",ResultJoz " & StrAsc
             If CmbIndex = 11 Then StrOrder = " Resultmon " & StrAsc
             Return StrOrder
         Catch ex As Exception
@@ -330,7 +331,7 @@ Partial Public Class ReportCompareSell
         User_List.Dispose()
         ' Handled stops the typed character from reaching the box, so TxtUser holds only the names
         ' built below.
-        e.Handled = True : TxtUser.Focus() : TxtUser.Text = ""
+        e.Handled = True : TxtUser.Focus() : TxtUser.Text = "" : TxtIdUser.Text = ""
         Try
             If AllSelectKala.Length > 0 Then
                 For i As Integer = 0 To AllSelectKala.Length - 1
@@ -369,7 +370,7 @@ Partial Public Class ReportCompareSell
         Visitor_List.TxtSearch.Text = e.KeyChar : Visitor_List.BtnNewP.Enabled = True
         Visitor_List.ShowDialog()
         Visitor_List.Dispose()
-        e.Handled = True : TxtVisitor.Focus()
+        e.Handled = True : TxtVisitor.Focus() : TxtVisitor.Text = "" : TxtIdVisitor.Text = ""
         Try
             If AllSelectKala.Length > 0 Then
                 For i As Integer = 0 To AllSelectKala.Length - 1
