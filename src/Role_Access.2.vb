@@ -325,8 +325,9 @@ Partial Public Class Role_Access
                     str += If(TV.Nodes(i).Nodes("ACOUNTING").Nodes("DAMAGE").Nodes("Factor_9").Nodes("Factor_9_Edit").Checked, "1", "0")
                 Catch ex As Exception
                     ' This is the fallback when any Factor_9 lookup throws. Characters the block
-                    ' appended before the failure stay in str ahead of these zeros.
-                    str += "00000"
+                    ' appended before the failure stay in str, and zeros fill the rest of
+                    ' positions 10 to 13.
+                    str = str.PadRight(14, "0"c)
                 End Try
                 ' Five parent flags close F39, in this order: BUY, SELL, DAMAGE, PISH, SERVICE.
                 ' Example: with every node present and checked, the result is "0" followed by
@@ -924,10 +925,10 @@ Partial Public Class Role_Access
                 End If
             ElseIf F = "F156" Then
                 If Value_Version <> "5" And ExpState = 1 Then
-                    ' F156 has five characters. Positions 1 to 4 are MojodyKala_exp, its Print,
+                    ' F156 has five characters: Mojody_exp, MojodyKala_exp, its Print,
                     ' MojodyAnbar_exp, its Print.
                     Dim str As String = ""
-                    str = If(TV.Nodes(i).Nodes("ANBARREPORT").Nodes("Kardex_exp").Checked, "1", "0")
+                    str = If(TV.Nodes(i).Nodes("ANBARREPORT").Nodes("Mojody_exp").Checked, "1", "0")
                     str += If(TV.Nodes(i).Nodes("ANBARREPORT").Nodes("Mojody_exp").Nodes("MojodyKala_exp").Checked, "1", "0")
                     str += If(TV.Nodes(i).Nodes("ANBARREPORT").Nodes("Mojody_exp").Nodes("MojodyKala_exp").Nodes("MojodyKala_Print_exp").Checked, "1", "0")
                     str += If(TV.Nodes(i).Nodes("ANBARREPORT").Nodes("Mojody_exp").Nodes("MojodyAnbar_exp").Checked, "1", "0")

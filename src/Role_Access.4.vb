@@ -182,7 +182,7 @@ Partial Public Class Role_Access
         "F153:CYVOVO/MessageCenter|CYVOVO/MessageCenter/MessageCenter_Edit|CYVOVO/MessageCenter/MessageCenter_Dell|CYVOVO/MessageCenter/MessageCenter_Add",
         "F154:DEFINE/NOSELLREASON",
         "F155?:ANBARREPORT/Kardex_exp|ANBARREPORT/Kardex_exp/Kardexkala_exp|ANBARREPORT/Kardex_exp/Kardexkala_exp/Kardexkala_Print_exp|ANBARREPORT/Kardex_exp/KardexAnbar_exp|ANBARREPORT/Kardex_exp/KardexAnbar_exp/KardexAnbar_Print_exp",
-        "F156?:ANBARREPORT/Kardex_exp|ANBARREPORT/Mojody_exp/MojodyKala_exp|ANBARREPORT/Mojody_exp/MojodyKala_exp/MojodyKala_Print_exp|ANBARREPORT/Mojody_exp/MojodyAnbar_exp|ANBARREPORT/Mojody_exp/MojodyAnbar_exp/MojodyAnbar_Print_exp",
+        "F156?:ANBARREPORT/Mojody_exp|ANBARREPORT/Mojody_exp/MojodyKala_exp|ANBARREPORT/Mojody_exp/MojodyKala_exp/MojodyKala_Print_exp|ANBARREPORT/Mojody_exp/MojodyAnbar_exp|ANBARREPORT/Mojody_exp/MojodyAnbar_exp/MojodyAnbar_Print_exp",
         "F157?:ANBARREPORT/ExpairKala",
         "F158:MANAGEREPORT/NOSELLREPORT",
         "F159:SELLMANAGEREPORT/NOSELLVISITOR",
