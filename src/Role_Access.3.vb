@@ -8,6 +8,7 @@ Partial Public Class Role_Access
                 Form.ShowDialog()
             End Using
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Role_Access", "BtnAccessDouble_Click")
 
         End Try
     End Sub
