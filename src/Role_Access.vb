@@ -50,6 +50,9 @@ Partial Public Class Role_Access
             Else
                 ConectionBank.Close()
             End If
+            Button3.Enabled = False
+            Me.Enabled = True
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "Role_Access", "GetAccess")
         End Try
     End Sub
 
