@@ -29,7 +29,7 @@ Public Class S_SodoZian
             FarsiDate1.Enabled = True
             FarsiDate1.Focus()
         Else
-            ' A disabled date box still holds a date, and that date is still sent to the query.
+            ' A disabled date box still holds a date, but that date is not sent to the query.
             FarsiDate1.Enabled = False
             FarsiDate1.ThisText = GetDate(0)
         End If
@@ -51,8 +51,8 @@ Public Class S_SodoZian
     ''' </summary>
     Private Sub AddSodoZianParameters(ByVal CommandBank As SqlCommand)
         CommandBank.Parameters.AddWithValue("@IdKala", TxtIdkala.Text)
-        CommandBank.Parameters.AddWithValue("@AzDate", If(FarsiDate1.ThisText, ""))
-        CommandBank.Parameters.AddWithValue("@TaDate", If(FarsiDate2.ThisText, ""))
+        CommandBank.Parameters.AddWithValue("@AzDate", If(ChkAzDate.Checked, If(FarsiDate1.ThisText, ""), ""))
+        CommandBank.Parameters.AddWithValue("@TaDate", If(ChkTaDate.Checked, If(FarsiDate2.ThisText, ""), ""))
     End Sub
 
     Private Sub BtnShow_Click(sender As Object, e As EventArgs) Handles BtnShow.Click
