@@ -164,8 +164,8 @@ Public Class SalaryChart
                 SalarySumParameterChart.DataBind()
             ElseIf ChartName = "SalaryMonthChart" Then
                 ' IdMonth 1 to 11 get their own names, and every other value falls to the ELSE
-                ' name. There is no ORDER BY, and the series is X-indexed, so the line's points
-                ' follow the order the rows come back in.
+                ' name. The rows are ordered by IdMonth, because the series is X-indexed and the
+                ' line's points follow the order the rows come back in.
                 Using cmd As New SqlCommand("SELECT IdMonth AS IdSeries " &
                                             ",SeriesName = ( " &
                                             "CASE " &
@@ -215,7 +215,8 @@ Public Class SalaryChart
                                             "WHERE SalaryList.ActiveList = 1 " &
                                             "AND SalaryItem.ActiveItem = 1 " &
                                             "GROUP BY SalaryList.IdMonth " &
-                                            ") AS List", ConectionBank)
+                                            ") AS List " &
+                                            "ORDER BY IdSeries", ConectionBank)
                     cmd.CommandTimeout = 0
                     Projet.SalaryMonthChart.Load(cmd.ExecuteReader)
                 End Using
@@ -278,6 +279,7 @@ Public Class SalaryChart
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
         Catch ex As Exception
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "SalaryChart", "GetDatasetChart")
         End Try
     End Sub
 
