@@ -14,6 +14,11 @@ Public Class SerialPortHandler
         GC.Collect()
         GC.WaitForPendingFinalizers()
 
+        If _port IsNot Nothing Then
+            _port.Close()
+            _port.Dispose()
+        End If
+
         _port = New SerialPort()
         _port.PortName = PortName
         _port.BaudRate = BaudRate
@@ -48,11 +53,11 @@ Public Class SerialPortHandler
         ' Waits half a second after writing so the device can begin its reply before the read.
         System.Threading.Thread.Sleep(500)
 
-        ' Read can return fewer chars than the buffer holds; unfilled slots remain null
-        ' characters, which Trim does not remove.
-        _port.Read(buffer, 0, buffer.Length)
+        ' Read can return fewer chars than the buffer holds; only the chars actually read
+        ' are used for the response.
+        Dim charsRead As Integer = _port.Read(buffer, 0, buffer.Length)
 
-        response = New String(buffer)
+        response = New String(buffer, 0, charsRead)
 
         Return response.Trim()
     End Function
