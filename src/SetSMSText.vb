@@ -55,6 +55,7 @@ Public Class SetSMSText
             lbl_Message.Text = "تعداد کاراکتر متن اختصاصی کوتاه می باشد !"
             lbl_Message.ForeColor = Color.Red
             lbl_Message.Visible = True
+            Me.Size = New System.Drawing.Size(555, 402)
             Exit Sub
         End If
         Try
