@@ -63,21 +63,21 @@ Public Class SetStartIdFactorFrom
         If TxtBuy.Text = "" Then TxtBuy.Text = "1"
         If TxtBackBuy.Text = "" Then TxtBackBuy.Text = "1"
 
-        ' Only a value of exactly 1 is lowered, so "1" is saved as 0 while "5" stays 5. A field
+        ' Each value of 1 or more is lowered by one, so "1" is saved as 0 and "5" as 4. A field
         ' left empty gets here as 1 and is saved as 0 too.
-        If CDbl(TxtSell.Text) = 1 Then
+        If CDbl(TxtSell.Text) >= 1 Then
             TxtSell.Text = CDbl(TxtSell.Text) - 1
         End If
 
-        If CDbl(TxtBackSell.Text) = 1 Then
+        If CDbl(TxtBackSell.Text) >= 1 Then
             TxtBackSell.Text = CDbl(TxtBackSell.Text) - 1
         End If
 
-        If CDbl(TxtBuy.Text) = 1 Then
+        If CDbl(TxtBuy.Text) >= 1 Then
             TxtBuy.Text = CDbl(TxtBuy.Text) - 1
         End If
 
-        If CDbl(TxtBackBuy.Text) = 1 Then
+        If CDbl(TxtBackBuy.Text) >= 1 Then
             TxtBackBuy.Text = CDbl(TxtBackBuy.Text) - 1
         End If
 
