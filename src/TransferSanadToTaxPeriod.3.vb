@@ -362,16 +362,15 @@ Partial Public Class TransferSanadToTaxPeriod
                 SelectSendDaramadSanad.ExecuteNonQuery()
             End Using
 
-            ' ListEditMoein here is unqualified, so it is read from the connection's current
-            ' database rather than from OldDbname.
-            Using SelectSendSanadDouble As New SqlCommand("SET IDENTITY_INSERT " + DBNameNewPeriod + ".dbo.kalaothercharge ON;insert into " + DBNameNewPeriod + ".dbo.kalaothercharge([Id],[IdSanad] ,[IdCharge] ,[Mon] ,[CDisc]) Select [Id],[IdSanad] ,[IdCharge] ,[Mon] ,[CDisc] From " + OldDbname + ".dbo.kalaothercharge Where IdSanad = (select IdSCharge from ListEditMoein where Id=@PrimIdSanad) And Id Not in (select Id from " + DBNameNewPeriod + ".dbo.kalaothercharge);SET IDENTITY_INSERT " + DBNameNewPeriod + ".dbo.kalaothercharge OFF;", NewConectionBankToTax)
+            ' ListEditMoein here is read from OldDbname, like the charge header lookup above.
+            Using SelectSendSanadDouble As New SqlCommand("SET IDENTITY_INSERT " + DBNameNewPeriod + ".dbo.kalaothercharge ON;insert into " + DBNameNewPeriod + ".dbo.kalaothercharge([Id],[IdSanad] ,[IdCharge] ,[Mon] ,[CDisc]) Select [Id],[IdSanad] ,[IdCharge] ,[Mon] ,[CDisc] From " + OldDbname + ".dbo.kalaothercharge Where IdSanad = (select IdSCharge from " + OldDbname + ".dbo.ListEditMoein where Id=@PrimIdSanad) And Id Not in (select Id from " + DBNameNewPeriod + ".dbo.kalaothercharge);SET IDENTITY_INSERT " + DBNameNewPeriod + ".dbo.kalaothercharge OFF;", NewConectionBankToTax)
                 SelectSendSanadDouble.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                 SelectSendSanadDouble.Transaction = tran
                 SelectSendSanadDouble.ExecuteNonQuery()
             End Using
 
-            ' Same as the charge items: the IdSDaramad lookup uses the unqualified ListEditMoein.
-            Using SelectSendSanadDouble As New SqlCommand("SET IDENTITY_INSERT " + DBNameNewPeriod + ".dbo.get_daramad ON;insert into " + DBNameNewPeriod + ".dbo.get_daramad([Id],[D_date] ,[Idname] ,[IdUser] ,[Active] ,[EditFlag] ,[Cash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonPayChk] ,[DiscChk] ,[Lend] ,[IdSanadLend] ,[DiscLend] ,[IdBoxMoein] ,[IdBox] ,[IdBankMoein] ,[AllDisc] ,[DiscCash] ,[IdDaramad] ,[D_date2]) Select [Id],[D_date] ,[Idname] ,[IdUser] ,[Active] ,[EditFlag] ,[Cash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonPayChk] ,[DiscChk] ,[Lend] ,[IdSanadLend] ,[DiscLend] ,[IdBoxMoein] ,[IdBox] ,[IdBankMoein] ,[AllDisc] ,[DiscCash] ,[IdDaramad] ,[D_date2] From " + OldDbname + ".dbo.get_daramad Where id = (select IdSDaramad from ListEditMoein where Id=@PrimIdSanad) And Id Not in (select Id from " + DBNameNewPeriod + ".dbo.get_daramad);SET IDENTITY_INSERT " + DBNameNewPeriod + ".dbo.get_daramad OFF;", NewConectionBankToTax)
+            ' Same as the charge items: the IdSDaramad lookup reads ListEditMoein from OldDbname.
+            Using SelectSendSanadDouble As New SqlCommand("SET IDENTITY_INSERT " + DBNameNewPeriod + ".dbo.get_daramad ON;insert into " + DBNameNewPeriod + ".dbo.get_daramad([Id],[D_date] ,[Idname] ,[IdUser] ,[Active] ,[EditFlag] ,[Cash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonPayChk] ,[DiscChk] ,[Lend] ,[IdSanadLend] ,[DiscLend] ,[IdBoxMoein] ,[IdBox] ,[IdBankMoein] ,[AllDisc] ,[DiscCash] ,[IdDaramad] ,[D_date2]) Select [Id],[D_date] ,[Idname] ,[IdUser] ,[Active] ,[EditFlag] ,[Cash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonPayChk] ,[DiscChk] ,[Lend] ,[IdSanadLend] ,[DiscLend] ,[IdBoxMoein] ,[IdBox] ,[IdBankMoein] ,[AllDisc] ,[DiscCash] ,[IdDaramad] ,[D_date2] From " + OldDbname + ".dbo.get_daramad Where id = (select IdSDaramad from " + OldDbname + ".dbo.ListEditMoein where Id=@PrimIdSanad) And Id Not in (select Id from " + DBNameNewPeriod + ".dbo.get_daramad);SET IDENTITY_INSERT " + DBNameNewPeriod + ".dbo.get_daramad OFF;", NewConectionBankToTax)
                 SelectSendSanadDouble.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                 SelectSendSanadDouble.Transaction = tran
                 SelectSendSanadDouble.ExecuteNonQuery()
