@@ -65,10 +65,10 @@ Partial Public Class TransferSanadToTaxPeriod
         Try
             ' IDENTITY_INSERT keeps the source Id, so the row has the same number in both periods.
             ' SQL Server allows only one table per session to have it ON, which is why each
-            ' statement turns it OFF before the next table turns it ON. The unqualified
-            ' Sanad_AddDecBank in the subquery resolves against the connection's current database.
+            ' statement turns it OFF before the next table turns it ON. The ledger row is matched
+            ' directly on the bank voucher id.
             Using cmd As SqlCommand = New SqlCommand("SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Moein_Bank ON;insert into " & DBNameNewPeriod & ".dbo.Moein_Bank([Id],[D_date] ,[disc] ,[mon] ,[T] ,[IDBank] ,[IdUser] ,[D_date2]) " & _
-                " Select [Id],[D_date] ,[disc] ,[mon] ,[T] ,[IDBank] ,[IdUser] ,[D_date2] From " & OldDbname & ".dbo.Moein_Bank where Id=(select idsanadbank from Sanad_AddDecBank where id=@PrimIdSanad);" & _
+                " Select [Id],[D_date] ,[disc] ,[mon] ,[T] ,[IDBank] ,[IdUser] ,[D_date2] From " & OldDbname & ".dbo.Moein_Bank where Id=@PrimIdSanad;" & _
                 "SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Moein_Bank OFF;", PublicFunction.NewConectionBankToTax)
                 cmd.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                 cmd.Transaction = myTrans
