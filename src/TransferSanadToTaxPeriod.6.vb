@@ -213,6 +213,9 @@ Partial Public Class TransferSanadToTaxPeriod
             If NewConectionBankToTax.State <> ConnectionState.Closed Then
                 NewConectionBankToTax.Close()
             End If
+            If ConectionBank.State <> ConnectionState.Closed Then
+                ConectionBank.Close()
+            End If
             Return 0
         End Try
     End Function
