@@ -134,7 +134,7 @@ Partial Public Class TransferSanadToTaxPeriod
     ''' <summary>
     ''' Copies the cash, bank or customer ledger entries linked to one old cheque into the new
     ''' database. It then records each new ledger Id against IdNewChk in Sanad_ChangeChk. It returns
-    ''' False on any error and shows no message.
+    ''' False on any error after showing a message and the error.
     ''' </summary>
     Private Function InsertSanad_ChangeChk(ByVal IdChk As Long, ByVal IdNewChk As Long, ByVal DBNameNewPeriod As String, ByVal OldDbname As String) As Boolean
         Dim dt As New DataTable
@@ -242,6 +242,8 @@ Partial Public Class TransferSanadToTaxPeriod
             If PublicFunction.NewConectionBankToTax.State = ConnectionState.Open Then
                 PublicFunction.NewConectionBankToTax.Close()
             End If
+            MessageBox.Show("در بخش انتقال تعاریف اولیه خطایی رخ داده است", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "TransferSanadToTaxPeriod", "InsertSanad_ChangeChk")
             Return False
         End Try
     End Function
