@@ -75,9 +75,9 @@ Public Class UpdateEngine
                 Dim failed = False
                 Dim msg = ""
 
-                ' A failure does not stop the loop. Because the current version is
-                ' MAX(VersionNumber), a failed script below a later success is not retried unless
-                ' RunAll is set.
+                ' A failure stops the loop. Because the current version is MAX(VersionNumber),
+                ' a later success would otherwise leave the failed script unretried unless RunAll
+                ' is set.
                 Try
                     Await ExecuteScriptAsync(script)
                     ' The version is recorded only after the script succeeds, so a failed script
@@ -90,6 +90,7 @@ Public Class UpdateEngine
 
                 If failed Then
                     Await InsertLogAsync(script.Version, "FAILED", msg)
+                    Exit For
                 Else
                     Await InsertLogAsync(script.Version, "SUCCESS", Nothing)
                 End If
@@ -185,8 +186,6 @@ Public Class UpdateEngine
                 Await cmd.ExecuteNonQueryAsync()
             End Using
 
-        Catch
-
         Finally
 
             If ConectionBank.State Then ConectionBank.Close()
@@ -261,9 +260,9 @@ Public Class UpdateEngine
             ' "D:\Data\Store.mdf" gives "D:\" and then "D:".
             DatabaseDrive = System.IO.Path.GetPathRoot(SQLDataDirectory).Replace("\", "")
             DataSource = ConectionBank.DataSource.ToLower
-            ' Counted as local when the data source contains "localhost", a dot, or this machine's
-            ' name. Free space is then read on this machine instead of on the server.
-            DatabaseLocal = DataSource.Contains("localhost") OrElse DataSource.Contains(".") OrElse DataSource.Contains(Environment.MachineName.ToLower)
+            ' Counted as local when the data source contains "localhost", is the "." alias or 127.0.0.1, or
+            ' contains this machine's name. Free space is then read on this machine instead of on the server.
+            DatabaseLocal = DataSource.Contains("localhost") OrElse DataSource = "." OrElse DataSource.StartsWith(".\") OrElse DataSource.StartsWith("127.0.0.1") OrElse DataSource.Contains(Environment.MachineName.ToLower)
             Dim DriveFreeSpaceGB As Double = 0
             Dim DriveFreeSpace As Double = 0
 
@@ -282,7 +281,7 @@ Public Class UpdateEngine
 
                         While Await Reader.ReadAsync()
 
-                            If Reader(0).ToString.ToUpper = DatabaseDrive.ToUpper Then
+                            If Reader(0).ToString.ToUpper = DatabaseDrive.Replace(":", "").ToUpper Then
 
                                 DriveFreeSpace = Convert.ToDouble(Reader(1))
                                 ' xp_fixeddrives reports free megabytes, so 5120 MB gives 5 GB.
