@@ -121,6 +121,7 @@ Partial Public Class frmNewReviewAccount
             count(TabcLevel.SelectedTab.Name)
 
         Catch ex As Exception
+            PublicFunction.GetError("" & ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "frmNewReviewAccount", "TabcLevel_SelectedIndexChanged")
         End Try
     End Sub
 
