@@ -134,7 +134,7 @@ Public Class frmReportDataList
                         ' first. With no new file, the other Edit overload keeps the stored report
                         ' bytes.
                         CustomReportData.DeleteTemproryFile(_list.Where(Function(num) num.ID = _currentSelectedID).Select(Function(num) num).First)
-                        CustomReportData.Edit(_currentSelectedID, reportType, chxIsDefault.Checked, reportBuffer, txtDesc.Text, StrGroup)
+                        CustomReportData.Edit(_currentSelectedID, reportType, chxIsDefault.Checked, reportBuffer, txtDesc.Text, If(cbxReportType.SelectedIndex = 3, "", StrGroup))
                     End If
 
             End Select
