@@ -30,11 +30,13 @@ Partial Public Class FrmSelectMoeinForAutoDocument
         ' The connection is opened only when it is not already open and is closed after each
         ' query, so it ends up closed even if a caller had it open.
         If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
-        ' The CASE returns the first WHEN that matches, so the order settles overlaps. A state-0
-        ' cheque of type 10/10 whose PrSt is 0 gets 0 before the later test on the b columns that
-        ' gives 19 is reached. State 2 of type 1/1 after a state-4 row gets 12 before the plain
-        ' state-2 test gives 3. Moving a WHEN changes which voucher lines are built.
-        Using cmdState As New SqlCommand("SELECT St = CASE 
+        Try
+            ' The CASE returns the first WHEN that matches, so the order settles overlaps. A state-0
+            ' cheque of type 10/10 whose PrSt is 0 gets 0 before the later test on the b columns that
+            ' gives 19 is reached. State 2 of type 1/1 after a state-4 row gets 12 before the plain
+            ' state-2 test gives 3. Moving a WHEN changes which voucher lines are built.
+            ' A cheque's first state row has no row before it (no b row), so its NULL PrSt counts as 0.
+            Using cmdState As New SqlCommand("SELECT St = CASE 
 WHEN chk_state.Current_State = 0
 	AND Chk_Get_Pay.Current_Type_Chk = 10
 	AND Chk_Get_Pay.Type_Chk = 1
@@ -42,7 +44,7 @@ WHEN chk_state.Current_State = 0
 WHEN chk_state.Current_State = 0
 	AND Chk_Get_Pay.Current_Type_Chk = 10
 	AND Chk_Get_Pay.Type_Chk = 10
-	AND PrSt = 0
+	AND ISNULL(PrSt, 0) = 0
 	THEN 0
 WHEN chk_state.Current_State = 0
 	AND Chk_Get_Pay.Current_Type_Chk = 10
@@ -115,7 +117,7 @@ WHEN chk_state.Current_State = 4
 WHEN chk_state.Current_State = 0
 	AND Chk_Get_Pay.Current_Type_Chk = 1
 	AND Chk_Get_Pay.Type_Chk = 1
-	AND PrSt = 0
+	AND ISNULL(PrSt, 0) = 0
 	THEN 2
 WHEN chk_state.Current_State = 0
 	AND Chk_Get_Pay.Current_Type_Chk = 1
@@ -206,19 +208,23 @@ WHERE autoid = (SELECT max(autoid) FROM Chk_State WHERE id=(SELECT Id FROM chk_s
 				FROM chk_state
 				WHERE autoid = " & IdChk & "
 				)
+			AND Chk_State.AutoId <= " & IdChk & "
+		ORDER BY Chk_State.AutoId DESC
 		) AS tbl
 	WHERE rownum = 2
 	) b ON b.preId = chk_state.Id
 WHERE autoid = " & IdChk & "
 AND chk_state.d_date >= (select m=CASE when (select D_date from ListsanadDouble where  StatusOnBalanceSheet=0 and active=1) is null then (select top 1 startdate from SettingProgram )  ELSE (select D_date from ListsanadDouble where  StatusOnBalanceSheet=0 and active=1) END)", ConectionBank)
-            ' No row at all, as when IdChk does not exist or its date falls before the period
-            ' start, gives Nothing, and status becomes 0, the same code as transition 0. A row
-            ' that matches no WHEN gives DBNull, which the conversion to Long rejects, so the
-            ' exception reaches the Catch in RefreshBank when called from there.
-            status = cmdState.ExecuteScalar
-        End Using
-        ' Closed here before the status-18 lookup below, which opens it again.
-        If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+                ' No row at all, as when IdChk does not exist or its date falls before the period
+                ' start, gives Nothing, and status becomes 0, the same code as transition 0. A row
+                ' that matches no WHEN gives DBNull, which the conversion to Long rejects, so the
+                ' exception reaches the Catch in RefreshBank when called from there.
+                status = cmdState.ExecuteScalar
+            End Using
+        Finally
+            ' Closed here before the status-18 lookup below, which opens it again.
+            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+        End Try
 
         ' A single space keeps the concatenation valid when no extra UNION branch is needed.
         Dim laststatusPre As String = " "
