@@ -271,6 +271,8 @@ Partial Public Class TransferSanadToTaxPeriod
                 End If
                 If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             End If
+            ' A failed invoice transfer stops here, before anything is written for the voucher.
+            If resultSendFactor = 0 Then Return 0
 
 
             ' Everything from here to the commit runs in tr2, so each command must have its
@@ -295,7 +297,7 @@ Partial Public Class TransferSanadToTaxPeriod
 
             ' Copies every customer ledger row with Type 12 and this voucher number. There is no
             ' guard against rows already in the target.
-            Using ComAddMoeinPeople As New SqlClient.SqlCommand("SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Moein_People ON;insert into " & DBNameNewPeriod & ".dbo.Moein_People([Id],[D_date] ,[disc] ,[mon] ,[T] ,[IDPeople] ,[IdUser] ,[Type] ,[Number_Type] ,[Type_Sanad] ,[D_date2]) Select [Id],[D_date] ,[disc] ,[mon] ,[T] ,[IDPeople] ,[IdUser] ,[Type] ,[Number_Type] ,[Type_Sanad] ,[D_date2] From " & OldDbname & ".dbo.Moein_People Where [Type]=12 and Number_Type=@PrimIdSanad", NewConectionBankToTax)
+            Using ComAddMoeinPeople As New SqlClient.SqlCommand("SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Moein_People ON;insert into " & DBNameNewPeriod & ".dbo.Moein_People([Id],[D_date] ,[disc] ,[mon] ,[T] ,[IDPeople] ,[IdUser] ,[Type] ,[Number_Type] ,[Type_Sanad] ,[D_date2]) Select [Id],[D_date] ,[disc] ,[mon] ,[T] ,[IDPeople] ,[IdUser] ,[Type] ,[Number_Type] ,[Type_Sanad] ,[D_date2] From " & OldDbname & ".dbo.Moein_People Where [Type]=12 and Number_Type=@PrimIdSanad;SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Moein_People OFF;", NewConectionBankToTax)
                 ComAddMoeinPeople.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
                 ComAddMoeinPeople.Transaction = tr2
                 ComAddMoeinPeople.ExecuteNonQuery()
@@ -339,6 +341,7 @@ Partial Public Class TransferSanadToTaxPeriod
             End If
             tr2.Commit()
             tr2.Dispose()
+            tr2 = Nothing
             If NewConectionBankToTax.State <> ConnectionState.Closed Then NewConectionBankToTax.Close()
 
 
@@ -346,9 +349,13 @@ Partial Public Class TransferSanadToTaxPeriod
             InsertIntoTransferListToTaxPeriod(TypeSanad, PrimIdSanad, DBNameNewPeriod)
             Return 1
         Catch ex As Exception
-            tr2.Rollback()
-            tr2.Dispose()
+            ' tr2 is Nothing when the failure comes before BeginTransaction or after the commit.
+            If tr2 IsNot Nothing Then
+                tr2.Rollback()
+                tr2.Dispose()
+            End If
             If NewConectionBankToTax.State = ConnectionState.Open Then NewConectionBankToTax.Close()
+            If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             Return 0
         End Try
 
