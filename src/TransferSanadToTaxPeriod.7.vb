@@ -102,7 +102,7 @@ Partial Public Class TransferSanadToTaxPeriod
                 KalaTableFactor = "KalaPreFactorBackSell"
             End If
 
-            Dim IdBoxMoein As Long = 0, IdBankMoein As Long = 0
+            Dim IdBoxMoein As Long = 0, IdBankMoein As Long = 0, IdFacSell As Long = 0
             Dim Allchk As String = ""
             Dim NumberType As String = ""
             ' The connection is shared. It is opened here if needed and closed again after the
@@ -178,6 +178,15 @@ Partial Public Class TransferSanadToTaxPeriod
                     CmdDelePriceAverage.ExecuteNonQuery()
                 End Using
 
+            End If
+
+            ' A sales return may point at its original sale through IdFacSell. It is read before
+            ' the return row is deleted below.
+            If TableFactor = "ListFactorBackSell" Then
+                Using CMdGetIdFactorsell As New SqlCommand("Select isnull(IdFacSell,0) from " + DBNameNewPeriod + ".dbo.ListFactorBackSell where IdFactor=@PrimIdFactor", NewConectionBankToTax)
+                    CMdGetIdFactorsell.Parameters.AddWithValue("@PrimIdFactor", SqlDbType.NVarChar).Value = PrimIdFactor
+                    IdFacSell = CMdGetIdFactorsell.ExecuteScalar()
+                End Using
             End If
 
             ' Items are removed before the invoice row they reference by IdFactor.
@@ -294,18 +303,12 @@ Partial Public Class TransferSanadToTaxPeriod
             End If
 
             Dim output As Integer = 1
-            ' A sales return may point at its original sale through IdFacSell, and that sale is
-            ' then undone as well.
+            ' The original sale of a sales return, read above, is then undone as well.
             If TableFactor = "ListFactorBackSell" Then
-                Dim IdFacSell As Long = 0
 
                 If NewConectionBankToTax.State <> ConnectionState.Open Then
                     NewConectionBankToTax.Open()
                 End If
-                Using CMdGetIdFactorsell As New SqlCommand("Select isnull(IdFacSell,0) from " + DBNameNewPeriod + ".dbo.ListFactorBackSell where IdFactor=@PrimIdFactor", NewConectionBankToTax)
-                    CMdGetIdFactorsell.Parameters.AddWithValue("@PrimIdFactor", SqlDbType.NVarChar).Value = PrimIdFactor
-                    IdFacSell = CMdGetIdFactorsell.ExecuteScalar()
-                End Using
 
                 If IdFacSell > 0 Then
                     ' TypeDestination -1 keeps the recursive call on the sale tables instead of
