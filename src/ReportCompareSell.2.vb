@@ -80,7 +80,7 @@ Partial Public Class ReportCompareSell
             End If
             ' The count stays between 0 and 5; empty text counts as 0, so one click turns "" into
             ' "1".
-            If CDbl(TxtRoundNumber.Text) = 5 Then
+            If CDbl(TxtRoundNumber.Text) >= 5 Then
                 Exit Sub
             Else
                 TxtRoundNumber.Text = CInt(TxtRoundNumber.Text) + 1
@@ -153,6 +153,7 @@ Partial Public Class ReportCompareSell
             ' Selections are appended to any text already here, names joined by " , " and ids by
             ' ",".
             If AllSelectKala.Length > 0 Then
+                If TxtIdVisitor_Scientific.Text.Length > 0 Then TxtIdVisitor_Scientific.Text &= ","
                 For i = 0 To AllSelectKala.Length - 1
                     TxtVisitor_Scientific.Text &= AllSelectKala(i).Namekala & " , "
                     TxtIdVisitor_Scientific.Text &= AllSelectKala(i).IdKala & ","
