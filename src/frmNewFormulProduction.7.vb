@@ -293,15 +293,15 @@ Partial Public Class FrmNewFormulProduction
                     If DGV2.CurrentRow.Index <> DGV2.RowCount - 1 Then
                         DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
                     Else
-                        DGV2("Cln_name", DGV2.CurrentRow.Index).Value = ""
-                        DGV2("Cln_Count", DGV2.CurrentRow.Index).Value = ""
-                        DGV2("Cln_Disc", DGV2.CurrentRow.Index).Value = ""
-                        DGV2("Cln_b", DGV2.CurrentRow.Index).Value = ""
-                        DGV2("Cln_AllJoz", DGV2.CurrentRow.Index).Value = ""
-                        DGV2("Cln_code", DGV2.CurrentRow.Index).Value = ""
-                        DGV2("Cln_DK", DGV2.CurrentRow.Index).Value = False
-                        DGV2("Cln_KOL", DGV2.CurrentRow.Index).Value = ""
-                        DGV2("Cln_JOZ", DGV2.CurrentRow.Index).Value = ""
+                        DGV2("cln_name2", DGV2.CurrentRow.Index).Value = ""
+                        DGV2("cln_count2", DGV2.CurrentRow.Index).Value = ""
+                        DGV2("Cln_Disc2", DGV2.CurrentRow.Index).Value = ""
+                        DGV2("cln_b2", DGV2.CurrentRow.Index).Value = ""
+                        DGV2("Cln_AllJoz2", DGV2.CurrentRow.Index).Value = ""
+                        DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value = ""
+                        DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value = False
+                        DGV2("Cln_KOL2", DGV2.CurrentRow.Index).Value = ""
+                        DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value = ""
                         DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value = ""
                         DGV2("Cln_Vahed2", DGV2.CurrentRow.Index).Value = ""
                     End If
