@@ -44,4 +44,13 @@ Public Class CompareSellTests
                       "StrPerson=علی", "StrType=کالا", "StrDate=از تاریخ: 1403/01/01 تا تاریخ: 1403/12/29", "PrintDate=" & CYVOVO.GetDate(0),
                       "CountFactorNet=1", "CountNKhalesFactor=2", "countbackFactor=1"}, Shown)
     End Sub
+
+    ' A user with no rights set: after the refusal the form closes instead of being shown.
+    <Fact>
+    Public Sub CompareSell_NoRightsClosesTheForm()
+        Dim Seen = OperationTests.OpenFromMenu(Of CYVOVO.ReportCompareSell)("ReportCompareSell", Sub(F)
+                                                                                                 End Sub)
+        Assert.Contains("MessageBoxForm:هشدار:حق دسترسی برای شما تعیین نشده است", Seen)
+        Assert.DoesNotContain(Seen, Function(S) S.StartsWith("ReportCompareSell:"))
+    End Sub
 End Class

@@ -41,6 +41,24 @@ Public Class EventTests
         Assert.False(R.Success)
     End Sub
 
+    ' TransferSanadToTaxPeriod.SendGetPay, a sale receipt: when its invoice cannot be read (here no
+    ' server), it returns 0 rather than throwing from a transaction that was never begun.
+    <Fact>
+    Public Sub TransferSanadToTaxPeriod_SendGetPayFailureReturnsZero()
+        Assert.Equal(0, CInt(New CYVOVO.TransferSanadToTaxPeriod().SendGetPay(5, 0, "TaxDb", "CurrentDb", "11")))
+    End Sub
+
+    ' The same form's opening-cheque transfer: when a cheque's ledger entries cannot be copied
+    ' (here the old period cannot be read), the user is told, in GetError's box naming the method,
+    ' instead of the entries being dropped in silence.
+    <Fact>
+    Public Sub TransferSanadToTaxPeriod_FailedChequeLedgerCopyIsShown()
+        Dim Result As Object = Nothing
+        Dim Seen = Modal.Run(Sub() Result = Modal.Invoke(New CYVOVO.TransferSanadToTaxPeriod, "InsertSanad_ChangeChk", 7L, 7L, "TaxDb", "CurrentDb"))
+        Assert.False(CBool(Result))
+        Assert.Contains(Seen, Function(S) S.StartsWith("MessageBoxForm:خطا:") AndAlso S.EndsWith("متد: InsertSanad_ChangeChk"))
+    End Sub
+
     ' FrmNewAnbarHandling's goods search box shows a grey placeholder while empty and clears it
     ' on entry; Kardex_Kala_Exp's time limit: a ticked "from" bound starts at today, and turning
     ' the limit off unticks both bounds and empties both dates.

@@ -100,6 +100,23 @@ Public Class PickerTests
         End Using
     End Sub
 
+    ' A second pick in ReportCompareSell's user box replaces the first: the ids match the names.
+    <Fact>
+    Public Sub UserList_SecondPickReplacesTheFirstInReportCompareSell()
+        Using F As New CYVOVO.ReportCompareSell
+            F.TxtUser.Text = "مدیر , محمد , " : F.TxtIdUser.Text = "3,8"
+            Modal.Run(Sub() Modal.Invoke(F, "TxtUser_KeyPress", F.TxtUser, New KeyPressEventArgs("م"c)),
+                Sub(W)
+                    Dim L As CYVOVO.User_List = TryCast(W, CYVOVO.User_List)
+                    If L Is Nothing Then Exit Sub
+                    L.DGV.DataSource = Table("Id Nam", {5, "مریم"}).DefaultView
+                    L.DGV("Cln_select", 0).Value = True
+                    L.BtnOk.PerformClick()
+                End Sub)
+            Assert.Equal({"مریم , ", "5"}, {F.TxtUser.Text, F.TxtIdUser.Text})
+        End Using
+    End Sub
+
     ' Batches: FrmSodPart's batch box opens FrmBatchList for the chosen goods and shows the picked
     ' batch from IdBatchForKala and NamBatchForKala.
     <Fact>

@@ -303,6 +303,20 @@ Public Class SmallBreakTests
         Assert.Equal(Enumerable.Repeat(False, 8), Results.Select(Function(R) CBool(R.Result)))
     End Sub
 
+    ' SetStartIdFactorFrom ("شماره شروع فاکتور از"): every start number is lowered by one for the
+    ' reseed, so the next invoice takes the number typed ("5" reseeds at 4, "1" at 0).
+    <Fact>
+    Public Sub SetStartIdFactorFrom_ReseedsOneBelowEachStart()
+        Dim Values As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.SetStartIdFactorFrom)("SetStartIdFactorFrom",
+            Sub(F)
+                F.TxtSell.Text = "5" : F.TxtBackSell.Text = "1" : F.TxtBuy.Text = "12" : F.TxtBackBuy.Text = ""
+                Modal.Run(Sub() F.BtnSave.PerformClick())
+                Values = String.Join("|", F.TxtSell.Text, F.TxtBackSell.Text, F.TxtBuy.Text, F.TxtBackBuy.Text)
+            End Sub, "admin")
+        Assert.Equal("4|0|11|0", Values)
+    End Sub
+
     ' FrmSabadRDiscount for a user with no rights: after the refusal the form closes at once, so no
     ' step of its Load (the group update of the discount rows, the lists) runs and fails.
     <Fact>
@@ -470,5 +484,112 @@ Public Class SmallBreakTests
             End Try
         End Using
         Assert.NotNull(Failed)
+    End Sub
+
+    ' Kardex_Kala_Exp ("کاردکس کالا  تاریخ انقضا"): closing the serial list without a pick empties
+    ' the serial box and keeps the chosen batch; unticking the batch unticks the serial box too.
+    <Fact>
+    Public Sub KardexKalaExp_SerialListCancelKeepsBatchAndBatchOffUnticksSerial()
+        Dim State As New List(Of String), Seen As New List(Of String)
+        OperationTests.OpenFromMenu(Of CYVOVO.Kardex_Kala_Exp)("Kardex_Kala_Exp",
+            Sub(K)
+                K.TxtName.Text = "شربت" : K.TxtIdName.Text = "21"
+                K.ChkPart.Checked = True
+                K.TxtPart.Text = "B-100" : K.TxtIdPart.Text = "B-100"
+                K.ChksecondaryBatch.Checked = True
+                Seen = Modal.Run(Sub() Modal.Invoke(K, "TxtBoxSecondaryBatch_KeyPress", K.TxtBoxSecondaryBatch, New KeyPressEventArgs("1"c)))
+                State.Add(String.Join("|", K.TxtPart.Text, K.TxtIdPart.Text, K.TxtBoxSecondaryBatch.Text))
+                K.ChkPart.Checked = False
+                State.Add(K.ChksecondaryBatch.Checked.ToString)
+            End Sub)
+        Assert.Contains(Seen, Function(S) S.StartsWith("FrmSecondaryBatchlist:"))
+        Assert.Equal({"B-100|B-100|", "False"}, State)
+    End Sub
+
+    ' PersonnelRGroup, opened by FrmDefineSalaryParameter's new group-and-personnel button: Enter
+    ' after a search saves the ticked items the search hides too (the save replaces all of the
+    ' person's items), and when that save fails (no server) the form stays open after its error box.
+    <Fact>
+    Public Sub PersonnelRGroup_EnterAfterSearchKeepsHiddenTicksAndFailedSaveStaysOpen()
+        Dim Ids As String = "", Open As Boolean, Saved As New List(Of String), Failure As String = ""
+        Using F As New CYVOVO.FrmDefineSalaryParameter
+            Modal.Run(Sub() Modal.Invoke(F, "BtnNewGRP_Click", F.BtnNewGRP, EventArgs.Empty),
+                Sub(W)
+                    Dim P = TryCast(W, CYVOVO.PersonnelRGroup)
+                    If P Is Nothing Then Exit Sub
+                    Try
+                        Dim T As New DataTable
+                        T.Columns.Add("ParameterId", GetType(Long)) : T.Columns.Add("ParameterName") : T.Columns.Add("DefaultMon", GetType(Double))
+                        T.Columns.Add("Selected", GetType(Integer)) : T.Columns.Add("Selected1", GetType(Integer))
+                        T.Rows.Add(1L, "حق مسکن", 100.0, 1, 1) : T.Rows.Add(2L, "حق اولاد", 200.0, 0, 0) : T.Rows.Add(3L, "پاداش", 300.0, 1, 1)
+                        P.GetType().GetField("dv", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(P, T.DefaultView)
+                        P.DGV.DataSource = T.DefaultView
+                        P.TxtSearch.Text = "حق"
+                        Saved = Modal.Run(Sub() Modal.Invoke(P, "TxtSearch_KeyDown", P.TxtSearch, New KeyEventArgs(Keys.Enter)))
+                        Ids = String.Join("|", CYVOVO.AllSelectKala.Select(Function(K) CLng(K.IdKala)).OrderBy(Function(I) I))
+                        Open = P.Visible
+                    Catch ex As Exception
+                        Failure = If(ex.InnerException, ex).Message
+                    End Try
+                End Sub)
+        End Using
+        Assert.Equal("", Failure)
+        Assert.Equal("1|2|3", Ids)
+        Assert.Equal({"MessageBoxForm:خطا"}, Saved.Select(Function(S) String.Join(":", S.Split(":"c).Take(2))))
+        Assert.True(Open)
+    End Sub
+
+    ' Role_Access opened by the admin from the menu with no server: the failed load of the roles
+    ' is reported and the form is enabled again, not left disabled without a word.
+    <Fact>
+    Public Sub RoleAccess_FailedLoadIsReported()
+        Dim Seen As New List(Of String), Enabled As Boolean, Before As String = CYVOVO.NamUser
+        CYVOVO.NamUser = "admin"
+        Try
+            Using M As New CYVOVO.FrmMain
+                Seen = Modal.Run(Sub() M.MenuEntries().First(Function(I) I.Name = "Role_Access").PerformClick(),
+                                 Sub(W) If TypeOf W Is CYVOVO.Role_Access Then Enabled = W.Enabled)
+            End Using
+        Finally
+            CYVOVO.NamUser = Before
+        End Try
+        Assert.Contains(Seen, Function(S) S.StartsWith("MessageBoxForm:خطا:") AndAlso S.EndsWith("متد: GetAccess"))
+        Assert.True(Enabled)
+    End Sub
+
+    ' Role_Access (expiry dates on): the first flag of F156 is the stock group Mojody_exp, read onto
+    ' that node and saved from it, not from the kardex group Kardex_exp.
+    <Fact>
+    Public Sub RoleAccess_MojodyGroupFlagOfF156()
+        Dim Version As String = CYVOVO.Value_Version, Exp As Integer = CYVOVO.ExpState
+        CYVOVO.Value_Version = "6" : CYVOVO.ExpState = 1
+        Try
+            Using F As New CYVOVO.Role_Access
+                Dim T As New DataTable
+                T.Columns.Add("Id") : T.Columns.Add("Nam") : T.Columns.Add("F156")
+                Modal.Invoke(F, "CreateTree", T.Rows.Add("2", "انبار", "10000"))
+                Dim Anbar As TreeNode = F.TV.Nodes(0).Nodes("ANBARREPORT")
+                Assert.Equal({False, True}, {Anbar.Nodes("Kardex_exp").Checked, Anbar.Nodes("Mojody_exp").Checked})
+                Assert.Equal("10000", Modal.Invoke(F, "GetString", "F156", 0))
+            End Using
+        Finally
+            CYVOVO.Value_Version = Version : CYVOVO.ExpState = Exp
+        End Try
+    End Sub
+
+    ' FrmNewFormulProduction, a new formula: Delete on the product grid's last row, which cannot be
+    ' removed, blanks its cells.
+    <Fact>
+    Public Sub NewFormulProduction_DeleteBlanksTheLastProductRow()
+        Dim Cells As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmNewFormulProduction)("FrmNewFormulProduction",
+            Sub(F)
+                F.DGV2.Rows.Add()
+                F.DGV2("cln_name2", 0).Value = "نان" : F.DGV2("cln_count2", 0).Value = "2" : F.DGV2("Cln_Code2", 0).Value = "12"
+                F.DGV2.CurrentCell = F.DGV2("cln_name2", 0)
+                Modal.Run(Sub() Modal.Invoke(F, "DGV2_KeyDown", F.DGV2, New KeyEventArgs(Keys.Delete)))
+                Cells = String.Join("|", F.DGV2.RowCount, F.DGV2("cln_name2", 0).Value, F.DGV2("cln_count2", 0).Value, F.DGV2("Cln_Code2", 0).Value)
+            End Sub)
+        Assert.Equal("1|||", Cells)
     End Sub
 End Class

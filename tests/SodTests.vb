@@ -84,4 +84,31 @@ Public Class SodTests
         Assert.Equal(Sqls(2), Sqls(1))
         Assert.Contains(" AS Sod  WHERE 1 = 0 GROUP BY ", Sqls(3))
     End Sub
+
+    ' S_SodoZian ("صورت سود و زیان"): a date box whose check is off sends no date, as before the
+    ' time limit was first ticked, so the totals are not cut to today's date; a ticked box still
+    ' sends its date.
+    <Fact>
+    Public Sub SodoZian_DateBoxesTurnedOffSendNoDate()
+        Dim Sent As New List(Of String), Failure As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.S_SodoZian)("S_SodoZian",
+            Sub(F)
+                Dim Params = Sub()
+                                 Using C As New SqlClient.SqlCommand
+                                     Modal.Invoke(F, "AddSodoZianParameters", C)
+                                     Sent.Add(C.Parameters("@AzDate").Value & "|" & C.Parameters("@TaDate").Value)
+                                 End Using
+                             End Sub
+                Try
+                    F.ChkDate.Checked = True : F.ChkAzDate.Checked = False
+                    Params()
+                    F.ChkDate.Checked = False
+                    Params()
+                Catch ex As Exception
+                    Failure = If(ex.InnerException, ex).Message
+                End Try
+            End Sub)
+        Assert.Equal("", Failure)
+        Assert.Equal({"|" & CYVOVO.GetDate(0), "|"}, Sent)
+    End Sub
 End Class

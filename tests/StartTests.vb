@@ -20,6 +20,24 @@ Public Class StartTests
         End Try
     End Sub
 
+    ' Started from another folder, the login keeps and shows the address saved beside the program,
+    ' also one written without a line break.
+    <Fact>
+    Public Sub LoginForm_Load_FromAnotherFolderKeepsTheSavedServerAddress()
+        Dim saved As String = Path.GetDirectoryName(GetType(CYVOVO.LoginForm).Assembly.Location) & "\Provider.PTH"
+        File.WriteAllText(saved, "AccountsServer;0;0;Admin")
+        Try
+            Using f As New CYVOVO.LoginForm
+                f.Show()
+                Assert.Equal("AccountsServer", f.TxtAddress.Text)
+                f.Hide()
+            End Using
+            Assert.Equal("AccountsServer;0;0;Admin", File.ReadAllText(saved))
+        Finally
+            File.Delete(saved)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LoginForm_UserName_RefusesTheCharactersTheLoginStrips()
         Using f As New CYVOVO.LoginForm
