@@ -3,7 +3,7 @@ Imports System.Security.Cryptography
 Imports System.Data.OleDb
 Imports CrystalDecisions.CrystalReports.Engine
 
-Partial Module DatabaseUpda
+Partial Module DatabaseUpdate
 #Region "Update DB 6.27.xx.00"
 #Region "F287&F288"
     ''' <summary>

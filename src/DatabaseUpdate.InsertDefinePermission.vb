@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Security.Cryptography
 Imports System.Data.SqlTypes
-Partial Module DatabaseUpda
+Partial Module DatabaseUpdate
     Public Sub insert_data_into_tbl_Define_Permission()
         Try
             Dim Des As New DESCryptoServiceProvider()

@@ -5,7 +5,7 @@ Imports DevComponents.DotNetBar.Validator
 Imports System.Runtime.InteropServices
 Imports System.Net.Mail
 
-Partial Module DatabaseUpda
+Partial Module DatabaseUpdate
 
     ''' <summary>
     ''' Seeds the double-entry accounting permission rows into tbl_Define_Permission on the

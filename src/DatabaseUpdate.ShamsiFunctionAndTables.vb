@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-Partial Module DatabaseUpda
+Partial Module DatabaseUpdate
     ''' <summary>
     ''' Builds the date helpers in dependency order: getShamsiDate calls the other three, so it must
     ''' be created last. All four CREATEs share one Try. An exception from any of them, such as a

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Security.Cryptography
 
-Partial Module DatabaseUpda
+Partial Module DatabaseUpdate
 
 #Region "Update Acsess"
 

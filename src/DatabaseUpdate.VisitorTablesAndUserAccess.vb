@@ -1,4 +1,4 @@
-Partial Module DatabaseUpda
+Partial Module DatabaseUpdate
 
     Public Sub ADD_DirectVisitorRP()
         Try

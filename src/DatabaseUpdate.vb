@@ -1,4 +1,4 @@
-Partial Module DatabaseUpda
+Partial Module DatabaseUpdate
     ''' <summary>
     ''' Each step runs in its own Try with an empty Catch, so a failing step is skipped silently and
     ''' the later steps still run. Many CREATE statements below have no existence check. On a

@@ -7,7 +7,7 @@ Partial Public Class FrmConvertSanad
     ''' Insert_type 1, as ManualSanad.SaveManualsanad writes them): the source record (Turning) is
     ''' the grid's AutoId, its kind (SanadType) the IdTypeSanad that DGV_CellDoubleClick opens it
     ''' by, and the document number (IdManualSanad) the IdSanad that Frm_ShowSanad shows. btnShow
-    ''' (FrmConvertSanad.4.vb) lists by the filters, records not yet issued included.
+    ''' (FrmConvertSanad.KindSourceListAndIssue.vb) lists by the filters, records not yet issued included.
     ''' </summary>
     Private Sub FrmConvertSanad_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try

@@ -6,7 +6,7 @@ Imports System.Transactions
 ''' FrmGetPay_0..15). A receipt from or a payment to a party is recorded in Get_Pay_Sanad with its
 ''' cash (Moein_Box), bank transfer (Moein_Bank), cheque (Chk_Get_Pay, through Recive_Check) and
 ''' discount, each also posted to the party's ledger (Moein_People, Type 12). The other kinds
-''' (FrmGetPay.2.vb) are written to the tables the tax-period copier reads them from; kinds 14 and
+''' (FrmGetPay.DocumentKindsAndSave.vb) are written to the tables the tax-period copier reads them from; kinds 14 and
 ''' 15 open FrmMultiGetMoney and FrmMultiGetMoneywithoutfactor. The lower part finds documents of
 ''' the chosen kind by number; callers fill it and call btnShow_Click.
 ''' </summary>

@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 ''' invoice whose IdFactor is in TxtIdFac is listed. Callers that open a document from another
 ''' list set fromConvert, which keeps the kind they chose. A row opens in FrmFactor for editing or
 ''' in ShowFactor for viewing. The grid columns follow the user's FrmManageFactorSetting choices.
-''' A row can also be deleted, and a pre-purchase invoice converted (ManageFactor.2.vb).
+''' A row can also be deleted, and a pre-purchase invoice converted (ManageFactor.ConvertAndDelete.vb).
 ''' </summary>
 Public Class ManageFactor
 

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Names of the document kinds. The numbers are those of TransferListToTaxPeriod.TypeSanad, and the
 ''' tables and titles are the ones the transfer list reads for each kind
-''' (FrmTransferSanadToTaxPeriod.5.vb).
+''' (FrmTransferSanadToTaxPeriod.RefreshBank.vb).
 ''' </summary>
 Partial Public Module PublicFunction
     ''' <summary>The table holding documents of kind TypeSanad, or "" for an unknown kind.</summary>

@@ -34,7 +34,7 @@ Partial Public Module PublicFunction
     ''' <summary>
     ''' One row picked in the visit-path lists (PathVGroupP, Day_List). As a module member this name
     ''' hides System.IO.Path in every file, so the two System.IO.Path calls the files make without
-    ''' qualification (Frm_MainTabs, FrmTTMSExport.3) are passed on from here.
+    ''' qualification (Frm_MainTabs, FrmTTMSExport.BtnExportMdbFile) are passed on from here.
     ''' </summary>
     Public Structure path
         Public Id As Object

@@ -7,7 +7,7 @@ Partial Public Module PublicFunction
 #Region "Stock"
     ''' <summary>
     ''' One stock movement: table, sign, warehouse column and join, as the stock lists count them
-    ''' (FrmNewTranslateProduction.12, FrmMojodyMoneyKalaExp): opening stock, purchases of Stat 0,
+    ''' (FrmNewTranslateProduction.EndCostKalaAndCostIds, FrmMojodyMoneyKalaExp): opening stock, purchases of Stat 0,
     ''' sales returns and transfers in add; sales of Stat 3, purchase returns, damage and
     ''' transfers out take away.
     ''' </summary>

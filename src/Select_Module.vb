@@ -11,7 +11,7 @@ Public Class Select_Module
 
     Private Shared ReadOnly LicencePrefixes() As String = {"Double", "Batch", "CRM", "Mobile_GetPay", "MiladiDate", "Ver5Light"}
 
-    ''' <summary>True for a row whose isForm holds a licence state (written by DatabaseUpda from DB_Info).</summary>
+    ''' <summary>True for a row whose isForm holds a licence state (written by DatabaseUpdate from DB_Info).</summary>
     Friend Shared Function IsLicenceRow(ByVal ObjectName As String) As Boolean
         Return LicencePrefixes.Any(Function(p) ObjectName = p OrElse ObjectName.StartsWith(p & "_"))
     End Function

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Holder type of FormBase (Class.FormBase.vb); FormBase declares a field of it and uses no members.
+''' Holder type of FormBase (FormBase.vb); FormBase declares a field of it and uses no members.
 ''' </summary>
 Public Class TempValue_Combo
 End Class

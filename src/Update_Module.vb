@@ -3,7 +3,7 @@ Imports System.Security.Cryptography
 
 ''' <summary>
 ''' Saves Frm_User_Access3_New: the rows whose PermissionId is in the list are turned on, the others
-''' off (isForm encrypted as DatabaseUpda writes it). Licensed-module rows are left as they are.
+''' off (isForm encrypted as DatabaseUpdate writes it). Licensed-module rows are left as they are.
 ''' </summary>
 Public Class Update_Module
     ''' <summary>Returns the number of rows written, or -1 on failure.</summary>
