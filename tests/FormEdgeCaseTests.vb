@@ -1,7 +1,6 @@
-' Small breaks found by use and by review, each through its form as the menu or its opener
-' reaches it: cancel buttons, refusals, failed saves and loads that must be reported, and the
-' grid merges, filters and keys that threw or gave a wrong value.
-Public Class SmallBreakTests
+' Forms driven as the menu or their opener reaches them: cancel buttons, refusals, failed saves
+' and loads that must be reported, and grid merges, filters and keys that must give the right value.
+Public Class FormEdgeCaseTests
     ' FrmSetRefrence's "لغو" closes the form.
     <Fact>
     Public Sub SetRefrence_CancelCloses()
