@@ -59,7 +59,7 @@ Public Class FrmAddVisitCycle
         Try
             ' Keeps the first eight characters (year and month with separators) of the start date
             ' and appends day 01.
-            Dim CMbhft As Date = FarsiDate1.ThisText.Substring(0, 8) + "01"
+            Dim MonthDay As Date = FarsiDate1.ThisText.Substring(0, 8) + "01"
             Dim _DateB As Date = ShamsiToMiladi(FarsiDate1.ThisText)
             Dim _DateE As Date = ShamsiToMiladi(FarsiDate2.ThisText)
             CountWeekInMount(0) = 0
@@ -74,10 +74,10 @@ Public Class FrmAddVisitCycle
             ' into the right week column. For example, if the 1st is a Saturday and the start is
             ' the 10th, Saturdays 1 and 8 give a count of 2, so Saturday the 15th falls under
             ' Cln3.
-            While CMbhft < FarsiDate1.ThisText 'رسش از ابتدای ماه تا روزی که کار میخوایم کنیم
-                RowDay = Weekday(ShamsiToMiladi(CMbhft), FirstDayOfWeek.Saturday)
+            While MonthDay < FarsiDate1.ThisText 'رسش از ابتدای ماه تا روزی که کار میخوایم کنیم
+                RowDay = Weekday(ShamsiToMiladi(MonthDay), FirstDayOfWeek.Saturday)
                 CountWeekInMount(RowDay - 1) += 1
-                CMbhft = CMbhft.AddDays(1)
+                MonthDay = MonthDay.AddDays(1)
             End While
             RowDay = 0
             While _DateB <= _DateE
