@@ -42,7 +42,7 @@ Partial Public Class FrmStoreImageSync
         Try
 
 
-            Dim Bc = Await GEtPr(90597)
+            Dim Bc = Await GetProduct(90597)
 
 
         Catch ex As Exception
@@ -50,7 +50,7 @@ Partial Public Class FrmStoreImageSync
         End Try
     End Sub
 
-    Private Async Function GEtPr(ByVal Id) As Task(Of BOL.StoreObjectProperties.ProductBatchCreate)
+    Private Async Function GetProduct(ByVal Id) As Task(Of BOL.StoreObjectProperties.ProductBatchCreate)
         Try
 
 
