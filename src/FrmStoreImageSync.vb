@@ -16,8 +16,7 @@ Partial Public Class FrmStoreImageSync
         ' The stream is left open because an Image made by FromStream keeps reading from it for as
         ' long as the image is used.
         Dim ms As New MemoryStream(byteArrayIn)
-        Dim returnImage As Image = Image.FromStream(ms)
-        Return returnImage
+        Return Image.FromStream(ms)
     End Function
 
     Private Async Function ImageToByte(ByVal Img As Image) As Task(Of Byte())
@@ -69,10 +68,7 @@ Partial Public Class FrmStoreImageSync
 
                         Dim strResult = Await response.Content.ReadAsStringAsync()
 
-                        Dim PList = JsonConvert.DeserializeObject(Of BOL.StoreObjectProperties.ProductBatchCreate)(strResult)
-
-
-                        Return PList
+                        Return JsonConvert.DeserializeObject(Of BOL.StoreObjectProperties.ProductBatchCreate)(strResult)
                     Else
 
 

@@ -64,8 +64,7 @@ Partial Public Class StoreObjectProperties
                             ' Parsing runs inside the Try, so a reply that does not match
                             ' ProductAttributePropertiesBatchResult comes back as Nothing rather
                             ' than an exception.
-                            Dim ProductAttributePropertiesBatchResult = JsonConvert.DeserializeObject(Of ProductAttributePropertiesBatchResult)(responseString)
-                            Return ProductAttributePropertiesBatchResult
+                            Return JsonConvert.DeserializeObject(Of ProductAttributePropertiesBatchResult)(responseString)
                         Else
                             Return Nothing
                         End If
@@ -98,8 +97,7 @@ Partial Public Class StoreObjectProperties
                     Using response = Await _HttpClient.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/attributes/" & IdAtr & "/terms/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content)
                         If response.IsSuccessStatusCode Then
                             Dim responseString = Await response.Content.ReadAsStringAsync()
-                            Dim _ProductAttributeTermPropertiesBatch = JsonConvert.DeserializeObject(Of ProductAttributeTermPropertiesBatch)(responseString)
-                            Return _ProductAttributeTermPropertiesBatch
+                            Return JsonConvert.DeserializeObject(Of ProductAttributeTermPropertiesBatch)(responseString)
                         Else
                             Return Nothing
                         End If
@@ -132,8 +130,7 @@ Partial Public Class StoreObjectProperties
                     Using response = Await _HttpClient.PostAsync(New Uri(SiteName & "/wp-json/cyvovo/v1/roles/"), content)
                         If response.IsSuccessStatusCode Then
                             Dim responseString = Await response.Content.ReadAsStringAsync()
-                            Dim _CustomerBatchResult = JsonConvert.DeserializeObject(Of CustomerRoles)(responseString)
-                            Return _CustomerBatchResult
+                            Return JsonConvert.DeserializeObject(Of CustomerRoles)(responseString)
                         Else
                             Return Nothing
                         End If

@@ -35,8 +35,7 @@ Partial Public Class StoreObjectProperties
                             Dim newpost As String = Await Response.Content.ReadAsStringAsync
                             ' Deserializing an empty body may yield Nothing, even though the
                             ' status was a success.
-                            Dim resultt = JsonConvert.DeserializeObject(Of ProductBatch)(newpost)
-                            Return resultt
+                            Return JsonConvert.DeserializeObject(Of ProductBatch)(newpost)
                         Else
                             Return Nothing
                         End If
@@ -76,8 +75,7 @@ Partial Public Class StoreObjectProperties
                     Using Response = Await _Client.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), c2)
                         If Response.IsSuccessStatusCode = True Then
                             Dim newpost As String = Await Response.Content.ReadAsStringAsync
-                            Dim resultt = JsonConvert.DeserializeObject(Of ProductBatch)(newpost)
-                            Return resultt
+                            Return JsonConvert.DeserializeObject(Of ProductBatch)(newpost)
                         Else
                             Return Nothing
                         End If
@@ -117,8 +115,7 @@ Partial Public Class StoreObjectProperties
                     Using Response = Await _Client.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/batch/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), c2)
                         If Response.IsSuccessStatusCode = True Then
                             Dim newpost As String = Await Response.Content.ReadAsStringAsync
-                            Dim resultt = JsonConvert.DeserializeObject(Of ProductBatch)(newpost)
-                            Return resultt
+                            Return JsonConvert.DeserializeObject(Of ProductBatch)(newpost)
                         Else
                             Return Nothing
                         End If

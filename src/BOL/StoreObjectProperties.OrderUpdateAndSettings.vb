@@ -95,9 +95,7 @@ Partial Public Class StoreObjectProperties
                         Dim json = JObject.Parse(responseBody)
                         ' If "environment" is missing, indexing Nothing throws. The catch then
                         ' logs the error and returns "", so "" always means failure.
-                        Dim OrderCounts As String = json("environment")("version").ToString()
-
-                        Return OrderCounts
+                        Return json("environment")("version").ToString()
 
                     Else
                         MessageBox.Show(response.RequestMessage.ToString(), "خطا در اتصال به ووکامرس", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -131,9 +129,7 @@ Partial Public Class StoreObjectProperties
                     If response.IsSuccessStatusCode Then
                         Dim responseBody = Await response.Content.ReadAsStringAsync()
 
-                        Dim JsonProducts As ProductVariationPropertiesUpdate
-                        JsonProducts = JsonConvert.DeserializeObject(Of ProductVariationPropertiesUpdate)(responseBody)
-                        Return JsonProducts
+                        Return JsonConvert.DeserializeObject(Of ProductVariationPropertiesUpdate)(responseBody)
 
                     End If
                 End Using

@@ -104,8 +104,7 @@ Partial Public Class StoreObjectProperties
                     Using response As HttpResponseMessage = Await client.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/categories/batch/" & "?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content)
                         If response.IsSuccessStatusCode Then
                             Dim json As String = Await response.Content.ReadAsStringAsync
-                            Dim data = JsonConvert.DeserializeObject(Of CategoryBatch)(json)
-                            Return data
+                            Return JsonConvert.DeserializeObject(Of CategoryBatch)(json)
                         Else
                             Return Nothing
                         End If
@@ -145,8 +144,7 @@ Partial Public Class StoreObjectProperties
                     Using response As HttpResponseMessage = Await client.PostAsync(New Uri(SiteName & "/wp-json/wc/" & WoVer & "/products/categories/batch/" & "?consumer_key=" & WoUser & "&consumer_secret=" & WoPass), content)
                         If response.IsSuccessStatusCode Then
                             Dim json As String = Await response.Content.ReadAsStringAsync
-                            Dim data = JsonConvert.DeserializeObject(Of CategoryBatch)(json)
-                            Return data
+                            Return JsonConvert.DeserializeObject(Of CategoryBatch)(json)
                         Else
                             Return Nothing
                         End If
