@@ -26,7 +26,7 @@ Partial Public Class TransferSanadToTaxPeriod
             Dim KalaTableFactor As String = ""
             Dim fildsFactor As String = ""
             Dim fildsKalafactor As String = ""
-            If StateFactor = Halat_factor.sabtFactorKharid Or StateFactor = Halat_factor.takmil_Kharid Or StateFactor = Halat_factor.preFactorBuyToFactor Then
+            If StateFactor = FactorSanadType.sabtFactorKharid Or StateFactor = FactorSanadType.takmil_Kharid Or StateFactor = FactorSanadType.preFactorBuyToFactor Then
 
                 TableFactor = "ListFactorBuy"
                 KalaTableFactor = "KalaFactorBuy"
@@ -34,14 +34,14 @@ Partial Public Class TransferSanadToTaxPeriod
                 fildsFactor = " [IdFactor] ,[D_date] ,[IdName] ,[Part] ,[Sanad] ,[IdVisitor] ,[IdUser] ,[Disc] ,[Activ] ,[Stat] ,[MonAdd] ,[IdSanadAdd] ,[MonDec] ,[IdSanadDec] ,[IdSanadDiscountH] ,[Discount] ,[IdSanadDiscountC] ,[Cash] ,[IdSanadCash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonSellChk] ,[MonPayChk] ,[IdSanadChk] ,[EditFlag] ,[IdSanadHavaleh] ,[DiscAdd] ,[DiscDec] ,[DiscDisH] ,[DiscDisC] ,[DiscCash] ,[DiscSellChk] ,[DiscChk] ,[IdBox] ,[IdBanK] ,[IdSanadFactor] ,[MonAddedValue] ,[IdSanadMonAddedValue] ,[IdSanadMonSpecialDisc] ,[MonSpecialDisc] ,[D_date2]  ,[FollowUpIdHavale] "
                 fildsKalafactor = " [ID],[IdFactor] ,[IdKala] ,[IdService] ,[KolCount] ,[JozCount] ,[Fe] ,[DarsadDiscount] ,[DarsadMon] ,[Mon] ,[IdAnbar] ,[KalaDisc] ,[Activ] ,[Batch] ,[ShamsiExp] ,[MiladiExp] ,[Darsad_AddedValue] ,[SpecialDarsadDiscount] ,[SpecialMonDiscount] ,[Vahed3] "
 
-            ElseIf StateFactor = Halat_factor.FactorBackBuy Then
+            ElseIf StateFactor = FactorSanadType.FactorBackBuy Then
                 TableFactor = "ListFactorBackBuy"
                 KalaTableFactor = "KalaFactorBackBuy"
 
                 fildsFactor = " [IdFactor] ,[D_date] ,[IdName] ,[Part] ,[Sanad] ,[IdVisitor] ,[IdUser] ,[Disc] ,[Activ] ,[MonAdd] ,[IdSanadAdd] ,[MonDec] ,[IdSanadDec] ,[IdSanadDiscountH] ,[Discount] ,[IdSanadDiscountC] ,[Cash] ,[IdSanadCash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonPayChk] ,[IdSanadChk] ,[EditFlag] ,[IdSanadHavaleh] ,[DiscAdd] ,[DiscDec] ,[DiscDisH] ,[DiscDisC] ,[DiscCash] ,[DiscChk] ,[IdBox] ,[IdBanK] ,[IdSanadFactor] ,[MonAddedValue] ,[IdSanadMonAddedValue] ,[IdSanadMonSpecialDisc] ,[MonSpecialDisc] ,[D_date2] ,[FollowUpIdHavale] "
                 fildsKalafactor = " [ID],[IdFactor] ,[IdKala] ,[IdService] ,[KolCount] ,[JozCount] ,[Fe] ,[DarsadDiscount] ,[DarsadMon] ,[Mon] ,[IdAnbar] ,[KalaDisc] ,[Activ] ,[Batch] ,[ShamsiExp] ,[MiladiExp] ,[Darsad_AddedValue] ,[SpecialDarsadDiscount] ,[SpecialMonDiscount] ,[Vahed3] "
 
-            ElseIf StateFactor = Halat_factor.FactorSell Or StateFactor = Halat_factor.factorNaghd_Foroosh Or StateFactor = Halat_factor.preFactorSell Then
+            ElseIf StateFactor = FactorSanadType.FactorSell Or StateFactor = FactorSanadType.factorNaghd_Foroosh Or StateFactor = FactorSanadType.preFactorSell Then
                 TableFactor = "ListFactorSell"
                 KalaTableFactor = "KalaFactorSell"
 
@@ -50,7 +50,7 @@ Partial Public Class TransferSanadToTaxPeriod
 
                 ' A sell pre-invoice uses the prefactor tables but keeps the sell field lists set
                 ' above.
-                If StateFactor = Halat_factor.preFactorSell Then
+                If StateFactor = FactorSanadType.preFactorSell Then
                     TableFactor = "listprefactorsell"
                     KalaTableFactor = "kalaprefactorsell"
                 End If
@@ -67,14 +67,14 @@ Partial Public Class TransferSanadToTaxPeriod
 
                 End If
 
-            ElseIf StateFactor = Halat_factor.FactorBackSell Then
+            ElseIf StateFactor = FactorSanadType.FactorBackSell Then
 
                 TableFactor = "ListFactorBackSell"
                 KalaTableFactor = "KalaFactorBackSell"
 
                 fildsFactor = " [IdFactor] ,[D_date] ,[IdName] ,[Part] ,[Sanad] ,[IdVisitor] ,[IdUser] ,[Disc] ,[Activ] ,[Stat] ,[MonAdd] ,[IdSanadAdd] ,[MonDec] ,[IdSanadDec] ,[IdSanadDiscountH] ,[Discount] ,[IdSanadDiscountC] ,[Cash] ,[IdSanadCash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonSellChk] ,[MonPayChk] ,[IdSanadChk] ,[EditFlag] ,[IdSanadHavaleh] ,[DiscAdd] ,[DiscDec] ,[DiscDisH] ,[DiscDisC] ,[DiscCash] ,[DiscSellChk] ,[DiscChk] ,[IdBox] ,[IdBanK] ,[IdSanadFactor] ,[IdFacSell] ,[MonAddedValue] ,[IdSanadMonAddedValue] ,[IdSanadMonSpecialDisc] ,[MonSpecialDisc] ,[D_date2]  ,[FollowUpIdHavale] "
                 fildsKalafactor = " [ID],[IdFactor] ,[IdKala] ,[IdService] ,[KolCount] ,[JozCount] ,[Fe] ,[DarsadDiscount] ,[DarsadMon] ,[Mon] ,[IdAnbar] ,[KalaDisc] ,[Activ] ,[Batch] ,[ShamsiExp] ,[MiladiExp] ,[Darsad_AddedValue] ,[SpecialDarsadDiscount] ,[SpecialMonDiscount] ,[Vahed3] "
-            ElseIf StateFactor = Halat_factor.factorDamage Then
+            ElseIf StateFactor = FactorSanadType.factorDamage Then
 
                 TableFactor = "ListFactorDamage"
                 KalaTableFactor = "KalaFactorDamage"
@@ -82,21 +82,21 @@ Partial Public Class TransferSanadToTaxPeriod
                 fildsFactor = " [IdFactor] ,[D_date] ,[Part] ,[Sanad] ,[IdUser] ,[Disc] ,[Activ] ,[EditFlag] ,[D_date2] ,[IdPeople] ,[IdVisitor]  ,[FollowUpIdHavale] "
                 fildsKalafactor = " [ID],[IdFactor] ,[IdKala] ,[KolCount] ,[JozCount] ,[Fe] ,[Mon] ,[IdAnbar] ,[KalaDisc] ,[Activ] ,[Batch] ,[ShamsiExp] ,[MiladiExp] ,[Vahed3] "
 
-            ElseIf StateFactor = Halat_factor.FactorService Then
+            ElseIf StateFactor = FactorSanadType.FactorService Then
                 TableFactor = "ListFactorService"
                 KalaTableFactor = "KalaFactorService"
 
                 fildsFactor = " [IdFactor] ,[D_date] ,[IdName] ,[Part] ,[Sanad] ,[IdVisitor] ,[IdUser] ,[Disc] ,[Activ] ,[MonAdd] ,[IdSanadAdd] ,[MonDec] ,[IdSanadDec] ,[IdSanadDiscountH] ,[Discount] ,[IdSanadDiscountC] ,[Cash] ,[IdSanadCash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonPayChk] ,[IdSanadChk] ,[EditFlag] ,[IdSanadHavaleh] ,[DiscAdd] ,[DiscDec] ,[DiscDisH] ,[DiscDisC] ,[DiscCash] ,[DiscChk] ,[IdBox] ,[IdBanK] ,[IdSanadFactor] ,[MonAddedValue] ,[IdSanadMonAddedValue] ,[IdSanadMonSpecialDisc] ,[MonSpecialDisc] ,[D_date2] ,[FollowUpIdHavale] "
                 fildsKalafactor = " [ID],[IdFactor] ,[IdService] ,[KolCount] ,[Fe] ,[DarsadDiscount] ,[DarsadMon] ,[Mon] ,[KalaDisc] ,[Activ] ,[Darsad_AddedValue] ,[SpecialDarsadDiscount] ,[SpecialMonDiscount] ,[Batch] ,[ShamsiExp] ,[MiladiExp] ,[Vahed3] "
 
-            ElseIf StateFactor = Halat_factor.preFactorBuy Then
+            ElseIf StateFactor = FactorSanadType.preFactorBuy Then
                 TableFactor = "ListpreFactorBuy"
                 KalaTableFactor = "KalapreFactorBuy"
 
                 fildsFactor = " [IdFactor] ,[D_date] ,[IdName] ,[Part] ,[Sanad] ,[IdVisitor] ,[IdUser] ,[Disc] ,[Activ] ,[Stat] ,[MonAdd] ,[IdSanadAdd] ,[MonDec] ,[IdSanadDec] ,[IdSanadDiscountH] ,[Discount] ,[IdSanadDiscountC] ,[Cash] ,[IdSanadCash] ,[MonHavaleh] ,[IdBankHavaleh] ,[DiscHavaleh] ,[MonSellChk] ,[MonPayChk] ,[IdSanadChk] ,[EditFlag] ,[IdSanadHavaleh] ,[DiscAdd] ,[DiscDec] ,[DiscDisH] ,[DiscDisC] ,[DiscCash] ,[DiscSellChk] ,[DiscChk] ,[IdBox] ,[IdBanK] ,[IdSanadFactor] ,[MonAddedValue] ,[IdSanadMonAddedValue] ,[IdSanadMonSpecialDisc] ,[MonSpecialDisc] ,[D_date2]  ,[FollowUpIdHavale] "
                 fildsKalafactor = " [ID],[IdFactor] ,[IdKala] ,[IdService] ,[KolCount] ,[JozCount] ,[Fe] ,[DarsadDiscount] ,[DarsadMon] ,[Mon] ,[IdAnbar] ,[KalaDisc] ,[Activ] ,[Batch] ,[ShamsiExp] ,[MiladiExp] ,[Darsad_AddedValue] ,[SpecialDarsadDiscount] ,[SpecialMonDiscount] ,[Vahed3] "
 
-            ElseIf StateFactor = Halat_factor.preFactorBackSell Then
+            ElseIf StateFactor = FactorSanadType.preFactorBackSell Then
                 ' Only the tables are set for this state; the field lists stay empty.
                 TableFactor = "ListPreFactorBackSell"
                 KalaTableFactor = "KalaPreFactorBackSell"
@@ -123,7 +123,7 @@ Partial Public Class TransferSanadToTaxPeriod
             End Using
             ' These two states find their cheques through Current_Number_Type, and the others
             ' through Number_Type.
-            If StateFactor = Halat_factor.sabtFactorKharid Or StateFactor = Halat_factor.FactorBackSell Then
+            If StateFactor = FactorSanadType.sabtFactorKharid Or StateFactor = FactorSanadType.FactorBackSell Then
 
                 NumberType = "Current_Number_Type"
             Else
@@ -133,13 +133,13 @@ Partial Public Class TransferSanadToTaxPeriod
             Dim dtSanadChangeChk As DataTable = New DataTable
             ' Cheques are looked up only for these states. For any other state Allchk stays empty
             ' and every cheque step below is skipped.
-            If StateFactor <= Halat_factor.FactorBackSell OrElse StateFactor = Halat_factor.FactorService Then
+            If StateFactor <= FactorSanadType.FactorBackSell OrElse StateFactor = FactorSanadType.FactorService Then
                 ' This builds a comma-separated list of cheque ids in ascending order. For
                 ' example, ids 15 and 12 give "12,15". STUFF drops the leading comma, and ISNULL
                 ' turns "no cheques" into an empty string. For the two Current_Number_Type states,
                 ' it also leaves out cheques matching the Kind/Current_Kind condition and adds
                 ' cheques whose Chk_State row points at this invoice with Current_State 2.
-                Using cmdChk As SqlCommand = New SqlCommand("SELECT ISNULL(STUFF(( SELECT ',' + cast(b.id as nvarchar) as Id FROM ( SELECT Id FROM " + DBNameNewPeriod + ".dbo.Chk_Get_Pay  Where (Type = " & StateFactor & "  or Current_Type=" & StateFactor & " )  and  " & NumberType & "=@PrimIdSanad " & If(StateFactor = Halat_factor.sabtFactorKharid OrElse StateFactor = Halat_factor.FactorBackSell, " AND NOT(Kind=0 AND Current_Kind=1 and [Type]=" & StateFactor & " and Number_Type<>0)", "") & If(StateFactor = Halat_factor.sabtFactorKharid OrElse StateFactor = Halat_factor.FactorBackSell, " UNION ALL SELECT chk.Id FROM " + DBNameNewPeriod + ".dbo.Chk_Get_Pay chk INNER JOIN " + DBNameNewPeriod + ".dbo.Chk_State chk_s  ON chk.ID = chk_s.Id WHERE (chk.Type = " & StateFactor & "  or chk.Current_Type=" & StateFactor & " ) and  ( chk_s.Current_Number_Type = @PrimIdSanad AND chk_s.Current_State = 2 ) AND chk.kind = 0", " ") + "  ) as  b ORDER BY b.id FOR XML PATH('') ,TYPE ).value('.', 'NVARCHAR(MAX)'), 1, 1, ''), '') AS AllChk", NewConectionBankToTax)
+                Using cmdChk As SqlCommand = New SqlCommand("SELECT ISNULL(STUFF(( SELECT ',' + cast(b.id as nvarchar) as Id FROM ( SELECT Id FROM " + DBNameNewPeriod + ".dbo.Chk_Get_Pay  Where (Type = " & StateFactor & "  or Current_Type=" & StateFactor & " )  and  " & NumberType & "=@PrimIdSanad " & If(StateFactor = FactorSanadType.sabtFactorKharid OrElse StateFactor = FactorSanadType.FactorBackSell, " AND NOT(Kind=0 AND Current_Kind=1 and [Type]=" & StateFactor & " and Number_Type<>0)", "") & If(StateFactor = FactorSanadType.sabtFactorKharid OrElse StateFactor = FactorSanadType.FactorBackSell, " UNION ALL SELECT chk.Id FROM " + DBNameNewPeriod + ".dbo.Chk_Get_Pay chk INNER JOIN " + DBNameNewPeriod + ".dbo.Chk_State chk_s  ON chk.ID = chk_s.Id WHERE (chk.Type = " & StateFactor & "  or chk.Current_Type=" & StateFactor & " ) and  ( chk_s.Current_Number_Type = @PrimIdSanad AND chk_s.Current_State = 2 ) AND chk.kind = 0", " ") + "  ) as  b ORDER BY b.id FOR XML PATH('') ,TYPE ).value('.', 'NVARCHAR(MAX)'), 1, 1, ''), '') AS AllChk", NewConectionBankToTax)
                     cmdChk.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdFactor
                     Allchk = cmdChk.ExecuteScalar()
                 End Using
@@ -171,9 +171,9 @@ Partial Public Class TransferSanadToTaxPeriod
             End If
             ' The price-average rows exist only for these two states, in wanted_kharid or
             ' Wanted_Frosh, depending on which one applies.
-            If StateFactor = Halat_factor.sabtFactorKharid Or StateFactor = Halat_factor.FactorSell Then
+            If StateFactor = FactorSanadType.sabtFactorKharid Or StateFactor = FactorSanadType.FactorSell Then
 
-                Using CmdDelePriceAverage As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo." & If(StateFactor = Halat_factor.sabtFactorKharid, "wanted_kharid", "Wanted_Frosh") & "  Where IdFactor=@PrimIdFactor", NewConectionBankToTax)
+                Using CmdDelePriceAverage As New SqlCommand("Delete " + DBNameNewPeriod + ".dbo." & If(StateFactor = FactorSanadType.sabtFactorKharid, "wanted_kharid", "Wanted_Frosh") & "  Where IdFactor=@PrimIdFactor", NewConectionBankToTax)
                     CmdDelePriceAverage.Parameters.AddWithValue("@PrimIdFactor", SqlDbType.NVarChar).Value = PrimIdFactor
                     CmdDelePriceAverage.ExecuteNonQuery()
                 End Using
@@ -313,7 +313,7 @@ Partial Public Class TransferSanadToTaxPeriod
                 If IdFacSell > 0 Then
                     ' TypeDestination -1 keeps the recursive call on the sale tables instead of
                     ' switching to the buy tables. The call opens and commits its own transaction.
-                    output = RoolBackFactor(IdFacSell, Halat_factor.FactorSell, DBNameNewPeriod, OldDbname, Halat_factor.FactorSell, -1)
+                    output = RoolBackFactor(IdFacSell, FactorSanadType.FactorSell, DBNameNewPeriod, OldDbname, FactorSanadType.FactorSell, -1)
                 End If
 
                 If NewConectionBankToTax.State <> ConnectionState.Closed Then

@@ -4,7 +4,7 @@ Partial Public Class TransferSanadToTaxPeriod
     ''' Invoice kinds as RoolBackFactor receives them; the values are the IdTypeSanad codes of
     ''' FrmTransferSanadToTaxPeriod's list (0 to 8, 27, 28, 29).
     ''' </summary>
-    Public Enum Halat_factor
+    Public Enum FactorSanadType
         sabtFactorKharid = 0
         FactorBackBuy = 1
         takmil_Kharid = 2
