@@ -46,7 +46,7 @@ Module PosDeviceList
     ''' </summary>
     Sub SendAmount(ByVal Amount As String)
         Try
-            If PublicFunction.PosType = 0 Then 'pc pos
+            If PublicFunction.PosType = PosDeviceType.Saman_pardakht_kish Then 'pc pos
                 If PublicFunction.PosMediaType = "" Then
                     Exit Sub
                 End If
@@ -63,7 +63,7 @@ Module PosDeviceList
                 PcPos.Initialization(ResponseLanguage.Persian, 8, AsyncType.Sync)
                 PcPos.PcStarterPurchase(Amount, "", Str, "", Nothing, "", Nothing, 0, Nothing, -1)
 
-            ElseIf PublicFunction.PosType = 1 Then
+            ElseIf PublicFunction.PosType = PosDeviceType.Tejarat_Electronic_Parsian Then
                 If PublicFunction.PosMediaType = "" Then
                     Exit Sub
                 End If
