@@ -67,13 +67,13 @@ Public Class DeleteSanadEndAccounting
         ' later check and table lookup uses the mapped state; for example, TypeSanad 28 becomes
         ' state 11. The automatic document keeps the caller's code, as 9, 10 and 11 are there the
         ' purchase-charge, charge and receipt documents.
-        If TypeSanad = 27 Then state = 10
-        If TypeSanad = 28 Then state = 11
-        If TypeSanad = 29 Then state = 9
+        If TypeSanad = 27 Then state = Halat_factor.preFactorBuy
+        If TypeSanad = 28 Then state = Halat_factor.preFactorBackSell
+        If TypeSanad = 29 Then state = Halat_factor.preFactorBuyToFactor
         Try
             ' For states 3, 4 and 8, HaveState_TAX returns False for factors already sent to the
             ' tax system, and those cannot be deleted.
-            If state = 3 Or state = 4 Or state = 8 Then '**********************************فاکتور فروش و  برگشت فروش*******************
+            If state = Halat_factor.FactorSell Or state = Halat_factor.FactorBackSell Or state = Halat_factor.FactorService Then '**********************************فاکتور فروش و  برگشت فروش*******************
                 If HaveState_TAX(IdSanad, state) = False Then
                     Transaction.Success = False
                     Transaction.ErrorMessage = "فاکتور مورد نظر جزء فاکتورهای ارسالی به سامانه مودیان می باشد و غیر قابل حذف است "
@@ -81,7 +81,7 @@ Public Class DeleteSanadEndAccounting
                 End If
             End If
             ' Confirmed pre-factors of states 7, 10 and 11 cannot be deleted.
-            If state = 7 Or state = 10 Or state = 11 Then
+            If state = Halat_factor.preFactorSell Or state = Halat_factor.preFactorBuy Or state = Halat_factor.preFactorBackSell Then
                 If GetPreSellState(IdSanad, state) = 1 Then
                     Transaction.Success = False
                     Transaction.ErrorMessage = " فاکتور مورد نظر قبلا تایید شده است و غیر قابل حذف است"
@@ -93,7 +93,7 @@ Public Class DeleteSanadEndAccounting
             ' VB's And binds tighter than Or, so this reads Double_State = 1 Or
             ' (hasNewFloatingCoding And state <> 11). With Double_State = 1, a state-11 factor
             ' still has its automatic document checked and deleted.
-            If Double_State = 1 Or hasNewFloatingCoding = True And state <> 11 Then
+            If Double_State = 1 Or hasNewFloatingCoding = True And state <> Halat_factor.preFactorBackSell Then
                 Dim ST As Integer = ActionOnAutomaticSanad.GetStateSanadDouble(IdSanad, CStr(TypeSanad))
                 ' ST = 2 means the linked ledger document is permanent, so deletion is refused.
                 If ST = 2 Then
@@ -107,10 +107,10 @@ Public Class DeleteSanadEndAccounting
             End If
             ' Kinds 6, 7, 9, 10 and 11 get no exclusion list. Del_Factor skips its cheque section
             ' for the same five states, so the two lists must stay in step.
-            str_Idchk = If(state = 6 Or state = 7 Or state = 9 Or state = 10 Or state = 11, "", GetChkSanad(IdSanad, state, D_date))
+            str_Idchk = If(state = Halat_factor.factorDamage Or state = Halat_factor.preFactorSell Or state = Halat_factor.preFactorBuyToFactor Or state = Halat_factor.preFactorBuy Or state = Halat_factor.preFactorBackSell, "", GetChkSanad(IdSanad, state, D_date))
 
             ' A state-3 factor that has an exit record or a return factor cannot be deleted.
-            If state = 3 Then
+            If state = Halat_factor.FactorSell Then
                 If AreYouExitFactor(IdSanad) <> 0 Then
                     Transaction.Success = False
                     Transaction.ErrorMessage = " فاکتور مورد نظر در بخش خروجی فاکتور ثبت شده است و قابل حذف نیست"
@@ -126,7 +126,7 @@ Public Class DeleteSanadEndAccounting
 
             End If
             ' A state-0 factor with recorded charges cannot be deleted.
-            If state = 0 Then
+            If state = Halat_factor.sabtFactorKharid Then
                 If AreYouChargeFactor(IdSanad) <> 0 Then
                     Transaction.Success = False
                     Transaction.ErrorMessage = " فاکتور مورد نظر دارای هزینه ثبت شده است و قابل حذف نیست"
@@ -163,7 +163,7 @@ Public Class DeleteSanadEndAccounting
             ConectionBank.EnlistTransaction(Transact)
             ' Pre-factor and mobile links are released only when Value_Version is "6".
             If Value_Version = "6" Then
-                If state = 3 Then
+                If state = Halat_factor.FactorSell Then
                     ' Only pre-factors in ConfirmState 1 that point at this factor are released.
                     Using cmd_linkSellfac As New SqlCommand("UPDATE  ListPreFactorSell SET ConfirmState=0,IdFactorSell=NULL,Disc=N'فاکتور حذف شد' WHERE ConfirmState=1 and IdFactorSell =" & IdFac, ConectionBank)
                         cmd_linkSellfac.ExecuteNonQuery()
@@ -172,25 +172,25 @@ Public Class DeleteSanadEndAccounting
                         cmd_linkSellfac.ExecuteNonQuery()
                     End Using
                 End If
-                If state = 0 Then
+                If state = Halat_factor.sabtFactorKharid Then
                     Using cmd_linkBuyfac As New SqlCommand("UPDATE  ListPreFactorBuy SET ConfirmState=0,IdFactorBuy=NULL,Disc=N'فاکتور حذف شد' WHERE ConfirmState=1 and IdFactorBuy =" & IdFac, ConectionBank)
                         cmd_linkBuyfac.ExecuteNonQuery()
                     End Using
                 End If
-                If state = 9 Then
+                If state = Halat_factor.preFactorBuyToFactor Then
                     ' State 9 releases pre-purchase rows in ConfirmState 2, whereas state 0
                     ' releases those in ConfirmState 1.
                     Using cmd_linkBuyfac As New SqlCommand("UPDATE  ListPreFactorBuy SET ConfirmState=0,IdFactorBuy=NULL,Disc=N'فاکتور حذف شد' WHERE ConfirmState=2 and IdFactorBuy =" & IdFac, ConectionBank)
                         cmd_linkBuyfac.ExecuteNonQuery()
                     End Using
                 End If
-                If state = 7 Then
+                If state = Halat_factor.preFactorSell Then
                     ' For state 7, only mobile rows with Confirm 3 are released.
                     Using cmd_PreSellfac As New SqlCommand("UPDATE  Mobile_ListFactorSell SET [Confirm]=0,Disc=N'فاکتور حذف شد',IdSell=NULL WHERE [Confirm]=3 and IdSell =" & IdFac, ConectionBank)
                         cmd_PreSellfac.ExecuteNonQuery()
                     End Using
                 End If
-                If state = 4 Then
+                If state = Halat_factor.FactorBackSell Then
                     Using cmd_DeleteMobilBackSell As New SqlCommand("UPDATE  Mobile_ListFactorBackSell SET [Confirm]=0,Disc=N'فاکتور حذف شد',IdBackSell=NULL WHERE IdBackSell =" & IdFac, ConectionBank)
                         cmd_DeleteMobilBackSell.ExecuteNonQuery()
                     End Using
@@ -203,13 +203,13 @@ Public Class DeleteSanadEndAccounting
                         cmd_DeleteMobileBackSellDamage.ExecuteNonQuery()
                     End Using
                 End If
-                If state = 6 Then
+                If state = Halat_factor.factorDamage Then
                     Using cmd_DeleteMobileBackSell As New SqlCommand("UPDATE  Mobile_ListFactorDamage SET [Confirm]=0,Disc=N'فاکتور حذف شد',IdBackSell=NULL WHERE IdBackSell =" & IdFac, ConectionBank)
                         cmd_DeleteMobileBackSell.ExecuteNonQuery()
                     End Using
                 End If
             End If
-            If state <> 6 And state <> 7 And state <> 9 And state <> 10 And state <> 11 Then
+            If state <> Halat_factor.factorDamage And state <> Halat_factor.preFactorSell And state <> Halat_factor.preFactorBuyToFactor And state <> Halat_factor.preFactorBuy And state <> Halat_factor.preFactorBackSell Then
                 Dim dtcheques As New DataTable
                 Using CMDGetChkSanad As New SqlDataAdapter("SELECT ID,Kind,Current_Kind,Current_Number_Type FROM Chk_Get_Pay WHERE (Type=" & state & " AND Number_Type=" & IdFac & ") OR (Current_Type=" & state & " AND Current_Number_Type=" & IdFac & ")" & If(str_Idchk <> "", " AND id not in (" & str_Idchk & " )  ", ""), ConectionBank)
                     CMDGetChkSanad.Fill(dtcheques)
@@ -428,7 +428,7 @@ Public Class DeleteSanadEndAccounting
 
             End If
             '--------------------------------------------------------------------------------------------
-            If state <> 6 And state <> 7 And state <> 10 And state <> 11 Then
+            If state <> Halat_factor.factorDamage And state <> Halat_factor.preFactorSell And state <> Halat_factor.preFactorBuy And state <> Halat_factor.preFactorBackSell Then
                 ' The factor's ledger ids are read before its row is deleted below. States 6, 7,
                 ' 10 and 11 skip ledger cleanup. State 9 keeps ledger cleanup even though it
                 ' skipped the cheque section.
@@ -441,14 +441,14 @@ Public Class DeleteSanadEndAccounting
 
             ' For state 0, the linked PreListFactorBuy row keeps a note that its factor was
             ' deleted after confirmation.
-            Using CmdDelFactor As New SqlCommand("DELETE FROM  " & GetTableNameFactor(state, "LIST") & "  WHERE IDFactor=@IDFactor" & If(state = 0, ";update PreListFactorBuy set Disc =N'فاکتور بعد از تایید شدن حذف شده است' where IdFactorBuy =@IDFactor", ""), ConectionBank)
+            Using CmdDelFactor As New SqlCommand("DELETE FROM  " & GetTableNameFactor(state, "LIST") & "  WHERE IDFactor=@IDFactor" & If(state = Halat_factor.sabtFactorKharid, ";update PreListFactorBuy set Disc =N'فاکتور بعد از تایید شدن حذف شده است' where IdFactorBuy =@IDFactor", ""), ConectionBank)
                 CmdDelFactor.Parameters.AddWithValue("@IDFactor", SqlDbType.BigInt).Value = IdFac
                 CmdDelFactor.ExecuteNonQuery()
             End Using
-            If state = 0 Or state = 3 Or state = 6 Then
+            If state = Halat_factor.sabtFactorKharid Or state = Halat_factor.FactorSell Or state = Halat_factor.factorDamage Then
                 If IsFactorSanad(IdFac, state) Then UpdateSanadFactor(IdFac, state)
             End If
-            If state <> 6 And state <> 7 And state <> 10 And state <> 11 Then
+            If state <> Halat_factor.factorDamage And state <> Halat_factor.preFactorSell And state <> Halat_factor.preFactorBuy And state <> Halat_factor.preFactorBackSell Then
                 ' With no list row there is nothing to clean, and the havaleh_Id rows for this
                 ' factor are left in place as well.
                 If DT.Rows.Count > 0 Then
@@ -566,9 +566,9 @@ Public Class DeleteSanadEndAccounting
     Private Function GetPreSellState(ByVal IdPreSell As Long, type As Integer) As Object
         Dim state As Integer = 0
         Dim ListPreFactorName = ""
-        If type = 7 Then ListPreFactorName = "ListPreFactorSell"
-        If type = 10 Then ListPreFactorName = "ListPreFactorBuy"
-        If type = 11 Then ListPreFactorName = "ListPreFactorBackSell"
+        If type = Halat_factor.preFactorSell Then ListPreFactorName = "ListPreFactorSell"
+        If type = Halat_factor.preFactorBuy Then ListPreFactorName = "ListPreFactorBuy"
+        If type = Halat_factor.preFactorBackSell Then ListPreFactorName = "ListPreFactorBackSell"
         Try
             If ConectionBank.State = ConnectionState.Open Then Else ConectionBank.Open()
             Using Cmd As New SqlClient.SqlCommand("select IsNull(ConfirmState,0) from " & ListPreFactorName & "  where IdFactor=@PrimIdFactor ", ConectionBank)
