@@ -104,9 +104,9 @@ Partial Public Module PublicFunction
     ''' <summary>The Persian name of factor kind State (Del_Factor's states; 9, 10, 11 are the receipt and the purchase and return pre-factors).</summary>
     Public Function GetTypeFactor(ByVal State As Integer) As String
         Select Case State
-            Case 9 : Return GetNameSanad_Farsi(29)
-            Case 10 : Return GetNameSanad_Farsi(27)
-            Case 11 : Return GetNameSanad_Farsi(28)
+            Case Halat_factor.preFactorBuyToFactor : Return GetNameSanad_Farsi(29)
+            Case Halat_factor.preFactorBuy : Return GetNameSanad_Farsi(27)
+            Case Halat_factor.preFactorBackSell : Return GetNameSanad_Farsi(28)
             Case Else : Return GetNameSanad_Farsi(State)
         End Select
     End Function
