@@ -14,7 +14,6 @@ Partial Public Class TransferSanadToTaxPeriod
     ''' success and 0 on failure.
     ''' </summary>
     Public Function RoolBackGetPay(ByVal PrimIdSanad As Long, ByVal StateGetPay As Integer, ByVal DBNameNewPeriod As String, ByVal OldDbname As String, ByVal TypeSanad As String)
-        Dim TransferId As Long = 0
         ' All deletes up to the commit belong to this transaction. They join it because the
         ' connection is enlisted, not because each command's Transaction is set.
         Dim tr2 As New Transactions.CommittableTransaction()
@@ -244,7 +243,6 @@ Partial Public Class TransferSanadToTaxPeriod
     ''' 1 on success and 0 on failure.
     ''' </summary>
     Public Function SendGetPay(ByVal PrimIdSanad As Long, ByVal StateGetPay As Integer, ByVal DBNameNewPeriod As String, ByVal OldDbname As String, ByVal TypeSanad As String)
-        Dim TransferId As Long = 0
         Dim tr2 As SqlClient.SqlTransaction
         Try
             Dim ChkName As String = ""
