@@ -4,7 +4,7 @@ Imports System.Transactions
 Partial Public Class AllKalaSod
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowFactor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub AllKalaSod_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Access_Form = Get_Access_Form("F312")
         ' A value of "-1" skips both access checks and the form opens without restriction.
         If Access_Form <> "-1" Then

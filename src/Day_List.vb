@@ -22,7 +22,7 @@ Public Class Day_List
     End Sub
     Private Sub TxtSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub Kala_List_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Day_List_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         GetKey(e)
     End Sub
     Private Sub RefreshBank()
@@ -35,7 +35,7 @@ Public Class Day_List
         DGV4.DataSource = dv
         Enabled = True
     End Sub
-    Private Sub Kala_List_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Day_List_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RefreshBank()
         DGV4.Select()
     End Sub

@@ -251,7 +251,7 @@ Public Class DefineOtherSarFasl
         End If
     End Sub
 
-    Private Sub DefineCity_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub DefineOtherSarFasl_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         getkey(e)
     End Sub
     Private Sub Factory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -150,7 +150,7 @@ Public Class FormSetstartId
         Me.Close()
     End Sub
 
-    Private Sub FrmSetStartIdFactorFrom_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormSetstartId_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         PrimaryValue()
 

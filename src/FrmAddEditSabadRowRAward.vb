@@ -282,10 +282,10 @@ Public Class FrmAddEditSabadRowRAward
             TxtIdSabad.Text = IdKala
         End If
     End Sub
-    Private Sub FrmDiscountKala_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FrmAddEditSabadRowRAward_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If TxtSabad.Text = "" Then TxtSabad.Focus()
     End Sub
-    Private Sub FrmDiscountKala_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmAddEditSabadRowRAward_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         GetKey(e)
     End Sub
     Private Sub GetKey(ByVal e As KeyEventArgs)

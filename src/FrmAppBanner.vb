@@ -109,7 +109,7 @@ Public Class FrmAppBanner
         Return Convert.ToBase64String(ImageTostr)
 
     End Function
-    Private Sub BtnAppBanner_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmAppBanner_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Migration runs before loading so that banners from DB_Info show on first open.
         ChangeToMultiBannr()
         GetBanner()

@@ -40,7 +40,7 @@ Public Class FrmConvertpishSanadToTemp
 
         End Try
     End Sub
-    Private Sub FrmConvertTemSanadToPermanent_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmConvertpishSanadToTemp_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         ' The form stays hidden during the access check so a denied user never sees it open.
         Me.Hide()

@@ -33,7 +33,7 @@ Public Class FrmDefine_Role_Branch
         End Try
     End Sub
 
-    Private Sub FrmBranch_list_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmDefine_Role_Branch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Fill_Dgv()
     End Sub
 
@@ -146,7 +146,7 @@ Public Class FrmDefine_Role_Branch
     ''' <summary>
     ''' The form's KeyPreview is on, so these keys reach it even when a grid has focus.
     ''' </summary>
-    Private Sub FrmBranch_list_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmDefine_Role_Branch_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         GetKey(e)
     End Sub
     Private Sub GetKey(ByVal e As System.Windows.Forms.KeyEventArgs)

@@ -39,11 +39,11 @@ Partial Public Class FrmFloatingDaftarKol
         End Try
     End Sub
     '*******************************************************************************************************************
-    Private Sub FrmDaftarKol_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmFloatingDaftarKol_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         GetKey(e)
     End Sub
 
-    Private Sub FrmDaftarKol_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFloatingDaftarKol_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form stays hidden until access is checked and vouchers exist. With no vouchers it is
         ' never shown.
         Me.Hide()

@@ -8,10 +8,10 @@ Public Class FrmMojodyMoneyKalaExp
     Dim Ds As New DataSet
     Dim Dta As New SqlClient.SqlDataAdapter
 
-    Private Sub FrmMojodyKala_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmMojodyMoneyKalaExp_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         GetKey(e)
     End Sub
-    Private Sub FrmMojodyKala_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmMojodyMoneyKalaExp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The window title, batch column header and batch check box all use StrLabelBatchNam,
             ' so the batch caption follows that setting.

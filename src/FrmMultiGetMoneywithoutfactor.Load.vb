@@ -7,7 +7,7 @@ Partial Public Class FrmMultiGetMoneywithoutfactor
     ''' Runs once per opening. It clears the shared values in PublicFunction, sets the grid layout
     ''' and default date, and loads stored data only in edit mode.
     ''' </summary>
-    Private Sub FrmMultiGetMoney_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMultiGetMoneywithoutfactor_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         TxtBank.Enabled = False
         TxtBox.Enabled = False

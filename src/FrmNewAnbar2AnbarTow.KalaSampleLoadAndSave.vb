@@ -186,13 +186,13 @@ Partial Public Class FrmNewAnbar2AnbarTow
     End Sub
 
 
-    Private Sub FrmNewAnbarToAnbar2_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
+    Private Sub FrmNewAnbar2AnbarTow_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         ' The grid takes focus each time the form is activated, so keys typed after switching back
         ' go to the grid.
         DGV1.Focus()
     End Sub
 
-    Private Sub FrmNewAnbarToAnbar_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmNewAnbar2AnbarTow_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         GetKey(e)
     End Sub
     Private Sub GetInfoSanad(id As Long)

@@ -40,7 +40,7 @@ Partial Public Class FrmNewDaftarKol
             End If
         End If
     End Sub
-    Private Sub FrmDaftarKol_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmNewDaftarKol_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         GetKey(e)
     End Sub
 
@@ -283,7 +283,7 @@ Partial Public Class FrmNewDaftarKol
         End If
     End Sub
 
-    Private Sub FrmDaftarKol_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmNewDaftarKol_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form stays hidden until the access check passes, so a refused user never sees it.
         Me.Hide()
         Access_Form = Get_Access_Form("F179")

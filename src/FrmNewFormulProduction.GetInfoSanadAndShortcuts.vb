@@ -28,7 +28,7 @@ Partial Public Class FrmNewFormulProduction
             End If
         End If
     End Sub
-    Private Sub FrmNewAnbarToAnbar2_Activated(sender As System.Object, e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FrmNewFormulProduction_Activated(sender As System.Object, e As System.EventArgs) Handles MyBase.Activated
         DGV1.Focus()
     End Sub
     Private Sub FrmNewAnbarToAnbar_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)

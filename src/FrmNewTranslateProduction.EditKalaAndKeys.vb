@@ -142,7 +142,7 @@ Partial Public Class FrmNewTranslateProduction
             FileAllCustomer2()
         End If
     End Sub
-    Private Sub FrmNewAnbarToAnbar2_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FrmNewTranslateProduction_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' The grid takes focus whenever the form is activated.
         DGV1.Focus()
     End Sub

@@ -38,7 +38,7 @@ Partial Public Class FrmPilotTaraz
     End Sub
 
 
-    Private Sub FrmDaftarKol_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmPilotTaraz_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         GetKey(e)
     End Sub
 
@@ -265,7 +265,7 @@ Partial Public Class FrmPilotTaraz
         End If
     End Sub
 
-    Private Sub FrmDaftarKol_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPilotTaraz_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form stays hidden while access is checked, so a refused user never sees it before it
         ' closes.
         Me.Hide()

@@ -17,7 +17,7 @@ Public Class FrmShivePeygiri
         Me.DataGridView1.DataSource = Ds.Tables("NoSell")
 
     End Sub
-    Private Sub FrmDefine_OlaviatCrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmShivePeygiri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         getinfo()
         ' The grid keeps a blank new-entry row at the end, so a count above 1 means at least one
         ' saved row exists. Example: one saved row gives a count of 2.

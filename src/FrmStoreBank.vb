@@ -100,7 +100,7 @@ Public Class FrmStoreBank
     ''' <summary>
     ''' Each time the form gains focus, focus goes back to New.
     ''' </summary>
-    Private Sub FrmDefinePosDevice_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmStoreBank_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         BtnNew.Focus()
     End Sub
 

@@ -175,7 +175,7 @@ Public Class FrmStoreWebProduct
         End Try
     End Sub
 
-    Private Sub FrmStoreWebProductSync_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmStoreWebProduct_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Crate_Table_StoreWebProductSync()
             GetProductByIdWp()
@@ -395,7 +395,7 @@ Public Class FrmStoreWebProduct
         End Try
     End Sub
 
-    Private Async Sub FrmStoreWebProductSync_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Async Sub FrmStoreWebProduct_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             Enabled = False
             GetStoreSetting()

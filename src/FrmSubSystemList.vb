@@ -107,7 +107,7 @@ Public Class FrmSubSystemList
         End If
     End Sub
 
-    Private Sub Kala_List_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmSubSystemList_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         TxtSearch.Focus()
         ' Moves the caret to the end of the text. Resetting the text fires TextChanged again,
         ' which reapplies the filter and selection each time the form is activated.
@@ -117,11 +117,11 @@ Public Class FrmSubSystemList
         TxtSearch.Text = bslk
     End Sub
 
-    Private Sub Kala_List_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmSubSystemList_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         GetKey(e)
     End Sub
 
-    Private Sub Kala_List_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSubSystemList_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Only BtnExit, or F4 through it, sets this to 1. Escape and selection leave it at 0.
         SOSExit = 0
         GetUser()

@@ -8,7 +8,7 @@ Imports CYVOVO.PublicFunction
 Public Class Frm_MainTabs
 
     Dim ActiveTab As Boolean = False
-    Private Sub Frm_operations_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_MainTabs_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
     End Sub

@@ -134,17 +134,17 @@ Public Class ListRelationVisit_Two
     ''' <summary>
     ''' Closes the shared connection however the form was closed.
     ''' </summary>
-    Private Sub RelationListVisitorFrosh_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub ListRelationVisit_Two_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         If (ConectionBank.State = ConnectionState.Open) Then ConectionBank.Close()
     End Sub
-    Private Sub RelationListVisitorFrosh_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub ListRelationVisit_Two_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Call GetKey(e)
     End Sub
     ''' <summary>
     ''' The shared lists are emptied on load because only BtnSelect fills them. Closing with Escape
     ''' or the window box therefore leaves them empty, just as Cancel does.
     ''' </summary>
-    Private Sub RelationListVisitorFrosh_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub ListRelationVisit_Two_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Array.Resize(ListKala, 0)
         Array.Resize(ListDarsad, 0)
         Array.Resize(ListODarsad, 0)

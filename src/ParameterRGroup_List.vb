@@ -138,21 +138,21 @@ Public Class ParameterRGroup_List
     ''' Clearing and then restoring the text fires TextChanged again, so the filter is applied again
     ''' each time the form is activated.
     ''' </summary>
-    Private Sub Kala_List_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub ParameterRGroup_List_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         TxtSearch.Focus()
         SendKeys.Send("{End}")
         Dim value = TxtSearch.Text.Trim
         TxtSearch.Text = ""
         TxtSearch.Text = value
     End Sub
-    Private Sub Kala_List_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub ParameterRGroup_List_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Call GetKey(e)
     End Sub
     ''' <summary>
     ''' Clears the shared result values first, so a selection left over from an earlier pick is not
     ''' read after this form closes.
     ''' </summary>
-    Private Sub Kala_List_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub ParameterRGroup_List_Load(sender As Object, e As EventArgs) Handles Me.Load
         Call GetParameter()
         IdKala = 0
         Tmp_Namkala = ""

@@ -163,7 +163,7 @@ Public Class PersonnelRGroup
 
     End Sub
 
-    Private Sub Kala_List_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub PersonnelRGroup_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         TxtSearch.Focus()
         SendKeys.Send("{End}")
         Dim TextSearch As String = TxtSearch.Text.Trim
@@ -173,11 +173,11 @@ Public Class PersonnelRGroup
         TxtSearch.Text = TextSearch
     End Sub
 
-    Private Sub Kala_List_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub PersonnelRGroup_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         GetKey(e)
     End Sub
 
-    Private Sub Kala_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PersonnelRGroup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' IdKala, Tmp_Namkala and the group fields are shared with the pick lists. They are reset
         ' here so a value left by another list is not read as this form's result.
         IdKala = 0
