@@ -112,9 +112,9 @@ Public Class FrmSubSystemList
         ' Moves the caret to the end of the text. Resetting the text fires TextChanged again,
         ' which reapplies the filter and selection each time the form is activated.
         SendKeys.Send("{End}")
-        Dim bslk As String = TxtSearch.Text.Trim
+        Dim SearchText As String = TxtSearch.Text.Trim
         TxtSearch.Text = ""
-        TxtSearch.Text = bslk
+        TxtSearch.Text = SearchText
     End Sub
 
     Private Sub FrmSubSystemList_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -131,7 +131,6 @@ Public Class FrmSubSystemList
         Tmp_TwoGroup = ""
         DGV.Sort(DGV.Columns(0), ListSortDirection.Ascending)
         DGV.Columns("Cln_Nam").AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
-        Dim txx As String = TxtSearch.Text
         Dim Mo As String = GetDefault("ALL")
     End Sub
     Private Sub GetKey(ByVal e As System.Windows.Forms.KeyEventArgs)
