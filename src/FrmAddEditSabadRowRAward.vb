@@ -385,7 +385,7 @@ Public Class FrmAddEditSabadRowRAward
                     ' and drops the zero before the point, so 1 / 3 * 2 shows "/67", and 0 gives
                     ' "", which the next check turns into 0. The "." becomes "/" here, and Save
                     ' and Edit turn it back before storing.
-                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Kol", DGV.CurrentRow.Index).Value) * CDbl(DGV("Cln_JOZ", DGV.CurrentRow.Index).Value)), "###.##").ToString().Replace(".", "/")
+                    DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = Format(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Kol", DGV.CurrentRow.Index).Value) * CDbl(DGV("Cln_JOZ", DGV.CurrentRow.Index).Value), "###.##").Replace(".", "/")
                 End If
                 If DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = "" Then
                     DGV("Cln_DJoz", DGV.CurrentRow.Index).Value = 0
@@ -406,7 +406,7 @@ Public Class FrmAddEditSabadRowRAward
                 Else
                     ' This is the reverse of the DKol rule: DJoz / Joz * Kol. With Joz 24 and Kol
                     ' 12, typing 4 gives 2.
-                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_JOZ", DGV.CurrentRow.Index).Value) * CDbl(DGV("Cln_Kol", DGV.CurrentRow.Index).Value)), "###.##").ToString().Replace(".", "/")
+                    DGV("Cln_DKol", DGV.CurrentRow.Index).Value = Format(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_JOZ", DGV.CurrentRow.Index).Value) * CDbl(DGV("Cln_Kol", DGV.CurrentRow.Index).Value), "###.##").Replace(".", "/")
                 End If
                 If DGV("Cln_DKol", DGV.CurrentRow.Index).Value = "" Then
                     DGV("Cln_DKol", DGV.CurrentRow.Index).Value = 0

@@ -123,7 +123,7 @@ Partial Public Class FrmDiscountSabad
                 If Not CBool(DGV("Cln_Dk", R).Value) Then
                     DGV("Cln_DJoz", R).Value = 0
                 Else
-                    DGV("Cln_DJoz", R).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Kol", R).Value) * CDbl(DGV("Cln_JOZ", R).Value)), "###.##").ToString().Replace(".", "/")
+                    DGV("Cln_DJoz", R).Value = Format(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_Kol", R).Value) * CDbl(DGV("Cln_JOZ", R).Value), "###.##").Replace(".", "/")
                 End If
                 If DGV("Cln_DJoz", R).Value = "" Then
                     DGV("Cln_DJoz", R).Value = 0
@@ -136,7 +136,7 @@ Partial Public Class FrmDiscountSabad
                 If Not CBool(DGV("Cln_Dk", R).Value) Then
                     txt_dgv.Text = 0
                 Else
-                    DGV("Cln_DKol", R).Value = Format(CDbl(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_JOZ", R).Value) * CDbl(DGV("Cln_Kol", R).Value)), "###.##").ToString().Replace(".", "/")
+                    DGV("Cln_DKol", R).Value = Format(CDbl(txt_dgv.Text) / CDbl(DGV("Cln_JOZ", R).Value) * CDbl(DGV("Cln_Kol", R).Value), "###.##").Replace(".", "/")
                 End If
                 If DGV("Cln_DKol", R).Value = "" Then
                     DGV("Cln_DKol", R).Value = 0
