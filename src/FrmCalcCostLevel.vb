@@ -38,7 +38,7 @@ Public Class FrmCalcCostLevel
             ' Closes without changing hasChanged.
             Me.Close()
         ElseIf e.KeyCode = Keys.F1 Then
-            Help.ShowHelp(CType(Me, Control), Application.StartupPath & "\Help.chm", HelpNavigator.Topic, "Kalaoghimat.htm")
+            Help.ShowHelp(Me, Application.StartupPath & "\Help.chm", HelpNavigator.Topic, "Kalaoghimat.htm")
         ElseIf e.KeyCode = Keys.F2 Then
             If Button1.Enabled Then
                 ' The handler never reads sender or e, so passing Nothing works.

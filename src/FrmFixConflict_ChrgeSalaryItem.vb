@@ -108,7 +108,7 @@ Public Class FrmFixConflict_ChrgeSalaryItem
         If DGV.RowCount > 0 Then Else Exit Sub
 
         For i = 0 To DGV.RowCount - 1
-            DGV("Cln_Select", i).Value = CType(ChkAll.Checked, Boolean)
+            DGV("Cln_Select", i).Value = ChkAll.Checked
         Next
     End Sub
 End Class

@@ -82,7 +82,7 @@ Public Class FrmKavenegar
                 Comm.Parameters.AddWithValue("@PanelType", SqlDbType.Int).Value = 3
                 Comm.Parameters.AddWithValue("@Password", SqlDbType.VarBinary).Value = S.StringEncrypt(TxtKey.Text, DES.CreateEncryptor)
                 Comm.Parameters.AddWithValue("@Number1", SqlDbType.VarBinary).Value = S.StringEncrypt(TxtSMSNumber.Text, DES.CreateEncryptor)
-                Comm.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = CType(ChkActive.Checked(), Boolean)
+                Comm.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = ChkActive.Checked()
                 Comm.ExecuteNonQuery()
             End Using
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
@@ -105,7 +105,7 @@ Public Class FrmKavenegar
                 Comm.Parameters.AddWithValue("@Id", SqlDbType.VarBinary).Value = Id
                 Comm.Parameters.AddWithValue("@Password", SqlDbType.VarBinary).Value = S.StringEncrypt(TxtKey.Text, DES.CreateEncryptor)
                 Comm.Parameters.AddWithValue("@Number1", SqlDbType.VarBinary).Value = S.StringEncrypt(TxtSMSNumber.Text, DES.CreateEncryptor)
-                Comm.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = CType(ChkActive.Checked(), Boolean)
+                Comm.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = ChkActive.Checked()
                 Comm.ExecuteNonQuery()
             End Using
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()

@@ -77,7 +77,7 @@ Public Class FrmPollSetting
             ' The first save inserts a row. Later saves update every row, so one settings row is
             ' kept.
             Using command As New SqlClient.SqlCommand("If (Select Count(Id) FROM DefinePolling )=0 insert into DefinePolling ( [Active] ,[PublicUrl] , [PrivteUrl] ) Values ( @Active , @PublicUrl , @PrivteUrl ) Else UPDATE DefinePolling Set [Active]=@Active , [PublicUrl]=@PublicUrl , [PrivteUrl]=@PrivteUrl", ConectionBank)
-                command.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = CType(ChKPool.Checked, Boolean)
+                command.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = ChKPool.Checked
                 command.Parameters.AddWithValue("@PublicUrl", SqlDbType.BigInt).Value = TxtPublicUrl.Text.Trim
                 command.Parameters.AddWithValue("@PrivteUrl", SqlDbType.Float).Value = TxtPriviteUrl.Text.Trim
                 command.ExecuteNonQuery()

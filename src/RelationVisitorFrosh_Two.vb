@@ -925,10 +925,10 @@ Public Class RelationVisitorFrosh_Two
                                 sqlAddPorsant.Parameters.AddWithValue("@Frosh", SqlDbType.BigInt).Value = CDbl(DGV2.Item("Cln_Ta", Threadv2).Value)
                                 sqlAddPorsant.Parameters.AddWithValue("@Darsad", SqlDbType.Float).Value = CDbl(DGV2.Item("Cln_Darsad", Threadv2).Value)
                                 sqlAddPorsant.Parameters.AddWithValue("@IdGroup", SqlDbType.BigInt).Value = CLng(DGV2.Item("Cln_IdGroup", Threadv2).Value)
-                                sqlAddPorsant.Parameters.AddWithValue("@IdLinkKala", SqlDbType.BigInt).Value = CLng(Intid)
+                                sqlAddPorsant.Parameters.AddWithValue("@IdLinkKala", SqlDbType.BigInt).Value = Intid
                                 ' The checkbox applies to the whole relation: every commission row
                                 ' stores the same CashState.
-                                sqlAddPorsant.Parameters.AddWithValue("@CashState", SqlDbType.Bit).Value = CBool(Me.ChkCashState.Checked)
+                                sqlAddPorsant.Parameters.AddWithValue("@CashState", SqlDbType.Bit).Value = Me.ChkCashState.Checked
                                 sqlAddPorsant.ExecuteNonQuery()
                                 sqlAddPorsant.Parameters.Clear()
                             End If
@@ -941,7 +941,7 @@ Public Class RelationVisitorFrosh_Two
                     SqlAddOrderDarsad.Parameters.AddWithValue("@IdGroup", SqlDbType.BigInt).Value = CLng(DGV3.Item("Cln_IdGroup2", Threadv2).Value)
                     SqlAddOrderDarsad.Parameters.AddWithValue("@Darsad", SqlDbType.Float).Value = CDbl(DGV3.Item("Cln_Darsad2", Threadv2).Value)
                     SqlAddOrderDarsad.Parameters.AddWithValue("@IdLinkVisitor", SqlDbType.BigInt).Value = CLng(Me.TxtIdVisitor.Text)
-                    SqlAddOrderDarsad.Parameters.AddWithValue("@CashState", SqlDbType.Bit).Value = CBool(Me.ChkCashState.Checked)
+                    SqlAddOrderDarsad.Parameters.AddWithValue("@CashState", SqlDbType.Bit).Value = Me.ChkCashState.Checked
                     SqlAddOrderDarsad.ExecuteNonQuery()
                     SqlAddOrderDarsad.Parameters.Clear()
                 Next
@@ -1005,8 +1005,8 @@ Public Class RelationVisitorFrosh_Two
                                 sqlAddPorsant.Parameters.AddWithValue("@Frosh", SqlDbType.BigInt).Value = CDbl(DGV2.Item("Cln_Ta", Threadv2).Value)
                                 sqlAddPorsant.Parameters.AddWithValue("@Darsad", SqlDbType.Float).Value = CDbl(DGV2.Item("Cln_Darsad", Threadv2).Value)
                                 sqlAddPorsant.Parameters.AddWithValue("@IdGroup", SqlDbType.BigInt).Value = CLng(DGV2.Item("Cln_IdGroup", Threadv2).Value)
-                                sqlAddPorsant.Parameters.AddWithValue("@IdLinkKala", SqlDbType.BigInt).Value = CLng(Intid)
-                                sqlAddPorsant.Parameters.AddWithValue("@CashState", SqlDbType.Bit).Value = CBool(Me.ChkCashState.Checked)
+                                sqlAddPorsant.Parameters.AddWithValue("@IdLinkKala", SqlDbType.BigInt).Value = Intid
+                                sqlAddPorsant.Parameters.AddWithValue("@CashState", SqlDbType.Bit).Value = Me.ChkCashState.Checked
                                 sqlAddPorsant.ExecuteNonQuery()
                                 sqlAddPorsant.Parameters.Clear()
                             End If
@@ -1019,7 +1019,7 @@ Public Class RelationVisitorFrosh_Two
                     SqlAddOrderDarsad.Parameters.AddWithValue("@IdGroup", SqlDbType.BigInt).Value = CLng(DGV3.Item("Cln_IdGroup2", Threadv2).Value)
                     SqlAddOrderDarsad.Parameters.AddWithValue("@Darsad", SqlDbType.Float).Value = CDbl(DGV3.Item("Cln_Darsad2", Threadv2).Value)
                     SqlAddOrderDarsad.Parameters.AddWithValue("@IdLinkVisitor", SqlDbType.BigInt).Value = CLng(Me.TxtIdVisitor.Text)
-                    SqlAddOrderDarsad.Parameters.AddWithValue("@CashState", SqlDbType.Bit).Value = CBool(Me.ChkCashState.Checked)
+                    SqlAddOrderDarsad.Parameters.AddWithValue("@CashState", SqlDbType.Bit).Value = Me.ChkCashState.Checked
                     SqlAddOrderDarsad.ExecuteNonQuery()
                     SqlAddOrderDarsad.Parameters.Clear()
                 Next
