@@ -159,7 +159,7 @@ Public Class FrmAnbarLevel
                 End If
             End If
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
             Me.Close()
         End Try
 
@@ -184,7 +184,7 @@ Public Class FrmAnbarLevel
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
         Catch ex As Exception
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
-            GetError(ex.ToString, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.ToString, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try
     End Sub
     ''' <summary>
@@ -256,7 +256,7 @@ Public Class FrmAnbarLevel
                 End If
             End If
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try
 
     End Sub
@@ -325,7 +325,7 @@ Public Class FrmAnbarLevel
             DisableObj(True)
             GetCategory()
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try
     End Sub
 
@@ -351,7 +351,7 @@ Public Class FrmAnbarLevel
             Return Check
         Catch ex As Exception
             If Not ConectionBank.State = ConnectionState.Closed Then ConectionBank.Close()
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
             Return 1
         Finally
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
@@ -381,7 +381,7 @@ Public Class FrmAnbarLevel
                 CmbTwoAnbar.SelectedIndex = -1
             End If
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try
     End Sub
 
@@ -427,7 +427,7 @@ Public Class FrmAnbarLevel
 
             InsertCategory(Id, Name, ManualCode, 0, Node, IdAnbar, Nothing)
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try
     End Sub
     ''' <summary>
@@ -461,7 +461,7 @@ Public Class FrmAnbarLevel
                 Next
             Next
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try
     End Sub
 
@@ -501,7 +501,7 @@ Public Class FrmAnbarLevel
             DGV.Rows.Add(StrLevel.Replace("   ", " — ") + Name, ManualCode, Id, Parent, level, If(ImageBytes Is Nothing, Nothing, img), IdAnbar)
             Dt1.Rows.Add(Id, StrLevel.Replace("   ", " — ") + Name)
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try
     End Sub
 
@@ -653,7 +653,7 @@ Public Class FrmAnbarLevel
             ' walk.
             CmbTwoAnbar.DataSource = Dt1
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         Finally
             TV.EndUpdate()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
@@ -672,7 +672,7 @@ Public Class FrmAnbarLevel
             Return Check
         Catch ex As Exception
             If Not ConectionBank.State = ConnectionState.Closed Then ConectionBank.Close()
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
             Return 1
         Finally
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
@@ -727,7 +727,7 @@ Public Class FrmAnbarLevel
             CommandTransaction.Rollback()
             CommandTransaction.Dispose()
             If Not ConectionBank.State = ConnectionState.Closed Then ConectionBank.Close()
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
             Return False
         Finally
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
@@ -749,7 +749,7 @@ Public Class FrmAnbarLevel
 
             Return True
         Catch ex As Exception
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
             Return True
         Finally
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
@@ -797,7 +797,7 @@ Public Class FrmAnbarLevel
             CommandTransaction.Rollback()
             CommandTransaction.Dispose()
             If Not ConectionBank.State = ConnectionState.Closed Then ConectionBank.Close()
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
             Return False
         End Try
     End Function
@@ -838,7 +838,7 @@ Public Class FrmAnbarLevel
             CommandTransaction.Rollback()
             CommandTransaction.Dispose()
             If Not ConectionBank.State = ConnectionState.Closed Then ConectionBank.Close()
-            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString())
+            GetError(ex.Message + vbCrLf + vbCrLf + ex.StackTrace, Me.Name, System.Reflection.MethodInfo.GetCurrentMethod.Name)
             Return False
         End Try
     End Function
