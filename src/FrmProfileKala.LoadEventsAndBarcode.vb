@@ -352,8 +352,7 @@ Partial Public Class FrmProfileKala
         Dim base64 As String = base64string.Replace(" ", "+")
         Dim imagebytes As Byte() = Convert.FromBase64String(base64)
         ms = New IO.MemoryStream(imagebytes)
-        Dim img As Image = Image.FromStream(ms)
-        Return img
+        Return Image.FromStream(ms)
     End Function
     Private Sub EnableOrDisable(ByVal State As Boolean)
         GroupBox1.Enabled = State

@@ -160,8 +160,7 @@ Public Class Frmmobile_HeaderAndFooter
 
     Public Shared Function byteArrayToImage(byteArrayIn As Byte()) As Image
         Dim ms As MemoryStream = New MemoryStream(byteArrayIn)
-        Dim returnImage As Image = Image.FromStream(ms)
-        Return returnImage
+        Return Image.FromStream(ms)
     End Function
 
     ''' <summary>
@@ -318,8 +317,7 @@ Public Class Frmmobile_HeaderAndFooter
     Public Function ImageToString(Img As Image)
         Dim converter As New ImageConverter()
         Dim result As Byte() = CType(converter.ConvertTo(Img, GetType(Byte())), Byte())
-        Dim base64String As String = Convert.ToBase64String(result)
-        Return base64String
+        Return Convert.ToBase64String(result)
     End Function
 
     ''' <summary>
