@@ -285,7 +285,6 @@ Public Class FrmAlmasExitSanad
 
             Dim xlEnd As String = CheckSheet.Cells(j, ).Address(RowAbsolute:=False, ColumnAbsolute:=False)
             Dim MyChar As Char
-            Dim LstLettre As New List(Of Char)
             Dim LstNumb As New List(Of Char)
 
             Dim Letr As String = ""

@@ -274,7 +274,6 @@ Public Class FrmGardeshKala
             ' When ExpState or PartNumber is 1, Batch is selected and grouped on. Each item can
             ' then produce one row per batch, and the batch is passed on to GetCostChargeExp.
             Dim Date_Forosh As String = IIf(ExpState = 1 Or PartNumber = 1, ",Batch", "")
-            Dim Date_Forosh2 As String = IIf(ExpState = 1 Or PartNumber = 1, "Batch", "")
             Dim Date_Forosh3 As String = IIf(ExpState = 1 Or PartNumber = 1, ",ISNULL(Batch,'') as Batch", "")
             Dim Str_date1 As String = ""
             If ChkTime.Checked And ChkAzDate.Checked Then

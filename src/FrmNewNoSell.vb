@@ -105,7 +105,6 @@ Public Class FrmNewNoSell
     ''' </summary>
     Private Sub GetInfo()
         Try
-            Dim Dv As New DataView
             Dim ds As New DataSet
             Dim sqldat As New SqlDataAdapter
             ds.Clear()

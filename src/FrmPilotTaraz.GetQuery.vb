@@ -125,7 +125,6 @@ Partial Public Class FrmPilotTaraz
             End If
 
 
-            Dim Chktmom As Int32 = 0
             ' The combo text is compared with Items(0) to Items(7) in this order. The position of
             ' an item decides which account level is queried, so reordering the combo items
             ' changes the report. Text that equals none of the items leaves Q empty. If the combo

@@ -40,7 +40,6 @@ Public Class FrmShowGetPaySanadR
     End Sub
     Private Sub calculate()
         Dim allDis = 0.0
-        Dim allpay = 0.0
         Dim allcash = 0.0
         Dim allmon = 0.0
         Dim cnt = 0.0

@@ -57,7 +57,6 @@ Public Class FrmSodPart
                 Me.TxtIdPart.Text = ""
             End If
         Catch ex As Exception
-            Dim str As String = "0"
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, Me.Name, "TextBox1_KeyPress")
         End Try
     End Sub
@@ -180,7 +179,6 @@ Public Class FrmSodPart
             _Where = _Where.Substring(0, _Where.Length - 3)
 
         End If
-        Dim _WhereNoKala As String = ""
         Dim _WhereNoKala2 As String = ""
 
         ' ChkNo drops grouped rows where nothing moved: opening equals closing and every movement

@@ -706,7 +706,6 @@ Public Class FrmStoreAddVariable
             End If
             Dim Dt_res = Creat_Table_Product.Clone
             Dim Dr As DataRow = Dt_res.NewRow
-            Dim spi As Double = 0
             For Each _Item As String In StrIdKala.Split(",")
                 Dr = Dt_res.NewRow
                 Dr.Item("Id") = 1

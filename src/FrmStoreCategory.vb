@@ -543,7 +543,6 @@ Public Class FrmStoreCategory
 
             Dim sdaOneCategory As New SqlClient.SqlDataAdapter("select Id,Name,[Image] from tblOneCategory order by id", ConectionBank)
             sdaOneCategory.Fill(dtOneCategory)
-            Dim _newid = 0
             Dim dr1 As DataRow
             Dim newCatId As Long = 0
             Dim sdaTwoCategory As SqlClient.SqlDataAdapter

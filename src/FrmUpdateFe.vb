@@ -85,10 +85,6 @@ Public Class FrmUpdateFe
             Dim Str As String = ""
             Dim IdMasterTafsilCostSale As Long = 0
             Dim IdMasterTafsilCostPerchase As Long = 0
-            Dim IdKolMoeinKala As Long = 0 ' To Find Moein With next feature And Similar Cost 
-            Dim CostKalaRate As Double = 0
-            Dim CostSPKalaRate As Double = 0
-            Dim EndMonKalaRate As Double = 0
             Dim IdMasterTafsilServiceSell As Long = 0
             If TypeSanad = 3 Then ' فاکتور فروش
                 NameTableSodkala = "ListFactorSell"
@@ -126,7 +122,6 @@ Public Class FrmUpdateFe
             End If
             Dim AllEndMon As Double = 0
             If TypeSanad = 6 Then
-                Dim SearchStrEndMonKala As String = ""
                 ' The same rule applies to damage: without STSystemAccountingKala = 0 the cost
                 ' stays 0.
                 If STSystemAccountingKala = 0 Then
@@ -199,10 +194,8 @@ Public Class FrmUpdateFe
                 Dim MonAddedValue As Long = tb.Rows(0)("MonAddedValue")
                 Dim MonAdd As Long = tb.Rows(0)("MonAdd")
                 Dim MonDec As Long = tb.Rows(0)("MonDec")
-                Dim MonForMoeinCodingKala As Long = Mon
                 AllEndMon = Mon
                 Dim MonCostKalaWithoutDiscount As Long = Mon - DarsadDiscountKala
-                Dim MonCostKala As Long = Mon
                 Dim MonCostKalaWithDiscount As Long = Mon - DarsadDiscountKala + MonAddedValue
 
                 Dim Cash As Long = tb.Rows(0)("Cash")

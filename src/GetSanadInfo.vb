@@ -218,7 +218,6 @@ Partial Friend Class GetSanadInfo
     End Sub
 
     Friend Sub GetQuery(IdSanad As Long, StateSanad As String)
-        Dim TafsilUpdate As String = ""
         ' A configured reference of 0 falls back to the fixed default, and the same holds for the
         ' cheque reference below.
         Dim refrenceGet As Long = If(GetDefaultRefrence(StateSanad, 1) = 0, 602003, GetDefaultRefrence(StateSanad, 1))

@@ -13,7 +13,6 @@ Partial Public Class InsertSanadToTaxPeriod
         Dim IdSanadBes As Long = 0
         Dim IdSanadBed As Long = 0
         Dim Dtbl As New DataTable
-        Dim DR As SqlClient.SqlDataReader
         ' Closing first means the transaction always starts on a freshly opened connection.
         If NewConectionBankToTax.State <> ConnectionState.Closed Then Call NewConectionBankToTax.Close()
         If NewConectionBankToTax.State <> ConnectionState.Open Then Call NewConectionBankToTax.Open()

@@ -9,7 +9,6 @@ Partial Public Class InsertSanadToTaxPeriod
     ''' </summary>
     Public Function InsertPeopleToPeople(ByVal PrimIdSanad As Long, ByVal DBNameNewPeriod As String, ByVal OldDbname As String, ByVal TypeSanad As String, ByVal InsertType As Integer) As TransferResult
         Dim tr As New TransferResult
-        Dim lRet As Long
 
         ' Closing first means the connection always starts from a fresh open, whatever state
         ' earlier calls left it in.

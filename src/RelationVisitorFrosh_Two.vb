@@ -214,7 +214,6 @@ Public Class RelationVisitorFrosh_Two
         DGV3.Columns("Cln_Group2").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
         If EDIT <> 0 Then
             Try
-                Dim KalaeMain As Long = 0
                 If ConectionBank.State <> ConnectionState.Open Then
                     ConectionBank.Open()
                 End If
