@@ -375,7 +375,6 @@ Public Class FrmUpdateFe
             ' reference the credit line. For the other types the two sides are swapped.
             Dim Ref1 As Double = If(TypeSanad = 3 Or TypeSanad = 6, IdMasterTafsilCostSale, IdMasterTafsilCostPerchase)
             Dim Ref2 As Double = If(TypeSanad = 3 Or TypeSanad = 6, IdMasterTafsilCostPerchase, IdMasterTafsilCostSale)
-            Dim Count As Double = AllEndMon
             ' These are characters four to six of the reference's text, sent as Idmoein. Example:
             ' 123456 gives "456". A reference shorter than six characters throws here, and the
             ' Catch below reports it. Ref1 is a Double, but whole values print without a decimal
@@ -388,18 +387,18 @@ Public Class FrmUpdateFe
             ' The key is IdListSanad plus Refrence. When such lines already exist, only their Bed
             ' is overwritten, on every matching line. When none exists, a line is inserted with
             ' Bes 0.
-            Using cmd As New SqlCommand("IF EXISTS (select 1 from ItemSanadDouble where IdListSanad=" & IdSanad & " and Refrence=" & Ref1 & ") UPDATE ItemSanadDouble SET Bed=" & CDbl(Count) & " where IdListSanad=" & IdSanad & " and Refrence=" & Ref1 & " " &
+            Using cmd As New SqlCommand("IF EXISTS (select 1 from ItemSanadDouble where IdListSanad=" & IdSanad & " and Refrence=" & Ref1 & ") UPDATE ItemSanadDouble SET Bed=" & AllEndMon & " where IdListSanad=" & IdSanad & " and Refrence=" & Ref1 & " " &
                                         "ELSE INSERT INTO ItemSanadDouble(Article,Idmoein,Turning,moeinName,IdTafsil,TafsilName,Refrence,IdCenter1,CenterName1,IdCenter2,CenterName2,State,Bed,Bes,ArticleDesc,IdListSanad,FollowUpId,FollowUpDate,FloatMoeinName,FloatMoeinRef,FloatTafsilName,FloatTafsilRef,ItemIdRelation ) VALUES (0,'" & Moein & "',null,(select nam from define_coding where refrence=" & Ref1 & "),0000,''," &
-                                        Ref1 & ",null,null,null,null,0," & CDbl(Count) & ",0,N''," &
+                                        Ref1 & ",null,null,null,null,0," & AllEndMon & ",0,N''," &
                                         IdSanad & ",null,null," & IIf(hasNewFloatingCoding, "(select nam from define_coding where refrence=" & Ref1 & ")", "null") & "," & IIf(hasNewFloatingCoding, Ref1, "null") & ",null,null,null)", ConectionBank)
                 cmd.ExecuteNonQuery()
             End Using
 
-            ' The credit line receives the same Count as the debit line above, so the two cost
+            ' The credit line receives the same amount as the debit line above, so the two cost
             ' lines of the voucher stay equal.
-            Using cmd As New SqlCommand("IF EXISTS (select 1 from ItemSanadDouble where IdListSanad=" & IdSanad & " and Refrence=" & Ref2 & ") UPDATE ItemSanadDouble SET Bes=" & CDbl(Count) & " where IdListSanad=" & IdSanad & " and Refrence=" & Ref2 & " " &
+            Using cmd As New SqlCommand("IF EXISTS (select 1 from ItemSanadDouble where IdListSanad=" & IdSanad & " and Refrence=" & Ref2 & ") UPDATE ItemSanadDouble SET Bes=" & AllEndMon & " where IdListSanad=" & IdSanad & " and Refrence=" & Ref2 & " " &
                                          "ELSE INSERT INTO ItemSanadDouble(Article,Idmoein,Turning,moeinName,IdTafsil,TafsilName,Refrence,IdCenter1,CenterName1,IdCenter2,CenterName2,State,Bed,Bes,ArticleDesc,IdListSanad,FollowUpId,FollowUpDate,FloatMoeinName,FloatMoeinRef,FloatTafsilName,FloatTafsilRef,ItemIdRelation ) VALUES (0,'" & Moein2 & "',null,(select nam from define_coding where refrence=" & Ref2 & "),0000,''," &
-                                         Ref2 & ",null,null,null,null,0,0," & CDbl(Count) & ",N''," &
+                                         Ref2 & ",null,null,null,null,0,0," & AllEndMon & ",N''," &
                                          IdSanad & ",null,null," & IIf(hasNewFloatingCoding, "(select nam from define_coding where refrence=" & Ref2 & ")", "null") & "," & IIf(hasNewFloatingCoding, Ref2, "null") & ",null,null,null)", ConectionBank)
                 cmd.ExecuteNonQuery()
             End Using
