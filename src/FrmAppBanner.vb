@@ -397,8 +397,10 @@ Public Class FrmAppBanner
             For Each Row As DataRow In dt.Rows
 
                 bitmap = StringToImage(Row("BannerImage"))
-                If bitmap IsNot Nothing Then bitmap.Save(ImagePath & "\Banner_" & Row("BannerType").ToString & "_" & Row("BannerNumber").ToString & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
-                If bitmap IsNot Nothing Then bitmap.Dispose()
+                If bitmap IsNot Nothing Then
+                    bitmap.Save(ImagePath & "\Banner_" & Row("BannerType").ToString & "_" & Row("BannerNumber").ToString & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                    bitmap.Dispose()
+                End If
             Next
             MessageBox.Show("ذخیره سازی بنرها در مسیر با موفقیت انجام شد", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Me.Enabled = True
