@@ -19,7 +19,6 @@ Public Class FrmCalcCostLevel
             End If
             ' A No keeps the dialog open; only Yes reaches Close.
             If MessageBox.Show("بر اساس این سیاست، قیمت کل ستون های انتخاب شده تغییر خواهد کرد. آیا مایل به انجام این کار هستید", "توجه", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then
-                hasChanged = False
                 Exit Sub
             End If
 
