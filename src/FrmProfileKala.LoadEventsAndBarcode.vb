@@ -402,17 +402,14 @@ Partial Public Class FrmProfileKala
                         DK_KOL = 0
                     End If
                     Red.Close()
-                    If ConectionBank.State = 0 = False Then
-                        ConectionBank.Close()
-                    End If
                 Else
-                    If ConectionBank.State = 0 = False Then
-                        ConectionBank.Close()
-                    End If
                     Tmp_OneGroup = ""
                     Tmp_TwoGroup = ""
                     Tmp_Namkala = ""
                     namAnbar = ""
+                End If
+                If ConectionBank.State = 0 = False Then
+                    ConectionBank.Close()
                 End If
             End If
         Catch ex As Exception
