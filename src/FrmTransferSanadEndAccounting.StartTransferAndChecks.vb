@@ -206,12 +206,10 @@ Partial Public Class FrmTransferSanadEndAccounting
                 End If
             ElseIf idType = 11 Or idType = 12 Then
                 Dim Idchk = GetIdChk_that_AllsanadRelated_NotSend(autoId, DbNameTaxPeriod)
+                Dim warnChk As String = ""
                 If Idchk <> "" Then
-                    result.ErrorMessage = "ارسال سند دریافت و پرداخت با شماره " & autoId & " امکان پذیر نیست به این دلیل که وضعیت چک های مربوط به این سند با اسناد " & Idchk & "در ارتباط هست که بایستی آن اسناد نیز ارسال شوند، آیا مایل به ادامه کار هستید. "
-                Else
-                    result.ErrorMessage = ""
+                    warnChk = "ارسال سند دریافت و پرداخت با شماره " & autoId & " امکان پذیر نیست به این دلیل که وضعیت چک های مربوط به این سند با اسناد " & Idchk & "در ارتباط هست که بایستی آن اسناد نیز ارسال شوند، آیا مایل به ادامه کار هستید. "
                 End If
-                Dim warnChk As String = result.ErrorMessage
                 result = ins.InsertGetPay(autoId, If(idType = 11, 0, 1), DbNameTaxPeriod, DbNameCurrentPeriod, idType, insertType)
                 result.ErrorMessage = result.ErrorMessage & warnChk
             ElseIf idType >= 0 And idType <= 8 Or idType = 27 Or idType = 28 Or idType = 29 Then
@@ -241,12 +239,10 @@ Partial Public Class FrmTransferSanadEndAccounting
                     End If
                 End If
                 Dim IdInExitfactor = Find_FactorInExitFactor_NotSend(autoId, DbNameTaxPeriod)
+                Dim warnExit As String = ""
                 If IdInExitfactor <> "" Then
-                    result.ErrorMessage = "تعدادی از فاکتورهای خروجی مورد نظر به شماره " & autoId & " به دوره مقصد انتقال داده نشده است،  خروجی مورد نظر بدون این فاکتورها انتقال داده شود ، لیست فاکتورها : " & IdInExitfactor
-                Else
-                    result.ErrorMessage = ""
+                    warnExit = "تعدادی از فاکتورهای خروجی مورد نظر به شماره " & autoId & " به دوره مقصد انتقال داده نشده است،  خروجی مورد نظر بدون این فاکتورها انتقال داده شود ، لیست فاکتورها : " & IdInExitfactor
                 End If
-                Dim warnExit As String = result.ErrorMessage
                 result = ins.InsertExitfactor(autoId, DbNameTaxPeriod, DbNameCurrentPeriod, idType, insertType)
                 result.ErrorMessage = result.ErrorMessage & warnExit
             Else
