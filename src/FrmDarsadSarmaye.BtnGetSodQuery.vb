@@ -132,19 +132,18 @@ Partial Public Class FrmDarsadSarmaye
             ' needs the same column count and order in every branch it joins. The INNER JOIN gives
             ' one row per transfer line; the SELECT DISTINCT around the list collapses them to one
             ' per product.
-            extraTransAztoCyvovo = " union all " +
-                                           "SELECT Define_Kala.Ex_date " +
-                                           ",Define_Kala.Id " +
-                                           ",Define_Kala.DK " +
-                                           ",Define_Kala.Nam " +
-                                           ",Define_Kala.IdCodeOne " +
-                                           ",Define_Kala.IdCodeTwo " +
-                                           ",Define_Kala.Activ " + If(RdoVizheh.Checked = True, ", tranlate_anbar.Batch " + If(ExpState = 1, " ,(case when tranlate_anbar.ShamsiExp is null then '' else tranlate_anbar.ShamsiExp end) as ShamsiExp,(case when tranlate_anbar.MiladiExp is null then '' else tranlate_anbar.MiladiExp end) as MiladiExp ", ""), "") +
-                                           "FROM Define_Kala " +
-                                           "INNER JOIN tranlate_anbar ON tranlate_anbar.IdKala = Define_Kala.Id  "
-            extraTransAztoCyvovoNoBatch = " union all " +
-                                           "SELECT Define_Kala.Ex_date ,Define_Kala.Id ,Define_Kala.DK ,Define_Kala.Nam ,Define_Kala.IdCodeOne ,Define_Kala.IdCodeTwo ,Define_Kala.Activ " +
-                                           "FROM Define_Kala INNER JOIN tranlate_anbar ON tranlate_anbar.IdKala = Define_Kala.Id  "
+            Dim transKalaColumns = " union all " +
+                                   "SELECT Define_Kala.Ex_date " +
+                                   ",Define_Kala.Id " +
+                                   ",Define_Kala.DK " +
+                                   ",Define_Kala.Nam " +
+                                   ",Define_Kala.IdCodeOne " +
+                                   ",Define_Kala.IdCodeTwo " +
+                                   ",Define_Kala.Activ "
+            Dim transKalaFrom = "FROM Define_Kala " +
+                                "INNER JOIN tranlate_anbar ON tranlate_anbar.IdKala = Define_Kala.Id  "
+            extraTransAztoCyvovo = transKalaColumns + If(RdoVizheh.Checked = True, ", tranlate_anbar.Batch " + If(ExpState = 1, " ,(case when tranlate_anbar.ShamsiExp is null then '' else tranlate_anbar.ShamsiExp end) as ShamsiExp,(case when tranlate_anbar.MiladiExp is null then '' else tranlate_anbar.MiladiExp end) as MiladiExp ", ""), "") + transKalaFrom
+            extraTransAztoCyvovoNoBatch = transKalaColumns + transKalaFrom
         End If
 
         If ChkTime.Checked = False Or (ChkAzDate.Checked = False And ChkTaDate.Checked = True) Then
