@@ -722,16 +722,17 @@ Partial Public Class InsertSanadToTaxPeriod
                             End Using
                             If tmpTable51.Rows.Count > 0 Then
                                 For j As Integer = 0 To tmpTable51.Rows.Count - 1
+                                    Dim HavalehDesc As String = If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")), "", CStr(tmpTable51.Rows(j).Item("HavalehDesc")))
                                     '-------add Moein_Bank Havale_former
 
                                     Using Command As New SqlCommand("INSERT Moein_Bank (D_date,disc,mon,T,IDBank,IdUser,Idpos) VALUES(@D_date,@disc,@mon,@T,@IDBank,@IdUser,@Idpos);SELECT @@IDENTITY", PublicFunction.NewConectionBankToTax)
                                         Command.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = PrimDate
                                         If StateFactor = "1" Then
-                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
+                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(String.IsNullOrEmpty(HavalehDesc), "", " - " & HavalehDesc)
                                         ElseIf StateFactor = "8" Then
-                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
+                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(String.IsNullOrEmpty(HavalehDesc), "", " - " & HavalehDesc)
                                         Else
-                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", " - " & tmpTable51.Rows(j).Item("HavalehDesc"))
+                                            Command.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = TextDes2 & TextDes1 & NewIdSanad & If(String.IsNullOrEmpty(HavalehDesc), "", " - " & HavalehDesc)
 
                                         End If
                                         ' Each bank row takes its amount and bank from its own
@@ -756,7 +757,7 @@ Partial Public Class InsertSanadToTaxPeriod
                                         Command.Parameters.AddWithValue("@Idbank", SqlDbType.BigInt).Value = CLng(tmpTable51.Rows(j).Item("Idbank"))
                                         Command.Parameters.AddWithValue("@MonHavaleh", SqlDbType.Float).Value = CDbl(tmpTable51.Rows(j).Item("MonHavaleh"))
                                         Command.Parameters.AddWithValue("@FollowUpId", SqlDbType.NVarChar).Value = If(IsDBNull(tmpTable51.Rows(j).Item("FollowUpId")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("FollowUpId")), "", tmpTable51.Rows(j).Item("FollowUpId"))
-                                        Command.Parameters.AddWithValue("@HavalehDesc", SqlDbType.NVarChar).Value = If(IsDBNull(tmpTable51.Rows(j).Item("HavalehDesc")) OrElse String.IsNullOrEmpty(tmpTable51.Rows(j).Item("HavalehDesc")), "", tmpTable51.Rows(j).Item("HavalehDesc"))
+                                        Command.Parameters.AddWithValue("@HavalehDesc", SqlDbType.NVarChar).Value = HavalehDesc
                                         ' Each copied havaleh_Id row points at its own bank row
                                         ' and at the single party transfer entry, and its
                                         ' IdsanadRelation is set to the target id.
