@@ -226,8 +226,7 @@ Partial Public Class FrmAdd_EditeBimehManagement
     ''' <summary>
     ''' Accepts only three "/"-separated parts, with a year of 2 or 4 characters no smaller than
     ''' 1300, a month from 1 to 12, and a day from 1 to 31. Day 31 is accepted for every month.
-    ''' Because Or does not short-circuit, every part is converted. A non-numeric part makes it
-    ''' return False.
+    ''' A non-numeric part makes it return False.
     ''' </summary>
     Private Function DateFormat(ByVal TmpDate As String) As Boolean
         Dim retSTR As Boolean = True
@@ -237,8 +236,8 @@ Partial Public Class FrmAdd_EditeBimehManagement
             retSTR = False
             Return retSTR
         End If
-        Dim n As Long
-        If Not (Long.TryParse(Dd(0), n) AndAlso Long.TryParse(Dd(1), n) AndAlso Long.TryParse(Dd(2), n)) OrElse (Not ((Dd(0).Length = 2) Or (Dd(0).Length = 4)) Or Convert.ToInt64(Dd(0)) < 1300 Or Convert.ToInt64(Dd(1)) < 1 Or Convert.ToInt64(Dd(1)) > 12 Or Convert.ToInt64(Dd(2)) < 1 Or Convert.ToInt64(Dd(2)) > 31) Then
+        Dim y, m, d As Long
+        If Not (Long.TryParse(Dd(0), y) AndAlso Long.TryParse(Dd(1), m) AndAlso Long.TryParse(Dd(2), d)) OrElse Not (Dd(0).Length = 2 Or Dd(0).Length = 4) OrElse y < 1300 OrElse m < 1 OrElse m > 12 OrElse d < 1 OrElse d > 31 Then
             MessageBox.Show("تاریخ  وارد شده صحییح نمی باشد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
             retSTR = False
         End If
