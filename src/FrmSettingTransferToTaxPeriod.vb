@@ -11,52 +11,49 @@ Public Class FrmSettingTransferToTaxPeriod
     Dim strarry() As String
     Private IpMabda As String = ""
     Private Function ConnectionTest(ByVal Con_Str As String) As Boolean
-        Dim Conn As SqlClient.SqlConnection = Nothing
         Try
             ' DoEvents lets the progress image repaint before Open, which can block for up to the
             ' 30-second Connection Timeout.
             System.Windows.Forms.Application.DoEvents()
-            Conn = New SqlClient.SqlConnection(Con_Str)
-            System.Windows.Forms.Application.DoEvents()
-            Conn.Open()
-            System.Windows.Forms.Application.DoEvents()
+            Using Conn As New SqlClient.SqlConnection(Con_Str)
+                System.Windows.Forms.Application.DoEvents()
+                Conn.Open()
+                System.Windows.Forms.Application.DoEvents()
 
-            Using cmd As New SqlClient.SqlCommand("SELECT name FROM sysdatabases", Conn)
-                Dim dr As SqlClient.SqlDataReader = Nothing
+                Using cmd As New SqlClient.SqlCommand("SELECT name FROM sysdatabases", Conn)
+                    Dim dr As SqlClient.SqlDataReader = Nothing
 
-                dr = cmd.ExecuteReader
+                    dr = cmd.ExecuteReader
 
-                If dr.HasRows Then
-                    While dr.Read()
-                        ' The server is accepted only if it hosts a database named
-                        ' MANAGE_CYVOVO, compared case-insensitively through UCase.
-                        If UCase(dr("name")) = "MANAGE_CYVOVO" Then
-                            Conn.Close()
-                            ' ClearPool discards the pooled physical connection so the test
-                            ' connection is not kept open on that server.
-                            SqlClient.SqlConnection.ClearPool(Conn)
-                            Conn.Dispose()
-                            Return True
-                        End If
-                    End While
-                    Conn.Close()
-                    SqlClient.SqlConnection.ClearPool(Conn)
-                    Conn.Dispose()
+                    If dr.HasRows Then
+                        While dr.Read()
+                            ' The server is accepted only if it hosts a database named
+                            ' MANAGE_CYVOVO, compared case-insensitively through UCase.
+                            If UCase(dr("name")) = "MANAGE_CYVOVO" Then
+                                Conn.Close()
+                                ' ClearPool discards the pooled physical connection so the test
+                                ' connection is not kept open on that server.
+                                SqlClient.SqlConnection.ClearPool(Conn)
+                                Conn.Dispose()
+                                Return True
+                            End If
+                        End While
+                        Conn.Close()
+                        SqlClient.SqlConnection.ClearPool(Conn)
+                        Conn.Dispose()
 
-                    Return False
-                Else
-                    Conn.Close()
-                    SqlClient.SqlConnection.ClearPool(Conn)
-                    Conn.Dispose()
-                    Return False
-                End If
+                        Return False
+                    Else
+                        Conn.Close()
+                        SqlClient.SqlConnection.ClearPool(Conn)
+                        Conn.Dispose()
+                        Return False
+                    End If
 
 
+                End Using
             End Using
         Catch ex As Exception
-            If Conn IsNot Nothing Then
-                Conn.Dispose()
-            End If
             Return False
         End Try
 
@@ -133,7 +130,6 @@ Public Class FrmSettingTransferToTaxPeriod
                 End Using
                 con.Close()
                 SqlClient.SqlConnection.ClearPool(con)
-                con.Dispose()
             End Using
 
             CmbPeriod.DataSource = dsP
@@ -161,7 +157,6 @@ Public Class FrmSettingTransferToTaxPeriod
                 End Using
                 con.Close()
                 SqlClient.SqlConnection.ClearPool(con)
-                con.Dispose()
             End Using
 
             CmbPeriod.DataSource = dsP
@@ -185,7 +180,6 @@ Public Class FrmSettingTransferToTaxPeriod
                 End Using
                 con.Close()
                 SqlClient.SqlConnection.ClearPool(con)
-                con.Dispose()
             End Using
 
             CmbAccount.DataSource = ds
