@@ -50,37 +50,33 @@ Partial Public Class FrmStoreImageSync
     End Sub
 
     Private Async Function GetProduct(ByVal Id) As Task(Of BOL.StoreObjectProperties.ProductBatchCreate)
-        Try
 
 
-            ' These ServicePointManager settings are process-wide and stay in force for every
-            ' later connection, not just this request.
-            If SiteProtocol = "HTTPS" Then
-                'مخصوص سایت های دارای اس اس ال
-                ServicePointManager.Expect100Continue = True
-                ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
-                ServicePointManager.DefaultConnectionLimit = 9999
-            End If
+        ' These ServicePointManager settings are process-wide and stay in force for every
+        ' later connection, not just this request.
+        If SiteProtocol = "HTTPS" Then
+            'مخصوص سایت های دارای اس اس ال
+            ServicePointManager.Expect100Continue = True
+            ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
+            ServicePointManager.DefaultConnectionLimit = 9999
+        End If
 
-            Using client As New HttpClient
-                Using response = Await client.GetAsync(New Uri(SiteName & "/wp-json/wc/v3/products/" & Id & "/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass))
-                    If response.IsSuccessStatusCode Then
+        Using client As New HttpClient
+            Using response = Await client.GetAsync(New Uri(SiteName & "/wp-json/wc/v3/products/" & Id & "/?consumer_key=" & WoUser & "&consumer_secret=" & WoPass))
+                If response.IsSuccessStatusCode Then
 
-                        Dim strResult = Await response.Content.ReadAsStringAsync()
+                    Dim strResult = Await response.Content.ReadAsStringAsync()
 
-                        Return JsonConvert.DeserializeObject(Of BOL.StoreObjectProperties.ProductBatchCreate)(strResult)
-                    Else
+                    Return JsonConvert.DeserializeObject(Of BOL.StoreObjectProperties.ProductBatchCreate)(strResult)
+                Else
 
 
-                    End If
-
-                End Using
+                End If
 
             End Using
 
-        Catch ex As Exception
-            Throw
-        End Try
+        End Using
+
         ' Reached on a non-success status.
         Return Nothing
     End Function
