@@ -153,7 +153,7 @@ resendLoop:
                 End If
                 ' The loop ends after the first page that holds fewer than PackedSize products,
                 ' or after the page that holds the last product.
-                If ProductBatchUpdates.GetRange(PageNum * StoreObjectProperties.PackedSize, ProductCount).Count < StoreObjectProperties.PackedSize OrElse ((PageNum + 1) * StoreObjectProperties.PackedSize) >= ProductBatchUpdates.Count Then
+                If (PageNum + 1) * StoreObjectProperties.PackedSize >= ProductBatchUpdates.Count Then
                     moreitem = False
                 End If
 
