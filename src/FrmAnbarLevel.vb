@@ -115,9 +115,6 @@ Public Class FrmAnbarLevel
             End If
 
         End If
-        ' Called last so that the access rights override any buttons that the New or Edit paths
-        ' re-enabled.
-        SetButton()
     End Sub
     ''' <summary>
     ''' Turns off New, Edit and Delete according to characters 1, 2 and 3 of the access string,
