@@ -24,14 +24,12 @@ Partial Public Class FrmTTMSExport
             ' this method returns, so later number and date formatting on this thread is affected
             ' too.
             Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
-            If SaveFileD.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+            ' Stops on Cancel or when the dialog returns no file name, so no Excel work is done.
+            If SaveFileD.ShowDialog = Windows.Forms.DialogResult.Cancel OrElse SaveFileD.FileName = "" Then
                 app.Quit()
                 releaseObject(app)
                 Exit Sub
             End If
-
-            ' Stops when the dialog returns no file name, so no Excel work is done.
-            If SaveFileD.FileName = "" Then app.Quit() : releaseObject(app) : Exit Sub
 
             wb = app.Workbooks.Add(misValue)
             ' Each sheet is added after the current last sheet, so ws1 to ws4 appear in that order
