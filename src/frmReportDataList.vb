@@ -113,6 +113,7 @@ Public Class frmReportDataList
                 MessageBox.Show("گروه ویژه مورد نظر گزارش را انتخاب کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
+            Dim GroupToSave As String = If(cbxReportType.SelectedIndex = 3, "", StrGroup)
             ' SelectedValue holds the ReportType member name, which is parsed back into the enum.
             Dim reportType As CustomReportType = DirectCast([Enum].Parse(GetType(CustomReportType), CStr(cbxReportType.SelectedValue)), CustomReportType)
             Dim reportBuffer As Byte() = Nothing
@@ -125,16 +126,16 @@ Public Class frmReportDataList
                         MessageBox.Show("مسیر فایل گزارش را مشخص کنید", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Exit Sub
                     End If
-                    Call CustomReportData.Add(reportType, chxIsDefault.Checked, txtDesc.Text, reportBuffer, If(cbxReportType.SelectedIndex = 3, "", StrGroup))
+                    Call CustomReportData.Add(reportType, chxIsDefault.Checked, txtDesc.Text, reportBuffer, GroupToSave)
                 Case ListActivity.EditItem
                     If txtFilePath.Text = "" Then
-                        CustomReportData.Edit(_currentSelectedID, reportType, chxIsDefault.Checked, txtDesc.Text, If(cbxReportType.SelectedIndex = 3, "", StrGroup))
+                        CustomReportData.Edit(_currentSelectedID, reportType, chxIsDefault.Checked, txtDesc.Text, GroupToSave)
                     Else
                         ' A new file replaces the stored one, so the old temporary file is deleted
                         ' first. With no new file, the other Edit overload keeps the stored report
                         ' bytes.
                         CustomReportData.DeleteTemproryFile(_list.Where(Function(num) num.ID = _currentSelectedID).Select(Function(num) num).First)
-                        CustomReportData.Edit(_currentSelectedID, reportType, chxIsDefault.Checked, reportBuffer, txtDesc.Text, If(cbxReportType.SelectedIndex = 3, "", StrGroup))
+                        CustomReportData.Edit(_currentSelectedID, reportType, chxIsDefault.Checked, reportBuffer, txtDesc.Text, GroupToSave)
                     End If
 
             End Select
