@@ -112,7 +112,7 @@ Partial Public Class InsertSanadToTaxPeriod
             End Using
             Using cmdBox As New SqlClient.SqlCommand("INSERT " & DBNameNewPeriod & ".dbo.Moein_Box (D_date,disc,mon,T,IdBox,IdUser) VALUES(@D_date,@disc,@mon,@T,@IdBox,@IdUser);SELECT @@IDENTITY;", NewConectionBankToTax)
                 cmdBox.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = dtSanadBank.Rows(0)("D_date")
-                cmdBox.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(TypeSanad = 18, "انتقال از صندوق به بانک بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").ToString.Trim.Trim, "انتقال از بانک به صندوق بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").ToString.Trim)
+                cmdBox.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(TypeSanad = 18, "انتقال از صندوق به بانک بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").ToString.Trim, "انتقال از بانک به صندوق بابت سند" & NewIdsanad & "-" & dtSanadBank.Rows(0)("Disc").ToString.Trim)
                 cmdBox.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(dtSanadBank.Rows(0)("Mon"))
                 cmdBox.Parameters.AddWithValue("@T", SqlDbType.BigInt).Value = If(TypeSanad = 18, 1, 0)
                 cmdBox.Parameters.AddWithValue("@IDBox", SqlDbType.BigInt).Value = CLng(dtSanadBank.Rows(0)("IDBox"))
