@@ -7,6 +7,11 @@ Partial Public Class FrmDarsadCostKala
     Inherits System.Windows.Forms.Form
 
 
+    ''' <summary>Rounds a price up to the next multiple of five (a last digit of 0 or 5 is kept).</summary>
+    Private Shared Function RoundUpToFive(ByVal V As Object) As Object
+        Return If(((V Mod 10) = 0 Or (V Mod 10) = 5), V, If(V Mod 10 < 5, (Math.Floor(CDbl(V) / 10) * 10) + 5, (Math.Floor(CDbl(V) / 10) * 10) + 10))
+    End Function
+
     ''' <summary>
     ''' Recalculates the current grid row on every change of the cell editor txt_dgv. Editing a
     ''' markup sets its price. Editing a price sets its markup. Editing the purchase price,
@@ -67,7 +72,7 @@ Partial Public Class FrmDarsadCostKala
                     ' Rounds up to the next multiple of five. A last digit of 0 or 5 is kept, 1 to
                     ' 4 goes to 5, and 6 to 9 goes to the next ten. A final cost of 1230 at 10%
                     ' gives 1353, stored as 1355, and 1357 would become 1360.
-                    DGV("Cln_Cost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_Cost", DGV.CurrentRow.Index).Value), 0, If(((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10) = 5, DGV("Cln_Cost", DGV.CurrentRow.Index).Value, If((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_Cost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_Cost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10)))
+                    DGV("Cln_Cost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_Cost", DGV.CurrentRow.Index).Value), 0, RoundUpToFive(DGV("Cln_Cost", DGV.CurrentRow.Index).Value))
 
                 End If
 
@@ -82,7 +87,7 @@ Partial Public Class FrmDarsadCostKala
                 Else
 
                     DGV("Cln_BCost", DGV.CurrentRow.Index).Value = ((DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value * txt_dgv.Text) / 100) + DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value
-                    DGV("Cln_BCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_BCost", DGV.CurrentRow.Index).Value), 0, If(((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10) = 5, DGV("Cln_BCost", DGV.CurrentRow.Index).Value, If((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_BCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_BCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10)))
+                    DGV("Cln_BCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_BCost", DGV.CurrentRow.Index).Value), 0, RoundUpToFive(DGV("Cln_BCost", DGV.CurrentRow.Index).Value))
                 End If
 
             ElseIf DGV.CurrentCell.ColumnIndex = DGV.Columns("ClnDarsad3").Index Then
@@ -96,7 +101,7 @@ Partial Public Class FrmDarsadCostKala
                 Else
 
                     DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = ((DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value * txt_dgv.Text) / 100) + DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value
-                    DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value), 0, If(((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10) = 5, DGV("Cln_EndCost", DGV.CurrentRow.Index).Value, If((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10)))
+                    DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value), 0, RoundUpToFive(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value))
                 End If
 
             ElseIf DGV.CurrentCell.ColumnIndex = DGV.Columns("Clndarsad4").Index Then
@@ -110,7 +115,7 @@ Partial Public Class FrmDarsadCostKala
                     DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = 0
                 Else
                     DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = ((DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value * txt_dgv.Text) / 100) + DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value
-                    DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value), 0, If(((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10) = 5, DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value, If((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) / 10) * 10) + 10)))
+                    DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value), 0, RoundUpToFive(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value))
                 End If
 
             ElseIf DGV.CurrentCell.ColumnIndex = DGV.Columns("ClnDarsad5").Index Then
@@ -123,7 +128,7 @@ Partial Public Class FrmDarsadCostKala
                     DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = 0
                 Else
                     DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = ((DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value * txt_dgv.Text) / 100) + DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value
-                    DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value), 0, If(((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10) = 5, DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value, If((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) / 10) * 10) + 10)))
+                    DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value), 0, RoundUpToFive(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value))
                 End If
 
 
@@ -266,16 +271,16 @@ Partial Public Class FrmDarsadCostKala
                 ' This is the same rounding up to a multiple of five as in the markup branches.
                 ' The value is always a number here, because the line above stores either 0 or the
                 ' computed price.
-                DGV("Cln_Cost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_Cost", DGV.CurrentRow.Index).Value, If((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_Cost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_Cost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_Cost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_Cost", DGV.CurrentRow.Index).Value)
                 DGV("Cln_BCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad2", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad2", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value))) * CDbl(DGV("ClnDarsad2", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_BCost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_BCost", DGV.CurrentRow.Index).Value, If((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_BCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_BCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_BCost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_BCost", DGV.CurrentRow.Index).Value)
                 DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad3", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad3", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value))) * CDbl(DGV("ClnDarsad3", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_EndCost", DGV.CurrentRow.Index).Value, If((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value)
 
                 DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Clndarsad4", DGV.CurrentRow.Index).Value) Or DGV("Clndarsad4", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value))) * CDbl(DGV("Clndarsad4", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = If((((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value, If((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value)
                 DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad5", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad5", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value))) * CDbl(DGV("ClnDarsad5", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_PackagingCost", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = If((((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value, If((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value)
 
 
             ElseIf DGV.CurrentCell.ColumnIndex = DGV.Columns("Cln_PackagingCost").Index Then
@@ -296,16 +301,16 @@ Partial Public Class FrmDarsadCostKala
                 ' prices.
                 DGV("Cln_CostFinal", DGV.CurrentRow.Index).Value = CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value))
                 DGV("Cln_Cost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad1", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad1", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value))) * CDbl(DGV("ClnDarsad1", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_Cost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_Cost", DGV.CurrentRow.Index).Value, If((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_Cost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_Cost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_Cost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_Cost", DGV.CurrentRow.Index).Value)
                 DGV("Cln_BCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad2", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad2", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value))) * CDbl(DGV("ClnDarsad2", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_BCost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_BCost", DGV.CurrentRow.Index).Value, If((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_BCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_BCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_BCost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_BCost", DGV.CurrentRow.Index).Value)
                 DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad3", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad3", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value))) * CDbl(DGV("ClnDarsad3", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_EndCost", DGV.CurrentRow.Index).Value, If((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value)
 
                 DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Clndarsad4", DGV.CurrentRow.Index).Value) Or DGV("Clndarsad4", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value))) * CDbl(DGV("Clndarsad4", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = If((((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value, If((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value)
                 DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad5", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad5", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value))) * CDbl(DGV("ClnDarsad5", DGV.CurrentRow.Index).Value) / 100) + ((CDbl(txt_dgv.Text) + If(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value Is DBNull.Value, 0, CDbl(DGV("Cln_Buy_Bazar", DGV.CurrentRow.Index).Value)))))
-                DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = If((((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value, If((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value)
 
 
             ElseIf DGV.CurrentCell.ColumnIndex = DGV.Columns("Cln_CostFinal").Index Then
@@ -326,16 +331,16 @@ Partial Public Class FrmDarsadCostKala
                 ' Here the typed final cost is the base directly, with packaging already included.
                 ' 2000 at 15% gives 2300, already a multiple of five.
                 DGV("Cln_Cost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad1", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad1", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) * CDbl(DGV("ClnDarsad1", DGV.CurrentRow.Index).Value) / 100) + CDbl(txt_dgv.Text)))
-                DGV("Cln_Cost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_Cost", DGV.CurrentRow.Index).Value, If((DGV("Cln_Cost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_Cost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_Cost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_Cost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_Cost", DGV.CurrentRow.Index).Value)
                 DGV("Cln_BCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad2", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad2", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) * CDbl(DGV("ClnDarsad2", DGV.CurrentRow.Index).Value) / 100) + CDbl(txt_dgv.Text)))
-                DGV("Cln_BCost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_BCost", DGV.CurrentRow.Index).Value, If((DGV("Cln_BCost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_BCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_BCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_BCost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_BCost", DGV.CurrentRow.Index).Value)
                 DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad3", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad3", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) * CDbl(DGV("ClnDarsad3", DGV.CurrentRow.Index).Value) / 100) + CDbl(txt_dgv.Text)))
-                DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = If((((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_EndCost", DGV.CurrentRow.Index).Value, If((DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_EndCost", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_EndCost", DGV.CurrentRow.Index).Value)
 
                 DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("Clndarsad4", DGV.CurrentRow.Index).Value) Or DGV("Clndarsad4", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) * CDbl(DGV("Clndarsad4", DGV.CurrentRow.Index).Value) / 100) + CDbl(txt_dgv.Text)))
-                DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = If((((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value, If((DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_CostLevel_4", DGV.CurrentRow.Index).Value)
                 DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = If(String.IsNullOrEmpty(DGV("ClnDarsad5", DGV.CurrentRow.Index).Value) Or DGV("ClnDarsad5", DGV.CurrentRow.Index).Value = "0", 0, ((CDbl(txt_dgv.Text) * CDbl(DGV("ClnDarsad5", DGV.CurrentRow.Index).Value) / 100) + CDbl(txt_dgv.Text)))
-                DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = If((((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10) = 0 Or ((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10) = 5), DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value, If((DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) Mod 10 < 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) / 10) * 10) + 5, (Math.Floor(CDbl(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value) / 10) * 10) + 10))
+                DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value = RoundUpToFive(DGV("Cln_CostLevel_5", DGV.CurrentRow.Index).Value)
 
             End If
 
