@@ -153,22 +153,18 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 Next
             End Using
             ' The ids used here come from ListDelayPrintArray as filled by the insert loop above.
-            ' With no rows, Substring gets a negative length and throws. This inner Catch passes
-            ' that error and any update error on, so the transaction rolls back.
-            Try
-                Dim Sanad = ""
-                ' The same last-row skip as the insert loop, so K runs over as many entries as
-                ' rows were inserted.
-                For K = 0 To DGV1.Rows.Count - 2
-                    Sanad += ListDelayPrintArray(K).IdFactor & ","
-                Next
-                Sanad = Sanad.Substring(0, Sanad.Length - 1)
-                Using OrderCmda As New SqlCommand("Update Tranlate_Anbar Set IdSanad=" & CLng(TxtSanad.Text) & " where id in (" & Sanad & ") ", ConectionBank)
-                    OrderCmda.ExecuteNonQuery()
-                End Using
-            Catch ex As Exception
-                Throw
-            End Try
+            ' With no rows, Substring gets a negative length and throws. That error, like any
+            ' update error, goes to the outer Catch, which rolls the transaction back.
+            Dim Sanad = ""
+            ' The same last-row skip as the insert loop, so K runs over as many entries as
+            ' rows were inserted.
+            For K = 0 To DGV1.Rows.Count - 2
+                Sanad += ListDelayPrintArray(K).IdFactor & ","
+            Next
+            Sanad = Sanad.Substring(0, Sanad.Length - 1)
+            Using OrderCmda As New SqlCommand("Update Tranlate_Anbar Set IdSanad=" & CLng(TxtSanad.Text) & " where id in (" & Sanad & ") ", ConectionBank)
+                OrderCmda.ExecuteNonQuery()
+            End Using
 
             scope.Commit()
             scope.Dispose()

@@ -232,56 +232,52 @@ Partial Public Class InsertSanadToTaxPeriod
                 ' own amount, bank and POS. Otherwise one bank line for the whole MonHavaleh goes
                 ' to IdBankHavaleh.
                 If IdBankHavaleh = 0 And MonHavaleh > 0 Then
-                    Try
-                        Dim DtHavaleh = New DataTable
-                        'حواله های مربوط به سند
-                        If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
-                        ' This read goes to the source database on ConectionBank, outside the
-                        ' transaction. Only the inserts below are part of it.
-                        Using cmd4 As New SqlCommand("select Idbank,MonHavaleh,FollowUpId ,HavalehDesc,IdMoeinBank,IdsanadRelation,Type_R,isnull(IdPos,0) as IdPos from havaleh_id where Type_R=12 and IdsanadRelation=" & PrimIdSanad, ConectionBank)
-                            cmd4.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.BigInt).Value = PrimIdSanad
-                            DtHavaleh.Load(cmd4.ExecuteReader)
-                        End Using
-                        If DtHavaleh.Rows.Count > 0 Then
-                            For i As Integer = 0 To DtHavaleh.Rows.Count - 1
-                                ' Each bank line takes T=StateGetPay, the same side as the box
-                                ' line for cash.
-                                Using cmd4 As New SqlCommand("INSERT " & DBNameNewPeriod & ".dbo.Moein_Bank (D_date,disc,mon,T,IDBank,IdUser,Idpos) VALUES(@D_date,@disc,@mon,@T,@IDBank,@IdUser,@Idpos);SELECT @@IDENTITY", NewConectionBankToTax)
-                                    cmd4.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = d_date
-                                    cmd4.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = Title_Sanad & IdSanadNewRecived & If(IsDBNull(DtHavaleh.Rows(i)("HavalehDesc")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("HavalehDesc")), "", " - " & DtHavaleh.Rows(i)("HavalehDesc"))
-                                    cmd4.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(DtHavaleh.Rows(i)("MonHavaleh"))
-                                    cmd4.Parameters.AddWithValue("@T", SqlDbType.Int).Value = StateGetPay
-                                    cmd4.Parameters.AddWithValue("@IDBank", SqlDbType.BigInt).Value = CLng(DtHavaleh.Rows(i)("Idbank"))
-                                    cmd4.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
-                                    ' An empty or zero POS id is stored as null.
-                                    cmd4.Parameters.AddWithValue("@Idpos", SqlDbType.BigInt).Value = If(String.IsNullOrEmpty(DtHavaleh.Rows(i)("Idpos")) Or DtHavaleh.Rows(i)("Idpos") = 0, DBNull.Value, CLng(DtHavaleh.Rows(i)("Idpos")))
-                                    cmd4.Transaction = tran
-                                    Id_BankMoeinNew = cmd4.ExecuteScalar()
-                                    cmd4.Parameters.Clear()
-                                End Using
-                                Using cmd5 As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.havaleh_Id (Idbank,MonHavaleh,FollowUpId,HavalehDesc,IdMoeinBank,IdMoeinPeople,IdsanadRelation,Type_R,Idpos) VALUES(@Idbank,@MonHavaleh,@FollowUpId,@HavalehDesc,@IdMoeinBank,@IdMoeinPeople,@IdsanadRelation,@Type_R,@Idpos)", NewConectionBankToTax)
-                                    cmd5.Parameters.AddWithValue("@Idbank", SqlDbType.BigInt).Value = CLng(DtHavaleh.Rows(i)("Idbank"))
-                                    cmd5.Parameters.AddWithValue("@MonHavaleh", SqlDbType.Float).Value = CDbl(DtHavaleh.Rows(i)("MonHavaleh"))
-                                    cmd5.Parameters.AddWithValue("@FollowUpId", SqlDbType.NVarChar).Value = If(IsDBNull(DtHavaleh.Rows(i)("FollowUpId")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("FollowUpId")), "", DtHavaleh.Rows(i)("FollowUpId"))
-                                    cmd5.Parameters.AddWithValue("@HavalehDesc", SqlDbType.NVarChar).Value = If(IsDBNull(DtHavaleh.Rows(i)("HavalehDesc")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("HavalehDesc")), "", DtHavaleh.Rows(i)("HavalehDesc"))
-                                    ' Each havaleh_Id row points to the bank line inserted just
-                                    ' above it and to the single person transfer line. A 0 id is
-                                    ' stored as null.
-                                    cmd5.Parameters.AddWithValue("@IdMoeinBank", SqlDbType.BigInt).Value = IIf(Id_BankMoeinNew = 0, DBNull.Value, Id_BankMoeinNew)
-                                    cmd5.Parameters.AddWithValue("@IdMoeinPeople", SqlDbType.BigInt).Value = IIf(IdSanadHavaleh = 0, DBNull.Value, IdSanadHavaleh)
-                                    cmd5.Parameters.AddWithValue("@IdsanadRelation", SqlDbType.BigInt).Value = IdSanadNewRecived
-                                    cmd5.Parameters.AddWithValue("@Type_R", SqlDbType.Int).Value = DtHavaleh.Rows(i)("Type_R")
-                                    cmd5.Parameters.AddWithValue("@Idpos", SqlDbType.BigInt).Value = If(String.IsNullOrEmpty(DtHavaleh.Rows(i)("IdPos")) Or DtHavaleh.Rows(i)("IdPos") = 0, DBNull.Value, CLng(DtHavaleh.Rows(i)("IdPos")))
-                                    cmd5.Transaction = tran
-                                    cmd5.ExecuteNonQuery()
-                                    cmd5.Parameters.Clear()
-                                End Using
-                            Next
-                            add = True
-                        End If
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    Dim DtHavaleh = New DataTable
+                    'حواله های مربوط به سند
+                    If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
+                    ' This read goes to the source database on ConectionBank, outside the
+                    ' transaction. Only the inserts below are part of it.
+                    Using cmd4 As New SqlCommand("select Idbank,MonHavaleh,FollowUpId ,HavalehDesc,IdMoeinBank,IdsanadRelation,Type_R,isnull(IdPos,0) as IdPos from havaleh_id where Type_R=12 and IdsanadRelation=" & PrimIdSanad, ConectionBank)
+                        cmd4.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.BigInt).Value = PrimIdSanad
+                        DtHavaleh.Load(cmd4.ExecuteReader)
+                    End Using
+                    If DtHavaleh.Rows.Count > 0 Then
+                        For i As Integer = 0 To DtHavaleh.Rows.Count - 1
+                            ' Each bank line takes T=StateGetPay, the same side as the box
+                            ' line for cash.
+                            Using cmd4 As New SqlCommand("INSERT " & DBNameNewPeriod & ".dbo.Moein_Bank (D_date,disc,mon,T,IDBank,IdUser,Idpos) VALUES(@D_date,@disc,@mon,@T,@IDBank,@IdUser,@Idpos);SELECT @@IDENTITY", NewConectionBankToTax)
+                                cmd4.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = d_date
+                                cmd4.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = Title_Sanad & IdSanadNewRecived & If(IsDBNull(DtHavaleh.Rows(i)("HavalehDesc")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("HavalehDesc")), "", " - " & DtHavaleh.Rows(i)("HavalehDesc"))
+                                cmd4.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = CDbl(DtHavaleh.Rows(i)("MonHavaleh"))
+                                cmd4.Parameters.AddWithValue("@T", SqlDbType.Int).Value = StateGetPay
+                                cmd4.Parameters.AddWithValue("@IDBank", SqlDbType.BigInt).Value = CLng(DtHavaleh.Rows(i)("Idbank"))
+                                cmd4.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = 0, DBNull.Value, Id_User)
+                                ' An empty or zero POS id is stored as null.
+                                cmd4.Parameters.AddWithValue("@Idpos", SqlDbType.BigInt).Value = If(String.IsNullOrEmpty(DtHavaleh.Rows(i)("Idpos")) Or DtHavaleh.Rows(i)("Idpos") = 0, DBNull.Value, CLng(DtHavaleh.Rows(i)("Idpos")))
+                                cmd4.Transaction = tran
+                                Id_BankMoeinNew = cmd4.ExecuteScalar()
+                                cmd4.Parameters.Clear()
+                            End Using
+                            Using cmd5 As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.havaleh_Id (Idbank,MonHavaleh,FollowUpId,HavalehDesc,IdMoeinBank,IdMoeinPeople,IdsanadRelation,Type_R,Idpos) VALUES(@Idbank,@MonHavaleh,@FollowUpId,@HavalehDesc,@IdMoeinBank,@IdMoeinPeople,@IdsanadRelation,@Type_R,@Idpos)", NewConectionBankToTax)
+                                cmd5.Parameters.AddWithValue("@Idbank", SqlDbType.BigInt).Value = CLng(DtHavaleh.Rows(i)("Idbank"))
+                                cmd5.Parameters.AddWithValue("@MonHavaleh", SqlDbType.Float).Value = CDbl(DtHavaleh.Rows(i)("MonHavaleh"))
+                                cmd5.Parameters.AddWithValue("@FollowUpId", SqlDbType.NVarChar).Value = If(IsDBNull(DtHavaleh.Rows(i)("FollowUpId")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("FollowUpId")), "", DtHavaleh.Rows(i)("FollowUpId"))
+                                cmd5.Parameters.AddWithValue("@HavalehDesc", SqlDbType.NVarChar).Value = If(IsDBNull(DtHavaleh.Rows(i)("HavalehDesc")) OrElse String.IsNullOrEmpty(DtHavaleh.Rows(i)("HavalehDesc")), "", DtHavaleh.Rows(i)("HavalehDesc"))
+                                ' Each havaleh_Id row points to the bank line inserted just
+                                ' above it and to the single person transfer line. A 0 id is
+                                ' stored as null.
+                                cmd5.Parameters.AddWithValue("@IdMoeinBank", SqlDbType.BigInt).Value = IIf(Id_BankMoeinNew = 0, DBNull.Value, Id_BankMoeinNew)
+                                cmd5.Parameters.AddWithValue("@IdMoeinPeople", SqlDbType.BigInt).Value = IIf(IdSanadHavaleh = 0, DBNull.Value, IdSanadHavaleh)
+                                cmd5.Parameters.AddWithValue("@IdsanadRelation", SqlDbType.BigInt).Value = IdSanadNewRecived
+                                cmd5.Parameters.AddWithValue("@Type_R", SqlDbType.Int).Value = DtHavaleh.Rows(i)("Type_R")
+                                cmd5.Parameters.AddWithValue("@Idpos", SqlDbType.BigInt).Value = If(String.IsNullOrEmpty(DtHavaleh.Rows(i)("IdPos")) Or DtHavaleh.Rows(i)("IdPos") = 0, DBNull.Value, CLng(DtHavaleh.Rows(i)("IdPos")))
+                                cmd5.Transaction = tran
+                                cmd5.ExecuteNonQuery()
+                                cmd5.Parameters.Clear()
+                            End Using
+                        Next
+                        add = True
+                    End If
                 Else
 
                     Using Cmd3 As New SqlCommand("INSERT " & DBNameNewPeriod & ".dbo.Moein_Bank (D_date,disc,mon,T,IDBank,IdUser,Idpos) VALUES(@D_date,@disc,@mon,@T,@IDBank,@IdUser,@Idpos);SELECT @@IDENTITY", NewConectionBankToTax)
@@ -317,114 +313,108 @@ Partial Public Class InsertSanadToTaxPeriod
             'Insert Cheques
             Dim dttt = New DataTable
             If MonPayChk > 0 Or MonSellChk > 0 Then
-                Try
-                    ' Cheques come from two sources. Rows with st=0 are cheques whose Type or
-                    ' Current_Type is 12 and whose where_type column holds this voucher number.
-                    ' For payments only (StateGetPay=1), rows with st=1 are added: cheques of Kind
-                    ' 0 whose own where_type column is 0 but whose Chk_State history names this
-                    ' voucher with Current_State 2. Both halves skip any cheque whose id already
-                    ' appears as IdSourcePeriod in the new period, so each cheque is copied at
-                    ' most once, however often the transfer is run.
-                    Using cmd12 As New SqlCommand("SELECT st=0 , Id FROM " & OldDbname & ".dbo.Chk_Get_Pay Where  (Type = 12 or Current_Type=12) and  " & where_type & "=@PrimIdSanad " _
-                                                  & " and Chk_Get_Pay.id not in (select isnull(IdSourcePeriod,0) from  " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where IdSourcePeriod  is not null) " & If(StateGetPay = 1, " AND NOT(Kind=0 AND Current_Kind=1 and [Type]=12 and Number_Type<>0)", "") _
-                                                  & If(StateGetPay = 1, " union all SELECT st=1,chk.Id FROM " & OldDbname & ".dbo.Chk_Get_Pay chk INNER JOIN " & OldDbname & ".dbo.Chk_State Chk_S ON chk.ID = Chk_S.Id WHERE ( Chk_S." & where_type & "=@PrimIdSanad AND Chk_S.Current_State = 2  and chk." & where_type & "=0)" _
-                                                  & " AND chk.kind = 0 and chk.id not in (select isnull(IdSourcePeriod,0) from  " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where IdSourcePeriod  is not null)" _
-                                                  & " AND NOT(chk.Kind=0 AND chk.Current_Kind=1)", ""), NewConectionBankToTax)
-                        cmd12.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.BigInt).Value = PrimIdSanad
-                        cmd12.Transaction = tran
-                        dttt.Load(cmd12.ExecuteReader)
-                        If dttt.Rows.Count > 0 Then
-                            ' NewId carries each cheque's new-period id past the commit, where
-                            ' InsertSanad_ChangeChk and Update_Chk_StateWithId receive the old and
-                            ' new ids in pairs.
-                            If Not dttt.Columns.Contains("NewId") Then dttt.Columns.Add("NewId", System.Type.GetType("System.Double"))
-                            For i As Integer = 0 To dttt.Rows.Count - 1
-                                ' Starts as the source id. With InsertType 1 it stays that way
-                                ' because the id is copied; otherwise it is replaced by the new
-                                ' identity.
-                                Dim NewIdChk As Long = dttt.Rows(i)("Id")
-                                Dim ChkInserted As Boolean = True
-                                If InsertType = 1 Then
+                ' Cheques come from two sources. Rows with st=0 are cheques whose Type or
+                ' Current_Type is 12 and whose where_type column holds this voucher number.
+                ' For payments only (StateGetPay=1), rows with st=1 are added: cheques of Kind
+                ' 0 whose own where_type column is 0 but whose Chk_State history names this
+                ' voucher with Current_State 2. Both halves skip any cheque whose id already
+                ' appears as IdSourcePeriod in the new period, so each cheque is copied at
+                ' most once, however often the transfer is run.
+                Using cmd12 As New SqlCommand("SELECT st=0 , Id FROM " & OldDbname & ".dbo.Chk_Get_Pay Where  (Type = 12 or Current_Type=12) and  " & where_type & "=@PrimIdSanad " _
+                                              & " and Chk_Get_Pay.id not in (select isnull(IdSourcePeriod,0) from  " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where IdSourcePeriod  is not null) " & If(StateGetPay = 1, " AND NOT(Kind=0 AND Current_Kind=1 and [Type]=12 and Number_Type<>0)", "") _
+                                              & If(StateGetPay = 1, " union all SELECT st=1,chk.Id FROM " & OldDbname & ".dbo.Chk_Get_Pay chk INNER JOIN " & OldDbname & ".dbo.Chk_State Chk_S ON chk.ID = Chk_S.Id WHERE ( Chk_S." & where_type & "=@PrimIdSanad AND Chk_S.Current_State = 2  and chk." & where_type & "=0)" _
+                                              & " AND chk.kind = 0 and chk.id not in (select isnull(IdSourcePeriod,0) from  " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where IdSourcePeriod  is not null)" _
+                                              & " AND NOT(chk.Kind=0 AND chk.Current_Kind=1)", ""), NewConectionBankToTax)
+                    cmd12.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.BigInt).Value = PrimIdSanad
+                    cmd12.Transaction = tran
+                    dttt.Load(cmd12.ExecuteReader)
+                    If dttt.Rows.Count > 0 Then
+                        ' NewId carries each cheque's new-period id past the commit, where
+                        ' InsertSanad_ChangeChk and Update_Chk_StateWithId receive the old and
+                        ' new ids in pairs.
+                        If Not dttt.Columns.Contains("NewId") Then dttt.Columns.Add("NewId", System.Type.GetType("System.Double"))
+                        For i As Integer = 0 To dttt.Rows.Count - 1
+                            ' Starts as the source id. With InsertType 1 it stays that way
+                            ' because the id is copied; otherwise it is replaced by the new
+                            ' identity.
+                            Dim NewIdChk As Long = dttt.Rows(i)("Id")
+                            Dim ChkInserted As Boolean = True
+                            If InsertType = 1 Then
 
-                                    ' This branch keeps the source cheque id. The row is skipped
-                                    ' when the new period already holds a cheque with the same
-                                    ' NumChk, GetDate and PayDate. COLLATE is forced on both sides
-                                    ' so the comparison works across the two databases even if
-                                    ' their default collations differ. st=0 rows re-check the
-                                    ' voucher column; st=1 rows match by id only, since their own
-                                    ' column is 0.
-                                    Using cmd12ins As New SqlCommand("SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Chk_Get_Pay ON;" _
-                                       & "INSERT INTO " & DBNameNewPeriod & ".dbo.Chk_Get_Pay ( [id],[GetDate] ,[PayDate] ,[MoneyChk] ,[NumChk] ,[Kind] ,[Current_Kind] ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ," _
-                                       & "[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser] ,[refrence],SayadiNumber,Owner_cheque,Box_Id" _
-                                       & " ,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting],IdSourcePeriod) SELECT  [id],[GetDate] ,[PayDate] ,[MoneyChk] ,[NumChk] ,[Kind] ,[Current_Kind]" _
-                                       & " ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ,[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser]" _
-                                       & " ,[refrence],SayadiNumber,Owner_cheque,Box_Id,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting]," & dttt.Rows(i)("Id") & " FROM " & OldDbname & ".dbo.Chk_Get_Pay Old WHERE  old.Id = " & dttt.Rows(i)("Id") & If(dttt.Rows(i)("st") = 0, " and " & where_type & " = @PrimIdSanad ", " ") _
-                                       & " AND NumChk COLLATE SQL_Latin1_General_CP1_CI_AS NOT IN ( SELECT NumChk FROM " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where [GetDate] COLLATE SQL_Latin1_General_CP1_CI_AS" _
-                                       & " =Old.[GetDate] and [PayDate] COLLATE SQL_Latin1_General_CP1_CI_AS =Old.[PayDate]  ) ;SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Chk_Get_Pay OFF;" _
-                                       & "SELECT COUNT(*) FROM " & DBNameNewPeriod & ".dbo.Chk_Get_Pay WHERE id = @IdChk AND IdSourcePeriod = @IdChk;", NewConectionBankToTax)
-                                        cmd12ins.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
-                                        cmd12ins.Parameters.AddWithValue("@IdChk", SqlDbType.BigInt).Value = dttt.Rows(i)("Id")
-                                        cmd12ins.Transaction = tran
-                                        ChkInserted = CInt(cmd12ins.ExecuteScalar()) > 0
-                                    End Using
-                                Else
-
-                                    ' New-identity mode: the copy stores the source id in
-                                    ' IdSourcePeriod, and SCOPE_IDENTITY returns the new cheque
-                                    ' id.
-                                    Using cmd12ins As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.Chk_Get_Pay ([GetDate] ,[PayDate] ,[MoneyChk] ,[NumChk] ,[Kind] ,[Current_Kind] ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ," _
-                                       & "[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser]" _
-                                       & " ,[refrence],SayadiNumber,Owner_cheque,Box_Id,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting],IdSourcePeriod) SELECT  [GetDate] ,[PayDate] ,[MoneyChk] ,[NumChk] ,[Kind] ,[Current_Kind]" _
-                                       & " ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ,[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser]" _
-                                       & " ,[refrence],SayadiNumber,Owner_cheque,Box_Id,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting] ," & dttt.Rows(i)("Id") & " FROM " & OldDbname & ".dbo.Chk_Get_Pay Old  WHERE  old.Id = " & dttt.Rows(i)("Id") & If(dttt.Rows(i)("st") = 0, " and " & where_type & " = @PrimIdSanad ", " ") _
-                                       & ";SELECT CAST(SCOPE_IDENTITY() AS BIGINT);", NewConectionBankToTax)
-                                        cmd12ins.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
-                                        cmd12ins.Transaction = tran
-                                        NewIdChk = cmd12ins.ExecuteScalar()
-                                    End Using
-                                End If
-                                dttt.Rows(i)("NewId") = NewIdChk
-
-                                ' Runs only for directly attached cheques (st=0) and only when the
-                                ' voucher has a sold-cheque amount. It sets the target row whose
-                                ' id equals the source cheque id to Current_Kind 1 and
-                                ' Current_Type_Chk 10 under this voucher number.
-                                If MonSellChk > 0 And dttt.Rows(i)("st") = 0 Then
-                                    Using cmd12Change As New SqlCommand("Update " & DBNameNewPeriod & ".dbo.Chk_Get_Pay set Current_Number_Type=@PrimIdSanad,Current_Kind=1,Current_Type_Chk=10 where id=" & NewIdChk, NewConectionBankToTax)
-                                        cmd12Change.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
-                                        cmd12Change.Transaction = tran
-                                        cmd12Change.ExecuteNonQuery()
-                                    End Using
-
-                                End If
-
-                                ' The cheque's Chk_Id details and its whole chk_state history are
-                                ' copied under NewIdChk, so they stay keyed to the cheque in the
-                                ' new period.
-                                If ChkInserted Then
-                                Using cmd13 As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.Chk_Id ( [Id] ,[IdPeople] ,[Current_IdPeople] ,[IdBank] ,[D_date] ,[IdAmval] ,[IdDaramad] ,[Idsarmayeh] ,[D_date2] )" _
-                                               & " SELECT " & NewIdChk & " As Id,[IdPeople] ,[Current_IdPeople] ,[IdBank] ,[D_date] ,[IdAmval] ,[IdDaramad] ,[Idsarmayeh] ,[D_date2] FROM " _
-                                               & OldDbname & ".dbo.Chk_Id WHERE  id= " & dttt.Rows(i)("Id"), NewConectionBankToTax)
-                                    cmd13.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
-                                    cmd13.Transaction = tran
-                                    cmd13.ExecuteNonQuery()
+                                ' This branch keeps the source cheque id. The row is skipped
+                                ' when the new period already holds a cheque with the same
+                                ' NumChk, GetDate and PayDate. COLLATE is forced on both sides
+                                ' so the comparison works across the two databases even if
+                                ' their default collations differ. st=0 rows re-check the
+                                ' voucher column; st=1 rows match by id only, since their own
+                                ' column is 0.
+                                Using cmd12ins As New SqlCommand("SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Chk_Get_Pay ON;" _
+                                   & "INSERT INTO " & DBNameNewPeriod & ".dbo.Chk_Get_Pay ( [id],[GetDate] ,[PayDate] ,[MoneyChk] ,[NumChk] ,[Kind] ,[Current_Kind] ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ," _
+                                   & "[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser] ,[refrence],SayadiNumber,Owner_cheque,Box_Id" _
+                                   & " ,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting],IdSourcePeriod) SELECT  [id],[GetDate] ,[PayDate] ,[MoneyChk] ,[NumChk] ,[Kind] ,[Current_Kind]" _
+                                   & " ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ,[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser]" _
+                                   & " ,[refrence],SayadiNumber,Owner_cheque,Box_Id,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting]," & dttt.Rows(i)("Id") & " FROM " & OldDbname & ".dbo.Chk_Get_Pay Old WHERE  old.Id = " & dttt.Rows(i)("Id") & If(dttt.Rows(i)("st") = 0, " and " & where_type & " = @PrimIdSanad ", " ") _
+                                   & " AND NumChk COLLATE SQL_Latin1_General_CP1_CI_AS NOT IN ( SELECT NumChk FROM " & DBNameNewPeriod & ".dbo.Chk_Get_Pay where [GetDate] COLLATE SQL_Latin1_General_CP1_CI_AS" _
+                                   & " =Old.[GetDate] and [PayDate] COLLATE SQL_Latin1_General_CP1_CI_AS =Old.[PayDate]  ) ;SET IDENTITY_INSERT " & DBNameNewPeriod & ".dbo.Chk_Get_Pay OFF;" _
+                                   & "SELECT COUNT(*) FROM " & DBNameNewPeriod & ".dbo.Chk_Get_Pay WHERE id = @IdChk AND IdSourcePeriod = @IdChk;", NewConectionBankToTax)
+                                    cmd12ins.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
+                                    cmd12ins.Parameters.AddWithValue("@IdChk", SqlDbType.BigInt).Value = dttt.Rows(i)("Id")
+                                    cmd12ins.Transaction = tran
+                                    ChkInserted = CInt(cmd12ins.ExecuteScalar()) > 0
                                 End Using
-                                Using cmd13 As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.chk_state ( [Id] ,[D_Date] ,[Current_State] ,[Disc] ,[TmpId] ,[IdUser] ,[D_date2] ,[Current_Number_Type],[C_Kind],[C_Type],[C_Type_Chk],[C_IdPeople] )" _
-                                               & " SELECT " & NewIdChk & " As Id,[D_Date] ,[Current_State] ,[Disc] ,[TmpId] ,[IdUser] ,[D_date2] ,[Current_Number_Type],[C_Kind],[C_Type],[C_Type_Chk],[C_IdPeople] FROM " _
-                                               & OldDbname & ".dbo.chk_state WHERE  id= " & dttt.Rows(i)("Id"), NewConectionBankToTax)
-                                    cmd13.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
-                                    cmd13.Transaction = tran
-                                    cmd13.ExecuteNonQuery()
+                            Else
+
+                                ' New-identity mode: the copy stores the source id in
+                                ' IdSourcePeriod, and SCOPE_IDENTITY returns the new cheque
+                                ' id.
+                                Using cmd12ins As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.Chk_Get_Pay ([GetDate] ,[PayDate] ,[MoneyChk] ,[NumChk] ,[Kind] ,[Current_Kind] ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ," _
+                                   & "[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser]" _
+                                   & " ,[refrence],SayadiNumber,Owner_cheque,Box_Id,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting],IdSourcePeriod) SELECT  [GetDate] ,[PayDate] ,[MoneyChk] ,[NumChk] ,[Kind] ,[Current_Kind]" _
+                                   & " ,[Shobeh] ,[N_Bank] ,[Number_N] ,[Disc] ,[State] ,[Current_State] ,[Activ] ,[Type] ,[Number_Type] ,[Current_Type] ,[Current_Number_Type] ,[Number_Note] ,[Type_Chk] ,[Current_Type_Chk] ,[IdUser]" _
+                                   & " ,[refrence],SayadiNumber,Owner_cheque,Box_Id,[StEndAccounting],[KindEndAccounting],[CurrentKindEndAccounting] ," & dttt.Rows(i)("Id") & " FROM " & OldDbname & ".dbo.Chk_Get_Pay Old  WHERE  old.Id = " & dttt.Rows(i)("Id") & If(dttt.Rows(i)("st") = 0, " and " & where_type & " = @PrimIdSanad ", " ") _
+                                   & ";SELECT CAST(SCOPE_IDENTITY() AS BIGINT);", NewConectionBankToTax)
+                                    cmd12ins.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
+                                    cmd12ins.Transaction = tran
+                                    NewIdChk = cmd12ins.ExecuteScalar()
                                 End Using
-                                End If
-                            Next
-                        End If
-                    End Using
-                Catch ex As Exception
-                    tr.Success = False
-                    tr.ErrorMessage = "خطا در انتقال چک سند  دریافت و پرداخت به شماره   " & PrimIdSanad & " متن خطا:  " & ex.ToString()
-                    Throw
-                End Try
+                            End If
+                            dttt.Rows(i)("NewId") = NewIdChk
+
+                            ' Runs only for directly attached cheques (st=0) and only when the
+                            ' voucher has a sold-cheque amount. It sets the target row whose
+                            ' id equals the source cheque id to Current_Kind 1 and
+                            ' Current_Type_Chk 10 under this voucher number.
+                            If MonSellChk > 0 And dttt.Rows(i)("st") = 0 Then
+                                Using cmd12Change As New SqlCommand("Update " & DBNameNewPeriod & ".dbo.Chk_Get_Pay set Current_Number_Type=@PrimIdSanad,Current_Kind=1,Current_Type_Chk=10 where id=" & NewIdChk, NewConectionBankToTax)
+                                    cmd12Change.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
+                                    cmd12Change.Transaction = tran
+                                    cmd12Change.ExecuteNonQuery()
+                                End Using
+
+                            End If
+
+                            ' The cheque's Chk_Id details and its whole chk_state history are
+                            ' copied under NewIdChk, so they stay keyed to the cheque in the
+                            ' new period.
+                            If ChkInserted Then
+                            Using cmd13 As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.Chk_Id ( [Id] ,[IdPeople] ,[Current_IdPeople] ,[IdBank] ,[D_date] ,[IdAmval] ,[IdDaramad] ,[Idsarmayeh] ,[D_date2] )" _
+                                           & " SELECT " & NewIdChk & " As Id,[IdPeople] ,[Current_IdPeople] ,[IdBank] ,[D_date] ,[IdAmval] ,[IdDaramad] ,[Idsarmayeh] ,[D_date2] FROM " _
+                                           & OldDbname & ".dbo.Chk_Id WHERE  id= " & dttt.Rows(i)("Id"), NewConectionBankToTax)
+                                cmd13.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
+                                cmd13.Transaction = tran
+                                cmd13.ExecuteNonQuery()
+                            End Using
+                            Using cmd13 As New SqlCommand("INSERT INTO " & DBNameNewPeriod & ".dbo.chk_state ( [Id] ,[D_Date] ,[Current_State] ,[Disc] ,[TmpId] ,[IdUser] ,[D_date2] ,[Current_Number_Type],[C_Kind],[C_Type],[C_Type_Chk],[C_IdPeople] )" _
+                                           & " SELECT " & NewIdChk & " As Id,[D_Date] ,[Current_State] ,[Disc] ,[TmpId] ,[IdUser] ,[D_date2] ,[Current_Number_Type],[C_Kind],[C_Type],[C_Type_Chk],[C_IdPeople] FROM " _
+                                           & OldDbname & ".dbo.chk_state WHERE  id= " & dttt.Rows(i)("Id"), NewConectionBankToTax)
+                                cmd13.Parameters.AddWithValue("@PrimIdSanad", SqlDbType.NVarChar).Value = PrimIdSanad
+                                cmd13.Transaction = tran
+                                cmd13.ExecuteNonQuery()
+                            End Using
+                            End If
+                        Next
+                    End If
+                End Using
             End If
             'END Insert Cheques
 

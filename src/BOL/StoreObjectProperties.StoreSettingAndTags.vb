@@ -174,18 +174,14 @@ Partial Public Class StoreObjectProperties
         End Try
     End Function
     Private Shared Async Function GetKalaRTag() As Task
-        Try
-            ' The table is cleared first so repeated loads do not append duplicate rows. After a
-            ' failed fill it stays empty.
-            StoreObjectProperties.DtKalaRTag.Clear()
-            ' Only tags linked to a shop tag are loaded. A missing variation id becomes 0, which
-            ' GetTagForkala reads as the product itself.
-            Using Da As New SqlDataAdapter("Select StoreDefineProduct.IdKala ,StoreDefineProduct.IdWp ,isnull(StoreDefineProduct.IdVariable,0) As IdVariable ,StoreTagSync.IdWpTag From StoreDefineProduct INNER Join CatalogTagRKala On CatalogTagRKala.IdKala=StoreDefineProduct.IdKala INNER Join StoreTagSync On StoreTagSync.IdTag=CatalogTagRKala.IdTag Where StoreTagSync.IdWpTag is not null", PublicFunction.DataSource)
-                Da.Fill(StoreObjectProperties.DtKalaRTag)
-            End Using
-        Catch ex As Exception
-            Throw
-        End Try
+        ' The table is cleared first so repeated loads do not append duplicate rows. After a
+        ' failed fill it stays empty.
+        StoreObjectProperties.DtKalaRTag.Clear()
+        ' Only tags linked to a shop tag are loaded. A missing variation id becomes 0, which
+        ' GetTagForkala reads as the product itself.
+        Using Da As New SqlDataAdapter("Select StoreDefineProduct.IdKala ,StoreDefineProduct.IdWp ,isnull(StoreDefineProduct.IdVariable,0) As IdVariable ,StoreTagSync.IdWpTag From StoreDefineProduct INNER Join CatalogTagRKala On CatalogTagRKala.IdKala=StoreDefineProduct.IdKala INNER Join StoreTagSync On StoreTagSync.IdTag=CatalogTagRKala.IdTag Where StoreTagSync.IdWpTag is not null", PublicFunction.DataSource)
+            Da.Fill(StoreObjectProperties.DtKalaRTag)
+        End Using
     End Function
 #End Region
 End Class
