@@ -84,12 +84,11 @@ Public Class FrmStoreCategoryR
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
 
             Dim SavedIDs As HashSet(Of Integer) = LoadSavedCategories()
-            ' A failed read has already been reported; the tree is still built, with nothing checked.
-            Dim SavedReadFailed As Boolean = (SavedIDs Is Nothing)
-            If SavedReadFailed Then SavedIDs = New HashSet(Of Integer)
-
-            ' An empty saved selection means every active category starts checked.
-            If Not SavedReadFailed AndAlso SavedIDs.Count = 0 Then
+            If SavedIDs Is Nothing Then
+                ' A failed read has already been reported; the tree is still built, with nothing checked.
+                SavedIDs = New HashSet(Of Integer)
+            ElseIf SavedIDs.Count = 0 Then
+                ' An empty saved selection means every active category starts checked.
                 For Each DR As DataRow In CategoryTable.Rows
                     SavedIDs.Add(Convert.ToInt32(DR("Id")))
                 Next
