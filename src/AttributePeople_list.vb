@@ -447,8 +447,8 @@ Public Class AttributePeople_list
                 DGV.Sort(DGV.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
             Else
                 ' Quotes are doubled for the RowFilter syntax. For example, ab'c becomes 'ab''c%'.
-                ' Wildcards and brackets are bracketed so they match as plain characters.
-                Dim searchText As String = FrmFloatingCodingList.EscapeLike(TxtSearch.Text.Trim)
+                ' Wildcards and opening brackets are bracketed so they match as plain characters.
+                Dim searchText As String = PickerEscape(TxtSearch.Text.Trim)
 
                 ' RdoAval matches the start of the attribute or value name, and RdoAll matches
                 ' anywhere in it.

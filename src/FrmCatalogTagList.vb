@@ -54,7 +54,7 @@ Public Class FrmCatalogTagList
             If Not String.IsNullOrEmpty(TxtSerch.Text.Trim) Then
                 ' Doubling single quotes keeps the filter expression valid for names containing an
                 ' apostrophe.
-                DtTag.DefaultView.RowFilter = "TagName like '%" & FrmFloatingCodingList.EscapeLike(TxtSerch.Text.Trim) & "%'"
+                DtTag.DefaultView.RowFilter = "TagName like '%" & PickerEscape(TxtSerch.Text.Trim) & "%'"
             Else
                 DtTag.DefaultView.RowFilter = ""
             End If

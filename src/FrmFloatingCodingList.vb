@@ -51,7 +51,7 @@ Public Class FrmFloatingCodingList
             ' filters are joined with "and" only when their checkbox is checked and their combo
             ' has text.
             If TextSearch.Text <> "" Then
-                finalstring = "(Refrence LIKE '%" & EscapeLike(TextSearch.Text.Trim) & "%' OR Name LIKE '%" & EscapeLike(TextSearch.Text.Trim) & "%')"
+                finalstring = "(Refrence LIKE '%" & PickerEscape(TextSearch.Text.Trim) & "%' OR Name LIKE '%" & PickerEscape(TextSearch.Text.Trim) & "%')"
 
             End If
             If ChkOne.Checked Then
@@ -81,21 +81,6 @@ Public Class FrmFloatingCodingList
 
         End Try
     End Sub
-
-    Friend Shared Function EscapeLike(ByVal s As String) As String
-        Dim sb As New System.Text.StringBuilder
-        For Each c As Char In s
-            Select Case c
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(c).Append("]")
-                Case "'"c
-                    sb.Append("''")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString()
-    End Function
 
     Friend WithEvents txt_dgv As New DataGridViewTextBoxEditingControl
     Private Sub txt_dgv_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_dgv.KeyPress

@@ -26,8 +26,8 @@ Public Class FrmStoreAttributeList
                 Dt.DefaultView.RowFilter = ""
             Else
                 ' Quotes are doubled so the RowFilter literal stays valid: O'Neil becomes O''Neil.
-                ' Wildcards and brackets are bracketed so they match as plain characters.
-                Dim SearchText As String = FrmFloatingCodingList.EscapeLike(TxtVriableName.Text)
+                ' Wildcards and opening brackets are bracketed so they match as plain characters.
+                Dim SearchText As String = PickerEscape(TxtVriableName.Text)
                 Dt.DefaultView.RowFilter = "AttributeName Like '%" & SearchText & "%' or ValueName Like '%" & SearchText & "%'"
             End If
 

@@ -18,9 +18,14 @@ Module PickerList
     ''' LIKE wildcards bracketed); "" when Text is empty.
     ''' </summary>
     Function PickerLike(Text As String, ParamArray Cols() As String) As String
-        Dim S As String = Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
+        Dim S As String = PickerEscape(Text)
         If S = "" Then Return ""
         Return String.Join(" OR ", Cols.Select(Function(C) C & " LIKE '%" & S & "%'"))
+    End Function
+
+    ''' <summary>Text made ready to go between the quotes of a RowFilter LIKE: quotes doubled, [ * and % bracketed.</summary>
+    Function PickerEscape(Text As String) As String
+        Return Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
     End Function
 
     ''' <summary>Up and Down in the search box move the current row round the grid, onto the column Col.</summary>
