@@ -446,12 +446,14 @@ Partial Public Class InsertSanadToTaxPeriod
                 ' Voucher numbers inside the texts are rewritten to the new header id. For
                 ' example, with PrimIdSanad 1520 and new id 87, "ref 1520" becomes "ref 87". With
                 ' InsertType 1 both ids are equal and the text stays the same.
-                Cmd3.Parameters.AddWithValue("@DiscHavaleh", SqlDbType.NVarChar).Value = Regex.Replace(DiscHavaleh, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
-                Cmd3.Parameters.AddWithValue("@DiscDiscount", SqlDbType.NVarChar).Value = Regex.Replace(DiscDiscount, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
-                Cmd3.Parameters.AddWithValue("@DiscChk", SqlDbType.NVarChar).Value = Regex.Replace(DiscChk, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
-                Cmd3.Parameters.AddWithValue("@DiscSellChk", SqlDbType.NVarChar).Value = Regex.Replace(DiscSellChk, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
-                Cmd3.Parameters.AddWithValue("@AllDisc", SqlDbType.NVarChar).Value = Regex.Replace(AllDisc, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
-                Cmd3.Parameters.AddWithValue("@DiscCash", SqlDbType.NVarChar).Value = Regex.Replace(DiscCash, "(?<!\d)" & PrimIdSanad & "(?!\d)", CStr(IdSanadNewRecived))
+                Dim OldIdPattern As String = "(?<!\d)" & PrimIdSanad & "(?!\d)"
+                Dim NewIdText As String = CStr(IdSanadNewRecived)
+                Cmd3.Parameters.AddWithValue("@DiscHavaleh", SqlDbType.NVarChar).Value = Regex.Replace(DiscHavaleh, OldIdPattern, NewIdText)
+                Cmd3.Parameters.AddWithValue("@DiscDiscount", SqlDbType.NVarChar).Value = Regex.Replace(DiscDiscount, OldIdPattern, NewIdText)
+                Cmd3.Parameters.AddWithValue("@DiscChk", SqlDbType.NVarChar).Value = Regex.Replace(DiscChk, OldIdPattern, NewIdText)
+                Cmd3.Parameters.AddWithValue("@DiscSellChk", SqlDbType.NVarChar).Value = Regex.Replace(DiscSellChk, OldIdPattern, NewIdText)
+                Cmd3.Parameters.AddWithValue("@AllDisc", SqlDbType.NVarChar).Value = Regex.Replace(AllDisc, OldIdPattern, NewIdText)
+                Cmd3.Parameters.AddWithValue("@DiscCash", SqlDbType.NVarChar).Value = Regex.Replace(DiscCash, OldIdPattern, NewIdText)
                 Cmd3.Parameters.AddWithValue("@sanad", SqlDbType.NVarChar).Value = sanad
                 Cmd3.Parameters.AddWithValue("@FollowUpIdHavale", SqlDbType.NVarChar).Value = If(add, DBNull.Value, FollowUpIdHavale)
                 Cmd3.Parameters.AddWithValue("@type_Reciver", SqlDbType.BigInt).Value = type_Reciver
