@@ -127,7 +127,8 @@ Partial Public Class StoreObjectProperties
             Dim Dv = Await GetData()
             Dim SetD = Await (SetData(Dv))
             Dim DtOther As New DataTable
-            ' These isnull defaults mirror the fallback values set below, so change both together.
+            ' These isnull defaults mirror the fallback values in SetStoreSettingDefaults, so change
+            ' both together.
             Using daOTher As New SqlDataAdapter("Select top 1 DescSync=isnull(DescSync,0),PackedSize=isnull(PackedSize,50),WarehouseId=isnull(WarehouseId,''),isnull(PriceUnit,0) as PriceUnit,isnull(JustSync,0) As JustSync,isnull(AutoUpdatePeriod,0) As AutoUpdatePeriod,isnull(AutoUpdateAll,0) As AutoUpdateAll,isnull(DraftProduct,0) As DraftProduct,ISNULL(ManageStock,1) As ManageStock,ISNULL(NotUpdateCategory,0) As NotUpdateCategory,isnull(NotUpdateAttribute,0) as NotUpdateAttribute from StoreSetting", PublicFunction.DataSource)
                 daOTher.Fill(DtOther)
             End Using
@@ -146,33 +147,27 @@ Partial Public Class StoreObjectProperties
                 StoreObjectProperties.NotUpdateCategory = CBool(DtOther.Rows(0)("NotUpdateCategory"))
                 StoreObjectProperties.NotUpdateAttribute = CBool(DtOther.Rows(0)("NotUpdateAttribute"))
             Else
-                StoreObjectProperties.DescSync = False
-                StoreObjectProperties.PackedSize = 50
-                StoreObjectProperties.WarehouseId = ""
-                StoreObjectProperties.PriceUnit = False
-                PublicFunction.StoreJustSync = False
-                PublicFunction.StoreAutoUpdatePeriod = 0
-                PublicFunction.StoreAutoUpdateAll = False
-                PublicFunction.StoreDraftProduct = False
-                StoreObjectProperties.StoreManageStock = True
-                StoreObjectProperties.NotUpdateCategory = False
-                StoreObjectProperties.NotUpdateAttribute = False
+                SetStoreSettingDefaults()
             End If
             DtOther.Dispose()
         Catch ex As Exception
-            StoreObjectProperties.DescSync = False
-            StoreObjectProperties.PackedSize = 50
-            StoreObjectProperties.WarehouseId = ""
-            StoreObjectProperties.PriceUnit = False
-            PublicFunction.StoreJustSync = False
-            PublicFunction.StoreAutoUpdatePeriod = 0
-            PublicFunction.StoreAutoUpdateAll = False
-            PublicFunction.StoreDraftProduct = False
-            StoreObjectProperties.StoreManageStock = True
-            StoreObjectProperties.NotUpdateCategory = False
-            StoreObjectProperties.NotUpdateAttribute = False
+            SetStoreSettingDefaults()
         End Try
     End Function
+    ''' <summary>The store settings used when StoreSetting has no row or cannot be read.</summary>
+    Private Shared Sub SetStoreSettingDefaults()
+        StoreObjectProperties.DescSync = False
+        StoreObjectProperties.PackedSize = 50
+        StoreObjectProperties.WarehouseId = ""
+        StoreObjectProperties.PriceUnit = False
+        PublicFunction.StoreJustSync = False
+        PublicFunction.StoreAutoUpdatePeriod = 0
+        PublicFunction.StoreAutoUpdateAll = False
+        PublicFunction.StoreDraftProduct = False
+        StoreObjectProperties.StoreManageStock = True
+        StoreObjectProperties.NotUpdateCategory = False
+        StoreObjectProperties.NotUpdateAttribute = False
+    End Sub
     Private Shared Async Function GetKalaRTag() As Task
         ' The table is cleared first so repeated loads do not append duplicate rows. After a
         ' failed fill it stays empty.
