@@ -57,65 +57,64 @@ Public Class FrmAlmasExitSanad
         End Try
     End Sub
     Private Sub ExiteSanad()
-        Dim ConAlmas As SqlClient.SqlConnection = Nothing
         Try
-            ConAlmas = New SqlClient.SqlConnection(AlmasConnection)
-            DGV.Rows.Clear()
-            Count1 = 1
-            Count2 = 1
-            Count3 = 1
-            ' The Insert methods fill cells by index, so the order of these adds is the cell
-            ' layout: RowID is 0 and Typ is 16. Each column is added only once, so later clicks
-            ' reuse the same columns.
-            If Not DGV.Columns.Contains(DGV.Columns("RowID")) Then DGV.Columns.Add("RowID", "RowID")
-            If Not DGV.Columns.Contains(DGV.Columns("CashCode")) Then DGV.Columns.Add("CashCode", "CashCode")
-            If Not DGV.Columns.Contains(DGV.Columns("AccBankCode")) Then DGV.Columns.Add("AccBankCode", "AccBankCode")
-            If Not DGV.Columns.Contains(DGV.Columns("Price")) Then DGV.Columns.Add("Price", "Price")
-            If Not DGV.Columns.Contains(DGV.Columns("id")) Then DGV.Columns.Add("id", "id")
-            If Not DGV.Columns.Contains(DGV.Columns("FinalDateF")) Then DGV.Columns.Add("FinalDateF", "FinalDateF")
-            If Not DGV.Columns.Contains(DGV.Columns("AccountCode")) Then DGV.Columns.Add("AccountCode", "AccountCode")
-            If Not DGV.Columns.Contains(DGV.Columns("CenterCode1D")) Then DGV.Columns.Add("CenterCode1D", "CenterCode1D")
-            If Not DGV.Columns.Contains(DGV.Columns("RowDesc")) Then DGV.Columns.Add("RowDesc", "RowDesc")
-            If Not DGV.Columns.Contains(DGV.Columns("BillAccNo")) Then DGV.Columns.Add("BillAccNo", "BillAccNo")
-            If Not DGV.Columns.Contains(DGV.Columns("BillBankName")) Then DGV.Columns.Add("BillBankName", "BillBankName")
-            If Not DGV.Columns.Contains(DGV.Columns("BillBranchName")) Then DGV.Columns.Add("BillBranchName", "BillBranchName")
-            If Not DGV.Columns.Contains(DGV.Columns("FirstPerson")) Then DGV.Columns.Add("FirstPerson", "FirstPerson")
-            If Not DGV.Columns.Contains(DGV.Columns("PaymentDesc")) Then DGV.Columns.Add("PaymentDesc", "PaymentDesc")
-            If Not DGV.Columns.Contains(DGV.Columns("custcode")) Then DGV.Columns.Add("custcode", "custcode")
-            If Not DGV.Columns.Contains(DGV.Columns("BillBookNo")) Then DGV.Columns.Add("BillBookNo", "BillBookNo")
-            '-------------------------نوع ردیف در فایل اکسل
-            If Not DGV.Columns.Contains(DGV.Columns("Typ")) Then DGV.Columns.Add("Typ", "Typ")
-            Dim Dt As New DataTable
-            If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
-            If ConAlmas.State <> ConnectionState.Open Then ConAlmas.Open()
-            For Each IdMobileSanad In CNamKala
-                Dt.Clear()
-                Using Com As New SqlCommand("SELECT Get_Pay_Sanad.IdBox ,Mobile_Get_Pay_Sanad.Id AS IdMobile ,Mobile_Get_Pay_Sanad.D_date AS MobileDate ,Get_Pay_Sanad.Cash AS SanadCash ,Get_Pay_Sanad.Idname AS IdNameSanad ,Get_Pay_Sanad.AllDisc AS AllDiscSanad ,Define_People.Nam AS PeopleName ,Get_Pay_Sanad.MonPayChk AS SanadChek ,Mobile_Chk_Get_Pay.Getdate AS MobileChkDate ,Get_Pay_Sanad.MonPayChk AS SanadChkCash ,Chk_Get_Pay.Shobeh ,Chk_Get_Pay.Number_N ,Chk_Get_Pay.NumChk ,Chk_Get_Pay.N_Bank ,Get_Pay_Sanad.MonHavaleh AS SanadHavaleh ,Get_Pay_Sanad.IdBankHavaleh ,Get_Pay_Sanad.MonHavaleh ,bankHavale = isnull(( SELECT n_bank FROM Define_Bank WHERE Define_Bank.ID = Get_Pay_Sanad.IdBankHavaleh ), '') ,isnull(Get_Pay_Sanad.DiscCash, '') AS DiscCash ,isnull(Get_Pay_Sanad.DiscChk, '') AS DiscChk ,isnull(Get_Pay_Sanad.DiscHavaleh, '') AS DiscHavaleh FROM Mobile_Get_Pay_Sanad INNER JOIN Get_Pay_Sanad ON Get_Pay_Sanad.id = Mobile_Get_Pay_Sanad.IdSanadSystem INNER JOIN Define_People ON Get_Pay_Sanad.Idname = Define_People.ID LEFT JOIN Mobile_Chk_Get_Pay ON Mobile_Chk_Get_Pay.idSanad = Mobile_Get_Pay_Sanad.id LEFT JOIN Chk_Get_Pay ON Chk_Get_Pay.Id = Mobile_Chk_Get_Pay.IdSanadSystem where Mobile_Get_Pay_Sanad.Id = @IdMobileSanad", ConectionBank)
-                    Com.Parameters.AddWithValue("@IdMobileSanad", IdMobileSanad)
-                    Dt.Load(Com.ExecuteReader)
-                End Using
-                ' Ids whose mobile receipt no longer joins to a system receipt and a person are
-                ' skipped. One receipt can give up to three rows, one for each nonzero cash,
-                ' cheque and transfer amount. Only Rows(0) is read, so when the LEFT JOINs return
-                ' one row per cheque, only the first row's cheque fields are used.
-                If Dt.Rows.Count = 0 Then
-                    Continue For
-                End If
-                'ولیو گرید 
-                '-----------------------------------------ایجاد سند دریافت از طریق نقد
-                If Dt.Rows(0)("SanadCash") <> 0 Then InsertExiteSanadCash(Dt)
-                '-----------------------------------------ایجاد سند دریافت از طریق چک
-                If Dt.Rows(0)("SanadChek") <> 0 Then InsertExiteSanadChek(Dt)
-                '-----------------------------------------ایجاد سند دریافت از طریق واریزی
-                If Dt.Rows(0)("SanadHavaleh") <> 0 Then InsertExiteSanadHavaleh(Dt)
-                If Pb.Value < Pb.Maximum Then Pb.Value += 1
-            Next
-            If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
-            If ConAlmas.State <> ConnectionState.Closed Then ConAlmas.Close()
+            Using ConAlmas As New SqlClient.SqlConnection(AlmasConnection)
+                DGV.Rows.Clear()
+                Count1 = 1
+                Count2 = 1
+                Count3 = 1
+                ' The Insert methods fill cells by index, so the order of these adds is the cell
+                ' layout: RowID is 0 and Typ is 16. Each column is added only once, so later clicks
+                ' reuse the same columns.
+                If Not DGV.Columns.Contains(DGV.Columns("RowID")) Then DGV.Columns.Add("RowID", "RowID")
+                If Not DGV.Columns.Contains(DGV.Columns("CashCode")) Then DGV.Columns.Add("CashCode", "CashCode")
+                If Not DGV.Columns.Contains(DGV.Columns("AccBankCode")) Then DGV.Columns.Add("AccBankCode", "AccBankCode")
+                If Not DGV.Columns.Contains(DGV.Columns("Price")) Then DGV.Columns.Add("Price", "Price")
+                If Not DGV.Columns.Contains(DGV.Columns("id")) Then DGV.Columns.Add("id", "id")
+                If Not DGV.Columns.Contains(DGV.Columns("FinalDateF")) Then DGV.Columns.Add("FinalDateF", "FinalDateF")
+                If Not DGV.Columns.Contains(DGV.Columns("AccountCode")) Then DGV.Columns.Add("AccountCode", "AccountCode")
+                If Not DGV.Columns.Contains(DGV.Columns("CenterCode1D")) Then DGV.Columns.Add("CenterCode1D", "CenterCode1D")
+                If Not DGV.Columns.Contains(DGV.Columns("RowDesc")) Then DGV.Columns.Add("RowDesc", "RowDesc")
+                If Not DGV.Columns.Contains(DGV.Columns("BillAccNo")) Then DGV.Columns.Add("BillAccNo", "BillAccNo")
+                If Not DGV.Columns.Contains(DGV.Columns("BillBankName")) Then DGV.Columns.Add("BillBankName", "BillBankName")
+                If Not DGV.Columns.Contains(DGV.Columns("BillBranchName")) Then DGV.Columns.Add("BillBranchName", "BillBranchName")
+                If Not DGV.Columns.Contains(DGV.Columns("FirstPerson")) Then DGV.Columns.Add("FirstPerson", "FirstPerson")
+                If Not DGV.Columns.Contains(DGV.Columns("PaymentDesc")) Then DGV.Columns.Add("PaymentDesc", "PaymentDesc")
+                If Not DGV.Columns.Contains(DGV.Columns("custcode")) Then DGV.Columns.Add("custcode", "custcode")
+                If Not DGV.Columns.Contains(DGV.Columns("BillBookNo")) Then DGV.Columns.Add("BillBookNo", "BillBookNo")
+                '-------------------------نوع ردیف در فایل اکسل
+                If Not DGV.Columns.Contains(DGV.Columns("Typ")) Then DGV.Columns.Add("Typ", "Typ")
+                Dim Dt As New DataTable
+                If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
+                If ConAlmas.State <> ConnectionState.Open Then ConAlmas.Open()
+                For Each IdMobileSanad In CNamKala
+                    Dt.Clear()
+                    Using Com As New SqlCommand("SELECT Get_Pay_Sanad.IdBox ,Mobile_Get_Pay_Sanad.Id AS IdMobile ,Mobile_Get_Pay_Sanad.D_date AS MobileDate ,Get_Pay_Sanad.Cash AS SanadCash ,Get_Pay_Sanad.Idname AS IdNameSanad ,Get_Pay_Sanad.AllDisc AS AllDiscSanad ,Define_People.Nam AS PeopleName ,Get_Pay_Sanad.MonPayChk AS SanadChek ,Mobile_Chk_Get_Pay.Getdate AS MobileChkDate ,Get_Pay_Sanad.MonPayChk AS SanadChkCash ,Chk_Get_Pay.Shobeh ,Chk_Get_Pay.Number_N ,Chk_Get_Pay.NumChk ,Chk_Get_Pay.N_Bank ,Get_Pay_Sanad.MonHavaleh AS SanadHavaleh ,Get_Pay_Sanad.IdBankHavaleh ,Get_Pay_Sanad.MonHavaleh ,bankHavale = isnull(( SELECT n_bank FROM Define_Bank WHERE Define_Bank.ID = Get_Pay_Sanad.IdBankHavaleh ), '') ,isnull(Get_Pay_Sanad.DiscCash, '') AS DiscCash ,isnull(Get_Pay_Sanad.DiscChk, '') AS DiscChk ,isnull(Get_Pay_Sanad.DiscHavaleh, '') AS DiscHavaleh FROM Mobile_Get_Pay_Sanad INNER JOIN Get_Pay_Sanad ON Get_Pay_Sanad.id = Mobile_Get_Pay_Sanad.IdSanadSystem INNER JOIN Define_People ON Get_Pay_Sanad.Idname = Define_People.ID LEFT JOIN Mobile_Chk_Get_Pay ON Mobile_Chk_Get_Pay.idSanad = Mobile_Get_Pay_Sanad.id LEFT JOIN Chk_Get_Pay ON Chk_Get_Pay.Id = Mobile_Chk_Get_Pay.IdSanadSystem where Mobile_Get_Pay_Sanad.Id = @IdMobileSanad", ConectionBank)
+                        Com.Parameters.AddWithValue("@IdMobileSanad", IdMobileSanad)
+                        Dt.Load(Com.ExecuteReader)
+                    End Using
+                    ' Ids whose mobile receipt no longer joins to a system receipt and a person are
+                    ' skipped. One receipt can give up to three rows, one for each nonzero cash,
+                    ' cheque and transfer amount. Only Rows(0) is read, so when the LEFT JOINs return
+                    ' one row per cheque, only the first row's cheque fields are used.
+                    If Dt.Rows.Count = 0 Then
+                        Continue For
+                    End If
+                    'ولیو گرید 
+                    '-----------------------------------------ایجاد سند دریافت از طریق نقد
+                    If Dt.Rows(0)("SanadCash") <> 0 Then InsertExiteSanadCash(Dt)
+                    '-----------------------------------------ایجاد سند دریافت از طریق چک
+                    If Dt.Rows(0)("SanadChek") <> 0 Then InsertExiteSanadChek(Dt)
+                    '-----------------------------------------ایجاد سند دریافت از طریق واریزی
+                    If Dt.Rows(0)("SanadHavaleh") <> 0 Then InsertExiteSanadHavaleh(Dt)
+                    If Pb.Value < Pb.Maximum Then Pb.Value += 1
+                Next
+                If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+                If ConAlmas.State <> ConnectionState.Closed Then ConAlmas.Close()
+            End Using
             ExportDTToExcel()
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
-            If ConAlmas IsNot Nothing Then ConAlmas.Dispose()
             ExportFailed = True
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "FrmAlmasExitSanad", "ExiteSanad")
         End Try
