@@ -46,9 +46,10 @@ Public Class FrmStoreAddAttributeV
                         MessageBox.Show("مقدار سطر " & CStr(Row.Index + 1) & " وارد نشده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign, False)
                         Return False
                     Else
+                        Dim RowName As String = Convert.ToString(Row.Cells("ClnName").Value).Trim
                         For Each R As DataGridViewRow In DGV.Rows
                             If Row.Index <> R.Index Then
-                                If Convert.ToString(Row.Cells("ClnName").Value).Trim <> "" AndAlso Convert.ToString(Row.Cells("ClnName").Value).Trim = Convert.ToString(R.Cells("ClnName").Value).Trim Then
+                                If RowName <> "" AndAlso RowName = Convert.ToString(R.Cells("ClnName").Value).Trim Then
                                     MessageBox.Show("مقدار سطر " & CStr(Row.Index + 1) & " تکراری وارد شده است", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign, False)
                                     Return False
                                 End If
