@@ -30,18 +30,18 @@ Partial Public Class Kardex_Kala_Exp
 
             ' Pre codes used in the query: 0 opening stock, 1 purchase, 2 purchase return, 3 sale,
             ' 4 sales return, 5 damage. 0, 1 and 4 count as input; 2, 3 and 5 count as output.
-            Dim preTranInput As Double
-            Dim preTranOutput As Double
+            Dim preTranInput As String
+            Dim preTranOutput As String
             ' Both pairs put transfer-in rows in the input columns and transfer-out rows in the
             ' output columns. The choice changes only the sort by Pre within one date. 2.5 and 3.5
             ' place transfers among the invoice types; -1 and 7 put transfer-outs first and
             ' transfer-ins last.
             If ChBoxBaseOnTransfer.Checked = True Then
-                preTranInput = 2.5
-                preTranOutput = 3.5
+                preTranInput = "2.5"
+                preTranOutput = "3.5"
             Else
-                preTranInput = 7
-                preTranOutput = -1
+                preTranInput = "7"
+                preTranOutput = "-1"
             End If
             ' PartKala is added only to the invoice-line sources, in both the subtotal and the
             ' detail sections.
@@ -140,13 +140,13 @@ Partial Public Class Kardex_Kala_Exp
                 If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                 " ,Define_PrimaryKala.Id AS Idfactor ,TransId = 0" &
                 " FROM Define_PrimaryKala WHERE IdKala = " & id & Time & " " & PartPrim & " " & Anbar & " " &
-                If(ChkAnbar.Checked = True, " UNION ALL SELECT Pre = " & preTranInput.ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                If(ChkAnbar.Checked = True, " UNION ALL SELECT Pre = " & preTranInput &
                     " ,Fe ,DarsadMon = 0 ,Iduser ,IdTwoAnbar ,Kol ,Joz ,isnull(batch, '') AS Batch ,D_date ,Disc = '' " &
                     If(PublicFunction.ExpState = 1, " ,isnull(shamsiexp, '') AS Shamsi ,isnull(miladiexp, '') AS miladi ", " ,'' AS shamsi ,'' AS miladi ") & " " &
                     If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                     " ,( CASE WHEN idsanad IS NULL THEN Tranlate_Anbar.Id ELSE Tranlate_Anbar.idsanad END ) AS Id ,Tranlate_Anbar.TransId" &
                     " FROM Tranlate_Anbar WHERE IdKala = " & id & Time & " " & PartPrim & " " & PartAnbarTran &
-                    " UNION ALL SELECT Pre = " & preTranOutput.ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                    " UNION ALL SELECT Pre = " & preTranOutput &
                     " ,Fe ,DarsadMon = 0 ,Iduser ,IdoneAnbar ,Kol ,Joz ,isnull(batch, '') AS Batch ,D_date ,Disc = '' " &
                     If(PublicFunction.ExpState = 1, " ,isnull(shamsiexp, '') AS Shamsi ,isnull(miladiexp, '') AS miladi ", " ,'' AS shamsi ,'' AS miladi ") & " " &
                     If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
@@ -193,13 +193,13 @@ Partial Public Class Kardex_Kala_Exp
                 If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                 " ,D_date ,Disc = N'موجودی اول دوره' ,id AS IdSanad ,TransId = 0" &
                 " FROM Define_PrimaryKala WHERE IdKala = " & id & Time & " " & PartPrim & " " & Anbar & " " &
-                If(ChkAnbar.Checked = True, " UNION ALL SELECT Pre = " & preTranInput.ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                If(ChkAnbar.Checked = True, " UNION ALL SELECT Pre = " & preTranInput &
                     " ,Fe ,DarsadMon = 0 ,Iduser ,IdTwoAnbar ,Kol ,Joz ,isnull(batch, '') AS batch ,isnull(MiladiExp, '') AS MiladiExp ,isnull(ShamsiExp, '') AS ShamsiExp " &
                     If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                     " ,D_date ,Disc = N'انتقالات انبار بابت سند' + Cast(( CASE WHEN idsanad IS NULL THEN Tranlate_Anbar.Id ELSE Tranlate_Anbar.idsanad END ) AS NVARCHAR(max)) + N' از ' + ( SELECT nam FROM Define_Anbar WHERE ID = IdOneAnbar ) + N' به ' + ( SELECT nam FROM Define_Anbar WHERE ID = IdTwoAnbar )" &
                     " ,( CASE WHEN idsanad IS NULL THEN Tranlate_Anbar.Id ELSE Tranlate_Anbar.idsanad END ) AS Id ,Tranlate_Anbar.TransId" &
                     " FROM Tranlate_Anbar WHERE IdKala = " & id & Time & " " & PartPrim & " " & PartAnbarTran &
-                    " UNION ALL SELECT Pre = " & preTranOutput.ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                    " UNION ALL SELECT Pre = " & preTranOutput &
                     " ,Fe ,DarsadMon = 0 ,Iduser ,IdoneAnbar ,Kol ,Joz ,isnull(batch, '') AS Batch ,isnull(MiladiExp, '') AS MiladiExp ,isnull(ShamsiExp, '') AS ShamsiExp " &
                     If(PublicFunction.SecondaryBatchState = 1, " ,'' AS SerialNumber ", "") &
                     " ,D_date ,Disc = N'انتقالات انبار بابت سند' + Cast(( CASE WHEN idsanad IS NULL THEN Tranlate_Anbar.Id ELSE Tranlate_Anbar.idsanad END ) AS NVARCHAR(max)) + N' از ' + ( SELECT nam FROM Define_Anbar WHERE ID = IdOneAnbar ) + N' به ' + ( SELECT nam FROM Define_Anbar WHERE ID = IdTwoAnbar )" &
