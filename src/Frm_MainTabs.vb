@@ -152,11 +152,9 @@ Public Class Frm_MainTabs
                 ' other failure is reported.
                 If TypeOf ex Is IOException AndAlso System.Diagnostics.Process.GetProcessesByName("WebSetting").Length > 0 Then
                     Try
-                        If System.Diagnostics.Process.GetProcessesByName("WebSetting").Length > 0 Then
-                            Dim handle As IntPtr = System.Diagnostics.Process.GetProcessesByName("WebSetting")(0).MainWindowHandle
-                            FrmMain.ShowWindow(handle.ToInt32(), 9)
-                            AppActivate(System.Diagnostics.Process.GetProcessesByName("WebSetting")(0).Id)
-                        End If
+                        Dim handle As IntPtr = System.Diagnostics.Process.GetProcessesByName("WebSetting")(0).MainWindowHandle
+                        FrmMain.ShowWindow(handle.ToInt32(), 9)
+                        AppActivate(System.Diagnostics.Process.GetProcessesByName("WebSetting")(0).Id)
                     Catch
 
                     End Try
@@ -175,11 +173,9 @@ Public Class Frm_MainTabs
             Catch ex As Exception
                 If TypeOf ex Is IOException AndAlso System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker").Length > 0 Then
                     Try
-                        If System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker").Length > 0 Then
-                            Dim handle As IntPtr = System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker")(0).MainWindowHandle
-                            FrmMain.ShowWindow(handle.ToInt32(), 9)
-                            AppActivate(System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker")(0).Id)
-                        End If
+                        Dim handle As IntPtr = System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker")(0).MainWindowHandle
+                        FrmMain.ShowWindow(handle.ToInt32(), 9)
+                        AppActivate(System.Diagnostics.Process.GetProcessesByName("LordabexCatalogMaker")(0).Id)
                     Catch
 
                     End Try
