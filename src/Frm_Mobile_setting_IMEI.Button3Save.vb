@@ -121,25 +121,20 @@ Partial Public Class Frm_Mobile_setting_IMEI
                     End Try
                 End Using
 
-                Try
-                    Using cmd As New SqlCommand(Act_Sql2, ConectionBank)
-                        cmd.Parameters.AddWithValue("@IMEI", SqlDbType.NVarChar).Value = TxtImei.Text.Trim
-                        cmd.Parameters.AddWithValue("@Type", SqlDbType.BigInt).Value = 0
-                        cmd.Parameters.AddWithValue("@IdUser", SqlDbType.Bit).Value = Txt_IdVizitor.Text
-                        cmd.Parameters.AddWithValue("@Pass", SqlDbType.Bit).Value = SecurityL.StringEncrypt(Pass, DES.CreateEncryptor)
+                Using cmd As New SqlCommand(Act_Sql2, ConectionBank)
+                    cmd.Parameters.AddWithValue("@IMEI", SqlDbType.NVarChar).Value = TxtImei.Text.Trim
+                    cmd.Parameters.AddWithValue("@Type", SqlDbType.BigInt).Value = 0
+                    cmd.Parameters.AddWithValue("@IdUser", SqlDbType.Bit).Value = Txt_IdVizitor.Text
+                    cmd.Parameters.AddWithValue("@Pass", SqlDbType.Bit).Value = SecurityL.StringEncrypt(Pass, DES.CreateEncryptor)
 
-                        If Not String.IsNullOrEmpty(str_type) Then
-                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
-                        Else
-                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
-                        End If
-                        cmd.CommandTimeout = 0
-                        cmd.ExecuteNonQuery()
-                    End Using
-
-                Catch ex As Exception
-                    Throw
-                End Try
+                    If Not String.IsNullOrEmpty(str_type) Then
+                        cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
+                    Else
+                        cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
+                    End If
+                    cmd.CommandTimeout = 0
+                    cmd.ExecuteNonQuery()
+                End Using
 
             Else
                 Try
