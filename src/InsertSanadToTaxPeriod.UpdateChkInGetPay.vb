@@ -315,8 +315,6 @@ Partial Public Class InsertSanadToTaxPeriod
                                     Next
                                 End If
                             End Using
-                        Catch ex As Exception
-                            Throw
                         Finally
                             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
                         End Try
