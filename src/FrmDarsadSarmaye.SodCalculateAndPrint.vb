@@ -36,14 +36,11 @@ Partial Public Class FrmDarsadSarmaye
                 txtMonSellAddValue = If(Read.Item("MonSellAddValue") Is DBNull.Value, 0, Read.Item("MonSellAddValue"))
                 TxtMonBuyAddValue = If(Read.Item("MonBuyAddValue") Is DBNull.Value, 0, Read.Item("MonBuyAddValue"))
             End If
-            ' The shared connection is closed again so the next call starts from a known state.
-            If ConectionBank.State <> ConnectionState.Closed Then
-                ConectionBank.Close()
-            End If
         Catch ex As Exception
             GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, "ReportsodKha", "Sod")
         Finally
             If Read IsNot Nothing Then Read.Close()
+            ' The shared connection is closed again so the next call starts from a known state.
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
         End Try
     End Sub
