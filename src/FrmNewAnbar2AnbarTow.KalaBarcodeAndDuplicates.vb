@@ -141,10 +141,6 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 End If
 
             Else
-                If (PublicFunction.ConectionBank.State <> ConnectionState.Closed) Then
-                    PublicFunction.ConectionBank.Close()
-                End If
-
                 ' When no item is found, IdKala, Idanbar, DK and TmpVahed keep their previous
                 ' values.
                 Tmp_OneGroup = ""
