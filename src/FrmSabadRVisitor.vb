@@ -273,7 +273,7 @@ Public Class FrmSabadRVisitor
             ' The audit entry is logged before Commit, so if TraceUser throws, the delete is
             ' rolled back.
             PublicFunction.TraceUser(PublicFunction.Id_User, GetDate(0), Date.Now.ToLongTimeString, "تعریف رابطه ویزیتور و سبد", "حذف", "حذف رابطه ویزیتور و سبد کالا : ویزیتور " & IdV & " و سبد " & txtSabadName.Text)
-            TR1.Commit() : TR1.Dispose()
+            TR1.Commit()
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
 
             Getvisitor()
@@ -281,7 +281,7 @@ Public Class FrmSabadRVisitor
             txtSabadName.Text = ""
             TxtVisitorName.Text = ""
         Catch ex As Exception
-            TR1.Rollback() : TR1.Dispose()
+            TR1.Rollback()
             If PublicFunction.ConectionBank.State = ConnectionState.Open Then PublicFunction.ConectionBank.Close()
             PublicFunction.GetError(ex.Message, "FrmSabadRVisitor", "btnDelVS_Click()")
         Finally
