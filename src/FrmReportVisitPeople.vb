@@ -9,7 +9,6 @@ Public Class FrmReportVisitPeople
     Dim dta_User As New SqlDataAdapter
     Private StrVisitor As String
     Private StrGroup As String
-    Private ShowApplied As Boolean
     Private Sub FrmReportVisitPeople_Load(sender As Object, e As EventArgs) Handles Me.Load
         Access_Form = Get_Access_Form("F246")
         If Not Access_Form = "-1" Then
@@ -230,27 +229,30 @@ Public Class FrmReportVisitPeople
         End Try
     End Sub
     Private Sub BtnShow_Click(sender As Object, e As EventArgs) Handles BtnShow.Click
-        ShowApplied = False
+        ApplyShowFilter()
+    End Sub
+    ''' <summary>Checks the date range and applies the filter. Returns False when a check stops it.</summary>
+    Private Function ApplyShowFilter() As Boolean
         If ChkDate.Checked Then
             ' Neither bound ticked: the "to" bound is ticked for the user and no filter is applied
             ' this time.
             If ChkAzDate.Checked = False And ChkTaDate.Checked = False Then
                 MessageBox.Show("محدوده زمانی انتخاب نشده است", "کابر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ChkTaDate.Checked = True
-                Exit Sub
+                Return False
             Else
                 If ChkAzDate.Checked And ChkTaDate.Checked Then
                     ' String comparison, with the same format rule as in Setfilter.
                     If FarsiDate1.ThisText > FarsiDate2.ThisText Then
                         MessageBox.Show("محدوده زمانی اشتباه است", "کابر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Exit Sub
+                        Return False
                     End If
                 End If
             End If
         End If
         Setfilter()
-        ShowApplied = True
-    End Sub
+        Return True
+    End Function
     Private Sub GetKey(e As KeyEventArgs)
         If e.KeyCode = Keys.Escape Then
             Me.Close()
@@ -270,8 +272,7 @@ Public Class FrmReportVisitPeople
     Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles BtnPrint.Click
         Try
             ' Runs Show first so the printed rows match the current filter.
-            BtnShow_Click(Nothing, Nothing)
-            If Not ShowApplied Then Exit Sub
+            If Not ApplyShowFilter() Then Exit Sub
             ' No rows to print: the dialog is not opened.
             If Not DGV.RowCount > 0 Then
                 Txtname.Focus()
