@@ -127,11 +127,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
                     cmd.Parameters.AddWithValue("@IdUser", SqlDbType.Bit).Value = Txt_IdVizitor.Text
                     cmd.Parameters.AddWithValue("@Pass", SqlDbType.Bit).Value = SecurityL.StringEncrypt(Pass, DES.CreateEncryptor)
 
-                    If Not String.IsNullOrEmpty(str_type) Then
-                        cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
-                    Else
-                        cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
-                    End If
+                    cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(str_type), CObj(DBNull.Value), str_type)
                     cmd.CommandTimeout = 0
                     cmd.ExecuteNonQuery()
                 End Using
@@ -171,11 +167,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
                         cmd.Parameters.AddWithValue("@Type", SqlDbType.BigInt).Value = 1
                         cmd.Parameters.AddWithValue("@IdUser", SqlDbType.Bit).Value = Txt_IdMoaze.Text
                         cmd.Parameters.AddWithValue("@Pass", SqlDbType.Bit).Value = SecurityL.StringEncrypt(Pass2, DES.CreateEncryptor)
-                        If Not String.IsNullOrEmpty(str_type) Then
-                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
-                        Else
-                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
-                        End If
+                        cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(str_type), CObj(DBNull.Value), str_type)
                         cmd.CommandTimeout = 0
                         cmd.ExecuteNonQuery()
                     End Using
@@ -220,11 +212,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
                         cmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = Txt_IdUser.Text
                         cmd.Parameters.AddWithValue("@Pass", SqlDbType.VarBinary).Value = SecurityL.StringEncrypt(Pass4, DES.CreateEncryptor)
 
-                        If Not String.IsNullOrEmpty(str_type) Then
-                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
-                        Else
-                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
-                        End If
+                        cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(str_type), CObj(DBNull.Value), str_type)
                         cmd.CommandTimeout = 0
                         cmd.ExecuteNonQuery()
                     End Using
@@ -266,11 +254,7 @@ Partial Public Class Frm_Mobile_setting_IMEI
                         cmd.Parameters.AddWithValue("@Type", SqlDbType.BigInt).Value = 3
                         cmd.Parameters.AddWithValue("@IdUser", SqlDbType.Bit).Value = TxtIdDriver.Text
                         cmd.Parameters.AddWithValue("@Pass", SqlDbType.Bit).Value = SecurityL.StringEncrypt(Pass3, DES.CreateEncryptor)
-                        If Not String.IsNullOrEmpty(str_type) Then
-                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = str_type
-                        Else
-                            cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = DBNull.Value
-                        End If
+                        cmd.Parameters.AddWithValue("@OldIMEI", SqlDbType.NVarChar).Value = If(String.IsNullOrEmpty(str_type), CObj(DBNull.Value), str_type)
                         cmd.CommandTimeout = 0
                         cmd.ExecuteNonQuery()
                     End Using
