@@ -205,6 +205,8 @@ Partial Public Class InsertSanadToTaxPeriod
                 tb_Sanad_AddDecBox.Load(CMD.ExecuteReader)
             End Using
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            ' An IdUser of 0 is stored as NULL, both in the document and in the ledger row.
+            Dim IdUserOrNull As Object = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") Is DBNull.Value OrElse tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
 
 
             If InsertType = 1 Then
@@ -223,8 +225,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     ' Written as NULL here and filled in below once the Moein_Box row exists. Each
                     ' row needs the other's id, so they cannot be inserted in one step.
                     CMD.Parameters.AddWithValue("@IDsanadBox", SqlDbType.BigInt).Value = DBNull.Value
-                    ' An IdUser of 0 is stored as NULL, both here and in the ledger row.
-                    CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") Is DBNull.Value OrElse tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
+                    CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IdUserOrNull
                     CMD.Parameters.AddWithValue("@Flag", SqlDbType.Int).Value = tb_Sanad_AddDecBox.Rows(0)("Flag")
                     CMD.Parameters.AddWithValue("@IdSourcePeriod", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("ID")
                     CMD.Transaction = Trans
@@ -241,7 +242,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     CMD.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("Mon")
                     CMD.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = tb_Sanad_AddDecBox.Rows(0)("Disc")
                     CMD.Parameters.AddWithValue("@IDsanadBox", SqlDbType.BigInt).Value = DBNull.Value
-                    CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") Is DBNull.Value OrElse tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
+                    CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IdUserOrNull
                     CMD.Parameters.AddWithValue("@Flag", SqlDbType.Int).Value = tb_Sanad_AddDecBox.Rows(0)("Flag")
                     CMD.Parameters.AddWithValue("@IdSourcePeriod", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("ID")
                     CMD.Transaction = Trans
@@ -259,7 +260,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 CMD.Parameters.AddWithValue("@mon", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("Mon")
                 CMD.Parameters.AddWithValue("@T", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("Flag")
                 CMD.Parameters.AddWithValue("@IDBox", SqlDbType.BigInt).Value = tb_Sanad_AddDecBox.Rows(0)("IDBox")
-                CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(tb_Sanad_AddDecBox.Rows(0)("IdUser") Is DBNull.Value OrElse tb_Sanad_AddDecBox.Rows(0)("IdUser") = 0, DBNull.Value, tb_Sanad_AddDecBox.Rows(0)("IdUser"))
+                CMD.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IdUserOrNull
                 CMD.Transaction = Trans
                 MoeinBoxId = CMD.ExecuteScalar
             End Using
