@@ -170,7 +170,7 @@ Public Class PickerTests
     ' empty row, so the grid keeps its two people and its new-row line.
     <Fact>
     Public Sub PeopleList_PickOnAFilledBimehRowAddsNoRow()
-        Dim Names As New List(Of String), List As CYVOVO.People_List = Nothing
+        Dim Names As New List(Of String)
         Using F As New CYVOVO.FrmAdd_EditeBimehManagement
             F.DGV.Rows.Add(2)
             F.DGV("Cln_PersonnelName", 0).Value = "حسن" : F.DGV("Cln_PersonnelName", 1).Value = "رضا"
@@ -179,12 +179,10 @@ Public Class PickerTests
                 Sub(W)
                     Dim L As CYVOVO.People_List = TryCast(W, CYVOVO.People_List)
                     If L Is Nothing Then Exit Sub
-                    List = L
                     L.DGV.DataSource = Table("Id Nam refrence Tell1 Tell2 Address GroupName", {7, "علی", "", "0912", "", "تهران", "عمده"}, {8, "عباس", "", "0913", "", "قم", "خرده"}).DefaultView
                     L.DGV.CurrentCell = L.DGV("Cln_Nam", 1)
                     L.BtnOk.PerformClick()
                 End Sub)
-            List.Dispose()
             Names.AddRange(F.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Cln_PersonnelName").Value)))
         End Using
         Assert.Equal({"عباس", "رضا", Nothing}, Names)
