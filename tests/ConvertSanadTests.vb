@@ -38,6 +38,24 @@ Public Class ConvertSanadTests
         Assert.Equal({"MessageBoxForm:هشدار:سند تبدیل نشده ای انتخاب نشده است", "MessageBoxForm:هشدار:برای این نوع سند، سند اتوماتیک صادر نمی شود: خرید امانی"}, Refused)
     End Sub
 
+    ' Opens FrmConvertSanad from its menu entry, lists Rows (AutoId, IdTypeSanad, TypeSanad,
+    ' IdSanad), ticks them all and issues; returns the boxes the issue showed.
+    Private Shared Function Issue(ParamArray Rows()() As Object) As List(Of String)
+        Dim Seen As New List(Of String)
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmConvertSanad)("FrmConvertSanad",
+            Sub(F)
+                Dim T As New DataTable
+                T.Columns.Add("AutoId") : T.Columns.Add("IdTypeSanad") : T.Columns.Add("TypeSanad") : T.Columns.Add("IdSanad")
+                For Each R In Rows
+                    T.Rows.Add(R)
+                Next
+                F.DGV.DataSource = T
+                F.ChkAllSanad.Checked = True
+                Seen = Modal.Run(Sub() F.btnSave.PerformClick())
+            End Sub)
+        Return Seen
+    End Function
+
     ' Issuing with the floating coding: a box-to-box (16) and a box addition (20) document whose
     ' routine fails (no server here) each show their own error, and the failure of the first does
     ' not stop the second.
@@ -46,15 +64,7 @@ Public Class ConvertSanadTests
         Dim Seen As New List(Of String), Before As Boolean = CYVOVO.hasNewFloatingCoding
         CYVOVO.hasNewFloatingCoding = True
         Try
-            OperationTests.OpenFromMenu(Of CYVOVO.FrmConvertSanad)("FrmConvertSanad",
-                Sub(F)
-                    Dim T As New DataTable
-                    T.Columns.Add("AutoId") : T.Columns.Add("IdTypeSanad") : T.Columns.Add("TypeSanad") : T.Columns.Add("IdSanad")
-                    T.Rows.Add(5, 16, "صندوق به صندوق", DBNull.Value) : T.Rows.Add(6, 20, "اضافات صندوق", DBNull.Value)
-                    F.DGV.DataSource = T
-                    F.ChkAllSanad.Checked = True
-                    Seen = Modal.Run(Sub() F.btnSave.PerformClick())
-                End Sub)
+            Seen = Issue({5, 16, "صندوق به صندوق", DBNull.Value}, {6, 20, "اضافات صندوق", DBNull.Value})
         Finally
             CYVOVO.hasNewFloatingCoding = Before
         End Try
@@ -67,17 +77,7 @@ Public Class ConvertSanadTests
     ' it, and the other ticked rows are still issued before the list is shown again.
     <Fact>
     Public Sub ConvertSanad_IssueFailuresAreReported()
-        Dim Shown As New List(Of String)
-        Dim Use As Action(Of CYVOVO.FrmConvertSanad) =
-            Sub(F)
-                Dim T As New DataTable
-                T.Columns.Add("AutoId") : T.Columns.Add("IdTypeSanad") : T.Columns.Add("TypeSanad") : T.Columns.Add("IdSanad")
-                T.Rows.Add(1, 15, "درآمد", DBNull.Value) : T.Rows.Add(2, 23, "کسورات بانک", DBNull.Value) : T.Rows.Add(3, 25, "اصلاحیه طرف حساب", DBNull.Value)
-                F.DGV.DataSource = T
-                F.ChkAllSanad.Checked = True
-                Shown = Modal.Run(Sub() F.btnSave.PerformClick())
-            End Sub
-        OperationTests.OpenFromMenu("FrmConvertSanad", Use)
+        Dim Shown = Issue({1, 15, "درآمد", DBNull.Value}, {2, 23, "کسورات بانک", DBNull.Value}, {3, 25, "اصلاحیه طرف حساب", DBNull.Value})
         Assert.Equal({"getDaramad", "getDecBank", "EditPeople", "btnShow_Click"}, Shown.Select(Function(S) S.Substring(S.LastIndexOf(" ") + 1)))
     End Sub
 End Class
