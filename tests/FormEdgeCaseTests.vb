@@ -40,6 +40,18 @@ Public Class FormEdgeCaseTests
                      Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5)))
     End Sub
 
+    ' Kala_Anbar_List_M's list as its query gives it (Sel and DK are ticks), holding Rows.
+    Private Shared Function StockList(ParamArray Rows()() As Object) As DataTable
+        Dim Dt As New DataTable
+        For Each C As String In "Id IdManual Nam IdCodeOne IdCodeTwo NamOne NamTwo Vahed DK DK_KOL DK_JOZ IdAnbar NamAnbar KolCount JozCount Batch ShamsiExp MiladiExp Sel".Split(" "c)
+            Dt.Columns.Add(C, If(C = "Sel" Or C = "DK", GetType(Boolean), GetType(Object)))
+        Next
+        For Each R In Rows
+            Dt.Rows.Add(R)
+        Next
+        Return Dt
+    End Function
+
     ' FrmNewAnbar2AnbarTow's "انتخاب پیشرفته" opens the source warehouse's stock list for several
     ' picks; the ticked stock rows become transfer rows with their stock as the count.
     <Fact>
@@ -56,13 +68,9 @@ Public Class FormEdgeCaseTests
                         Dim L As CYVOVO.Kala_Anbar_List_M = TryCast(W, CYVOVO.Kala_Anbar_List_M)
                         If L Is Nothing Then Exit Sub
                         Anbar = CYVOVO.SelectAnbarId
-                        Dim Dt As New DataTable
-                        For Each C As String In "Id IdManual Nam IdCodeOne IdCodeTwo NamOne NamTwo Vahed DK DK_KOL DK_JOZ IdAnbar NamAnbar KolCount JozCount Batch ShamsiExp MiladiExp Sel".Split(" "c)
-                            Dt.Columns.Add(C, If(C = "Sel" Or C = "DK", GetType(Boolean), GetType(Object)))
-                        Next
-                        Dt.Rows.Add(12, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", "بسته", True, 10, 100, 2, "مرکزی", 3, 30, "", "", "", True)
-                        Dt.Rows.Add(13, "C13", "قند", 1, 3, "خوراکی", "شیرینی", "کیسه", False, 0, 0, 2, "مرکزی", 5, 0, "", "", "", False)
-                        Dt.Rows.Add(14, "C14", "برنج", 1, 4, "خوراکی", "غلات", "کیسه", False, 0, 0, 2, "مرکزی", 7, 0, "", "", "", True)
+                        Dim Dt = StockList({12, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", "بسته", True, 10, 100, 2, "مرکزی", 3, 30, "", "", "", True},
+                                           {13, "C13", "قند", 1, 3, "خوراکی", "شیرینی", "کیسه", False, 0, 0, 2, "مرکزی", 5, 0, "", "", "", False},
+                                           {14, "C14", "برنج", 1, 4, "خوراکی", "غلات", "کیسه", False, 0, 0, 2, "مرکزی", 7, 0, "", "", "", True})
                         L.GetType().GetField("Dt", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(L, Dt)
                         L.DGV.DataSource = Dt.DefaultView
                         L.BtnOk.PerformClick()
@@ -95,11 +103,7 @@ Public Class FormEdgeCaseTests
                         Sub(W)
                             Dim L As CYVOVO.Kala_Anbar_List_M = TryCast(W, CYVOVO.Kala_Anbar_List_M)
                             If L Is Nothing Then Exit Sub
-                            Dim Dt As New DataTable
-                            For Each C As String In "Id IdManual Nam IdCodeOne IdCodeTwo NamOne NamTwo Vahed DK DK_KOL DK_JOZ IdAnbar NamAnbar KolCount JozCount Batch ShamsiExp MiladiExp Sel".Split(" "c)
-                                Dt.Columns.Add(C, If(C = "Sel" Or C = "DK", GetType(Boolean), GetType(Object)))
-                            Next
-                            Dt.Rows.Add(12L, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", "بسته", False, 0, 0, 2, "مرکزی", 3, 0, "", "", "", False)
+                            Dim Dt = StockList({12L, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", "بسته", False, 0, 0, 2, "مرکزی", 3, 0, "", "", "", False})
                             L.GetType().GetField("Dt", Flags).SetValue(L, Dt)
                             L.DGV.DataSource = Dt.DefaultView
                             L.DGV.CurrentCell = L.DGV.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(C) C.Visible)
