@@ -256,14 +256,7 @@ Public Class FormEdgeCaseTests
     Public Sub ShowPicture_OptimiseWithoutImage()
         Dim Failed As Exception = Nothing
         Using F As New CYVOVO.FrmShowPicture
-            Dim Seen = Modal.Run(
-                Sub()
-                    Try
-                        Modal.Invoke(F, "BtnOptima_Click", F.BtnOptima, EventArgs.Empty)
-                    Catch ex As Exception
-                        Failed = ex
-                    End Try
-                End Sub)
+            Dim Seen = Modal.Run(Sub() Failed = Record.Exception(Sub() Modal.Invoke(F, "BtnOptima_Click", F.BtnOptima, EventArgs.Empty)))
             Assert.Null(Failed)
             Assert.Equal({"MessageBoxForm:کاربر گرامی:تصویر مورد نظر بهینه است و امکان بهینه سازی مجدد وجود ندارد"}, Seen)
         End Using
@@ -350,15 +343,9 @@ Public Class FormEdgeCaseTests
     ' does nothing.
     <Fact>
     Public Sub ReportVisitPeople_DoubleClickOnEmptyGridDoesNothing()
-        Dim Failed As Exception = Nothing
         Using F As New CYVOVO.FrmReportVisitPeople
-            Try
-                Modal.Invoke(F, "DGV_CellDoubleClick", F.DGV, New DataGridViewCellEventArgs(0, -1))
-            Catch ex As Exception
-                Failed = ex
-            End Try
+            Assert.Null(Record.Exception(Sub() Modal.Invoke(F, "DGV_CellDoubleClick", F.DGV, New DataGridViewCellEventArgs(0, -1))))
         End Using
-        Assert.Null(Failed)
     End Sub
 
     ' FrmSabadRVisitor: a basket row without a description still becomes the row the edit writes.
@@ -478,15 +465,9 @@ Public Class FormEdgeCaseTests
     ' (no server), the failure goes on to Save's error path instead of counting as no invoices.
     <Fact>
     Public Sub MobileSettingImei_UncountedInvoicesAreNotNone()
-        Dim Failed As Exception = Nothing
         Using F As New CYVOVO.Frm_Mobile_setting_IMEI
-            Try
-                Modal.Invoke(F, "GetFactorcount", "358240051111110")
-            Catch ex As Reflection.TargetInvocationException
-                Failed = ex.InnerException
-            End Try
+            Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Modal.Invoke(F, "GetFactorcount", "358240051111110"))
         End Using
-        Assert.NotNull(Failed)
     End Sub
 
     ' Kardex_Kala_Exp ("کاردکس کالا  تاریخ انقضا"): closing the serial list without a pick empties
