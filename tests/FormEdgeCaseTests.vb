@@ -37,7 +37,7 @@ Public Class FormEdgeCaseTests
             Sub(F)
             End Sub)
         Assert.Equal({"Create_GetCostChargeFIFOValue", "Create_Sp_UpdateFeEffective"},
-                     Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5)))
+                     Modal.ErrorMethods(Seen))
     End Sub
 
     ' Kala_Anbar_List_M's list as its query gives it (Sel and DK are ticks), holding Rows.
@@ -89,11 +89,10 @@ Public Class FormEdgeCaseTests
     <Fact>
     Public Sub NewAnbar2AnbarTow_RepeatPickAddsToAFractionalCount()
         Dim Count As String = "", Failure As String = ""
-        Const Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         OperationTests.OpenFromMenu(Of CYVOVO.FrmNewAnbar2AnbarTow)("FrmNewAnbar2AnbarTow",
             Sub(F)
-                F.GetType().GetField("KalDup", Flags).SetValue(F, True)
-                F.GetType().GetField("BarcodeStat", Flags).SetValue(F, False)
+                Field(F, "KalDup").SetValue(F, True)
+                Field(F, "BarcodeStat").SetValue(F, False)
                 F.DGV1.Rows.Add()
                 F.DGV1("cln_name", 0).Value = "چای" : F.DGV1("Cln_Code", 0).Value = 12L
                 F.DGV1("cln_count", 0).Value = "1/5" : F.DGV1("Cln_AllJoz", 0).Value = "1/5" : F.DGV1("Cln_Fe", 0).Value = "0"
@@ -104,7 +103,7 @@ Public Class FormEdgeCaseTests
                             Dim L As CYVOVO.Kala_Anbar_List_M = TryCast(W, CYVOVO.Kala_Anbar_List_M)
                             If L Is Nothing Then Exit Sub
                             Dim Dt = StockList({12L, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", "بسته", False, 0, 0, 2, "مرکزی", 3, 0, "", "", "", False})
-                            L.GetType().GetField("Dt", Flags).SetValue(L, Dt)
+                            Field(L, "Dt").SetValue(L, Dt)
                             L.DGV.DataSource = Dt.DefaultView
                             L.DGV.CurrentCell = L.DGV.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(C) C.Visible)
                             L.BtnOk.PerformClick()
@@ -225,7 +224,7 @@ Public Class FormEdgeCaseTests
     Public Sub StoreAttributeList_SearchWithPercentSignFilters()
         Dim Seen As New List(Of String), Shown As Integer = -1
         Using F As New CYVOVO.FrmStoreAttributeList
-            Dim Dt As DataTable = F.GetType().GetField("Dt", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
+            Dim Dt As DataTable = Field(F, "Dt").GetValue(F)
             Dt.Columns.Add("AttributeName") : Dt.Columns.Add("ValueName")
             Dt.Rows.Add("شیر", "2% چربی") : Dt.Rows.Add("شیر", "پرچرب")
             Seen = Modal.Run(Sub() F.TxtVriableName.Text = "2% چربی")
@@ -295,7 +294,7 @@ Public Class FormEdgeCaseTests
         End Using
         Assert.Equal({"InsertLocalBatchProductCategory", "InsertLocalCategoryBatch", "DeleteLocalCategoryBatch", "UpdateLocalCategoryBatch",
                       "InsertLocalAtr", "InsertLocalAtr_term", "DeleteLocalAtr", "InsertLocalTag"},
-                     Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5).Trim()))
+                     Modal.ErrorMethods(Seen))
         Assert.Equal(Enumerable.Repeat(False, 8), Results.Select(Function(R) CBool(R.Result)))
     End Sub
 
@@ -358,8 +357,8 @@ Public Class FormEdgeCaseTests
             F.DGV.DataSource = T.DefaultView
             F.DGV.CurrentCell = F.DGV("Cln_NameSabad", 0)
             F.DGV.CurrentCell = F.DGV("Cln_NameSabad", 1)
-            Dim Field = Function(N As String) CStr(F.GetType().GetField(N, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
-            Ids = String.Join("|", Field("IdSabad"), Field("IdV"), F.txtSabadName.Text, F.txtDesc.Text)
+            Dim Value = Function(N As String) CStr(Field(F, N).GetValue(F))
+            Ids = String.Join("|", Value("IdSabad"), Value("IdV"), F.txtSabadName.Text, F.txtDesc.Text)
         End Using
         Assert.Equal("15|6|نوشیدنی|", Ids)
     End Sub
@@ -441,7 +440,7 @@ Public Class FormEdgeCaseTests
                                                                                        End Sub, "admin")
         Assert.Contains(Seen, Function(S) S.StartsWith("FrmCompanyProfile:"))
         Assert.Equal({"ExistsRowInCompanyProfile", "FrmCompanyProfile_Load", "ExistsRowInCompanyProfile"},
-                     Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5).Trim()))
+                     Modal.ErrorMethods(Seen))
     End Sub
 
     ' Frm_NoSell_Reason: a change of state the server does not take (none here) is reported in the
@@ -506,7 +505,7 @@ Public Class FormEdgeCaseTests
                         T.Columns.Add("ParameterId", GetType(Long)) : T.Columns.Add("ParameterName") : T.Columns.Add("DefaultMon", GetType(Double))
                         T.Columns.Add("Selected", GetType(Integer)) : T.Columns.Add("Selected1", GetType(Integer))
                         T.Rows.Add(1L, "حق مسکن", 100.0, 1, 1) : T.Rows.Add(2L, "حق اولاد", 200.0, 0, 0) : T.Rows.Add(3L, "پاداش", 300.0, 1, 1)
-                        P.GetType().GetField("dv", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(P, T.DefaultView)
+                        Field(P, "dv").SetValue(P, T.DefaultView)
                         P.DGV.DataSource = T.DefaultView
                         P.TxtSearch.Text = "حق"
                         Saved = Modal.Run(Sub() Modal.Invoke(P, "TxtSearch_KeyDown", P.TxtSearch, New KeyEventArgs(Keys.Enter)))

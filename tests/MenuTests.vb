@@ -50,6 +50,6 @@ Public Class MenuTests
         Dim Seen = OperationTests.OpenFromMenu(Of Form)("FrmWebSetting_4", Sub(F)
                                                                             End Sub, "admin")
         Assert.Equal({"FormRequiresAnInputParameter"},
-                     Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5).Trim()))
+                     Modal.ErrorMethods(Seen))
     End Sub
 End Class

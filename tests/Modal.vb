@@ -59,4 +59,14 @@ Friend Module Modal
     Friend Function Invoke(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
         Return Target.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Target, Args)
     End Function
+
+    ' Target's private field Name, to read or set what the program keeps there.
+    Friend Function Field(ByVal Target As Object, ByVal Name As String) As Reflection.FieldInfo
+        Return Target.GetType().GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+    End Function
+
+    ' The methods GetError's boxes among Seen name ("متد: Name", last in the box), in order.
+    Friend Function ErrorMethods(ByVal Seen As IEnumerable(Of String)) As IEnumerable(Of String)
+        Return Seen.Where(Function(S) S.StartsWith("MessageBoxForm:خطا:")).Select(Function(S) S.Substring(S.LastIndexOf("متد: ") + 5))
+    End Function
 End Module

@@ -209,7 +209,7 @@ Public Class PickerTests
     Public Sub SubSystemList_ApostropheInSearchFilters()
         Using F As New CYVOVO.FrmSubSystemList
             Dim V As New DataView(Table("Id Name MoeinRefrence MoeinName", {1, "O'Neil", 101001, "صندوق"}, {2, "Cash", 101002, "بانک"}))
-            F.GetType().GetField("dv", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F, V)
+            Field(F, "dv").SetValue(F, V)
             F.DGV.DataSource = V
             F.TxtSearch.Text = "O'N"
             Assert.Equal({"O'Neil"}, V.Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))))

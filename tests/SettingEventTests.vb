@@ -1,10 +1,6 @@
 ' Handlers joined for FrmWebSetting's home-structure content box, FrmDiscountSabad's count-unit
 ' boxes and FrmFloatingCoding's centre list, one test per form.
 Public Class SettingEventTests
-    Private Shared Function Field(ByVal Target As Object, ByVal Name As String) As Reflection.FieldInfo
-        Return Target.GetType().GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-    End Function
-
     ' FrmWebSetting: a key in the content box opens nothing for a content type without contents
     ' and is not typed in; Enter is left alone; a content chosen from the offered list fills the
     ' content id and name.
