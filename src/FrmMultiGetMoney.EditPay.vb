@@ -439,12 +439,15 @@ Partial Public Class FrmMultiGetMoney
                 End If
 
             ' The allocation table depends on the factor id: a value above zero selects
-            ' PayLimitFrosh, otherwise PayFirstWantedFrosh. The same choice must be made in the
-            ' insert below, because the delete-then-insert pair replaces this receipt's allocation
-            ' row.
-            Using Cmd1 As New SqlCommand("Delete FROM  " & IIf(If(DGV.Item("Cln_IdFactor", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), 0, DGV.Item("Cln_IdFactor", RowNumber).Value) > 0, "PayLimitFrosh", "PayFirstWantedFrosh") & "  WHERE IdSanad=@IdSanad  AND (IDFACTOR=@IdFactor OR (@IdFactor IS NULL AND IDFACTOR IS NULL))", ConectionBank)
+            ' PayLimitFrosh, otherwise PayFirstWantedFrosh. The delete and the insert below both
+            ' use this choice, because the delete-then-insert pair replaces this receipt's
+            ' allocation row.
+            Dim IdFactorValue As Object = DGV.Item("Cln_IdFactor", RowNumber).Value
+            Dim IdFactorParam As Object = If(IdFactorValue Is DBNull.Value OrElse String.IsNullOrEmpty(IdFactorValue), DBNull.Value, IdFactorValue)
+            Dim PayTable As String = IIf(If(IdFactorParam Is DBNull.Value, 0, IdFactorParam) > 0, "PayLimitFrosh", "PayFirstWantedFrosh")
+            Using Cmd1 As New SqlCommand("Delete FROM  " & PayTable & "  WHERE IdSanad=@IdSanad  AND (IDFACTOR=@IdFactor OR (@IdFactor IS NULL AND IDFACTOR IS NULL))", ConectionBank)
                 Cmd1.Parameters.AddWithValue("@IdSanad", SqlDbType.BigInt).Value = DGV.Item("Cln_IdSanad", RowNumber).Value
-                Cmd1.Parameters.AddWithValue("@IdFactor", SqlDbType.BigInt).Value = If(DGV.Item("Cln_IdFactor", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdFactor", RowNumber).Value)
+                Cmd1.Parameters.AddWithValue("@IdFactor", SqlDbType.BigInt).Value = IdFactorParam
                 Cmd1.ExecuteNonQuery()
             End Using
             ' Pay excludes the discount, which is stored on its own. For example, a sum of
@@ -452,9 +455,9 @@ Partial Public Class FrmMultiGetMoney
             ' sum gives 0 without subtracting.
             Dim IntPay As Long = If(String.IsNullOrEmpty(DGV.Item("Cln_SumMonGet", RowNumber).Value), 0, DGV.Item("Cln_SumMonGet", RowNumber).Value - DGV.Item("Cln_MonDiscount", RowNumber).Value)
             Dim IntDiscount As Long = If(String.IsNullOrEmpty(DGV.Item("Cln_MonDiscount", RowNumber).Value), 0, DGV.Item("Cln_MonDiscount", RowNumber).Value)
-            Using Cmd As New SqlCommand("INSERT INTO  " & IIf(If(DGV.Item("Cln_IdFactor", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), 0, DGV.Item("Cln_IdFactor", RowNumber).Value) > 0, "PayLimitFrosh", "PayFirstWantedFrosh") & " (IdSanad,IdFactor,Pay,Discount) VALUES(@IdSanad,@IdFactor,@Pay,@Discount)", ConectionBank)
+            Using Cmd As New SqlCommand("INSERT INTO  " & PayTable & " (IdSanad,IdFactor,Pay,Discount) VALUES(@IdSanad,@IdFactor,@Pay,@Discount)", ConectionBank)
                 Cmd.Parameters.AddWithValue("@IdSanad", SqlDbType.BigInt).Value = DGV.Item("Cln_IdSanad", RowNumber).Value
-                Cmd.Parameters.AddWithValue("@IdFactor", SqlDbType.BigInt).Value = If(DGV.Item("Cln_IdFactor", RowNumber).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV.Item("Cln_IdFactor", RowNumber).Value), DBNull.Value, DGV.Item("Cln_IdFactor", RowNumber).Value)
+                Cmd.Parameters.AddWithValue("@IdFactor", SqlDbType.BigInt).Value = IdFactorParam
                 Cmd.Parameters.AddWithValue("@Pay", SqlDbType.BigInt).Value = IntPay
                 Cmd.Parameters.AddWithValue("@Discount", SqlDbType.BigInt).Value = IntDiscount
                 Cmd.ExecuteNonQuery()
