@@ -9,7 +9,6 @@ Public Class FrmFixConflict_ChrgeSalaryItem
     End Sub
     Dim Dv As DataView
     Dim Dt As New DataTable
-    Dim IdChargeFix As Long
     Private Sub GetConflict()
         Try
 
@@ -59,8 +58,8 @@ Public Class FrmFixConflict_ChrgeSalaryItem
 
                     ' A failed update is reported inside updateKalaotherCharge, and the loop goes
                     ' on with the next row.
-                    IdChargeFix = CLng(CType(DGV.Rows(j).DataBoundItem, DataRowView)("SubSystemId"))
-                    If updateKalaotherCharge(DGV("Cln_IdSanadCharge", j).Value, DGV("Cln_Mon_salary", j).Value) Then
+                    Dim IdCharge As Long = CLng(CType(DGV.Rows(j).DataBoundItem, DataRowView)("SubSystemId"))
+                    If updateKalaotherCharge(DGV("Cln_IdSanadCharge", j).Value, DGV("Cln_Mon_salary", j).Value, IdCharge) Then
                     End If
                 End If
             Next
@@ -75,7 +74,7 @@ Public Class FrmFixConflict_ChrgeSalaryItem
             ChkAll.Checked = False
         End If
     End Sub
-    Private Function updateKalaotherCharge(ByVal Id As Long, ByVal MonCharge As Double) As Boolean
+    Private Function updateKalaotherCharge(ByVal Id As Long, ByVal MonCharge As Double, ByVal IdCharge As Long) As Boolean
         Try
             If (ConectionBank.State = ConnectionState.Closed) Then ConectionBank.Open()
             ' Matches on IdSanad and the charge, and moves the difference into one expense row so
@@ -84,7 +83,7 @@ Public Class FrmFixConflict_ChrgeSalaryItem
 
                 sc.Parameters.AddWithValue("@Id", SqlDbType.BigInt).Value = Id
                 sc.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = MonCharge
-                sc.Parameters.AddWithValue("@IdCharge", SqlDbType.BigInt).Value = IdChargeFix
+                sc.Parameters.AddWithValue("@IdCharge", SqlDbType.BigInt).Value = IdCharge
 
                 sc.ExecuteNonQuery()
 
