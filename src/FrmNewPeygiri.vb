@@ -328,21 +328,17 @@ Public Class FrmNewPeygiri
             Try
 
                 Dim IdFirstFollowCrm As Int64 = 0
-                Try
-                    If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
+                If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
 
-                    ' If the customer has several headers, ExecuteScalar returns only the first
-                    ' id. If this lookup throws, the error goes to the outer Catch and the
-                    ' insert below does not run.
-                    Using SqlComNew As New SqlCommand("select id from FirstFollow_Crm where idpeople=@IdPeople", ConectionBank)
-                        SqlComNew.Parameters.AddWithValue("@IdPeople", TxtIdName.Text)
-                        IdFirstFollowCrm = SqlComNew.ExecuteScalar()
-                    End Using
+                ' If the customer has several headers, ExecuteScalar returns only the first
+                ' id. If this lookup throws, the error goes to this branch's Catch and the
+                ' insert below does not run.
+                Using SqlComNew As New SqlCommand("select id from FirstFollow_Crm where idpeople=@IdPeople", ConectionBank)
+                    SqlComNew.Parameters.AddWithValue("@IdPeople", TxtIdName.Text)
+                    IdFirstFollowCrm = SqlComNew.ExecuteScalar()
+                End Using
 
-                    If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
-                Catch ex As Exception
-                    Throw
-                End Try
+                If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
 
                 ' This branch runs without a transaction and inserts only one row.
                 If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
