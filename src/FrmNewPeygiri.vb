@@ -249,7 +249,6 @@ Public Class FrmNewPeygiri
     ''' The form closes only on success. On failure a message is shown and the connection is closed.
     ''' </summary>
     Private Sub Add()
-        Dim CRMTransaction As New CommittableTransaction
         Dim CountIdPeople As Int64 = 0
 
         Try
@@ -266,7 +265,6 @@ Public Class FrmNewPeygiri
         Catch ex As Exception
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmNewPeygiri", "Add")
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
-            CRMTransaction.Dispose()
             Exit Sub
         End Try
 
@@ -274,6 +272,7 @@ Public Class FrmNewPeygiri
         ' inserted inside one CommittableTransaction. Otherwise the activity is added to the
         ' existing header without a transaction.
         If CountIdPeople = 0 Then
+            Dim CRMTransaction As New CommittableTransaction
             Try
                 Dim IdFirstFollowCrm As Int64 = 0
                 If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
@@ -324,7 +323,6 @@ Public Class FrmNewPeygiri
                 If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
             End Try
         Else
-            CRMTransaction.Dispose()
             Try
 
                 Dim IdFirstFollowCrm As Int64 = 0
