@@ -126,14 +126,12 @@ Public Class FrmAlmasSetConnection
 
                     If rd.HasRows Then
 
-                        rd.Read()
-
-                        Do
+                        Do While rd.Read()
 
                             If UCase(rd("name").ToString).StartsWith("MIS", StringComparison.Ordinal) Then
                                 CbDatabaase.Items.Add(UCase(rd("name")))
                             End If
-                        Loop While rd.Read()
+                        Loop
                         Con.Close()
                         SqlClient.SqlConnection.ClearPool(Con)
                         Con.Dispose()
