@@ -165,8 +165,6 @@ Partial Public Class FrmPilotTaraz
     Private Sub CmbCity_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbCity.SelectedIndexChanged
         Try
             CmbPart.DataSource = Nothing
-            Dim c = ChkComOstan.CheckedValues
-            Dim ci = ChkComCity.CheckedValues
             Get_Part(strOstan, strCity)
         Catch ex As Exception
         End Try
