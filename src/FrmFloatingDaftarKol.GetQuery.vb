@@ -46,8 +46,8 @@ Partial Public Class FrmFloatingDaftarKol
                     ' Val reads the leading number of the text and gives 0 when there is none. So
                     ' 12abc becomes 12 and an empty box becomes 0, and what reaches the SQL text
                     ' is the formatted number, not the raw input. IdGroup and IdKol carry no table
-                    ' prefix while Idmoein is qualified with define_coding. The Replace calls at
-                    ' the four-code level match that exact spelling.
+                    ' prefix while Idmoein is qualified with define_coding. The Replace call that
+                    ' drops the prefix further down matches that exact spelling.
                     where = " where " & "IdGroup=" & Val(TxtIdGroupDouble.Text) & " and IdKol=" & Val(TxtIdkol.Text) & " and define_coding.Idmoein=" & Val(TxtIdmoein.Text)
                     CaseEnteringType = 3
                 ElseIf ChkGroupCoding.Checked And ChkKolCoding.Checked And ChkMoeinCoding.Checked = False Then
@@ -143,6 +143,12 @@ Partial Public Class FrmFloatingDaftarKol
                 ' point. The layout branches below rely on that.
                 wheresearch = wheresearch & where1
             End If
+            ' Every level from Items(2) to Items(7) pastes where only after the derived table d,
+            ' outside the joins. There define_coding is out of scope, so the prefix is dropped and
+            ' the moein condition binds to the Idmoein column of d. IdGroup and IdKol need no
+            ' change because they were written without a table prefix. where1 was taken above, so
+            ' wheresearch keeps the prefix. Items(0) does not use where; Items(1) keeps it as it is.
+            If CmbSarFasl.Text <> CmbSarFasl.Items(1) Then where = where.Replace("define_coding.Idmoein", "Idmoein")
 
 
             '----------------TAnzimi BASED ON Taraz--------------------
@@ -508,7 +514,6 @@ Partial Public Class FrmFloatingDaftarKol
       " " & wheresearch & " " & " " & "GROUP BY Idgroup ,idKol ,define_coding.Idmoein ) " & vbCrLf &
             "AS d WHERE ( d.BedMon > 0 OR d.BesMon > 0 )"
                 ElseIf RBtTaraz6.Checked Then
-                    where = where.Replace("define_coding.Idmoein", "Idmoein")
 
                     '------------------------------
                     Sql = "DECLARE @Prv INT " & vbCrLf &
@@ -616,7 +621,7 @@ Partial Public Class FrmFloatingDaftarKol
             "          INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad" & vbCrLf &
             "          INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence" & vbCrLf &
             "          WHERE " & vbCrLf &
-            "           StatusOnBalanceSheet <> 0 " & v & ") AS d " & where.Replace("define_coding.Idmoein", "Idmoein") & vbCrLf &
+            "           StatusOnBalanceSheet <> 0 " & v & ") AS d " & where & vbCrLf &
             "          )" & vbCrLf &
             "          AS dd GROUP BY idkol ,Idgroup ,Idmoein" & vbCrLf &
             "          ) AS ddd" & vbCrLf &
@@ -651,12 +656,6 @@ Partial Public Class FrmFloatingDaftarKol
             "AS d WHERE ( d.BedMon > 0 OR d.BesMon > 0 )"
                 ElseIf RBtTaraz6.Checked Then
 
-                    ' In this query where lands in the WHERE that follows the derived table d,
-                    ' outside the joins. There define_coding is out of scope and only the columns
-                    ' d exposes can be named. Removing the prefix lets the moein condition bind to
-                    ' the Idmoein column of d. IdGroup and IdKol need no change because they were
-                    ' written without a table prefix.
-                    where = where.Replace("define_coding.Idmoein", "Idmoein")
                     '------------------------------
                     Sql = "DECLARE @Prv INT " & vbCrLf &
                  "SET @Prv = " & CasePrv & vbCrLf &
@@ -719,10 +718,7 @@ Partial Public Class FrmFloatingDaftarKol
 
 
                     '------------------------------------
-                    where = where.Replace("define_coding.Idmoein", "Idmoein")
-                    ' The Replace just above has the same reason as in the six-column query: the
-                    ' where text follows AS d, outside the joins, so a define_coding prefix would
-                    ' not resolve. Because the eight-column branch never turned where into and, it
+                    ' Because the eight-column branch never turned where into and, the where text
                     ' starts the WHERE on d itself. The eight-column balance adds all three pairs.
                     ' Example: BedPrim 2000, BedMon 300 and BedPrv 1000 against BesPrim 0, BesMon
                     ' 200 and BesPrv 500 give 3300 against 700, so MandehBed is 2600 and MandehBes
@@ -797,7 +793,6 @@ Partial Public Class FrmFloatingDaftarKol
                 ' Moein level again, but the name joins the kol row and the moein row with '/'.
                 ' Under SQL Server's default CONCAT_NULL_YIELDS_NULL setting, a missing row on
                 ' either side makes the whole name NULL.
-                where = where.Replace("define_coding.Idmoein", "Idmoein")
                 If RBtTaraz4.Checked Then
 
                     ' Both name parts are scalar subqueries, and each must return at most one row
@@ -936,7 +931,6 @@ Partial Public Class FrmFloatingDaftarKol
 
             ElseIf CmbSarFasl.Text = CmbSarFasl.Items(5) Then
                 ' Tafsil level with a two-part name: the moein name first, then the tafsil name.
-                where = where.Replace("define_coding.Idmoein", "Idmoein")
                 If RBtTaraz4.Checked Then
 
                     ' + is string concatenation here, so nam reads as the moein name, a slash,
@@ -1077,7 +1071,6 @@ Partial Public Class FrmFloatingDaftarKol
             ElseIf CmbSarFasl.Text = CmbSarFasl.Items(6) Then
                 ' Same grouping as the previous item; only the order of the name parts differs,
                 ' with the tafsil name first and the moein name second.
-                where = where.Replace("define_coding.Idmoein", "Idmoein")
                 If RBtTaraz4.Checked Then
 
                     Sql = "SELECT * " & vbCrLf &
@@ -1217,7 +1210,6 @@ Partial Public Class FrmFloatingDaftarKol
             ElseIf CmbSarFasl.Text = CmbSarFasl.Items(7) Then
                 ' Tafsil level with a three-part name built from three lookups joined by '/'. All
                 ' three must find a row for nam not to be NULL.
-                where = where.Replace("define_coding.Idmoein", "Idmoein")
                 If RBtTaraz4.Checked Then
 
 
