@@ -75,7 +75,7 @@ Public Class FrmSettingTransferToTaxPeriod
             System.Windows.Forms.Application.DoEvents()
             TxtAddress.Enabled = False
             Try
-                Dim con_str As String = "Data Source=" + TxtAddress.Text.Trim() + ";User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=30"
+                Dim con_str As String = "Data Source=" + TxtAddress.Text.Trim() + ";User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=30"
 
                 If ConnectionTest(con_str) = True Then
                     BtnConnect.Text = "اتصال"
@@ -116,7 +116,7 @@ Public Class FrmSettingTransferToTaxPeriod
     End Sub
     Private Sub GetListPeriod(ByVal Id As Long)
         Try
-            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=30"
+            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=30"
             ' The same DataTable stays bound to CmbPeriod, so it is cleared and refilled rather
             ' than replaced.
             dsP.Clear()
@@ -144,7 +144,7 @@ Public Class FrmSettingTransferToTaxPeriod
     Private Sub GetListPeriodInfo(ByVal Id As Long)
         Try
             ' Connection Timeout=30 limits the wait for the connection to open.
-            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=30"
+            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=30"
             dsP.Clear()
             Using con As New SqlClient.SqlConnection(Con_Str)
                 con.Open()
@@ -170,7 +170,7 @@ Public Class FrmSettingTransferToTaxPeriod
     End Sub
     Private Sub GetListAccounting()
         Try
-            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=30"
+            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=30"
             ds.Clear()
             Using con As New SqlClient.SqlConnection(Con_Str)
                 con.Open()
@@ -193,7 +193,7 @@ Public Class FrmSettingTransferToTaxPeriod
     End Sub
     Private Sub GetListAccountingInfo()
         Try
-            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=0"
+            Dim Con_Str As String = "Data Source=" + TxtAddress.Text.Trim() + ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=0"
             ds.Clear()
             ' ConectionBank is shared. It is opened only if needed, but closed afterwards either
             ' way.
@@ -329,7 +329,7 @@ Public Class FrmSettingTransferToTaxPeriod
     ''' </summary>
     Private Function SetDataSource(ByVal server As String, ByVal period As String) As String
         Try
-            Return "Data Source= " + server + ";Initial Catalog=" + period + ";MultipleActiveResultSets=True;User ID=Z4_User;Password=YOUR_DB_PASSWORD" & ";Connection Timeout=0;"
+            Return "Data Source= " + server + ";Initial Catalog=" + period + ";MultipleActiveResultSets=True;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=0;"
         Catch ex As Exception
             Return 0
         End Try
@@ -347,11 +347,12 @@ Public Class FrmSettingTransferToTaxPeriod
             ' Nothing runs when a linked server with this name already exists, so changed options
             ' here never reach links created earlier. Every local login maps to the one fixed
             ' remote user.
-            Using COM As New SqlCommand("IF NOT EXISTS ( SELECT * FROM sys.servers WHERE NAME = @Server ) BEGIN DECLARE @Ip AS NVARCHAR(max) SET @Ip = @Server EXEC master.dbo.sp_addlinkedserver @server = @Ip ,@srvproduct = N'SQL Server'; EXEC master.dbo.sp_addlinkedsrvlogin @rmtsrvname = @Ip ,@useself = N'False' ,@locallogin = NULL ,@rmtuser = N'z4_user' ,@rmtpassword = 'YOUR_DB_PASSWORD'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'collation compatible' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'data access' ,@optvalue = N'true'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'dist' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'pub' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'rpc' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'rpc out' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'sub' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'connect timeout' ,@optvalue = N'0'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'collation name' ,@optvalue = NULL; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'lazy schema validation' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'query timeout' ,@optvalue = N'0'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'use remote collation' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'remote proc transaction promotion' ,@optvalue = N'true'; END", ConectionBank)
+            Using COM As New SqlCommand("IF NOT EXISTS ( SELECT * FROM sys.servers WHERE NAME = @Server ) BEGIN DECLARE @Ip AS NVARCHAR(max) SET @Ip = @Server EXEC master.dbo.sp_addlinkedserver @server = @Ip ,@srvproduct = N'SQL Server'; EXEC master.dbo.sp_addlinkedsrvlogin @rmtsrvname = @Ip ,@useself = N'False' ,@locallogin = NULL ,@rmtuser = N'z4_user' ,@rmtpassword = @Pass; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'collation compatible' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'data access' ,@optvalue = N'true'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'dist' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'pub' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'rpc' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'rpc out' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'sub' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'connect timeout' ,@optvalue = N'0'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'collation name' ,@optvalue = NULL; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'lazy schema validation' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'query timeout' ,@optvalue = N'0'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'use remote collation' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'remote proc transaction promotion' ,@optvalue = N'true'; END", ConectionBank)
                 ' The linked server is named with the trimmed address text, the same string
                 ' GetListAccountingInfo uses as its four-part prefix. Both must stay identical for
                 ' the lookup to resolve.
                 COM.Parameters.AddWithValue("@Server", Trim(TxtAddress.Text))
+                COM.Parameters.AddWithValue("@Pass", strPassInZ4)
 
                 COM.ExecuteNonQuery()
             End Using
@@ -390,8 +391,9 @@ Public Class FrmSettingTransferToTaxPeriod
             ' on ConectionBank's connection string starting with that key in exactly that
             ' spelling. Trim removes any space left after the equals sign.
             StDataSourceTrim = Trim(StDataSourceTrim.Substring(12))
-            Using COM As New SqlCommand("IF NOT EXISTS ( SELECT * FROM sys.servers WHERE NAME = @Server ) BEGIN DECLARE @Ip AS NVARCHAR(max) SET @Ip = @Server EXEC master.dbo.sp_addlinkedserver @server = @Ip ,@srvproduct = N'SQL Server'; EXEC master.dbo.sp_addlinkedsrvlogin @rmtsrvname = @Ip ,@useself = N'False' ,@locallogin = NULL ,@rmtuser = N'z4_user' ,@rmtpassword = 'YOUR_DB_PASSWORD'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'collation compatible' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'data access' ,@optvalue = N'true'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'dist' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'pub' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'rpc' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'rpc out' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'sub' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'connect timeout' ,@optvalue = N'0'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'collation name' ,@optvalue = NULL; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'lazy schema validation' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'query timeout' ,@optvalue = N'0'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'use remote collation' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'remote proc transaction promotion' ,@optvalue = N'true'; END", NewConectionBankToTaxSetting)
+            Using COM As New SqlCommand("IF NOT EXISTS ( SELECT * FROM sys.servers WHERE NAME = @Server ) BEGIN DECLARE @Ip AS NVARCHAR(max) SET @Ip = @Server EXEC master.dbo.sp_addlinkedserver @server = @Ip ,@srvproduct = N'SQL Server'; EXEC master.dbo.sp_addlinkedsrvlogin @rmtsrvname = @Ip ,@useself = N'False' ,@locallogin = NULL ,@rmtuser = N'z4_user' ,@rmtpassword = @Pass; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'collation compatible' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'data access' ,@optvalue = N'true'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'dist' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'pub' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'rpc' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'rpc out' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'sub' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'connect timeout' ,@optvalue = N'0'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'collation name' ,@optvalue = NULL; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'lazy schema validation' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'query timeout' ,@optvalue = N'0'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'use remote collation' ,@optvalue = N'false'; EXEC master.dbo.sp_serveroption @server = @Ip ,@optname = N'remote proc transaction promotion' ,@optvalue = N'true'; END", NewConectionBankToTaxSetting)
                 COM.Parameters.AddWithValue("@Server", StDataSourceTrim)
+                COM.Parameters.AddWithValue("@Pass", strPassInZ4)
 
                 COM.ExecuteNonQuery()
             End Using

@@ -133,7 +133,7 @@ Partial Public Class FrmTransferSanadEndAccounting
             ' Connection Timeout=0 waits with no limit. MultipleActiveResultSets allows several
             ' open readers on one connection.
             Return "Data Source= " & server & ";Initial Catalog=" & period & _
-                    ";MultipleActiveResultSets=true;User ID=Z4_User;Password=YOUR_PASSWORD;Connection Timeout=0;"
+                    ";MultipleActiveResultSets=true;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=0;"
 
         Catch ex As Exception
             Return CType(0, String)

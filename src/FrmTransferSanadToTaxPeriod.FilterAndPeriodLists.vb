@@ -207,7 +207,7 @@ Partial Public Class FrmTransferSanadToTaxPeriod
         Try
             ' MultipleActiveResultSets lets several readers stay open on one connection;
             ' Connection Timeout=0 waits indefinitely when opening.
-            Return "Data Source= " & server & ";Initial Catalog=" & period & ";MultipleActiveResultSets=true;User ID=Z4_User;Password=YOUR_PASSWORD;Connection Timeout=0;"
+            Return "Data Source= " & server & ";Initial Catalog=" & period & ";MultipleActiveResultSets=true;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=0;"
 
         Catch ex As Exception
             Return "0"

@@ -22,7 +22,7 @@ Public Class LoginForm
     ''' برای تعیین مسیر
     ''' </summary>
     Private Function SetDataSource(ByVal server As String, ByVal period As String) As String
-        Return "Data Source= " & server & ";Initial Catalog=" & period & ";MultipleActiveResultSets=true;User ID=Z4_User;Password=DB_PASSWORD;Connection Timeout=0"
+        Return "Data Source= " & server & ";Initial Catalog=" & period & ";MultipleActiveResultSets=true;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=0"
     End Function
     Private Sub LoginForm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TxtAddress.Focus()
@@ -945,7 +945,7 @@ Public Class LoginForm
 
     Private Sub GetListAccounting()
         Try
-            Dim strCon As String = "Data Source=" & TxtAddress.Text.Trim & ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=DB_PASSWORD;Connection Timeout=0"
+            Dim strCon As String = "Data Source=" & TxtAddress.Text.Trim & ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=0"
             ds.Clear()
             Dim Cnn As New SqlConnection(strCon)
             Cnn.Open()
@@ -971,7 +971,7 @@ Public Class LoginForm
     End Sub
     Private Sub GetListPeriod(ByVal Id As Long)
         Try
-            Dim strCon As String = "Data Source=" & TxtAddress.Text.Trim & ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=DB_PASSWORD;Connection Timeout=0"
+            Dim strCon As String = "Data Source=" & TxtAddress.Text.Trim & ";Initial Catalog=Manage_Cyvovo;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=0"
             dsP.Clear()
             Dim Cnn As New SqlConnection(strCon)
             Cnn.Open()
@@ -1252,7 +1252,7 @@ Public Class LoginForm
     End Sub
     Private Sub CheckIfPeriodIsClosed()
         Try
-            Dim Cnn As String = "Data Source= " & Trim(TxtAddress.Text) & ";Initial Catalog=Manage_Cyvovo;MultipleActiveResultSets=true;User ID=Z4_User;Password=DB_PASSWORD;Connection Timeout=0"
+            Dim Cnn As String = "Data Source= " & Trim(TxtAddress.Text) & ";Initial Catalog=Manage_Cyvovo;MultipleActiveResultSets=true;User ID=Z4_User;Password=" & strPassInZ4 & ";Connection Timeout=0"
             Dim descryss As New DESCryptoServiceProvider
             Dim sec1 As New Security
             descryss.IV = sec1.Kiv

@@ -42,4 +42,16 @@ Public Class TaxEventTests
             F.Dispose()
         End Try
     End Sub
+
+    ' The tax-period and year-end transfers log in to a period database as Z4_User with the
+    ' password the login set on that login (PublicFunction.strPassInZ4).
+    <Fact>
+    Public Sub TransferForms_ConnectWithTheLoginsPassword()
+        Using T As New CYVOVO.FrmTransferSanadToTaxPeriod, S As New CYVOVO.FrmSettingTransferToTaxPeriod, E As New CYVOVO.FrmTransferSanadEndAccounting
+            For Each F As Form In {T, S, E}
+                Dim B As New SqlClient.SqlConnectionStringBuilder(CStr(Modal.Invoke(F, "SetDataSource", "srv", "Db1")))
+                Assert.Equal(CYVOVO.PublicFunction.strPassInZ4, B.Password)
+            Next
+        End Using
+    End Sub
 End Class
