@@ -1285,6 +1285,7 @@ Partial Public Class FrmPilotTaraz
                                             FROM ListsanadDouble
                                             INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad
                                             INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence
+                                                " & StrMahdodeMoein & "
                                             GROUP BY Idgroup
                                                 ,idKol
                                                 ,define_coding.Idmoein
@@ -1379,6 +1380,7 @@ Partial Public Class FrmPilotTaraz
                                                         FROM ListsanadDouble
                                                         INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad
                                                         INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence
+                                                            " & StrMahdodeMoein & "
                                                         UNION ALL
                                                         SELECT stat = 1
                                                             ,bed AS BedPrv
@@ -1588,7 +1590,7 @@ Partial Public Class FrmPilotTaraz
                                             FROM ListsanadDouble
                                             INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad
                                             INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence
-                                           
+                                                " & StrMahdodeMoein & "
                                             GROUP BY Idgroup
                                                 ,IdKol
                                                 ,define_coding.idmoein
@@ -1906,7 +1908,7 @@ Partial Public Class FrmPilotTaraz
                                             FROM ListsanadDouble
                                             INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad
                                             INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence
-                                       
+                                                " & StrMahdodeMoein & "
                                             GROUP BY Idgroup
                                                 ,IdKol
                                                 ,define_coding.idmoein
@@ -2226,7 +2228,7 @@ Partial Public Class FrmPilotTaraz
                                             FROM ListsanadDouble
                                             INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad
                                             INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence
-                                       
+                                                " & StrMahdodeMoein & "
                                             GROUP BY Idgroup
                                                 ,IdKol
                                                 ,define_coding.idmoein
@@ -2485,6 +2487,7 @@ Partial Public Class FrmPilotTaraz
                                                         FROM ListsanadDouble
                                                         INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad
                                                         INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.Refrence
+                                                            " & StrMahdodeMoein & "
                                                         UNION ALL
                                                         SELECT stat = 1
                                                             ,bed AS BedPrv

@@ -147,4 +147,22 @@ Public Class ReportTests
             Assert.Equal("", Str1)
         End Using
     End Sub
+
+    ' FrmPilotTaraz's query builder: at every level and in every layout the lines it sums keep the
+    ' chosen date range.
+    <Fact>
+    Public Sub PilotTaraz_GetQuery_EveryLevelKeepsTheDateRange()
+        Using F As New CYVOVO.FrmPilotTaraz
+            F.ChkDate.Checked = True : F.ChkAzDate.Checked = True : F.FarsiDateaz.ThisText = "1403/01/01"
+            Dim Missing As New List(Of String)
+            For I = 0 To 7
+                F.CmbSarFasl.Text = F.CmbSarFasl.Items(I)
+                For Each R In {F.RBtTaraz4, F.RBtTaraz6, F.RBtTaraz8}
+                    R.Checked = True
+                    If Not CStr(Modal.Invoke(F, "GetQuery", 0, 0)).Contains("D_Date>=N'1403/01/01'") Then Missing.Add(I & R.Name)
+                Next
+            Next
+            Assert.Empty(Missing)
+        End Using
+    End Sub
 End Class
