@@ -390,9 +390,10 @@ Partial Public Class FrmFloatingDaftarKol
                         SqlGroupCoding = SqlGroupCoding.Replace("define_coding.IdTafsil", "IdTafsil")
                     End If
                     ' The centre filter is also appended to SqlGroupCoding, which is applied on d,
-                    ' so it limits the opening rows as well as the current ones.
+                    ' so it limits the opening rows as well as the current ones. With no coding
+                    ' filter it opens that WHERE itself.
                     If StrSQLcenter <> "" Then
-                        Dim Strr As String = StrSQLcenter.Replace("WHERE", "and")
+                        Dim Strr As String = If(SqlGroupCoding = "", StrSQLcenter, StrSQLcenter.Replace("WHERE", "and"))
                         SqlGroupCoding &= Strr
 
                     End If
@@ -423,7 +424,7 @@ Partial Public Class FrmFloatingDaftarKol
                     End If
                     ' As for the previous level, the centre filter also limits the opening rows.
                     If StrSQLcenter <> "" Then
-                        Dim Strr As String = StrSQLcenter.Replace("WHERE", "and")
+                        Dim Strr As String = If(SqlGroupCoding = "", StrSQLcenter, StrSQLcenter.Replace("WHERE", "and"))
                         SqlGroupCoding &= Strr
                     End If
                     StrPrintName = "DECLARE @Prv INT SET @Prv = " & DatePrv & " SELECT * ,MandehBed = CASE WHEN ((BedMon + BedPrim + BedPrv) - (BesMon + BesPrim + BesPrv)) <= 0 THEN 0 ELSE ((BedMon + BedPrim + BedPrv) - (BesMon + BesPrim + BesPrv)) END ,MandehBes = CASE WHEN ((BesMon + BesPrim + Besprv) - (BedMon + Bedprim + BedPrv)) <= 0 THEN 0 ELSE ((BesMon + BesPrim + Besprv) - (BedMon + Bedprim + BedPrv)) END FROM ( SELECT (  ( SELECT nam FROM Define_Coding WHERE Idgroup = dd.Idgroup AND idKol =0 ) +' / ' +( SELECT nam FROM define_coding WHERE idgroup = dd.idgroup AND idkol = dd.idkol AND Idmoein = 0 ) + '/' + max(floatmoeinname) +(case when FloatTafsilName='' then '' else '/' + FloatTafsilName end) ) AS nam ,cast((case when IdTafsil is null then FloatMoeinRef else IdTafsil end) as nvarchar(max)) AS refrence ,SUM(BedPrim) AS BedPrim ,SUM(BesPrim) AS BesPrim ,SUM(BedPrv) AS BedPrv ,SUM(BesPrv) AS BesPrv ,SUM(BedMon) AS BedMon ,SUM(BesMon) AS BesMon FROM ( SELECT * ,BedPrim = CASE WHEN stat = 0 AND StatusOnBalanceSheet = 0 THEN bed ELSE 0 END ,BesPrim = CASE WHEN stat = 0 AND StatusOnBalanceSheet = 0 THEN bes ELSE 0 END ,BedMon = CASE WHEN stat = 0 AND StatusOnBalanceSheet <> 0 THEN bed ELSE 0 END ,BesMon = CASE WHEN stat = 0 AND StatusOnBalanceSheet <> 0 THEN bes ELSE 0 END ,BedPrv = CASE WHEN @Prv = 1 THEN CASE WHEN stat = 1 THEN Bed ELSE 0 END ELSE 0 END ,BesPrv = CASE WHEN @Prv = 1 THEN CASE WHEN stat = 1 THEN Bes ELSE 0 END ELSE 0 END FROM ( SELECT stat = 0 ,bed ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,FloatTafsilRef as IdTafsil ,IdManualSanad ,StatusOnBalanceSheet ,ListsanadDouble.d_date ,FloatTafsilName ,floatmoeinname ,FloatTafsilRef ,FloatMoeinRef FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.FloatMoeinRef " & SqlDateSanad & " UNION ALL SELECT stat = 1 ,bed AS BedPrv ,Bes ,define_coding.Idgroup ,define_coding.idkol ,define_coding.Idmoein ,FloatTafsilRef as IdTafsil ,IdManualSanad ,StatusOnBalanceSheet ,ListsanadDouble.d_date ,FloatTafsilName ,floatmoeinname ,FloatTafsilRef ,FloatMoeinRef FROM ListsanadDouble INNER JOIN ItemSanadDouble ON ItemSanadDouble.IdListSanad = ListsanadDouble.IdManualSanad INNER JOIN define_coding ON define_coding.refrence = ItemSanadDouble.FloatMoeinRef WHERE StatusOnBalanceSheet <> 0 " & date1 & " ) AS d " & SqlGroupCoding & " ) AS dd GROUP BY idkol ,Idgroup ,Idmoein ,IdTafsil ,FloatTafsilName ,FloatTafsilRef ,FloatMoeinRef ) AS ddd WHERE ( ddd.BedMon > 0 OR ddd.BesMon > 0 OR BedPrim > 0 OR BesPrim > 0 ) AND ddd.nam IS NOT NULL"
