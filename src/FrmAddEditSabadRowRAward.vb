@@ -214,7 +214,7 @@ Public Class FrmAddEditSabadRowRAward
                 DGV("Cln_Dk", DGV.CurrentRow.Index).Value = DK
                 DGV("Cln_Kol", DGV.CurrentRow.Index).Value = DK_KOL
                 DGV("Cln_JOZ", DGV.CurrentRow.Index).Value = DK_JOZ
-                If DGV("Cln_Row", DGV.CurrentRow.Index).Value Is Nothing Or DGV("Cln_Row", DGV.CurrentRow.Index).Value = "" Then
+                If DGV("Cln_Row", DGV.CurrentRow.Index).Value Is Nothing Or CStr(DGV("Cln_Row", DGV.CurrentRow.Index).Value) = "" Then
                     ' An empty row count is set to 0 so the cell holds a number. Saving still
                     ' rejects 0.
                     DGV("Cln_Row", DGV.CurrentRow.Index).Value = 0

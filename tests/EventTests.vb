@@ -164,6 +164,29 @@ Public Class EventTests
         End Using
     End Sub
 
+    ' FrmAddEditSabadRowRAward: picking goods again in a row whose count was set to 0 by the first
+    ' pick replaces the goods and keeps the count.
+    <Fact>
+    Public Sub AddEditSabadRowRAward_SecondPickKeepsZeroCount()
+        Using F As New CYVOVO.FrmAddEditSabadRowRAward
+            F.DGV.Rows.Add()
+            F.DGV("Cln_Row", 0).Value = 0
+            F.DGV.CurrentCell = F.DGV("Cln_Namkala", 0)
+            Modal.Run(Sub() Modal.Invoke(F, "txt_dgv_KeyPress", F.DGV, New KeyPressEventArgs("چ"c)),
+                Sub(W)
+                    Dim L As CYVOVO.Kala_List = TryCast(W, CYVOVO.Kala_List)
+                    If L Is Nothing Then Exit Sub
+                    Dim Dt = PickerTests.Table("Id IdManual Nam IdCodeOne IdCodeTwo NamOne NamTwo DK DK_KOL DK_JOZ Vahed Cashing Sel",
+                                               {12, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", False, 0, 0, "بسته", 0, False})
+                    L.GetType().GetField("Dt", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(L, Dt)
+                    L.DGV.DataSource = Dt.DefaultView
+                    L.DGV.CurrentCell = L.DGV("Cln_Nam", 0)
+                    L.BtnOk.PerformClick()
+                End Sub)
+            Assert.Equal({"چای", "12", "0"}, {CStr(F.DGV("Cln_Namkala", 0).Value), CStr(F.DGV("Cln_IdKala", 0).Value), CStr(F.DGV("Cln_Row", 0).Value)})
+        End Using
+    End Sub
+
     ' FrmConflictEndAccounting: only a click on a row's repair button repairs that row (with no
     ' server the repair ends in its error box); a header click repairs nothing, even while the
     ' current cell is a repair button.
