@@ -44,9 +44,8 @@ Module ActionOnAutomaticSanad
             ConectionBank.EnlistTransaction(objTrans)
             ' Wrapping the name in brackets and doubling "]" keeps it a single column name.
             Dim quotedColName As String = "[" & If(ColName, "").Replace("]", "]]") & "]"
-            ' "=" allows at most one matching voucher. More raise an error, and the whole call is
-            ' rolled back.
-            Using qr As New SqlClient.SqlCommand("Delete ItemSanadDouble where IdListSanad=(select Idmanualsanad from ListsanadDouble  where Turning in (select id from get_pay_sanad where " & quotedColName & "=" & DelIDTurning & ") and sanadtype=" & DelSanadType & ");delete ListsanadDouble where Turning in (select id from get_pay_sanad where " & quotedColName & "=" & DelIDTurning & ") and sanadtype=" & DelSanadType & ";", ConectionBank)
+            ' "in" takes the lines of every matching voucher, as a reference can have several.
+            Using qr As New SqlClient.SqlCommand("Delete ItemSanadDouble where IdListSanad in (select Idmanualsanad from ListsanadDouble  where Turning in (select id from get_pay_sanad where " & quotedColName & "=" & DelIDTurning & ") and sanadtype=" & DelSanadType & ");delete ListsanadDouble where Turning in (select id from get_pay_sanad where " & quotedColName & "=" & DelIDTurning & ") and sanadtype=" & DelSanadType & ";", ConectionBank)
                 qr.ExecuteNonQuery()
             End Using
             objTrans.Commit()
