@@ -501,7 +501,7 @@ Public Class DeleteSanadEndAccounting
             Transact.Dispose()
             If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
             GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "PublicFunction", "DelFactor")
-            Transaction.Success = True
+            Transaction.Success = False
             Transaction.ErrorMessage = ex.Message
         End Try
 

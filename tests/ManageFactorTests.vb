@@ -38,4 +38,14 @@ Public Class ManageFactorTests
                          Cmd.Parameters.Cast(Of SqlClient.SqlParameter).Where(Function(P) P.ParameterName <> "@IdUser" AndAlso P.ParameterName <> "@Disc").Select(Function(P) P.ParameterName & "=" & CStr(P.Value)))
         End Using
     End Sub
+
+    ' Deleting an invoice as BtnDelete does (a purchase return, kind 1): when the deletion itself
+    ' fails (no server here), the error is shown and the result says it failed.
+    <Fact>
+    Public Sub DeleteFactor_FailedDeletionIsNotSuccess()
+        Dim Result As CYVOVO.TransferResult = Nothing
+        Dim Seen = Modal.Run(Sub() Result = New CYVOVO.DeleteSanadEndAccounting().DeleteFactor(5, 1, "", "علی", "1405/01/10"))
+        Assert.Contains("DelFactor", Modal.ErrorMethods(Seen))
+        Assert.False(Result.Success)
+    End Sub
 End Class
