@@ -80,4 +80,15 @@ Public Class ConvertSanadTests
         Dim Shown = Issue({1, 15, "درآمد", DBNull.Value}, {2, 23, "کسورات بانک", DBNull.Value}, {3, 25, "اصلاحیه طرف حساب", DBNull.Value})
         Assert.Equal({"getDaramad", "getDecBank", "EditPeople", "btnShow_Click"}, Shown.Select(Function(S) S.Substring(S.LastIndexOf(" ") + 1)))
     End Sub
+
+    ' Bank to bank with the floating coding (NewgetBankToBank) reads each line's Refrence, so its
+    ' query hands both the credit and the debit lines the bank's refrence.
+    <Fact>
+    Public Sub NewBankToBank_QuerySelectsRefrence()
+        Dim S As New CYVOVO.GetSanadInfo
+        Modal.Invoke(S, "NewgetBankToBank", 5, "17")
+        Dim Text As String = CType(Modal.Field(S, "Dta").GetValue(S), SqlDataAdapter).SelectCommand.CommandText
+        Assert.StartsWith("SELECT d.Idmoein ,moeinName ,d.IdTafsil ,TafsilName ,d.refrence ,d.disc ", Text)
+        Assert.All(Text.Split({" UNION ALL "}, StringSplitOptions.None), Sub(P) Assert.Contains("TafsilName as TafsilName ,Define_Bank.refrence ,Moein_Bank.disc ", P))
+    End Sub
 End Class
