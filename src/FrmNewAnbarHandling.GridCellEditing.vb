@@ -350,10 +350,9 @@ Partial Public Class FrmNewAnbarHandling
                     ' GetDate(0) must render at least 10 characters with the year first, or
                     ' Substring throws and the empty Catch ends the handler.
                     Dim Date_Min As String = PublicFunction.GetDate(0).ToString.Substring(0, 4) + 20 & PublicFunction.GetDate(0).ToString.Substring(4, 6)
-                    ' The Gregorian cap comes from the local clock's culture-formatted text, so it
-                    ' assumes a year-first format of at least 10 characters; "2024/08/02" becomes
-                    ' "2044/08/02".
-                    Dim Date_Miladi As String = DateTime.Now.ToString.Substring(0, 10)
+                    ' The Gregorian cap is today as yyyy/MM/dd in the invariant culture, whatever
+                    ' the machine's culture; "2024/08/02" becomes "2044/08/02".
+                    Dim Date_Miladi As String = DateTime.Now.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
                     Date_Miladi = Date_Miladi.Substring(0, 4) + 20 & Date_Miladi.Substring(4, 6)
                     ' CurrectDateFormat normalises the text before the format check and before
                     ' each conversion below.

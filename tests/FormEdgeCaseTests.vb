@@ -142,6 +142,30 @@ Public Class FormEdgeCaseTests
         Assert.Equal({"PageDown", "Delete:0"}, Results)
     End Sub
 
+    ' FrmNewAnbarHandling with expiry dates, under a month-first culture (en-US): a Gregorian
+    ' expiry more than 20 years ahead is refused and both expiry cells are emptied.
+    <Fact>
+    Public Sub NewAnbarHandling_FarExpiryRefusedUnderMonthFirstCulture()
+        Dim Culture = Threading.Thread.CurrentThread.CurrentCulture, Exp As Integer = CYVOVO.ExpState
+        Dim Seen As New List(Of String), Cells As String = ""
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            CYVOVO.ExpState = 1
+            Using F As New CYVOVO.FrmNewAnbarHandling
+                F.DGV.Rows.Add(2)
+                F.DGV("Cln_MiladiExp", 0).Value = (Date.Now.Year + 30).ToString & "/01/01"
+                F.DGV.CurrentCell = F.DGV("Cln_MiladiExp", 0)
+                Seen = Modal.Run(Sub() Modal.Invoke(F, "DGV1_CellEndEdit", F.DGV, New DataGridViewCellEventArgs(F.DGV.Columns("Cln_MiladiExp").Index, 0)))
+                Cells = Convert.ToString(F.DGV("Cln_shamsiExp", 0).Value) & "|" & Convert.ToString(F.DGV("Cln_MiladiExp", 0).Value)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+            CYVOVO.ExpState = Exp
+        End Try
+        Assert.Contains("MessageBoxForm:هشدار:تاریخ انقضای شمسی انتخاب شده بیشتر از 20 سال می باشد ", Seen)
+        Assert.Equal("|", Cells)
+    End Sub
+
     ' DefineLevelCostKala in a read-only period: the buttons that delete or add are off, and so are
     ' "حذف قیمت درتمام سطوح" and the city import, which delete prices in every level or add levels.
     ' With no server its Load closes the form after the error box of its list, so the form is taken
