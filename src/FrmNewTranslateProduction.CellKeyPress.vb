@@ -37,7 +37,7 @@ Partial Public Class FrmNewTranslateProduction
                     For Each RowsAdd As DataGridViewRow In DGV1.Rows
                         ' A code that is DBNull or empty counts as 0, so empty rows never match a
                         ' picked item.
-                        idkalaDup = IIf(DGV1.Rows(j).Cells("Cln_Code").Value Is DBNull.Value Or _
+                        idkalaDup = IIf(DGV1.Rows(j).Cells("Cln_Code").Value Is DBNull.Value OrElse _
                         String.IsNullOrEmpty(DGV1.Rows(j).Cells("Cln_Code").Value) = True, 0, DGV1.Rows(j).Cells("Cln_Code").Value)
                         If idkalaDup = PublicFunction.IdKala Then
                             ' Count grows by DK_KOL, or by 1 when DK_KOL is 0 or less. For
@@ -234,7 +234,7 @@ Partial Public Class FrmNewTranslateProduction
                 If KalDup = True Then
                     Dim j As Integer = 0
                     For Each RowsAdd As DataGridViewRow In DGV2.Rows
-                        idkalaDup = IIf(DGV2.Rows(j).Cells("Cln_Code2").Value Is DBNull.Value Or _
+                        idkalaDup = IIf(DGV2.Rows(j).Cells("Cln_Code2").Value Is DBNull.Value OrElse _
                         String.IsNullOrEmpty(DGV2.Rows(j).Cells("Cln_Code2").Value) = True, 0, DGV2.Rows(j).Cells("Cln_Code2").Value)
                         If idkalaDup = PublicFunction.IdKala Then
                             ' Same merge rules as DGV1: the increment is DK_KOL, or 1 when it is 0

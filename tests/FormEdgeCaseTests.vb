@@ -142,6 +142,40 @@ Public Class FormEdgeCaseTests
         Assert.Equal({"PageDown", "Delete:0"}, Results)
     End Sub
 
+    ' FrmNewTranslateProduction with repeated goods merged: a row whose goods code came back as
+    ' DBNull counts as no goods, and picking goods already on a later row adds to that row.
+    <Fact>
+    Public Sub NewTranslateProduction_RepeatPickPassesARowWithANullCode()
+        Dim Count As String = "", Failure As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmNewTranslateProduction)("FrmNewTranslateProduction",
+            Sub(F)
+                Field(F, "KalDup").SetValue(F, True)
+                Field(F, "BarcodeStat").SetValue(F, False)
+                F.DGV1.Rows.Add(2)
+                F.DGV1("Cln_Code", 0).Value = DBNull.Value
+                F.DGV1("cln_name", 1).Value = "چای" : F.DGV1("Cln_Code", 1).Value = 12L
+                F.DGV1("cln_count", 1).Value = "1" : F.DGV1("Cln_AllJoz", 1).Value = "1" : F.DGV1("Cln_Fe", 1).Value = "0"
+                F.DGV1.CurrentCell = F.DGV1("cln_name", F.DGV1.RowCount - 1)
+                Try
+                    Modal.Run(Sub() Modal.Invoke(F, "txt_dgv_KeyPress", F.txt_dgv, New KeyPressEventArgs("a"c)),
+                        Sub(W)
+                            Dim L As CYVOVO.Kala_Anbar_List_M = TryCast(W, CYVOVO.Kala_Anbar_List_M)
+                            If L Is Nothing Then Exit Sub
+                            Dim Dt = StockList({12L, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", "بسته", False, 0, 0, 2, "مرکزی", 3, 0, "", "", "", False})
+                            Field(L, "Dt").SetValue(L, Dt)
+                            L.DGV.DataSource = Dt.DefaultView
+                            L.DGV.CurrentCell = L.DGV.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(C) C.Visible)
+                            L.BtnOk.PerformClick()
+                        End Sub)
+                Catch ex As Exception
+                    Failure = If(ex.InnerException, ex).Message
+                End Try
+                Count = Convert.ToString(F.DGV1("cln_count", 1).Value)
+            End Sub)
+        Assert.Equal("", Failure)
+        Assert.Equal("2", Count)
+    End Sub
+
     ' FrmNewAnbarHandling with expiry dates, under a month-first culture (en-US): a Gregorian
     ' expiry more than 20 years ahead is refused and both expiry cells are emptied.
     <Fact>
