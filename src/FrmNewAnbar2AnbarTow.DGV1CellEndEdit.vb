@@ -24,7 +24,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 
                         For Each j As DataGridViewRow In DGV1.Rows
                             ' A DBNull or empty code counts as 0.
-                            IdSearchKala = IIf(DGV1.Rows(i).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_Code").Value), 0, DGV1.Rows(i).Cells("Cln_Code").Value)
+                            IdSearchKala = IIf(DGV1.Rows(i).Cells("Cln_Code").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_Code").Value), 0, DGV1.Rows(i).Cells("Cln_Code").Value)
                             If IdSearchKala = IdKala And i <> DGV1.CurrentRow.Index Then
 
                                 ' The uncommitted new row cannot be removed, so adding rows is

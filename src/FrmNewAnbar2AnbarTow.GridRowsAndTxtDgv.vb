@@ -103,7 +103,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
 					For Each Dr As DataGridViewRow In DGV1.Rows
 						' An empty or DBNull code cell reads as 0 when compared with the chosen
 						' item.
-						Kod_Kala_From_DGV = IIf(DGV1.Rows(i).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_Code").Value), 0, DGV1.Rows(i).Cells("Cln_Code").Value)
+						Kod_Kala_From_DGV = IIf(DGV1.Rows(i).Cells("Cln_Code").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Rows(i).Cells("Cln_Code").Value), 0, DGV1.Rows(i).Cells("Cln_Code").Value)
 						If Kod_Kala_From_DGV = PublicFunction.IdKala Then
 							' A repeated item adds DK_KOL to the existing row's count, or 1 when
 							' DK_KOL is zero or less. For example, a count of 2 with DK_KOL 0

@@ -18,7 +18,7 @@ Partial Public Class FrmNewTranslateProduction
                         For Each rowzz As DataGridViewRow In DGV1.Rows
                             ' An empty or DBNull code reads as 0, so blank rows never match a real
                             ' IdKala.
-                            iDK_KolCode = CLng(IIf(DGV1.Rows(Rowss).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(Rowss).Cells("Cln_Code").Value), 0, DGV1.Rows(Rowss).Cells("Cln_Code").Value))
+                            iDK_KolCode = CLng(IIf(DGV1.Rows(Rowss).Cells("Cln_Code").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Rows(Rowss).Cells("Cln_Code").Value), 0, DGV1.Rows(Rowss).Cells("Cln_Code").Value))
                             If iDK_KolCode = IdKala And Rowss <> DGV1.CurrentRow.Index Then
                                 ' Row adding is turned off while the duplicate scan row is removed
                                 ' and turned back on after, so the grid ends with one blank entry

@@ -35,7 +35,7 @@ Partial Public Class FrmNewTranslateProduction
 
                             ' Rows with no code, including the row just typed, compare as 0, so
                             ' only a filled row with the same IdKala is merged.
-                            dupli = IIf(DGV2.Rows(i).Cells("Cln_Code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_Code2").Value),
+                            dupli = IIf(DGV2.Rows(i).Cells("Cln_Code2").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_Code2").Value),
                               0,
                               DGV2.Rows(i).Cells("Cln_Code2").Value)
 
