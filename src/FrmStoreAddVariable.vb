@@ -176,7 +176,7 @@ Public Class FrmStoreAddVariable
         End Try
     End Sub
 
-    Private Sub DGV2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DGV1.KeyPress, DGV2.KeyPress
+    Private Sub DGV2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DGV2.KeyPress
         Try
             If DGV2.CurrentRow Is Nothing Then
                 Exit Sub

@@ -518,6 +518,21 @@ Public Class FormEdgeCaseTests
         Assert.Equal({"MessageBoxForm:سئوال", "MessageBoxForm:خطا"}, Seen.Select(Function(S) String.Join(":", S.Split(":"c).Take(2))))
     End Sub
 
+    ' FrmStoreAddVariable: a key in the goods grid opens the goods list only, even with an attribute
+    ' row current in the attribute grid; the attribute list opens on that grid's keys.
+    <Fact>
+    Public Sub StoreAddVariable_KeyInGoodsGridOpensOnlyGoodsList()
+        Dim Seen As New List(Of String)
+        Using F As New CYVOVO.FrmStoreAddVariable
+            Modal.Invoke(F, "FrmStoreAddVariable_Load", F, EventArgs.Empty)
+            F.DGV1.Rows.Add("7", "میز")
+            CType(Modal.Field(F, "DtAttribute").GetValue(F), DataTable).Rows.Add("رنگ - قرمز", "3", "7")
+            F.DGV1.CurrentCell = F.DGV1("ClnNameKala", 0) : F.DGV2.CurrentCell = F.DGV2(0, 0)
+            Seen = Modal.Run(Sub() Modal.Invoke(F.DGV1, "OnKeyPress", New KeyPressEventArgs("a"c)))
+        End Using
+        Assert.Equal({"Kala_List"}, Seen.Where(Function(S) Not S.StartsWith("MessageBoxForm:خطا")).Select(Function(S) S.Split(":"c)(0)))
+    End Sub
+
     ' Frm_Mobile_setting_IMEI: when the invoices that carry the old identifier cannot be counted
     ' (no server), the failure goes on to Save's error path instead of counting as no invoices.
     <Fact>
