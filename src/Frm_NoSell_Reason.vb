@@ -8,9 +8,10 @@ Public Class Frm_NoSell_Reason
 
     ''' <summary>
     ''' 0 means the next save inserts a new reason. 1 means it renames the row whose Id is in
-    ''' TxtBox_NosellId.
+    ''' TxtBox_NosellId. -1, at open and after a save or cancel, means neither was pressed and
+    ''' save does nothing.
     ''' </summary>
-    Public State As Integer
+    Public State As Integer = -1
 #Region "Functions"
 
     Private Sub Load_Data()
@@ -134,6 +135,7 @@ Public Class Frm_NoSell_Reason
         Btn_New.Enabled = True
 
         TxtBox_NosellReasonName.Enabled = False
+        State = -1
 
         Load_Data()
 
@@ -213,6 +215,7 @@ Public Class Frm_NoSell_Reason
 #Region "Save"
 
     Private Sub Btn_Save_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Save.Click
+        If State = -1 Then Exit Sub
         Btn_ChangeState.Enabled = True
         TxtBox_NosellReasonName.Enabled = False
         ' Re-enables whichever button the chosen mode disabled: Edit after a new entry, New after
@@ -224,6 +227,7 @@ Public Class Frm_NoSell_Reason
             Btn_New.Enabled = True
             Edit()
         End If
+        State = -1
         Load_Data()
     End Sub
 

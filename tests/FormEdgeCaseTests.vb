@@ -518,6 +518,22 @@ Public Class FormEdgeCaseTests
         Assert.Equal({"MessageBoxForm:سئوال", "MessageBoxForm:خطا"}, Seen.Select(Function(S) String.Join(":", S.Split(":"c).Take(2))))
     End Sub
 
+    ' Frm_NoSell_Reason: Save (or F5) with a row selected but neither New nor Edit pressed does
+    ' nothing: no insert of that row's name is tried, so no error box from a failed server call.
+    <Fact>
+    Public Sub NoSellReason_SaveWithoutNewOrEditWritesNothing()
+        Dim Seen As New List(Of String)
+        Using F As New CYVOVO.Frm_NoSell_Reason
+            Dim T As New DataTable
+            T.Columns.Add("reason") : T.Columns.Add("Id", GetType(Long)) : T.Columns.Add("Active", GetType(Boolean))
+            T.Rows.Add("بسته بودن", 2L, True)
+            F.DGV_NoSell_Reason.DataSource = T
+            F.TxtBox_NosellReasonName.Text = "بسته بودن" : F.TxtBox_NosellId.Text = "2"
+            Seen = Modal.Run(Sub() Modal.Invoke(F, "Btn_Save_Click", F.Btn_Save, EventArgs.Empty))
+        End Using
+        Assert.Empty(Seen)
+    End Sub
+
     ' FrmStoreAddVariable: a key in the goods grid opens the goods list only, even with an attribute
     ' row current in the attribute grid; the attribute list opens on that grid's keys.
     <Fact>
