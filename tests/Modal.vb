@@ -24,6 +24,11 @@ Friend Module Modal
             Action()
             T.Stop()
         End Using
+        ' A window the program does not dispose would otherwise be finalized after its owner,
+        ' which makes Mono's finalizer throw.
+        For Each F In Handled
+            F.Dispose()
+        Next
         Return Titles
     End Function
 
