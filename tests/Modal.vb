@@ -21,14 +21,17 @@ Friend Module Modal
                     End Try
                 End Sub
             T.Start()
-            Action()
-            T.Stop()
+            Try
+                Action()
+            Finally
+                T.Stop()
+                ' A window the program does not dispose would otherwise be finalized after its
+                ' owner, which makes Mono's finalizer throw.
+                For Each F In Handled
+                    F.Dispose()
+                Next
+            End Try
         End Using
-        ' A window the program does not dispose would otherwise be finalized after its owner,
-        ' which makes Mono's finalizer throw.
-        For Each F In Handled
-            F.Dispose()
-        Next
         Return Titles
     End Function
 

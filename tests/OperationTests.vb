@@ -7,22 +7,19 @@ Public Class OperationTests
     End Function
 
     ' Runs a menu entry and hands its form (not the boxes its Load may show first) to Use, as the
-    ' logged-in user User when one is given. Forms ShowFormByName creates by name are not disposed
-    ' by it, so they are disposed here.
+    ' logged-in user User when one is given. Modal.Run disposes the forms it was handed.
     Friend Shared Function OpenFromMenu(Of T As Form)(ByVal Name As String, ByVal Use As Action(Of T), Optional ByVal User As String = Nothing) As List(Of String)
         CYVOVO.STParallelForm = False
-        Dim Opened As New List(Of Form), Before As String = CYVOVO.NamUser
+        Dim Before As String = CYVOVO.NamUser
         If User IsNot Nothing Then CYVOVO.NamUser = User
         Using M As New CYVOVO.FrmMain
             Try
                 Return Modal.Run(Sub() Entry(M, Name).PerformClick(),
                     Sub(W)
-                        Opened.Add(W)
                         If TypeOf W Is CYVOVO.FrmAskToNewOrEdit Then CType(W, CYVOVO.FrmAskToNewOrEdit).BtnNew.PerformClick()
                         If TypeOf W Is T Then Use(CType(W, T))
                     End Sub)
             Finally
-                Opened.ForEach(Sub(W) W.Dispose())
                 CYVOVO.NamUser = Before
             End Try
         End Using

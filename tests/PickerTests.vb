@@ -124,19 +124,15 @@ Public Class PickerTests
         Using F As New CYVOVO.FrmSodPart
             F.TxtName.Text = "شربت" : F.TxtIdName.Text = "21"
             Dim E As New KeyPressEventArgs("1"c)
-            Dim List As CYVOVO.FrmBatchList = Nothing
             Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "TextBox1_KeyPress", F.TxtPart, E),
                 Sub(W)
                     Dim L As CYVOVO.FrmBatchList = TryCast(W, CYVOVO.FrmBatchList)
                     If L Is Nothing Then Exit Sub
-                    List = L
                     Assert.Equal("21", L.TxtIdKalaBatch.Text)
                     L.DGV.DataSource = Table("Sel Batch ShamsiExp MiladiExp", {False, "B-100", "1406/01/01", "2027/03/21"}, {False, "B-200", "1406/06/01", "2027/08/23"}).DefaultView
                     L.DGV.CurrentCell = L.DGV("Cln_Batch", 1)
                     L.BtnOk.PerformClick()
                 End Sub)
-            ' The caller leaves the list undisposed; it is disposed here so no finalizer disposes it later.
-            List.Dispose()
             Assert.Contains(Seen, Function(S) S.StartsWith("FrmBatchList:"))
             Assert.True(E.Handled)
             Assert.Equal({"B-200", "B-200", "1406/06/01"}, {F.TxtPart.Text, F.TxtIdPart.Text, CYVOVO.TmpShamsiEXP})
