@@ -79,7 +79,7 @@ Public Class FrmKavenegar
             DES.Key = S.Kkey
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
             Using Comm As New SqlCommand("Insert into DefineSMSPanel (PanelType,Password,Number1,Active) values (@PanelType,@Password,@Number1,@Active)", ConectionBank)
-                Comm.Parameters.AddWithValue("@PanelType", SqlDbType.Int).Value = 3
+                Comm.Parameters.AddWithValue("@PanelType", SqlDbType.Int).Value = CInt(SMSPanelType.Kavenegar)
                 Comm.Parameters.AddWithValue("@Password", SqlDbType.VarBinary).Value = S.StringEncrypt(TxtKey.Text, DES.CreateEncryptor)
                 Comm.Parameters.AddWithValue("@Number1", SqlDbType.VarBinary).Value = S.StringEncrypt(TxtSMSNumber.Text, DES.CreateEncryptor)
                 Comm.Parameters.AddWithValue("@Active", SqlDbType.Bit).Value = ChkActive.Checked()

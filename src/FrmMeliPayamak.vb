@@ -125,7 +125,7 @@ Public Class FrmMeliPayamak
             DES.Key = securityhamrah.Kkey
             If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
             Using CmdInsert As New SqlClient.SqlCommand("Insert into DefineSMSPanel (PanelType,UserName,Password,Number2,SMSNumberLogin,SMSNumberFactor,Active,AddressSite) values (@PanelType,@UserName,@Password,@Number2,@SMSNumberLogin,@SMSNumberFactor,@Active,@AddressSite)", ConectionBank)
-                CmdInsert.Parameters.AddWithValue("@PanelType", SqlDbType.Int).Value = 2
+                CmdInsert.Parameters.AddWithValue("@PanelType", SqlDbType.Int).Value = CInt(SMSPanelType.Melipayamak)
                 CmdInsert.Parameters.AddWithValue("@UserName", SqlDbType.VarBinary).Value = securityhamrah.StringEncrypt(TxtSMSUser.Text, DES.CreateEncryptor)
                 CmdInsert.Parameters.AddWithValue("@Password", SqlDbType.VarBinary).Value = securityhamrah.StringEncrypt(TxtSMSPass.Text, DES.CreateEncryptor)
                 CmdInsert.Parameters.AddWithValue("@Number2", SqlDbType.VarBinary).Value = securityhamrah.StringEncrypt(TxtSMSNumber.Text, DES.CreateEncryptor)

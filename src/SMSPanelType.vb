@@ -1,5 +1,5 @@
 ''' <summary>
-''' SMS panel kinds; the number is stored in DefineSMSPanel.PanelType, as FrmKavenegar (3) and FrmMeliPayamak (2) save it.
+''' SMS panel kinds; the number is stored in DefineSMSPanel.PanelType; FrmKavenegar and FrmMeliPayamak save and read their rows with it.
 ''' </summary>
 Public Enum SMSPanelType
     Kavenegar = 3
