@@ -6,13 +6,13 @@ Partial Public Class InsertSanadToTaxPeriod
 
     Private Function Ressarmayeh(ByVal Newmandeh As Long, ByVal mandeh As Long) As Long
 
-        ' Zero counts as either sign, so every pair of balances takes the first or the final
-        ' branch, and both return the gap between magnitudes, e.g. -700 and -250 give 450.
-        ' Math.Abs throws OverflowException for Long.MinValue.
+        ' Balances of one sign (zero counts as either) give the gap between magnitudes, e.g.
+        ' -700 and -250 give 450; balances of opposite signs give the sum of magnitudes, e.g.
+        ' -700 and 250 give 950. Math.Abs throws OverflowException for Long.MinValue.
         If (Newmandeh <= 0 And mandeh <= 0) Or (Newmandeh >= 0 And mandeh >= 0) Then
             Return Math.Abs(Math.Abs(Newmandeh) - Math.Abs(mandeh))
 
-        ElseIf (Newmandeh <= 0 And mandeh <= 0) Then
+        ElseIf (Newmandeh < 0 And mandeh > 0) Or (Newmandeh > 0 And mandeh < 0) Then
 
             Return Math.Abs(Math.Abs(Newmandeh) + Math.Abs(mandeh))
         Else

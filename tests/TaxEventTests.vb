@@ -54,4 +54,10 @@ Public Class TaxEventTests
             Next
         End Using
     End Sub
+
+    ' InsertSanadToTaxPeriod.Ressarmayeh: balances of opposite signs give the sum of magnitudes.
+    <Fact>
+    Public Sub InsertSanadToTaxPeriod_RessarmayehAddsOppositeSigns()
+        Assert.Equal(950L, CLng(Modal.Invoke(New CYVOVO.InsertSanadToTaxPeriod, "Ressarmayeh", -700L, 250L)))
+    End Sub
 End Class
