@@ -130,6 +130,12 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
             Result.Success = False
             Result.ErrorMessage = listErorr(ex.ToString, "Daramad")
+            ' Without the header there is nothing for the ledger rows to point at, so the copy
+            ' stops here.
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
+            Trans.Dispose()
+            If ConectionBank.State = ConnectionState.Open = True Then ConectionBank.Close()
+            Return Result
         End Try
 #End Region
 
