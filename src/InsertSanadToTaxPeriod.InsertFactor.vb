@@ -10,6 +10,7 @@ Partial Public Class InsertSanadToTaxPeriod
     ''' </summary>
     Public Function InsertFactor(ByVal PrimIdFactor As Long, ByVal StateFactor As Integer, ByVal DBNameNewPeriod As String, ByVal OldDbname As String, ByVal TypeSanad As String, ByVal InsertType As Integer, ByVal TypeDestination As Integer) As TransferResult
         Dim ConectionTransaction As SqlTransaction = Nothing
+        Dim Committed As Boolean = False
         Dim Transfer As New TransferResult
         Dim NewIdSanad As Long = 0
         'NewIdSanad=0  false
@@ -260,7 +261,8 @@ Partial Public Class InsertSanadToTaxPeriod
             ' That sale may first be copied by a nested InsertFactor call, which begins, commits
             ' and closes its own transaction on this same NewConectionBankToTax, and a
             ' SqlConnection allows only one local transaction at a time. Until then,
-            ' ConectionTransaction stays Nothing for ListFactorBackSell.
+            ' ConectionTransaction stays Nothing for ListFactorBackSell, so a return's skeleton
+            ' header below is committed at once; the abandon path and the Catch delete it again.
             If TableFactor <> "ListFactorBackSell" Then
                 ConectionTransaction = PublicFunction.NewConectionBankToTax.BeginTransaction
             End If
@@ -413,6 +415,7 @@ Partial Public Class InsertSanadToTaxPeriod
                     ConectionTransaction.Rollback()
                     ConectionTransaction.Dispose()
                 End If
+                If InsertType <> 1 Then DeleteBackSellSkeleton(NewIdSanad)
                 If PublicFunction.ConectionBank.State <> ConnectionState.Closed Then PublicFunction.ConectionBank.Close()
                 Return Transfer
             End If
@@ -1066,6 +1069,7 @@ Partial Public Class InsertSanadToTaxPeriod
             ' Everything after this point runs outside the transaction. The mapping record and the
             ' cheque state updates are not undone if they fail.
             ConectionTransaction.Commit()
+            Committed = True
             ConectionTransaction.Dispose()
 
             If PublicFunction.NewConectionBankToTax.State <> ConnectionState.Closed Then PublicFunction.NewConectionBankToTax.Close()
@@ -1124,6 +1128,7 @@ Partial Public Class InsertSanadToTaxPeriod
                 ConectionTransaction.Rollback()
                 ConectionTransaction.Dispose()
             End If
+            If StateFactor = 4 And InsertType <> 1 And NewIdSanad > 0 And Not Committed Then DeleteBackSellSkeleton(NewIdSanad)
             If InsertType = 2 Then
                 ' SQL Server does not hand back identity values when an insert is rolled back.
                 ' StateFactor here is the kind after any sale-to-purchase switch, so
@@ -1139,6 +1144,20 @@ Partial Public Class InsertSanadToTaxPeriod
 
     End Function
 
-
+    ''' <summary>
+    ''' Deletes the skeleton header of a sales return copied with a new identity. That row is
+    ''' inserted before the return's transaction begins, so no rollback removes it.
+    ''' </summary>
+    Private Sub DeleteBackSellSkeleton(ByVal NewIdSanad As Long)
+        Try
+            If PublicFunction.NewConectionBankToTax.State = ConnectionState.Open = False Then PublicFunction.NewConectionBankToTax.Open()
+            Using Command As New SqlCommand("DELETE FROM ListFactorBackSell WHERE IdFactor=@NewIdSanad", PublicFunction.NewConectionBankToTax)
+                Command.Parameters.AddWithValue("@NewIdSanad", NewIdSanad)
+                Command.ExecuteNonQuery()
+            End Using
+        Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "InsertSanadToTaxPeriod", "DeleteBackSellSkeleton")
+        End Try
+    End Sub
 
 End Class
