@@ -211,7 +211,7 @@ Public Class DeleteSanadEndAccounting
             End If
             If state <> Halat_factor.factorDamage And state <> Halat_factor.preFactorSell And state <> Halat_factor.preFactorBuyToFactor And state <> Halat_factor.preFactorBuy And state <> Halat_factor.preFactorBackSell Then
                 Dim dtcheques As New DataTable
-                Using CMDGetChkSanad As New SqlDataAdapter("SELECT ID,Kind,Current_Kind,Current_Number_Type FROM Chk_Get_Pay WHERE (Type=" & state & " AND Number_Type=" & IdFac & ") OR (Current_Type=" & state & " AND Current_Number_Type=" & IdFac & ")" & If(str_Idchk <> "", " AND id not in (" & str_Idchk & " )  ", ""), ConectionBank)
+                Using CMDGetChkSanad As New SqlDataAdapter("SELECT ID,Kind,Current_Kind,Current_Number_Type FROM Chk_Get_Pay WHERE ((Type=" & state & " AND Number_Type=" & IdFac & ") OR (Current_Type=" & state & " AND Current_Number_Type=" & IdFac & "))" & If(str_Idchk <> "", " AND id not in (" & str_Idchk & " )  ", ""), ConectionBank)
                     CMDGetChkSanad.Fill(dtcheques)
                 End Using
 
