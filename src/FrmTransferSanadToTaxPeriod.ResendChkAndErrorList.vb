@@ -442,9 +442,10 @@ Partial Public Class FrmTransferSanadToTaxPeriod
 
 
         Catch ex As Exception
-            ' Errors end the run without a message, and the partial count is not shown.
+            ' An error ends the run and is shown; vouchers rebuilt before it stay rebuilt.
             Me.Enabled = True
             ProgBar.Visible = False
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmTransferSanadToTaxPeriod", "Button1_Click")
             Exit Sub
         End Try
 
@@ -690,6 +691,7 @@ Partial Public Class FrmTransferSanadToTaxPeriod
         Catch ex As Exception
             Me.Enabled = True
             ProgBar.Visible = False
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmTransferSanadToTaxPeriod", "Button2_Click")
             Exit Sub
         End Try
     End Sub

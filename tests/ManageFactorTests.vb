@@ -48,4 +48,17 @@ Public Class ManageFactorTests
         Assert.Contains("DelFactor", Modal.ErrorMethods(Seen))
         Assert.False(Result.Success)
     End Sub
+
+    ' FrmTransferSanadToTaxPeriod's two cheque rebuilds ("باز ارسال چک دریافت و پرداخت" and "باز ارسال
+    ' چک اول دوره"): when a run fails (no server here) the error is shown, not dropped.
+    <Fact>
+    Public Sub TransferSanadToTaxPeriod_FailedChequeRebuildIsShown()
+        Using F As New CYVOVO.FrmTransferSanadToTaxPeriod
+            Dim Seen = Modal.Run(Sub()
+                                     Modal.Invoke(F, "Button1_Click", F, EventArgs.Empty)
+                                     Modal.Invoke(F, "Button2_Click", F, EventArgs.Empty)
+                                 End Sub)
+            Assert.Equal({"Button1_Click", "Button2_Click"}, Modal.ErrorMethods(Seen))
+        End Using
+    End Sub
 End Class
