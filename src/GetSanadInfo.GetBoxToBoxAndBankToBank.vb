@@ -131,7 +131,7 @@ Partial Class GetSanadInfo
                                        1, ItemAutoSanad, 0, 1, typeSanad, id,
                                        0, 1, "بانک به بانک", IdUserAuto)
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetBankToBank")
         End Try
 
     End Sub
@@ -257,7 +257,7 @@ Partial Class GetSanadInfo
                                        1, ItemAutoSanad, 0, 1, typeSanad, id,
                                        0, 1, "طرف حساب به طرف حساب", IdUserAuto)
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetPTP")
         End Try
 
     End Sub

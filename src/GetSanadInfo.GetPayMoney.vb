@@ -137,6 +137,7 @@ Partial Class GetSanadInfo
             If isPreview Then Exit Sub
             SaveManualsanad(0, Id_User, "", Ds.Tables("BoxToBox").Rows(0).Item("AllDisc"), Ds.Tables("BoxToBox").Rows(0).Item("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "صندوق به صندوق", IdUserAuto)
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetBoxToBox")
         End Try
     End Sub
 

@@ -82,11 +82,12 @@ Public Class ConvertSanadTests
     End Sub
 
     ' Bank to bank with the floating coding (NewgetBankToBank) reads each line's Refrence, so its
-    ' query hands both the credit and the debit lines the bank's refrence.
+    ' query hands both the credit and the debit lines the bank's refrence; its failure (no server
+    ' here) is shown in GetSanadInfo's error box.
     <Fact>
     Public Sub NewBankToBank_QuerySelectsRefrence()
         Dim S As New CYVOVO.GetSanadInfo
-        Modal.Invoke(S, "NewgetBankToBank", 5, "17")
+        Assert.Equal({"NewgetBankToBank"}, Modal.ErrorMethods(Modal.Run(Sub() Modal.Invoke(S, "NewgetBankToBank", 5, "17"))))
         Dim Text As String = CType(Modal.Field(S, "Dta").GetValue(S), SqlDataAdapter).SelectCommand.CommandText
         Assert.StartsWith("SELECT d.Idmoein ,moeinName ,d.IdTafsil ,TafsilName ,d.refrence ,d.disc ", Text)
         Assert.All(Text.Split({" UNION ALL "}, StringSplitOptions.None), Sub(P) Assert.Contains("TafsilName as TafsilName ,Define_Bank.refrence ,Moein_Bank.disc ", P))
