@@ -6,7 +6,7 @@ Partial Class GetSanadInfo
 
     ''' <summary>
     ''' Rows(0) of the default-reference lookup is read before the Try, so an empty result raises to
-    ''' the caller instead of ending quietly like the steps below.
+    ''' the caller instead of being reported through GetError like the steps below.
     ''' </summary>
     Friend Sub DecBank(IdSanad As Long, StateSanad As String)
         Dim strQuery As String = ""
@@ -95,6 +95,7 @@ Partial Class GetSanadInfo
             ' AllDisc and D_date, because all of them come from one Sanad_AddDecBank record.
             SaveManualsanad(0, Id_User, "", Ds.Tables("DecBank").Rows(0).Item("AllDisc"), Ds.Tables("DecBank").Rows(0).Item("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, StateSanad, IdSanad, 0, 1, "کسورات بانک", IdUserAuto)
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "DecBank")
         End Try
     End Sub
 
