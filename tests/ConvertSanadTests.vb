@@ -81,6 +81,14 @@ Public Class ConvertSanadTests
         Assert.Equal({"getDaramad", "getDecBank", "EditPeople", "btnShow_Click"}, Shown.Select(Function(S) S.Substring(S.LastIndexOf(" ") + 1)))
     End Sub
 
+    ' A cheque state change whose voucher (ConvertChk) fails (no server here) says so in
+    ' GetSanadInfo's error box.
+    <Fact>
+    Public Sub ConvertChk_FailureIsReported()
+        Dim S As New CYVOVO.GetSanadInfo
+        Assert.Equal({"ConvertChk"}, Modal.ErrorMethods(Modal.Run(Sub() S.ConvertChk(1, "26", "چک"))))
+    End Sub
+
     ' Bank to bank with the floating coding (NewgetBankToBank) reads each line's Refrence, so its
     ' query hands both the credit and the debit lines the bank's refrence; its failure (no server
     ' here) is shown in GetSanadInfo's error box.
