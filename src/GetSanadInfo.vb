@@ -61,7 +61,7 @@ Partial Friend Class GetSanadInfo
             End If
             Using Sql_com = New SqlCommand("select iduser from ListEditMoein where Id=" & IdSanad, ConectionBank)
                 ' ExecuteScalar gives Nothing when no row matches, which becomes 0 here. A NULL
-                ' iduser throws, and the empty Catch ends the call without saving.
+                ' iduser throws, and the Catch reports it and ends the call without saving.
                 IdUserAuto = Sql_com.ExecuteScalar
             End Using
             If (Not ConectionBank.State = ConnectionState.Closed) Then ConectionBank.Close()
@@ -201,8 +201,8 @@ Partial Friend Class GetSanadInfo
 
             ' Only a balanced voucher is saved. An unbalanced one returns with nothing reported,
             ' and its rows stay in ItemAutoSanad. With no rows both totals are 0, so this branch
-            ' is taken: a preview returns, otherwise Rows(0) throws and the empty Catch ends the
-            ' call without saving.
+            ' is taken: a preview returns, otherwise Rows(0) throws and the Catch reports it and
+            ' ends the call without saving.
             If E = S Then
                 ' A preview stops once ItemAutoSanad is filled, so the rows can be shown without
                 ' being saved.
@@ -214,6 +214,7 @@ Partial Friend Class GetSanadInfo
             End If
 
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "EditP")
         End Try
     End Sub
 
@@ -451,7 +452,7 @@ Partial Friend Class GetSanadInfo
 
             End If
         Catch ex As Exception
-
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "GetQuery")
         End Try
 
     End Sub
