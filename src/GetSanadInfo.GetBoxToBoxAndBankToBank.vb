@@ -109,7 +109,7 @@ Partial Class GetSanadInfo
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("BankToBank").Rows(index)("IdMoein")
                 ItemAutoSanad(counter).MoeinName = If(Ds.Tables("BankToBank").Rows(index)("moeinName") Is Nothing, "", Ds.Tables("BankToBank").Rows(index)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("BankToBank").Rows(index)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("BankToBank").Rows(index)("TafsilName") Is Nothing, "", Ds.Tables("BankToBank").Rows(index)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("BankToBank").Rows(index)("TafsilName")), "", Ds.Tables("BankToBank").Rows(index)("TafsilName"))
                 ItemAutoSanad(counter).Refrence = Ds.Tables("BankToBank").Rows(index)("Refrence")
                 ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("BankToBank").Rows(index)("Disc") Is Nothing, "", Ds.Tables("BankToBank").Rows(index)("Disc"))
                 ItemAutoSanad(counter).State = Ds.Tables("BankToBank").Rows(index)("State")
@@ -231,7 +231,7 @@ Partial Class GetSanadInfo
                 ItemAutoSanad(counter).IdMoein = Ds.Tables("PTP").Rows(index)("IdMoein")
                 ItemAutoSanad(counter).MoeinName = If(Ds.Tables("PTP").Rows(index)("moeinName") Is Nothing, "", Ds.Tables("PTP").Rows(index)("moeinName"))
                 ItemAutoSanad(counter).IdTafsil = Ds.Tables("PTP").Rows(index)("IdTafsil")
-                ItemAutoSanad(counter).TafsilName = If(Ds.Tables("PTP").Rows(index)("TafsilName") Is Nothing, "", Ds.Tables("PTP").Rows(index)("TafsilName"))
+                ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("PTP").Rows(index)("TafsilName")), "", Ds.Tables("PTP").Rows(index)("TafsilName"))
                 ' The query has no refrence column, so Refrence is set to 0 and not read from the
                 ' row.
                 ItemAutoSanad(counter).Refrence = 0
