@@ -36,9 +36,11 @@ Public Class ParameterRGroup_List
             End If
             Dim query As String = ""
             ' A "0" in this hidden box means a plain list of items and saves with 'Insert'; any
-            ' other value joins the group's current links and saves with 'Update'.
+            ' other value joins the group's current links and saves with 'Update'. Both give the
+            ' amount and tick columns the grid binds, so an amount or tick stays in the view while
+            ' a search hides its row.
             If Me.TxtPrRGrTypeInsert.Text = 0 Then
-                query = "Select ParameterId,ParameterName  from SalaryParameter "
+                query = "Select ParameterId,ParameterName,cast(0 as float) as DefaultMon,0 as Selected1 from SalaryParameter "
 
             Else
                 ' The right join keeps every parameter, including those linked to no group, and

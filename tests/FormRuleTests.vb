@@ -35,4 +35,18 @@ Public Class FormRuleTests
             Assert.Empty(Seen)
         End Using
     End Sub
+
+    ' ParameterRGroup_List, a new group's parameters (FrmDefineSalaryParameter's new button): the
+    ' list query gives the amount and tick columns the grid binds, so what a search hides stays
+    ' ticked for the save, which replaces all of the group's links.
+    <Fact>
+    Public Sub ParameterRGroupList_NewGroupListKeepsTicksInTheView()
+        Using P As New CYVOVO.ParameterRGroup_List
+            Dim Bound = {P.Cln_DefaultMon.DataPropertyName, P.Cln_Select.DataPropertyName}
+            P.TxtPrRGrTypeInsert.Text = "0"
+            Modal.Run(Sub() Modal.Invoke(P, "GetParameter"))
+            Dim Sql As String = CType(Modal.Field(P, "Dta").GetValue(P), SqlClient.SqlDataAdapter).SelectCommand.CommandText
+            Assert.All(Bound, Sub(C) Assert.Contains(" as " & C, Sql))
+        End Using
+    End Sub
 End Class
