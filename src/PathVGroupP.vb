@@ -238,7 +238,7 @@ Public Class PathVGroupP
         GetKey(e)
     End Sub
 
-    Private Sub BtnDel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BtnDelete.KeyDown
+    Private Sub BtnDel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         GetKey(e)
     End Sub
 

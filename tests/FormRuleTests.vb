@@ -49,4 +49,14 @@ Public Class FormRuleTests
             Assert.All(Bound, Sub(C) Assert.Contains(" as " & C, Sql))
         End Using
     End Sub
+
+    ' PathVGroupP: a function key pressed on the delete button runs its action once (F5 reloads
+    ' once, so the failed reload is reported once).
+    <Fact>
+    Public Sub PathVGroupP_KeyOnDeleteButtonRunsOnce()
+        Using F As New CYVOVO.PathVGroupP
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(F.BtnDelete, "OnKeyDown", New KeyEventArgs(Keys.F5)))
+            Assert.Equal({"RefreshBank()"}, Modal.ErrorMethods(Seen))
+        End Using
+    End Sub
 End Class
