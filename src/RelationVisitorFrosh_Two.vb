@@ -21,10 +21,10 @@ Public Class RelationVisitorFrosh_Two
     ''' </summary>
     Public EDIT As Long
     ''' <summary>
-    ''' Clipboard for F7/F8: the DGV2 rows copied from one DGV1 row. F7 rebuilds it from zero
-    ''' length, and F8 appends every entry to the current DGV1 row.
+    ''' Clipboard for F7/F8: the DGV2 rows copied from one DGV1 row. It is empty until the first
+    ''' F7, which rebuilds it from zero length, and F8 appends every entry to the current DGV1 row.
     ''' </summary>
-    Public AllGroup() As ListGroup
+    Public AllGroup() As ListGroup = {}
     Structure ListGroup
         Dim Group As String
         Dim IdGroup As Long

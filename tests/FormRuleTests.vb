@@ -59,4 +59,23 @@ Public Class FormRuleTests
             Assert.Equal({"RefreshBank()"}, Modal.ErrorMethods(Seen))
         End Using
     End Sub
+
+    ' RelationVisitorFrosh_Two: F8 in the special-group grid before any F7 copy pastes nothing and
+    ' leaves the grid's new row on.
+    <Fact>
+    Public Sub RelationVisitorFroshTwo_F8BeforeAnyCopy()
+        Dim State As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.RelationVisitorFrosh_Two)("RelationVisitorFrosh_Two",
+            Sub(F)
+                F.DGV1.Rows.Add() : F.DGV1("cln_name", 0).Value = "لبنیات"
+                F.DGV2.Focus()
+                Try
+                    Modal.Invoke(F, "GetKey", New KeyEventArgs(Keys.F8))
+                    State = String.Join("|", F.DGV2.Focused, F.DGV2.RowCount, F.DGV2.AllowUserToAddRows)
+                Catch ex As Exception
+                    State = If(ex.InnerException, ex).Message
+                End Try
+            End Sub)
+        Assert.Equal("True|1|True", State)
+    End Sub
 End Class
