@@ -347,7 +347,9 @@ Public Class PathVGroupP
         Try
             DsG.Clear()
             If Not DtaG Is Nothing Then DtaG.Dispose()
-            DtaG = New SqlDataAdapter("SELECT nam, Id FROM Define_Group_P", DataSource)
+            ' Column order matters: ChkGroup_CheckedChanged reads column 0 as the id and column 1
+            ' as the name, as for the visitors.
+            DtaG = New SqlDataAdapter("SELECT Id, nam FROM Define_Group_P", DataSource)
             DtaG.Fill(DsG, "Define_Group_P")
             ChkComGroup.DropDownDataSource = DsG.Tables("Define_Group_P")
         Catch ex As Exception
