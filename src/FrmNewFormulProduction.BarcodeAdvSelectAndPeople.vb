@@ -11,18 +11,18 @@ Partial Public Class FrmNewFormulProduction
 
                 ' Only rows with all three old values were loaded from a saved line. New rows are
                 ' removed without the stock check.
-                If Not (DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value Is DBNull.Value Or DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value Is DBNull.Value Or DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value Is DBNull.Value) Then
+                If Not (DGV2("Cln_OldKol2", e.Row.Index).Value Is DBNull.Value Or DGV2("Cln_OldJoz2", e.Row.Index).Value Is DBNull.Value Or DGV2("Cln_OldTwoAnbar2", e.Row.Index).Value Is DBNull.Value) Then
                     '--------اگر کالا ثبت شده است پس پدر دارد در نتیجه این کالا مادر دارد
-                    If Not PublicFunction.AreYouNativeKalaAnbarbatch(CLng(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value), CDbl(DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value), CDbl(DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value), CLng(DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value), If((Not DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value Is DBNull.Value) And PublicFunction.PartNumber = 1L, DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value.ToString, ""), "", "") Then
+                    If Not PublicFunction.AreYouNativeKalaAnbarbatch(CLng(DGV2("Cln_Code2", e.Row.Index).Value), CDbl(DGV2("Cln_OldKol2", e.Row.Index).Value), CDbl(DGV2("Cln_OldJoz2", e.Row.Index).Value), CLng(DGV2("Cln_OldTwoAnbar2", e.Row.Index).Value), If((Not DGV2("Cln_Batch2", e.Row.Index).Value Is DBNull.Value) And PublicFunction.PartNumber = 1L, DGV2("Cln_Batch2", e.Row.Index).Value.ToString, ""), "", "") Then
                         ' With MAnbar the user may still go ahead, and No keeps the row. Without
                         ' it the delete is always cancelled.
                         If PublicFunction.MAnbar Then
                             ' "<i>" in the message is replaced by the 1-based row number.
-                            If MessageBox.Show(lblmsgKalaMoreThanAnbarAskContinio.Text.Replace("<i>", DGV2.CurrentRow.Index + 1), "هشدار", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
+                            If MessageBox.Show(lblmsgKalaMoreThanAnbarAskContinio.Text.Replace("<i>", e.Row.Index + 1), "هشدار", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
                                 e.Cancel = True
                             End If
                         Else
-                            MessageBox.Show(lblmsgKalaMoreThanAnbar.Text.Replace("<i>", DGV2.CurrentRow.Index + 1), "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show(lblmsgKalaMoreThanAnbar.Text.Replace("<i>", e.Row.Index + 1), "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
                             e.Cancel = True
 
                         End If

@@ -379,18 +379,18 @@ SetFocusDGV2:
         If Not String.IsNullOrEmpty(TxtSanad.Text) Then
             ' Called before the row check on every deletion attempt on a saved document.
             LimitMojody()
-            If Not (DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value Is DBNull.Value Or
-                    DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value Is DBNull.Value Or
-                    DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value Is DBNull.Value) Then
-                If Not AreYouNativeKalaAnbar(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldKol2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldJoz2", DGV2.CurrentRow.Index).Value, DGV2("Cln_OldTwoAnbar2", DGV2.CurrentRow.Index).Value, 0, 0) Then
+            If Not (DGV2("Cln_OldKol2", e.Row.Index).Value Is DBNull.Value Or
+                    DGV2("Cln_OldJoz2", e.Row.Index).Value Is DBNull.Value Or
+                    DGV2("Cln_OldTwoAnbar2", e.Row.Index).Value Is DBNull.Value) Then
+                If Not AreYouNativeKalaAnbar(DGV2("Cln_Code2", e.Row.Index).Value, DGV2("Cln_OldKol2", e.Row.Index).Value, DGV2("Cln_OldJoz2", e.Row.Index).Value, DGV2("Cln_OldTwoAnbar2", e.Row.Index).Value, 0, 0) Then
                     ' With MAnbar the user may confirm and go ahead. Without it the deletion is
                     ' always cancelled.
                     If MAnbar Then
-                        If MessageBox.Show("کالای سطر شماره" & DGV2.CurrentRow.Index + 1 & " کمتر از موجودی انبار مقصد است آیا برای ادامه مطمئن هستید؟", "کاربر گرامی", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+                        If MessageBox.Show("کالای سطر شماره" & e.Row.Index + 1 & " کمتر از موجودی انبار مقصد است آیا برای ادامه مطمئن هستید؟", "کاربر گرامی", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                             e.Cancel = True
                         End If
                     Else
-                        MessageBox.Show("کالای سطر شماره" & DGV2.CurrentRow.Index + 1 & " کمتر از موجودی انبار مقصد است و قابل حذف شدن نیست", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("کالای سطر شماره" & e.Row.Index + 1 & " کمتر از موجودی انبار مقصد است و قابل حذف شدن نیست", "کاربر گرامی", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         e.Cancel = True
                     End If
                 End If

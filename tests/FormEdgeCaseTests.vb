@@ -664,4 +664,22 @@ Public Class FormEdgeCaseTests
             End Sub)
         Assert.Equal("1|||", Cells)
     End Sub
+
+    ' FrmNewFormulProduction, a saved formula: deleting a product row other than the current one
+    ' checks the stock of the row being deleted, and the refusal names that row.
+    <Fact>
+    Public Sub NewFormulProduction_DeleteChecksTheDeletedProductRow()
+        Dim Seen As New List(Of String)
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmNewFormulProduction)("FrmNewFormulProduction",
+            Sub(F)
+                F.TxtSanad.Text = "5"
+                F.DGV2.Rows.Add(2)
+                For R = 0 To 1
+                    F.DGV2("Cln_Code2", R).Value = 12 + R : F.DGV2("Cln_OldKol2", R).Value = 2 : F.DGV2("Cln_OldJoz2", R).Value = 0 : F.DGV2("Cln_OldTwoAnbar2", R).Value = 3
+                Next
+                F.DGV2.CurrentCell = F.DGV2("cln_name2", 1)
+                Seen = Modal.Run(Sub() Modal.Invoke(F, "DGV2_UserDeletingRow", F.DGV2, New DataGridViewRowCancelEventArgs(F.DGV2.Rows(0))))
+            End Sub)
+        Assert.Contains("MessageBoxForm:هشدار:کالای ردیف 1 بیشتر از موجودی انبار است", Seen)
+    End Sub
 End Class
