@@ -11,7 +11,7 @@ Partial Public Class FrmDarsadCostKala
 
         ' RowCount - 2 leaves out the trailing new-entry row.
         For i As Integer = 0 To DGV.RowCount - 2
-            If DGV("Cln_Name", i).Value = "" Then MessageBox.Show(" وضعيت سطر شماره{ " & i + 1 & " }  معلوم نيست يا به آن مقدار بدهيد يا آن را پاك كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Sub
+            If DGV("Cln_Name", i).Value Is DBNull.Value OrElse DGV("Cln_Name", i).Value = "" Then MessageBox.Show(" وضعيت سطر شماره{ " & i + 1 & " }  معلوم نيست يا به آن مقدار بدهيد يا آن را پاك كنيد ", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Sub
         Next
 
         Dim param As Integer = 2

@@ -1,5 +1,5 @@
 ' Handlers joined to the store forms' events that had none (FrmNewAnbarHandling,
-' FrmNewAnbarToAnbarShow), one test per form.
+' FrmNewAnbarToAnbarShow), one test per form, and FrmDarsadCostKala's save check.
 Public Class AnbarEventTests
     ' FrmNewAnbarHandling: the shortage's party box works only while "record as a sale" is ticked;
     ' stock rows picked in the advanced list become count rows whose stock is the system count,
@@ -21,6 +21,18 @@ Public Class AnbarEventTests
             Dim Row = Function(i As Integer) String.Join("|", {"cln_type", "cln_name", "Cln_Code", "cln_count", "cln_b", "Cln_Batch"}.Select(Function(c) Convert.ToString(F.DGV.Item(c, i).Value)))
             Assert.Equal("غذایی-نوشیدنی|چای|7|2|6|B1", Row(0))
             Assert.Equal("-|برنج|9|5|0|", Row(1))
+        End Using
+    End Sub
+
+    ' FrmDarsadCostKala: saving with a row whose goods name is unset (DBNull, as in a row the user
+    ' adds to the bound grid) warns about that row.
+    <Fact>
+    Public Sub DarsadCostKala_SaveWarnsOfARowWithoutName()
+        Using F As New CYVOVO.FrmDarsadCostKala
+            F.DGV.Rows.Add(2)
+            F.DGV("Cln_Name", 0).Value = DBNull.Value
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(F, "BtnSave_Click", F.BtnSave, EventArgs.Empty))
+            Assert.StartsWith("MessageBoxForm:هشدار: وضعيت سطر شماره{ 1 }", Seen.Single())
         End Using
     End Sub
 
