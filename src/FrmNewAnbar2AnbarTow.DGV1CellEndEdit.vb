@@ -157,7 +157,7 @@ Partial Public Class FrmNewAnbar2AnbarTow
                 End If
             ElseIf e.ColumnIndex = DGV1.Columns("cln_b").Index Then
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
-                    Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
+                    Dim Fee As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString.Replace("/", ".")), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value)), If(CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", True, True, "", "", 0, 0, cmbFromAnbar.SelectedValue)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Fee, 0)
                 End If
@@ -324,22 +324,22 @@ Partial Public Class FrmNewAnbar2AnbarTow
                             FifoCostKalaArray(0).dat = TxtKalaDate.ThisText
                             ' A non-zero AllJoz is sent as "JOZ". Otherwise the count is sent as
                             ' "KOL".
-                            If Not CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value) = CDbl("0") Then
+                            If Not CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value.ToString.Replace("/", ".")) = CDbl("0") Then
                                 FifoCostKalaArray(0).str = "JOZ"
-                                FifoCostKalaArray(0).co = CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value)
+                                FifoCostKalaArray(0).co = CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value.ToString.Replace("/", "."))
                             Else
                                 FifoCostKalaArray(0).str = "KOL"
-                                FifoCostKalaArray(0).co = CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value)
+                                FifoCostKalaArray(0).co = CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString.Replace("/", "."))
                             End If
                             Dim n As Integer = 0
                             ' FSELL is set only when the same item appears in an earlier row. It
                             ' then holds this row's quantity.
                             For n = 0 To (DGV1.CurrentRow.Index - 1)
                                 If CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value) = CLng(DGV1("Cln_Code", n).Value) Then
-                                    If Not CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value) = CDbl("0") Then
-                                        FifoCostKalaArray(0).FSELL = CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value)
+                                    If Not CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value.ToString.Replace("/", ".")) = CDbl("0") Then
+                                        FifoCostKalaArray(0).FSELL = CDbl(DGV1("Cln_AllJoz", DGV1.CurrentRow.Index).Value.ToString.Replace("/", "."))
                                     Else
-                                        FifoCostKalaArray(0).FSELL = CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value)
+                                        FifoCostKalaArray(0).FSELL = CDbl(DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString.Replace("/", "."))
                                     End If
                                 End If
                             Next

@@ -140,8 +140,8 @@ Partial Public Class FrmNewAnbar2AnbarTow
                     OrderCmd.Parameters.AddWithValue("@IdOneAnbar", SqlDbType.BigInt).Value = DGV1.Item("Cln_CodeOneAnbar", z).Value
                     OrderCmd.Parameters.AddWithValue("@IdTwoAnbar", SqlDbType.BigInt).Value = DGV1.Item("Cln_CodeTwoAnbar", z).Value
                     OrderCmd.Parameters.AddWithValue("@IdKala", SqlDbType.BigInt).Value = DGV1.Item("Cln_Code", z).Value
-                    OrderCmd.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_count", z).Value)
-                    OrderCmd.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_b", z).Value)
+                    OrderCmd.Parameters.AddWithValue("@Kol", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_count", z).Value.ToString.Replace("/", "."))
+                    OrderCmd.Parameters.AddWithValue("@Joz", SqlDbType.Float).Value = CDbl(DGV1.Item("cln_b", z).Value.ToString.Replace("/", "."))
                     OrderCmd.Parameters.AddWithValue("@Disc", SqlDbType.NVarChar).Value = IIf(DGV1.Item("Cln_Disc", z).Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Item("Cln_Disc", z).Value), "", DGV1.Item("Cln_Disc", z).Value)
                     OrderCmd.Parameters.AddWithValue("@D_date", SqlDbType.NVarChar).Value = TxtKalaDate.ThisText()
                     OrderCmd.Parameters.AddWithValue("@IdUser", SqlDbType.BigInt).Value = IIf(Id_User = Nothing, DBNull.Value, Id_User)
