@@ -392,8 +392,8 @@ Partial Public Class InsertSanadToTaxPeriod
                         ' The same IdFacSell link is also written by the header UPDATE through the
                         ' predb.IdFacSell substitution. Failures of this statement are caught and
                         ' dropped.
-                        Using cmd As SqlCommand = New SqlCommand("Update ListFactorBackSell Set IdFacSell=" & If(NewIdSellFactor = 0, DBNull.Value, NewIdSellFactor) & " where IdFactor=@PrimIdFactor", PublicFunction.NewConectionBankToTax)
-                            cmd.Parameters.AddWithValue("@PrimIdFactor", SqlDbType.NVarChar).Value = PrimIdFactor
+                        Using cmd As SqlCommand = New SqlCommand("Update ListFactorBackSell Set IdFacSell=" & If(NewIdSellFactor = 0, DBNull.Value, NewIdSellFactor) & " where IdFactor=@NewIdSanad", PublicFunction.NewConectionBankToTax)
+                            cmd.Parameters.AddWithValue("@NewIdSanad", SqlDbType.NVarChar).Value = NewIdSanad
                             cmd.ExecuteNonQuery()
                         End Using
 
