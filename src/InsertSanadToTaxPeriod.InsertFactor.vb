@@ -812,7 +812,8 @@ Partial Public Class InsertSanadToTaxPeriod
                         Catch ex As Exception
                             Transfer.Success = False
                             Transfer.ErrorMessage = listErorr(ex.ToString, "ListFactor")
-                            Return Transfer
+                            ' The outer Catch rolls back the pending transaction and closes the connection.
+                            Throw
                         End Try
                     End If
 
