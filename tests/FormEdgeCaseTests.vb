@@ -146,7 +146,7 @@ Public Class FormEdgeCaseTests
     ' DBNull counts as no goods, and picking goods already on a later row adds to that row.
     <Fact>
     Public Sub NewTranslateProduction_RepeatPickPassesARowWithANullCode()
-        Dim Count As String = "", Failure As String = ""
+        Dim Count As String = "", Failure As Exception = Nothing
         OperationTests.OpenFromMenu(Of CYVOVO.FrmNewTranslateProduction)("FrmNewTranslateProduction",
             Sub(F)
                 Field(F, "KalDup").SetValue(F, True)
@@ -156,8 +156,7 @@ Public Class FormEdgeCaseTests
                 F.DGV1("cln_name", 1).Value = "چای" : F.DGV1("Cln_Code", 1).Value = 12L
                 F.DGV1("cln_count", 1).Value = "1" : F.DGV1("Cln_AllJoz", 1).Value = "1" : F.DGV1("Cln_Fe", 1).Value = "0"
                 F.DGV1.CurrentCell = F.DGV1("cln_name", F.DGV1.RowCount - 1)
-                Try
-                    Modal.Run(Sub() Modal.Invoke(F, "txt_dgv_KeyPress", F.txt_dgv, New KeyPressEventArgs("a"c)),
+                Failure = Record.Exception(Sub() Modal.Run(Sub() Modal.Invoke(F, "txt_dgv_KeyPress", F.txt_dgv, New KeyPressEventArgs("a"c)),
                         Sub(W)
                             Dim L As CYVOVO.Kala_Anbar_List_M = TryCast(W, CYVOVO.Kala_Anbar_List_M)
                             If L Is Nothing Then Exit Sub
@@ -166,13 +165,10 @@ Public Class FormEdgeCaseTests
                             L.DGV.DataSource = Dt.DefaultView
                             L.DGV.CurrentCell = L.DGV.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(C) C.Visible)
                             L.BtnOk.PerformClick()
-                        End Sub)
-                Catch ex As Exception
-                    Failure = If(ex.InnerException, ex).Message
-                End Try
+                        End Sub))
                 Count = Convert.ToString(F.DGV1("cln_count", 1).Value)
             End Sub)
-        Assert.Equal("", Failure)
+        Assert.Null(Failure)
         Assert.Equal("2", Count)
     End Sub
 
