@@ -55,6 +55,8 @@ Partial Public Class InsertSanadToTaxPeriod
             IdBox = If(rd("IdBox") Is DBNull.Value, 0, rd("IdBox"))
             Lend = If(rd("Lend") Is DBNull.Value, 0, rd("Lend"))
             DiscHavaleh = If(rd("DiscHavaleh") Is DBNull.Value, "", rd("DiscHavaleh"))
+            DiscChk = If(rd("DiscChk") Is DBNull.Value, "", rd("DiscChk"))
+            DiscCash = If(rd("DiscCash") Is DBNull.Value, "", rd("DiscCash"))
             AllDisc = If(rd("AllDisc") Is DBNull.Value, "", rd("AllDisc"))
             DiscLend = If(rd("DiscLend") Is DBNull.Value, "", rd("DiscLend"))
             D_date = If(rd("d_date") Is DBNull.Value, "", rd("d_date"))
