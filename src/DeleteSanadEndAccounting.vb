@@ -1073,15 +1073,15 @@ Public Class DeleteSanadEndAccounting
             ' exists. Any other value, which arises when the lookup failed, resets any mobile
             ' record to unconfirmed and unlinks it.
             If DelMobileSanad = 1 Then
-                ' Havaleh rows are reached through the Mobile_Get_Pay_Sanad row, so they are
-                ' deleted before that row.
+                ' Havaleh and cheque rows are reached through the Mobile_Get_Pay_Sanad row, so
+                ' they are deleted before that row.
                 Using CmdDeleteMobileHavaleh = New SqlClient.SqlCommand("Delete  From Mobile_Get_Pay_Havaleh Where SanadId = (Select Id From Mobile_Get_Pay_Sanad Where IdSanadSystem = " & IdFac & ")", ConectionBank)
                     CmdDeleteMobileHavaleh.ExecuteNonQuery()
                 End Using
-                Using CmdDeleteMobileHavaleh = New SqlClient.SqlCommand("Delete Mobile_Get_Pay_Sanad  where id = (SELECT isnull(Id,0) FROM Mobile_Get_Pay_Sanad where IdSanadsystem=" & IdFac & ")", ConectionBank)
+                Using CmdDeleteMobileHavaleh = New SqlClient.SqlCommand("Delete Mobile_Chk_Get_Pay where idSanad in (SELECT isnull(Id,0) FROM Mobile_Get_Pay_Sanad where IdSanadsystem=" & IdFac & ")", ConectionBank)
                     CmdDeleteMobileHavaleh.ExecuteNonQuery()
                 End Using
-                Using CmdDeleteMobileHavaleh = New SqlClient.SqlCommand("Delete Mobile_Chk_Get_Pay where idSanad in (SELECT isnull(Id,0) FROM Mobile_Get_Pay_Sanad where IdSanadsystem=" & IdFac & ")", ConectionBank)
+                Using CmdDeleteMobileHavaleh = New SqlClient.SqlCommand("Delete Mobile_Get_Pay_Sanad  where id = (SELECT isnull(Id,0) FROM Mobile_Get_Pay_Sanad where IdSanadsystem=" & IdFac & ")", ConectionBank)
                     CmdDeleteMobileHavaleh.ExecuteNonQuery()
                 End Using
             ElseIf DelMobileSanad = 2 Then
