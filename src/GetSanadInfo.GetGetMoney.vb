@@ -107,6 +107,7 @@ Partial Friend Class GetSanadInfo
             End If
         Catch ex As Exception
             If ConectionBank.State <> ConnectionState.Closed Then ConectionBank.Close()
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "getGetMoney")
         End Try
     End Sub
 #End Region

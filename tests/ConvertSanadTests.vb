@@ -79,8 +79,8 @@ Public Class ConvertSanadTests
     ' it, and the other ticked rows are still issued before the list is shown again.
     <Fact>
     Public Sub ConvertSanad_IssueFailuresAreReported()
-        Dim Shown = Issue({1, 15, "درآمد", DBNull.Value}, {2, 23, "کسورات بانک", DBNull.Value}, {3, 25, "اصلاحیه طرف حساب", DBNull.Value})
-        Assert.Equal({"getDaramad", "getDecBank", "EditPeople", "btnShow_Click"}, Shown.Select(Function(S) S.Substring(S.LastIndexOf(" ") + 1)))
+        Dim Shown = Issue({1, 15, "درآمد", DBNull.Value}, {2, 23, "کسورات بانک", DBNull.Value}, {3, 25, "اصلاحیه طرف حساب", DBNull.Value}, {4, 11, "دریافت از طرف حساب", DBNull.Value})
+        Assert.Equal({"getDaramad", "getDecBank", "EditPeople", "getGetMoney", "btnShow_Click"}, Shown.Select(Function(S) S.Substring(S.LastIndexOf(" ") + 1)))
     End Sub
 
     ' A cheque state change whose voucher (ConvertChk) fails (no server here) says so in
