@@ -111,6 +111,7 @@ Partial Class GetSanadInfo
                 SaveManualsanad("0", Id_User, "", Ds.Tables("FactorCharge").Rows(0).Item("AllDisc"), Ds.Tables("FactorCharge").Rows(0).Item("D_date"), "", 1, 1, ItemAutoSanad, "0", 1, CInt(StateSanad), IdSanad, "0", 1, "هزینه فاکتور خرید", IdUserAuto)
             End If
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "FactorCharge")
         End Try
     End Sub
     Friend Sub OtherCharge(ByVal IdSanad As Long, ByVal StateSanad As String)
@@ -171,6 +172,7 @@ Partial Class GetSanadInfo
                 SaveManualsanad("0", Id_User, "", Ds.Tables("OtherCharge").Rows(0).Item("AllDisc"), Ds.Tables("OtherCharge").Rows(0).Item("D_date"), "", 1, 1, ItemAutoSanad, "0", 1, CInt(StateSanad), IdSanad, "0", 1, "سایر هزینه", IdUserAuto)
             End If
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "OtherCharge")
         End Try
     End Sub
 

@@ -56,15 +56,17 @@ Public Class ConvertSanadTests
         Return Seen
     End Function
 
-    ' Issuing with the floating coding: a box-to-box (16), a box addition (20), a receipt (11) and a
-    ' party correction (25) document whose routine fails (no server here) each show their own
-    ' error, and the failure of one does not stop the next.
+    ' Issuing with the floating coding: a box-to-box (16), a box addition (20), a receipt (11), a
+    ' party correction (25), a purchase invoice charge (9) and an other charge (10) document whose
+    ' routine fails (no server here) each show their own error, and the failure of one does not
+    ' stop the next.
     <Fact>
     Public Sub ConvertSanad_FailedIssuesAreShownAndOthersGoOn()
         Dim Seen As New List(Of String), Before As Boolean = CYVOVO.hasNewFloatingCoding
         CYVOVO.hasNewFloatingCoding = True
         Try
-            Seen = Issue({5, 16, "صندوق به صندوق", DBNull.Value}, {6, 20, "اضافات صندوق", DBNull.Value}, {7, 11, "دریافت از طرف حساب", DBNull.Value}, {8, 25, "اصلاحیه طرف حساب", DBNull.Value})
+            Seen = Issue({5, 16, "صندوق به صندوق", DBNull.Value}, {6, 20, "اضافات صندوق", DBNull.Value}, {7, 11, "دریافت از طرف حساب", DBNull.Value}, {8, 25, "اصلاحیه طرف حساب", DBNull.Value},
+                         {9, 9, "هزینه فاکتور خرید", DBNull.Value}, {10, 10, "سایر هزینه ها", DBNull.Value})
         Finally
             CYVOVO.hasNewFloatingCoding = Before
         End Try
@@ -73,6 +75,8 @@ Public Class ConvertSanadTests
         Assert.Contains(Errors, Function(S) S.Contains("متد: AddBox"))
         Assert.Contains(Errors, Function(S) S.Contains("متد: GetQuery"))
         Assert.Contains(Errors, Function(S) S.Contains("متد: EditP"))
+        Assert.Contains(Errors, Function(S) S.Contains("متد: FactorCharge"))
+        Assert.Contains(Errors, Function(S) S.Contains("متد: OtherCharge"))
     End Sub
 
     ' Issuing: a routine that fails (no server here) says so in GetSanadInfo's own error box, naming
