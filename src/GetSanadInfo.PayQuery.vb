@@ -99,8 +99,8 @@ Partial Class GetSanadInfo
     "Chk_Id ON Chk_Get_Pay.ID = Chk_Id.Id INNER JOIN Define_Daramad ON Chk_Id.IdDaramad = Define_Daramad.ID WHERE ( Chk_Get_Pay.Kind = 0" & _
     " AND Chk_Get_Pay.Current_Kind = 1 ) AND (Chk_Get_Pay.Current_Type = 12) AND (Chk_Get_Pay.Current_Number_Type = " & IdSanad & ") ) ) AS List "
 
-        ' Any failure ends the method silently. Items already added to ItemAutoSanad, and the
-        ' advanced counter, stay as they are.
+        ' Any failure is reported through GetError and ends the method. Items already added to
+        ' ItemAutoSanad, and the advanced counter, stay as they are.
         Try
 
       ' Opens the connection only if needed and closes it right after reading the document's user,
@@ -200,8 +200,8 @@ Partial Class GetSanadInfo
       Next
 
       ' Saves only when the entry balances. A preview stops after ItemAutoSanad is filled, so
-      ' nothing is written. With no rows both totals are 0, and Rows(0) then throws into the empty
-      ' Catch without saving.
+      ' nothing is written. With no rows both totals are 0, and Rows(0) then throws into the Catch,
+      ' which reports it, without saving.
       If mintDebit = mintCredit Then
         If isPreview Then Exit Sub
         ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("payMoney").Rows(0).Item("AllDisc"), Ds.Tables("payMoney").Rows(0).Item("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, StateSanad, IdSanad, 0, 1, "پرداخت به طرف حساب", IdUserAuto)
@@ -209,6 +209,7 @@ Partial Class GetSanadInfo
       End If
 
     Catch ex As Exception
+      GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "PayQuery")
     End Try
 
   End Sub

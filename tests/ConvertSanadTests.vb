@@ -57,16 +57,16 @@ Public Class ConvertSanadTests
     End Function
 
     ' Issuing with the floating coding: a box-to-box (16), a box addition (20), a receipt (11), a
-    ' party correction (25), a purchase invoice charge (9) and an other charge (10) document whose
-    ' routine fails (no server here) each show their own error, and the failure of one does not
-    ' stop the next.
+    ' party correction (25), a purchase invoice charge (9), an other charge (10) and a payment (12)
+    ' document whose routine fails (no server here) each show their own error, and the failure of
+    ' one does not stop the next.
     <Fact>
     Public Sub ConvertSanad_FailedIssuesAreShownAndOthersGoOn()
         Dim Seen As New List(Of String), Before As Boolean = CYVOVO.hasNewFloatingCoding
         CYVOVO.hasNewFloatingCoding = True
         Try
             Seen = Issue({5, 16, "صندوق به صندوق", DBNull.Value}, {6, 20, "اضافات صندوق", DBNull.Value}, {7, 11, "دریافت از طرف حساب", DBNull.Value}, {8, 25, "اصلاحیه طرف حساب", DBNull.Value},
-                         {9, 9, "هزینه فاکتور خرید", DBNull.Value}, {10, 10, "سایر هزینه ها", DBNull.Value})
+                         {9, 9, "هزینه فاکتور خرید", DBNull.Value}, {10, 10, "سایر هزینه ها", DBNull.Value}, {11, 12, "پرداخت به طرف حساب", DBNull.Value})
         Finally
             CYVOVO.hasNewFloatingCoding = Before
         End Try
@@ -77,6 +77,7 @@ Public Class ConvertSanadTests
         Assert.Contains(Errors, Function(S) S.Contains("متد: EditP"))
         Assert.Contains(Errors, Function(S) S.Contains("متد: FactorCharge"))
         Assert.Contains(Errors, Function(S) S.Contains("متد: OtherCharge"))
+        Assert.Contains(Errors, Function(S) S.Contains("متد: PayQuery"))
     End Sub
 
     ' Issuing: a routine that fails (no server here) says so in GetSanadInfo's own error box, naming
