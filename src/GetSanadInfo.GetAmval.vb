@@ -73,6 +73,7 @@ Partial Friend Class GetSanadInfo
       ' throws into the Catch, so nothing is saved.
       ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("Amval").Rows(0)("AllDisc"), Ds.Tables("Amval").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, typeSanad, id, 0, 1, "اموال", IdUserAuto)
     Catch ex As Exception
+      GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetAmval")
     End Try
   End Sub
   ''' <summary>

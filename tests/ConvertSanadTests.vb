@@ -96,6 +96,15 @@ Public Class ConvertSanadTests
         Assert.Equal({"ConvertChk"}, Modal.ErrorMethods(Modal.Run(Sub() S.ConvertChk(1, "26", "چک"))))
     End Sub
 
+    ' The floating-coding asset voucher (NewgetAmval) that fails (no server here) says so in
+    ' GetSanadInfo's error box.
+    <Fact>
+    Public Sub NewFloatingVouchers_FailuresAreReported()
+        Dim S As New CYVOVO.GetSanadInfo
+        Dim Names = {"NewgetAmval"}
+        Assert.Equal(Names, Modal.ErrorMethods(Modal.Run(Sub() Array.ForEach(Names, Sub(N) Modal.Invoke(S, N, 5, "14")))))
+    End Sub
+
     ' Bank to bank with the floating coding (NewgetBankToBank) reads each line's Refrence, so its
     ' query hands both the credit and the debit lines the bank's refrence; its failure (no server
     ' here) is shown in GetSanadInfo's error box.
