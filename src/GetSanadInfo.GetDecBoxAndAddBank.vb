@@ -147,6 +147,7 @@ Partial Friend Class GetSanadInfo
                                            typeSanad, id, 0, 1, "اضافات بانک", IdUserAuto)
             End If
         Catch ex As Exception
+            PublicFunction.GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetAddBank")
         End Try
     End Sub
     ''' <summary>

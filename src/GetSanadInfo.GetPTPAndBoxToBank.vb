@@ -161,6 +161,7 @@ Partial Class GetSanadInfo
             End If
 
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "GetSanadInfo", "NewgetBoxToBank")
         End Try
     End Sub
 

@@ -96,12 +96,12 @@ Public Class ConvertSanadTests
         Assert.Equal({"ConvertChk"}, Modal.ErrorMethods(Modal.Run(Sub() S.ConvertChk(1, "26", "چک"))))
     End Sub
 
-    ' The floating-coding asset voucher (NewgetAmval) that fails (no server here) says so in
-    ' GetSanadInfo's error box.
+    ' The floating-coding asset (NewgetAmval), bank addition (NewgetAddBank) and box-to-bank
+    ' (NewgetBoxToBank) vouchers that fail (no server here) say so in GetSanadInfo's error box.
     <Fact>
     Public Sub NewFloatingVouchers_FailuresAreReported()
         Dim S As New CYVOVO.GetSanadInfo
-        Dim Names = {"NewgetAmval"}
+        Dim Names = {"NewgetAmval", "NewgetAddBank", "NewgetBoxToBank"}
         Assert.Equal(Names, Modal.ErrorMethods(Modal.Run(Sub() Array.ForEach(Names, Sub(N) Modal.Invoke(S, N, 5, "14")))))
     End Sub
 
