@@ -126,7 +126,7 @@ Partial Friend Class GetSanadInfo
                 PublicFunction.ItemAutoSanad(counter).IdMoein = Ds.Tables("AddBank").Rows(i).Item("IdMoein")
                 PublicFunction.ItemAutoSanad(counter).MoeinName = If(Ds.Tables("AddBank").Rows(i).Item("moeinName") Is Nothing, "", Ds.Tables("AddBank").Rows(i).Item("moeinName"))
                 PublicFunction.ItemAutoSanad(counter).IdTafsil = Ds.Tables("AddBank").Rows(i).Item("IdTafsil")
-                PublicFunction.ItemAutoSanad(counter).TafsilName = If(Ds.Tables("AddBank").Rows(i).Item("TafsilName") Is Nothing, "", Ds.Tables("AddBank").Rows(i).Item("TafsilName"))
+                PublicFunction.ItemAutoSanad(counter).TafsilName = If(IsDBNull(Ds.Tables("AddBank").Rows(i).Item("TafsilName")), "", Ds.Tables("AddBank").Rows(i).Item("TafsilName"))
                 PublicFunction.ItemAutoSanad(counter).Refrence = Ds.Tables("AddBank").Rows(i).Item("Refrence")
                 PublicFunction.ItemAutoSanad(counter).ArticleDesc = If(Ds.Tables("AddBank").Rows(i).Item("Disc") Is Nothing, "", Ds.Tables("AddBank").Rows(i).Item("Disc"))
                 PublicFunction.ItemAutoSanad(counter).State = Ds.Tables("AddBank").Rows(i).Item("State")
