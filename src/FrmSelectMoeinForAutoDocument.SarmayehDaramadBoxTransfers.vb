@@ -94,7 +94,7 @@ Partial Public Class FrmSelectMoeinForAutoDocument
                 ManualSanad.SaveManualsanad(0, Id_User, "", Ds.Tables("sarmayeh").Rows(0)("AllDisc"), Ds.Tables("sarmayeh").Rows(0)("D_date"), "", 1, 1, ItemAutoSanad, 0, 1, StateSanad, IdSanad, 0, 1, "سرمایه", Id_User)
             End If
         Catch ex As Exception
-
+            PublicFunction.GetError(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "FrmSelectMoeinForAutoDocument", "Sarmayeh")
         End Try
     End Sub
 #End Region
