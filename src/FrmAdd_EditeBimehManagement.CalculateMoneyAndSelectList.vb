@@ -10,7 +10,8 @@ Partial Public Class FrmAdd_EditeBimehManagement
     ''' Recomputes every named row in dependency order and then refills the footer totals. Daily pay
     ''' gives monthly salary, salary plus benefit gives Total_Mon, Total_Mon gives the three shares,
     ''' and the shares give MonBimeh. Reordering these steps would feed stale cell values forward.
-    ''' Any exception ends the pass silently, leaving totals from the last successful run.
+    ''' Any exception ends the pass and is reported through GetError; the totals from the last
+    ''' successful run stay.
     ''' </summary>
     Private Sub CalculateMoney()
         Try
@@ -167,6 +168,7 @@ Partial Public Class FrmAdd_EditeBimehManagement
             End If
 
         Catch ex As Exception
+            GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmAdd_EditeBimehManagement", "CalculateMoney")
         End Try
     End Sub
 

@@ -21,4 +21,16 @@ Public Class BimehDiskTests
         Assert.Equal(("dsw_id dsw_yy dsw_mm dsw_listno dsw_id1 dsw_fname dsw_lname dsw_dname dsw_idno dsw_idplc dsw_idate dsw_bdate dsw_sex " &
                       "dsw_nat dsw_ocp dsw_sdate dsw_edate dsw_dd dsw_rooz dsw_mah dsw_maz dsw_mash dsw_totl dsw_bime dsw_prate dsw_job per_natcod").Split(" "c), Fields(IO.Path.Combine(Dir, "DSKWOR00.DBF")))
     End Sub
+
+    ' Insurance list: a saved line whose days came back empty (NULL, as ShowItemTamin copies it)
+    ' stops the recalculation after a cell edit; the failure is reported, not left to stale totals.
+    <Fact>
+    Public Sub BimehList_FailedRecalculationIsReported()
+        Using B As New CYVOVO.FrmAdd_EditeBimehManagement
+            B.DGV.Rows.Add(1)
+            B.DGV("Cln_PersonnelName", 0).Value = "حسن" : B.DGV("Cln_Total_Day", 0).Value = DBNull.Value
+            Dim Seen = Modal.Run(Sub() Modal.Invoke(B, "DGV_CellEndEdit", B.DGV, New DataGridViewCellEventArgs(B.DGV.Columns("Cln_salaryDay").Index, 0)))
+            Assert.Equal({"CalculateMoney"}, Modal.ErrorMethods(Seen))
+        End Using
+    End Sub
 End Class
