@@ -243,6 +243,7 @@ Partial Class AttributePeople_list
         '
         'Cln_Select
         '
+        Me.Cln_Select.DataPropertyName = "Sel"
         Me.Cln_Select.HeaderText = "انتخاب"
         Me.Cln_Select.Name = "Cln_Select"
         Me.Cln_Select.Resizable = System.Windows.Forms.DataGridViewTriState.[True]

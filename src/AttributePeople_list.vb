@@ -74,8 +74,9 @@ Public Class AttributePeople_list
             If Dta Is Nothing = False Then Dta.Dispose()
             ' The left join keeps attributes that have no values as one row with IdV 0 and NamV
             ' ''. When ChkActive is unchecked, only active attributes whose Date1..Date2 range
-            ' covers GetDate(0) are listed.
-            sqlCmd = "select Define_AttributePeople.Id as IdA,isnull(Define_AttributeValuePeople.id,0) AS IdV,Define_AttributePeople.NamA ,isnull(Define_AttributeValuePeople.NamV,'') as NamV ,isnull(Manualcode,0) as Manualcode  from  Define_AttributePeople left join  Define_AttributeValuePeople on Define_AttributePeople.id=Define_AttributeValuePeople.IdAttribute " & If(ChkActive.Checked = True, "", " where Define_AttributePeople.active=1 and (Date1 is null or Date1<=N'" & GetDate(0) & "') AND (Date2 is null or Date2>= N'" & GetDate(0) & "')")
+            ' covers GetDate(0) are listed. Sel is the tick column Cln_Select binds, so a tick stays in
+            ' the table while a search hides its row.
+            sqlCmd = "select Define_AttributePeople.Id as IdA,isnull(Define_AttributeValuePeople.id,0) AS IdV,Define_AttributePeople.NamA ,isnull(Define_AttributeValuePeople.NamV,'') as NamV ,isnull(Manualcode,0) as Manualcode,cast(0 as bit) as Sel  from  Define_AttributePeople left join  Define_AttributeValuePeople on Define_AttributePeople.id=Define_AttributeValuePeople.IdAttribute " & If(ChkActive.Checked = True, "", " where Define_AttributePeople.active=1 and (Date1 is null or Date1<=N'" & GetDate(0) & "') AND (Date2 is null or Date2>= N'" & GetDate(0) & "')")
 
             Dta = New SqlClient.SqlDataAdapter(sqlCmd, PublicFunction.DataSource)
             Dta.Fill(Ds, "Define_AttributePeople")

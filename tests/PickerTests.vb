@@ -199,6 +199,26 @@ Public Class PickerTests
         Assert.Equal({"3", "جنس"}, {CStr(CYVOVO.IdKala), CYVOVO.Tmp_Namkala})
     End Sub
 
+    ' People attributes, several picks: rows ticked before a search are still ticked after it, as the
+    ' list query gives the tick column the grid binds.
+    <Fact>
+    Public Sub AttributePeopleList_TicksStayThroughASearch()
+        Using F As New CYVOVO.AttributePeople_list
+            Dim V As DataView = Table("IdA IdV NamA NamV Manualcode Sel", {1, 0, "رنگ", "", 1, False}, {2, 5, "سایز", "بزرگ", 2, False}).DefaultView
+            Modal.Field(F, "dv").SetValue(F, V)
+            F.DGV.AutoGenerateColumns = False
+            F.DGV.DataSource = V
+            F.DGV("Cln_Select", 0).Value = True
+            F.TxtSearch.Text = "سا"
+            F.DGV("Cln_Select", 0).Value = True
+            F.TxtSearch.Text = ""
+            Assert.Equal({"True", "True"}, F.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Cln_Select").Value)))
+            Modal.Run(Sub() Modal.Invoke(F, "GetAttribute"))
+            Dim Sql As String = CType(Modal.Field(F, "Dta").GetValue(F), SqlClient.SqlDataAdapter).SelectCommand.CommandText
+            Assert.Contains(" as " & F.Cln_Select.DataPropertyName & " ", Sql)
+        End Using
+    End Sub
+
     ' Activity sub-systems: a search text with an apostrophe, usual in names, filters the list as
     ' any other text does.
     <Fact>
