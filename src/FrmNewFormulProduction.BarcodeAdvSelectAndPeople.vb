@@ -234,7 +234,7 @@ Partial Public Class FrmNewFormulProduction
                         For Each dr As DataGridViewRow In DGV1.Rows
                             ' A code that is DBNull, Nothing or empty is read as 0, so blank rows
                             ' and the placeholder never match a picked good.
-                            TmpKalaCode = IIf(DGV1.Rows(j).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(j).Cells("Cln_Code").Value), 0, DGV1.Rows(j).Cells("Cln_Code").Value)
+                            TmpKalaCode = IIf(DGV1.Rows(j).Cells("Cln_Code").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Rows(j).Cells("Cln_Code").Value), 0, DGV1.Rows(j).Cells("Cln_Code").Value)
                             If TmpKalaCode = PublicFunction.AllSelectKala(i).IdKala Then
                                 ' A repeated pick adds DK_KOL when it is above zero, otherwise 1.
                                 ' The grid shows the decimal point as "/", so 2 plus 0.25 is

@@ -31,7 +31,7 @@ Partial Public Class FrmNewFormulProduction
                     For Each row As DataGridViewRow In DGV2.Rows
                         ' A code that is DBNull or blank is read as 0, so rows without an item
                         ' compare as code 0.
-                        CodeKala = IIf(DGV2.Rows(l).Cells("Cln_Code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(l).Cells("Cln_Code2").Value), 0, DGV2.Rows(l).Cells("Cln_Code2").Value)
+                        CodeKala = IIf(DGV2.Rows(l).Cells("Cln_Code2").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV2.Rows(l).Cells("Cln_Code2").Value), 0, DGV2.Rows(l).Cells("Cln_Code2").Value)
                         If CodeKala = IdKala Then
                             ' The count grows by DK_KOL, or by 1 when DK_KOL is zero or negative.
                             ' For example, count 2 with DK_KOL 12 becomes 14. The decimal point is
@@ -173,7 +173,7 @@ Partial Public Class FrmNewFormulProduction
                 If KalDup = True Then
                     Dim l As Integer = 0
                     For Each row As DataGridViewRow In DGV1.Rows
-                        CodeKala = IIf(DGV1.Rows(l).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(l).Cells("Cln_Code").Value), 0, DGV1.Rows(l).Cells("Cln_Code").Value)
+                        CodeKala = IIf(DGV1.Rows(l).Cells("Cln_Code").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Rows(l).Cells("Cln_Code").Value), 0, DGV1.Rows(l).Cells("Cln_Code").Value)
                         If CodeKala = IdKala Then
                             DGV1.Item("cln_count", l).Value = Valid2CurrencyNumber(CDec(DGV1.Item("cln_count", l).Value.ToString.Replace("/", ".")) + If(DK_KOL <= 0, 1, DK_KOL), 7).ToString.Replace(".", "/")
                             DGV1.Item("Cln_AllJoz", l).Value = Valid2CurrencyNumber(CDec(DGV1.Item("Cln_AllJoz", l).Value.ToString.Replace("/", ".")) + If(DK_JOZ <= 0, 1, DK_JOZ), 7).ToString.Replace(".", "/")

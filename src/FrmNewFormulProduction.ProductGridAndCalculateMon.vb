@@ -54,7 +54,7 @@ Partial Public Class FrmNewFormulProduction
                         For Each row As DataGridViewRow In DGV2.Rows
                             ' Empty code cells read as 0, so the blank entry row matches only an
                             ' item whose IdKala is 0.
-                            Tmp_code = IIf(DGV2.Rows(i).Cells("Cln_Code2").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_Code2").Value), 0, DGV2.Rows(i).Cells("Cln_Code2").Value)
+                            Tmp_code = IIf(DGV2.Rows(i).Cells("Cln_Code2").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV2.Rows(i).Cells("Cln_Code2").Value), 0, DGV2.Rows(i).Cells("Cln_Code2").Value)
                             If Tmp_code = PublicFunction.IdKala And i <> DGV2.CurrentRow.Index Then
                                 ' The add-row is turned off for the removal and back on
                                 ' afterwards, so the grid again ends with its blank entry row.

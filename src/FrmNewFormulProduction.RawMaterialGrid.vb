@@ -24,7 +24,7 @@ Partial Public Class FrmNewFormulProduction
                         For Each ROW As DataGridViewRow In DGV1.Rows
                             ' A DBNull or empty code reads as 0, so blank rows are compared as
                             ' code 0.
-                            codekala = CLng(IIf(DGV1.Rows(I).Cells("Cln_Code").Value Is DBNull.Value Or String.IsNullOrEmpty(DGV1.Rows(I).Cells("Cln_Code").Value), 0, DGV1.Rows(I).Cells("Cln_Code").Value))
+                            codekala = CLng(IIf(DGV1.Rows(I).Cells("Cln_Code").Value Is DBNull.Value OrElse String.IsNullOrEmpty(DGV1.Rows(I).Cells("Cln_Code").Value), 0, DGV1.Rows(I).Cells("Cln_Code").Value))
                             If codekala = IdKala And I <> DGV1.CurrentRow.Index Then
                                 ' The new-row placeholder is switched off around the removal and
                                 ' restored before the last row is selected, so selection lands on

@@ -645,6 +645,39 @@ Public Class FormEdgeCaseTests
         End Try
     End Sub
 
+    ' FrmNewFormulProduction with repeated goods merged, in either grid: a row whose goods code came
+    ' back as DBNull counts as no goods, and picking goods already on a later row adds to that row.
+    <Fact>
+    Public Sub NewFormulProduction_RepeatPickPassesARowWithANullCode()
+        Dim Counts As New List(Of String)
+        For Each G In {"2", ""}
+            OperationTests.OpenFromMenu(Of CYVOVO.FrmNewFormulProduction)("FrmNewFormulProduction",
+                Sub(F)
+                    Dim Grid As DataGridView = If(G = "", F.DGV1, F.DGV2)
+                    Field(F, "KalDup").SetValue(F, True)
+                    Field(F, "BarcodeStat").SetValue(F, False)
+                    Grid.Rows.Add(2)
+                    Grid("Cln_Code" & G, 0).Value = DBNull.Value
+                    Grid("cln_name" & G, 1).Value = "چای" : Grid("Cln_Code" & G, 1).Value = 12L
+                    Grid("cln_count" & G, 1).Value = "1" : Grid("Cln_AllJoz" & G, 1).Value = "1" : Grid("Cln_Fe" & G, 1).Value = "0"
+                    Grid.CurrentCell = Grid("cln_name" & G, Grid.RowCount - 1)
+                    Dim Failure = Record.Exception(Sub() Modal.Run(Sub() Modal.Invoke(F, "txt_dgv" & G & "_KeyPress", If(G = "", F.txt_dgv, F.txt_dgv2), New KeyPressEventArgs("a"c)),
+                        Sub(W)
+                            Dim L As CYVOVO.Kala_List = TryCast(W, CYVOVO.Kala_List)
+                            If L Is Nothing Then Exit Sub
+                            Dim Dt = PickerTests.Table("Id IdManual Nam IdCodeOne IdCodeTwo NamOne NamTwo DK DK_KOL DK_JOZ Vahed Cashing Sel",
+                                                       {12L, "C12", "چای", 1, 2, "خوراکی", "نوشیدنی", False, 0, 0, "بسته", 0, False})
+                            Field(L, "Dt").SetValue(L, Dt)
+                            L.DGV.DataSource = Dt.DefaultView
+                            L.DGV.CurrentCell = L.DGV("Cln_Nam", 0)
+                            L.BtnOk.PerformClick()
+                        End Sub))
+                    Counts.Add(If(Failure Is Nothing, Convert.ToString(Grid("cln_count" & G, 1).Value), If(Failure.InnerException, Failure).Message))
+                End Sub)
+        Next
+        Assert.Equal({"2", "2"}, Counts)
+    End Sub
+
     ' FrmNewFormulProduction, a new formula: Delete on the product grid's last row, which cannot be
     ' removed, blanks its cells.
     <Fact>
