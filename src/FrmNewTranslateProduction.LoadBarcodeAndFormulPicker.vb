@@ -159,8 +159,8 @@ Partial Public Class FrmNewTranslateProduction
             ' every row is included.
             For i As Integer = 0 To DGV1.RowCount - If(String.IsNullOrEmpty(LSanad.Text), 2, 1)
                 ' The cost is asked in KOL units when Cln_JOZ is zero or less, and in JOZ units
-                ' otherwise.
-                Dim fee As Double = GetCostKalaWithDiscount(DGV1.Item("Cln_Code", i).Value, CDec(DGV1.Item("Cln_AllJoz", i).Value), If(CDec(DGV1.Item("Cln_JOZ", i).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", 0, 0, cmbFromAnbar.SelectedValue)
+                ' otherwise, for the quantity read as in the amount below.
+                Dim fee As Double = GetCostKalaWithDiscount(DGV1.Item("Cln_Code", i).Value, If(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".") = "", CDec(1), CDec(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", "."))), If(CDec(DGV1.Item("Cln_JOZ", i).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", 0, 0, cmbFromAnbar.SelectedValue)
                 DGV1.Item("Cln_Fe", i).Value = FormatNumber(fee, 0)
                 DGV1.Item("Cln_FeOLD", i).Value = FormatNumber(fee, 0)
                 If ShowFeInTranslateAnbar = True Then

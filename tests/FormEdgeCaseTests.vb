@@ -172,6 +172,22 @@ Public Class FormEdgeCaseTests
         Assert.Equal("2", Count)
     End Sub
 
+    ' FrmNewTranslateProduction's end-cost fetch: a line with an empty quantity is priced as one
+    ' unit, one with a fraction ("2/5") as that fraction, and each line gets its amount.
+    <Fact>
+    Public Sub NewTranslateProduction_FetchEndCostPricesAnEmptyOrFractionalQuantity()
+        Dim Amounts As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmNewTranslateProduction)("FrmNewTranslateProduction",
+            Sub(F)
+                F.DGV1.Rows.Add(2)
+                F.DGV1("Cln_Code", 0).Value = 12L : F.DGV1("Cln_JOZ", 0).Value = 0 : F.DGV1("Cln_AllJoz", 0).Value = ""
+                F.DGV1("Cln_Code", 1).Value = 13L : F.DGV1("Cln_JOZ", 1).Value = 0 : F.DGV1("Cln_AllJoz", 1).Value = "2/5"
+                Modal.Run(Sub() Modal.Invoke(F, "btnFetchEndCost_Click", F.btnFetchEndCost, EventArgs.Empty))
+                Amounts = String.Join("|", F.DGV1("Cln_Mon", 0).Value, F.DGV1("Cln_Mon", 1).Value, F.TxtSumMon1.Text)
+            End Sub)
+        Assert.Equal("0|0|0", Amounts)
+    End Sub
+
     ' FrmNewAnbarHandling with expiry dates, under a month-first culture (en-US): a Gregorian
     ' expiry more than 20 years ahead is refused and both expiry cells are emptied.
     <Fact>
