@@ -52,7 +52,13 @@ Partial Public Class FrmNewTranslateProduction
                     SaveKala.Parameters.AddWithValue("@Mon", SqlDbType.BigInt).Value = CDbl(DGV2.Item("Cln_Mon2", I).Value)
                     SaveKala.Parameters.AddWithValue("@TransId", SqlDbType.BigInt).Value = IdTrans
                     SaveKala.Parameters.AddWithValue("@productionId", SqlDbType.BigInt).Value = ProId
-                    SaveKala.ExecuteNonQuery()
+                    ' The entry keeps what SaveKala's trace logs after the commit.
+                    ListDelayPrintArray(I).IdFactor = CLng(SaveKala.ExecuteScalar())
+                    ListDelayPrintArray(I).D_Date = CStr(SaveKala.Parameters("@IdOneAnbar").Value)
+                    ListDelayPrintArray(I).Darsad = CStr(IdTwoAnbar)
+                    ListDelayPrintArray(I).Disc = Convert.ToString(DGV2.Item("cln_name2", I).Value)
+                    ListDelayPrintArray(I).EndDate = CStr(SaveKala.Parameters("@Kol").Value)
+                    ListDelayPrintArray(I).Kind = CStr(SaveKala.Parameters("@Joz").Value)
                     SaveKala.Parameters.Clear()
                 Next
             End Using
