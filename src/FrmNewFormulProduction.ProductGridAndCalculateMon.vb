@@ -134,7 +134,7 @@ Partial Public Class FrmNewFormulProduction
                 CalcDarsad(DGV2.Name)
             ElseIf e.ColumnIndex = DGV2.Columns("cln_b2").Index Then
                 If DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value <= 0 Then
-                    Dim CostItemWithoutFe As Double = PublicFunction.GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value, If(DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value, CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value), CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value)), If(DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value, "JOZ", "KOL"), TxtKalaDate.ThisText, "", "True", "True", If(DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value IsNot DBNull.Value And PublicFunction.PartNumber = 1, DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value, ""), "", 0, 0, 0)
+                    Dim CostItemWithoutFe As Double = PublicFunction.GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value, If(DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value, CDbl(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value), CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value.ToString.Replace("/", "."))), If(DGV2("Cln_DK2", DGV2.CurrentRow.Index).Value, "JOZ", "KOL"), TxtKalaDate.ThisText, "", "True", "True", If(DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value IsNot DBNull.Value And PublicFunction.PartNumber = 1, DGV2("Cln_Batch2", DGV2.CurrentRow.Index).Value, ""), "", 0, 0, 0)
                     DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value = FormatNumber(CostItemWithoutFe, 0)
                     DGV2("Cln_FeOLD2", DGV2.CurrentRow.Index).Value = FormatNumber(CostItemWithoutFe, 0)
                 End If

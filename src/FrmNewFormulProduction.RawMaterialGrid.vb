@@ -111,7 +111,7 @@ Partial Public Class FrmNewFormulProduction
             ElseIf e.ColumnIndex = DGV1.Columns("cln_b").Index Then
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
                     Dim fe3 As Double
-                    fe3 = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CBool(DGV1("Cln_DK", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value), CDbl(CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value))), If(CBool(DGV1("Cln_DK", DGV1.CurrentRow.Index).Value), "JOZ", "KOL"), TxtKalaDate.ThisText, "", "True", "True", CStr(If(((DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value Is DBNull.Value) = False) And PartNumber = 1, DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value, "")), "", 0, 0, 0)
+                    fe3 = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), If(CBool(DGV1("Cln_DK", DGV1.CurrentRow.Index).Value), CDbl(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value), CDbl(CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString.Replace("/", ".")))), If(CBool(DGV1("Cln_DK", DGV1.CurrentRow.Index).Value), "JOZ", "KOL"), TxtKalaDate.ThisText, "", "True", "True", CStr(If(((DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value Is DBNull.Value) = False) And PartNumber = 1, DGV1("Cln_Batch", DGV1.CurrentRow.Index).Value, "")), "", 0, 0, 0)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(fe3, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(fe3, 0)
                 End If

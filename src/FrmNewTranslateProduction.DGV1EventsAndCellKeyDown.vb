@@ -103,7 +103,7 @@ Partial Public Class FrmNewTranslateProduction
                 If ShowFeInTranslateAnbar Then DGV1.Columns("Cln_Mon").ReadOnly = True
             ElseIf e.ColumnIndex = DGV1.Columns("cln_b").Index Then
                 If DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value <= 0 Then
-                    Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value), CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
+                    Dim Cost As Double = GetCostKalaWithDiscount(CLng(DGV1("Cln_Code", DGV1.CurrentRow.Index).Value), CDbl(If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, CDec(DGV1("cln_count", DGV1.CurrentRow.Index).Value.ToString.Replace("/", ".")), CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value))), If(CDec(DGV1("Cln_JOZ", DGV1.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", "0", 0, 0)
                     DGV1("Cln_Fe", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                     DGV1("Cln_FeOLD", DGV1.CurrentRow.Index).Value = FormatNumber(Cost, 0)
                 End If

@@ -136,7 +136,7 @@ Partial Public Class FrmNewTranslateProduction
             ElseIf e.ColumnIndex = DGV2.Columns("cln_b2").Index Then
                 If DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value <= 0 Then
                     Dim cost As Double = GetCostKalaWithDiscount(DGV2("Cln_Code2", DGV2.CurrentRow.Index).Value,
-                                                                     If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value), CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value)),
+                                                                     If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, CDec(DGV2("cln_count2", DGV2.CurrentRow.Index).Value.ToString.Replace("/", ".")), CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value)),
                                                                      If(CDec(DGV2("Cln_JOZ2", DGV2.CurrentRow.Index).Value) <= 0, "KOL", "JOZ"),
                                                                      TxtKalaDate.ThisText, "", "True", "True", "", "", CStr(0), 0, 0)
                     DGV2("Cln_Fe2", DGV2.CurrentRow.Index).Value = FormatNumber(cost, 0)

@@ -188,6 +188,26 @@ Public Class FormEdgeCaseTests
         Assert.Equal("0|0|0", Amounts)
     End Sub
 
+    ' FrmNewTranslateProduction, goods with no cost yet: leaving the b cell of either grid on a line
+    ' whose count has a fraction ("1/5") prices the line again and refreshes its amount.
+    <Fact>
+    Public Sub NewTranslateProduction_BEditPricesAFractionalCount()
+        Dim Amounts As New List(Of String)
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmNewTranslateProduction)("FrmNewTranslateProduction",
+            Sub(F)
+                For Each G In {"", "2"}
+                    Dim Grid As DataGridView = If(G = "", F.DGV1, F.DGV2)
+                    Grid.Rows.Add()
+                    Grid("Cln_Code" & G, 0).Value = 12L : Grid("Cln_JOZ" & G, 0).Value = 0 : Grid("cln_count" & G, 0).Value = "1/5" : Grid("cln_b" & G, 0).Value = "0"
+                    Grid("Cln_AllJoz" & G, 0).Value = "1/5" : Grid("Cln_Fe" & G, 0).Value = "0" : Grid("Cln_Mon" & G, 0).Value = "9"
+                    Grid.CurrentCell = Grid("cln_b" & G, 0)
+                    Modal.Run(Sub() Modal.Invoke(F, "DGV" & If(G = "", "1", G) & "_CellEndEdit", Grid, New DataGridViewCellEventArgs(Grid.Columns("cln_b" & G).Index, 0)))
+                    Amounts.Add(Convert.ToString(Grid("Cln_Mon" & G, 0).Value))
+                Next
+            End Sub)
+        Assert.Equal({"0", "0"}, Amounts)
+    End Sub
+
     ' FrmNewAnbarHandling with expiry dates, under a month-first culture (en-US): a Gregorian
     ' expiry more than 20 years ahead is refused and both expiry cells are emptied.
     <Fact>
