@@ -158,18 +158,20 @@ Partial Public Class FrmNewTranslateProduction
             ' With LSanad empty the last row is skipped, e.g. 5 rows gives rows 0 to 3. Otherwise
             ' every row is included.
             For i As Integer = 0 To DGV1.RowCount - If(String.IsNullOrEmpty(LSanad.Text), 2, 1)
+                ' The quantity has "/" read as the decimal point and counts 1 when empty, e.g. "2/5"
+                ' is 2.5; both the cost and the amount are asked for it.
+                Dim AllJoz As Decimal = If(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".") = "", CDec(1), CDec(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".")))
                 ' The cost is asked in KOL units when Cln_JOZ is zero or less, and in JOZ units
-                ' otherwise, for the quantity read as in the amount below.
-                Dim fee As Double = GetCostKalaWithDiscount(DGV1.Item("Cln_Code", i).Value, If(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".") = "", CDec(1), CDec(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", "."))), If(CDec(DGV1.Item("Cln_JOZ", i).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", 0, 0, cmbFromAnbar.SelectedValue)
+                ' otherwise.
+                Dim fee As Double = GetCostKalaWithDiscount(DGV1.Item("Cln_Code", i).Value, AllJoz, If(CDec(DGV1.Item("Cln_JOZ", i).Value) <= 0, "KOL", "JOZ"), TxtKalaDate.ThisText, "", "True", "True", "", "", 0, 0, cmbFromAnbar.SelectedValue)
                 DGV1.Item("Cln_Fe", i).Value = FormatNumber(fee, 0)
                 DGV1.Item("Cln_FeOLD", i).Value = FormatNumber(fee, 0)
                 If ShowFeInTranslateAnbar = True Then
                     DGV1.Columns("Cln_Mon").ReadOnly = False
                     DGV1.Columns("Cln_Mon").ReadOnly = True
                 End If
-                ' The amount is quantity times fee, with "/" read as the decimal point and an
-                ' empty quantity counted as 1. For example, "2/5" at a fee of 1,000 gives 2,500.
-                DGV1.Item("Cln_Mon", i).Value = FormatNumber((If(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".") = "", CDec(1), CDec(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", "."))) *
+                ' The amount is quantity times fee, e.g. "2/5" at a fee of 1,000 gives 2,500.
+                DGV1.Item("Cln_Mon", i).Value = FormatNumber((AllJoz *
                 CDbl(DGV1.Item("Cln_Fe", i).Value)), 0)
                 TxtSumMon1.Text = FormatNumber(CDec(TxtSumMon1.Text) + CDec(DGV1.Item("Cln_Mon", i).Value), 0)
             Next
