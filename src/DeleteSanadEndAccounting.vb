@@ -101,9 +101,6 @@ Public Class DeleteSanadEndAccounting
                     Transaction.ErrorMessage = "سند مالی مرتبط با این سند٬ به  وضعیت دائم تبدیل شده و این سند غیر قابل حذف است "
                     Return Transaction
                 End If
-                ' The automatic document is removed here. This happens before the exit, return and
-                ' charge checks below, and outside the transaction that Del_Factor opens.
-                ActionOnAutomaticSanad.DelAutomaticSanad(IdSanad, TypeSanad)
             End If
             ' Kinds 6, 7, 9, 10 and 11 get no exclusion list. Del_Factor skips its cheque section
             ' for the same five states, so the two lists must stay in step.
@@ -133,6 +130,9 @@ Public Class DeleteSanadEndAccounting
                     Return Transaction
                 End If
             End If
+            ' The automatic document is removed only after every refusal above, and outside the
+            ' transaction that Del_Factor opens.
+            If Double_State = 1 Or hasNewFloatingCoding = True And state <> Halat_factor.preFactorBackSell Then ActionOnAutomaticSanad.DelAutomaticSanad(IdSanad, TypeSanad)
             Transaction = Del_Factor(IdSanad, state, NamePeople, 0, str_Idchk)
 
         Catch ex As Exception
