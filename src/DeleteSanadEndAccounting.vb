@@ -317,9 +317,9 @@ Public Class DeleteSanadEndAccounting
                         Dim DTChkMain = New DataTable
                         For i As Integer = 0 To dtChk.Rows.Count - 1
 
-                            ' Only states dated on or before the closing date drive the rollback.
-                            ' Dates travel as nvarchar strings in this file's SQL, so this
-                            ' compares the stored text.
+                            ' Only the newest state dated on or before the closing date drives the
+                            ' rollback; the loop stops after it. Dates travel as nvarchar strings
+                            ' in this file's SQL, so this compares the stored text.
                             If dtChk.Rows(i)("d_date") <= Date_EndAccounting Then
 
                                 ' If the state row points at the cheque's original document, the
@@ -420,6 +420,7 @@ Public Class DeleteSanadEndAccounting
                                     Next
                                 End If
                                 DTChkMain.Dispose()
+                                Exit For
                             End If
                         Next
                     Next
@@ -1016,6 +1017,7 @@ Public Class DeleteSanadEndAccounting
                                 Next
                             End If
                             DTChkMain.Dispose()
+                            Exit For
                         End If
                     Next
                 Next
