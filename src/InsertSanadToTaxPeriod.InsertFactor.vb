@@ -948,6 +948,9 @@ Partial Public Class InsertSanadToTaxPeriod
                             Catch ex As Exception
                                 Transfer.Success = False
                                 Transfer.ErrorMessage = "خطا در انتقال چک سند  " & PublicFunction.GetNameSanad_Farsi(StateFactor) & " به شماره   " & PrimIdFactor & " متن خطا:  " & ex.ToString
+                                ' The outer Catch rolls back the pending transaction, closes the
+                                ' connection and keeps this message.
+                                Throw
                             End Try
 
                         End If
@@ -1123,7 +1126,7 @@ Partial Public Class InsertSanadToTaxPeriod
         Catch ex As Exception
 
             Transfer.Success = False
-            Transfer.ErrorMessage = listErorr(ex.ToString, "ListFactor")
+            If String.IsNullOrEmpty(Transfer.ErrorMessage) Then Transfer.ErrorMessage = listErorr(ex.ToString, "ListFactor")
             ' ConectionTransaction is still Nothing when the failure came before BeginTransaction.
             If ConectionTransaction IsNot Nothing AndAlso ConectionTransaction.Connection IsNot Nothing Then
                 ConectionTransaction.Rollback()
