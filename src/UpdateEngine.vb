@@ -147,8 +147,9 @@ Public Class UpdateEngine
             End Using
 
         Catch
-            ' Any error, such as a missing DB_Version table, yields 0, so every script runs.
-            Return 0
+            ' A failed read is passed on rather than taken as version 0, so the update stops and
+            ' its caller reports it instead of running applied scripts again.
+            Throw
         Finally
             If ConectionBank.State Then ConectionBank.Close()
         End Try

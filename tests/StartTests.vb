@@ -64,4 +64,11 @@ Public Class StartTests
             Assert.Contains(f, Application.OpenForms.Cast(Of Form))
         End Using
     End Sub
+
+    ' The database update reads the applied version first: a failed read (no server here) is passed
+    ' on, not taken as version 0, which would run every applied script again.
+    <Fact>
+    Public Sub UpdateEngine_FailedVersionReadIsNotVersionZero()
+        Assert.ThrowsAny(Of Exception)(Function() New CYVOVO.UpdateEngine().GetCurrentVersionAsync().GetAwaiter().GetResult())
+    End Sub
 End Class
