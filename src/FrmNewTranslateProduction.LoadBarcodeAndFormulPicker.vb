@@ -149,15 +149,15 @@ Partial Public Class FrmNewTranslateProduction
     End Sub
 
     ''' <summary>
-    ''' Prices each formula line, fills its amount and rebuilds the transfer total. Any error ends
-    ''' the loop silently, leaving the rows priced so far and a partial total.
+    ''' Prices each formula line, fills its amount and rebuilds the transfer total. Any error is
+    ''' reported and ends the loop, leaving the rows priced so far and a partial total.
     ''' </summary>
     Private Sub btnFetchEndCost_Click(sender As Object, e As EventArgs) Handles btnFetchEndCost.Click
         Try
             TxtSumMon1.Text = 0
-            ' With LSanad empty the last row is skipped, e.g. 5 rows gives rows 0 to 3. Otherwise
-            ' every row is included.
-            For i As Integer = 0 To DGV1.RowCount - If(String.IsNullOrEmpty(LSanad.Text), 2, 1)
+            ' The blank entry row, when the grid has one, is skipped, e.g. 5 rows gives rows 0 to 3.
+            ' Otherwise every row is included.
+            For i As Integer = 0 To DGV1.RowCount - If(DGV1.AllowUserToAddRows, 2, 1)
                 ' The quantity has "/" read as the decimal point and counts 1 when empty, e.g. "2/5"
                 ' is 2.5; both the cost and the amount are asked for it.
                 Dim AllJoz As Decimal = If(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".") = "", CDec(1), CDec(DGV1.Item("Cln_AllJoz", i).Value.ToString.Replace("/", ".")))
@@ -176,6 +176,7 @@ Partial Public Class FrmNewTranslateProduction
                 TxtSumMon1.Text = FormatNumber(CDec(TxtSumMon1.Text) + CDec(DGV1.Item("Cln_Mon", i).Value), 0)
             Next
         Catch ex As Exception
+            Call GetError(ex.Message & vbNewLine & vbNewLine & ex.StackTrace, Me.Name, "btnFetchEndCost_Click")
         End Try
     End Sub
 

@@ -173,19 +173,35 @@ Public Class FormEdgeCaseTests
     End Sub
 
     ' FrmNewTranslateProduction's end-cost fetch: a line with an empty quantity is priced as one
-    ' unit, one with a fraction ("2/5") as that fraction, and each line gets its amount.
+    ' unit, one with a fraction ("2/5") as that fraction, and each line gets its amount; the blank
+    ' entry row of a new transfer is not priced, so the fetch reports no failure.
     <Fact>
     Public Sub NewTranslateProduction_FetchEndCostPricesAnEmptyOrFractionalQuantity()
-        Dim Amounts As String = ""
+        Dim Amounts As String = "", Seen As New List(Of String)
         OperationTests.OpenFromMenu(Of CYVOVO.FrmNewTranslateProduction)("FrmNewTranslateProduction",
             Sub(F)
                 F.DGV1.Rows.Add(2)
                 F.DGV1("Cln_Code", 0).Value = 12L : F.DGV1("Cln_JOZ", 0).Value = 0 : F.DGV1("Cln_AllJoz", 0).Value = ""
                 F.DGV1("Cln_Code", 1).Value = 13L : F.DGV1("Cln_JOZ", 1).Value = 0 : F.DGV1("Cln_AllJoz", 1).Value = "2/5"
-                Modal.Run(Sub() Modal.Invoke(F, "btnFetchEndCost_Click", F.btnFetchEndCost, EventArgs.Empty))
+                Seen = Modal.Run(Sub() Modal.Invoke(F, "btnFetchEndCost_Click", F.btnFetchEndCost, EventArgs.Empty))
                 Amounts = String.Join("|", F.DGV1("Cln_Mon", 0).Value, F.DGV1("Cln_Mon", 1).Value, F.TxtSumMon1.Text)
             End Sub)
         Assert.Equal("0|0|0", Amounts)
+        Assert.DoesNotContain("btnFetchEndCost_Click", Modal.ErrorMethods(Seen))
+    End Sub
+
+    ' FrmNewTranslateProduction's end-cost fetch, a line whose goods code came back as DBNull: the
+    ' failed fetch is reported, not ended without a word with the lines after it unpriced.
+    <Fact>
+    Public Sub NewTranslateProduction_FetchEndCostReportsAFailedLine()
+        Dim Seen As New List(Of String)
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmNewTranslateProduction)("FrmNewTranslateProduction",
+            Sub(F)
+                F.DGV1.Rows.Add(1)
+                F.DGV1("Cln_Code", 0).Value = DBNull.Value : F.DGV1("Cln_JOZ", 0).Value = 0 : F.DGV1("Cln_AllJoz", 0).Value = "1"
+                Seen = Modal.Run(Sub() Modal.Invoke(F, "btnFetchEndCost_Click", F.btnFetchEndCost, EventArgs.Empty))
+            End Sub)
+        Assert.Contains("btnFetchEndCost_Click", Modal.ErrorMethods(Seen))
     End Sub
 
     ' FrmNewTranslateProduction, goods with no cost yet: leaving the b cell of either grid on a line
