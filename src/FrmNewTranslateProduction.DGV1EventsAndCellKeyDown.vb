@@ -82,8 +82,9 @@ Partial Public Class FrmNewTranslateProduction
                     DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
                     DGV1("cln_name", DGV1.RowCount - 1).Selected = True
                 End If
-                ' The barcode path always ends here and never reaches the navigation or total code
-                ' below.
+                ' The barcode path always ends here, after the totals, and never reaches the
+                ' navigation code below.
+                calcMon()
                 Return
             ElseIf e.ColumnIndex = DGV1.Columns("cln_count").Index Then
                 ' The price is looked up again only when Fe is zero or less, so a price already in

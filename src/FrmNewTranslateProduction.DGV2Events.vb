@@ -113,6 +113,7 @@ Partial Public Class FrmNewTranslateProduction
                     DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
                     DGV2("cln_name2", DGV2.RowCount - 1).Selected = True
                 End If
+                calcMon()
                 Exit Sub
             ElseIf e.ColumnIndex = DGV2.Columns("cln_count2").Index Then
                 ' The price is fetched only when none is set yet, so a price the user typed is

@@ -204,6 +204,28 @@ Public Class FormEdgeCaseTests
         Assert.Contains("btnFetchEndCost_Click", Modal.ErrorMethods(Seen))
     End Sub
 
+    ' FrmNewTranslateProduction with barcodes on, in either grid: a barcode that finds no goods drops
+    ' its row and the totals are rebuilt, so they show the lines left.
+    <Fact>
+    Public Sub NewTranslateProduction_UnknownBarcodeRefreshesTheTotals()
+        Dim Totals As New List(Of String)
+        For Each G In {"", "2"}
+            OperationTests.OpenFromMenu(Of CYVOVO.FrmNewTranslateProduction)("FrmNewTranslateProduction",
+                Sub(F)
+                    Dim Grid As DataGridView = If(G = "", F.DGV1, F.DGV2)
+                    Field(F, "BarcodeStat").SetValue(F, True)
+                    Field(F, "Barcode").SetValue(F, True)
+                    Grid.Rows.Add(2)
+                    Grid("cln_name" & G, 0).Value = "چای" : Grid("Cln_Code" & G, 0).Value = 12L : Grid("Cln_Mon" & G, 0).Value = "500"
+                    Grid("cln_name" & G, 1).Value = "999"
+                    Grid.CurrentCell = Grid("cln_name" & G, 1)
+                    Modal.Run(Sub() Modal.Invoke(F, "DGV" & If(G = "", "1", G) & "_CellEndEdit", Grid, New DataGridViewCellEventArgs(0, 1)))
+                    Totals.Add(Grid.RowCount & "|" & If(G = "", F.TxtSumMon1, F.TxtSumMon2).Text)
+                End Sub)
+        Next
+        Assert.Equal({"2|500", "2|500"}, Totals)
+    End Sub
+
     ' FrmNewTranslateProduction, goods with no cost yet: leaving the b cell of either grid on a line
     ' whose count has a fraction ("1/5") prices the line again and refreshes its amount.
     <Fact>
