@@ -2203,7 +2203,7 @@ Partial Public Class FrmPilotTaraz
                                                     FROM Define_Coding
                                                     WHERE Idgroup = d.Idgroup
                                                         AND idKol = d.IdKol
-                                                        AND Idmoein = d.Idmoein
+                                                        AND Idmoein = 0
                                                         AND IdTafsil = 0
                                                         ) + '/' + ( SELECT nam
                                                     FROM Define_Coding

@@ -165,4 +165,16 @@ Public Class ReportTests
             Assert.Empty(Missing)
         End Using
     End Sub
+
+    ' FrmPilotTaraz's query builder at "کل / معین / تفصیلی", four columns: each line's name starts
+    ' with its kol's name (the row with Idmoein = 0), as in the six- and eight-column forms.
+    <Fact>
+    Public Sub PilotTaraz_GetQuery_KolMoeinTafsilFourColumnsNamesTheKolFirst()
+        Using F As New CYVOVO.FrmPilotTaraz
+            F.CmbSarFasl.Text = F.CmbSarFasl.Items(7)
+            F.RBtTaraz4.Checked = True
+            Dim Sql As String = Text.RegularExpressions.Regex.Replace(CStr(Modal.Invoke(F, "GetQuery", 0, 0)), "\s+", " ")
+            Assert.Contains("END ,( ( SELECT nam FROM Define_Coding WHERE Idgroup = d.Idgroup AND idKol = d.IdKol AND Idmoein = 0 AND IdTafsil = 0 ) + '/'", Sql)
+        End Using
+    End Sub
 End Class
