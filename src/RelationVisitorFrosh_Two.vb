@@ -563,12 +563,12 @@ Public Class RelationVisitorFrosh_Two
                     HighKala = Me.DGV1.Item("Cln_HightKala", Me.DGV1.CurrentRow.Index).Value
                 End If
             End If
-            ' F7 on DGV2 copies the visible rows, which are the ones linked to the current DGV1
-            ' row. ReDim to -1 leaves a zero-length array.
+            ' F7 on DGV2 copies the visible rows that name a group, which are the ones linked to the
+            ' current DGV1 row, and not the empty new row. ReDim to -1 leaves a zero-length array.
             If DGV2.RowCount > 1 And DGV2.Focused = True Then
                 ReDim Preserve AllGroup(-1)
                 For t As Integer = 0 To DGV2.RowCount - 1
-                    If Trim(Me.DGV2.Item("Cln_Group", Me.DGV2.CurrentRow.Index).Value) <> "" And DGV2.Rows(t).Visible = True Then
+                    If Trim(Me.DGV2.Item("Cln_Group", t).Value) <> "" And DGV2.Rows(t).Visible = True Then
                         ReDim Preserve AllGroup(AllGroup.Length)
                         AllGroup(AllGroup.Length - 1).Group = Me.DGV2.Item("Cln_Group", t).Value
                         AllGroup(AllGroup.Length - 1).IdGroup = Me.DGV2.Item("Cln_IdGroup", t).Value

@@ -78,4 +78,30 @@ Public Class FormRuleTests
             End Sub)
         Assert.Equal("True|1|True", State)
     End Sub
+
+    ' RelationVisitorFrosh_Two: F7 in the special-group grid copies the current subgroup's groups
+    ' and not the grid's empty new row, so F8 on another subgroup pastes those groups alone.
+    <Fact>
+    Public Sub RelationVisitorFroshTwo_F7CopiesOnlyTheGroups()
+        Dim Rows As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.RelationVisitorFrosh_Two)("RelationVisitorFrosh_Two",
+            Sub(F)
+                F.DGV1.Rows.Add() : F.DGV1("cln_name", 0).Value = "لبنیات"
+                F.DGV1.Rows.Add() : F.DGV1("cln_name", 1).Value = "نوشیدنی"
+                F.DGV2.Rows.Add() : F.DGV2("Cln_Group", 0).Value = "عمده" : F.DGV2("Cln_IdGroup", 0).Value = 3 : F.DGV2("Cln_Row", 0).Value = 0
+                Try
+                    F.DGV1.CurrentCell = F.DGV1("cln_name", 0)
+                    F.DGV2.CurrentCell = F.DGV2("Cln_Group", 0)
+                    F.DGV2.Focus()
+                    Modal.Invoke(F, "GetKey", New KeyEventArgs(Keys.F7))
+                    F.DGV1.CurrentCell = F.DGV1("cln_name", 1)
+                    F.DGV2.Focus()
+                    Modal.Invoke(F, "GetKey", New KeyEventArgs(Keys.F8))
+                    Rows = String.Join("|", F.DGV2.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Cln_Group").Value & ":" & R.Cells("Cln_Row").Value))
+                Catch ex As Exception
+                    Rows = If(ex.InnerException, ex).Message
+                End Try
+            End Sub)
+        Assert.Equal("عمده:0|عمده:1|:", Rows)
+    End Sub
 End Class
