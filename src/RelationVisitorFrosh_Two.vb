@@ -1215,13 +1215,14 @@ Public Class RelationVisitorFrosh_Two
     ''' <summary>
     ''' Copies a stored relation chosen in ListRelationVisit_Two, which returns it in the shared
     ''' ListKala, ListDarsad and ListODarsad. The rows are appended and each array is then reset to
-    ''' zero length. DGV2 links are taken from each entry's row value as given.
+    ''' zero length. DGV2 links are each entry's row value moved past the DGV1 rows already there.
     ''' </summary>
     Private Sub BtnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSelect.Click
         Using WorkForm As New ListRelationVisit_Two
             WorkForm.ShowDialog()
             'Start Add Kala
             Me.DGV1.AllowUserToAddRows = False
+            Dim FirstRow As Integer = Me.DGV1.RowCount
             For t As Integer = 0 To ListKala.Length - 1
                 Me.DGV1.Rows.Add()
                 Me.DGV1.Item("cln_type", Me.DGV1.RowCount - 1).Value = ListKala(t).GroupKala
@@ -1240,7 +1241,7 @@ Public Class RelationVisitorFrosh_Two
                 Me.DGV2.Item("Cln_Darsad", Me.DGV2.RowCount - 1).Value = ListDarsad(t).Darsad
                 Me.DGV2.Item("Cln_Group", Me.DGV2.RowCount - 1).Value = ListDarsad(t).Group
                 Me.DGV2.Item("Cln_IdGroup", Me.DGV2.RowCount - 1).Value = ListDarsad(t).IdGroup
-                Me.DGV2.Item("Cln_Row", Me.DGV2.RowCount - 1).Value = ListDarsad(t).row
+                Me.DGV2.Item("Cln_Row", Me.DGV2.RowCount - 1).Value = ListDarsad(t).row + FirstRow
             Next
             ReDim Preserve ListDarsad(-1)
             Me.DGV2.AllowUserToAddRows = True

@@ -104,4 +104,22 @@ Public Class FormRuleTests
             End Sub)
         Assert.Equal("عمده:0|عمده:1|:", Rows)
     End Sub
+
+    ' RelationVisitorFrosh_Two: a stored relation copied (F9) below the subgroups already in the
+    ' grid links its special groups to its own copied subgroups.
+    <Fact>
+    Public Sub RelationVisitorFroshTwo_CopiedRelationLinksItsOwnSubgroups()
+        Dim Rows As String = ""
+        OperationTests.OpenFromMenu(Of CYVOVO.RelationVisitorFrosh_Two)("RelationVisitorFrosh_Two",
+            Sub(F)
+                F.DGV1.Rows.Add() : F.DGV1("cln_name", 0).Value = "لبنیات"
+                Modal.Run(Sub() Modal.Invoke(F, "BtnSelect_Click", F.BtnSelect, EventArgs.Empty),
+                    Sub(W)
+                        CYVOVO.ListKala = {New CYVOVO.VisitKala With {.NamKala = "نوشیدنی", .Mon = "0", .Hajm = "5"}}
+                        CYVOVO.ListDarsad = {New CYVOVO.VisitDarsad With {.Group = "عمده", .IdGroup = 3, .row = 0}}
+                    End Sub)
+                Rows = String.Join("|", F.DGV2.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("Cln_Group").Value & ":" & F.DGV1("cln_name", R.Cells("Cln_Row").Value).Value))
+            End Sub)
+        Assert.Equal("عمده:نوشیدنی", Rows)
+    End Sub
 End Class
