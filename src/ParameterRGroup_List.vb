@@ -560,16 +560,17 @@ Public Class ParameterRGroup_List
 
     ''' <summary>
     ''' When the group is fixed, unticking an item that staff of this group already use is reverted
-    ''' with a message. An unticked cell is detected here by its DBNull value.
+    ''' with a message. The changed row is checked; its unticked cell holds 0, as the bound Selected1
+    ''' is an integer, or DBNull.
     ''' </summary>
     Private Sub DGV_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellValueChanged
         Try
             If Not TxtGroup.Enabled Then
                 If DGV.Columns("Cln_Select") IsNot Nothing AndAlso e.ColumnIndex = DGV.Columns("Cln_Select").Index Then
-                    If DGV("Cln_Select", DGV.CurrentRow.Index).Value Is DBNull.Value Then
-                        If Chek_ExistenceParametr_In_DefineSalaryPersonnel(DGV("Cln_IdP", DGV.CurrentRow.Index).Value) Then
+                    If DGV("Cln_Select", e.RowIndex).Value Is DBNull.Value OrElse DGV("Cln_Select", e.RowIndex).Value = 0 Then
+                        If Chek_ExistenceParametr_In_DefineSalaryPersonnel(DGV("Cln_IdP", e.RowIndex).Value) Then
                             MessageBox.Show("به دلیل استفاده از پارامتر حقوقی مورد نظر برای پرسنل، امکان حذف  وجود ندارد", "هشدار", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            DGV("Cln_Select", DGV.CurrentRow.Index).Value = True
+                            DGV("Cln_Select", e.RowIndex).Value = True
                         End If
                     End If
                 End If
