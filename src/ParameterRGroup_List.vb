@@ -476,9 +476,10 @@ Public Class ParameterRGroup_List
     End Sub
 
     ''' <summary>
-    ''' For each staff member already in the group, adds every item in AllSelectKala with its
-    ''' default amount as ExclusiveMoney, unless that member already has the item; existing rows
-    ''' keep their amount. Example: 3 staff and 4 items give 12 checks and at most 12 inserts.
+    ''' For each staff member already in the group, adds every item in AllSelectKala (in a single
+    ''' pick, with ChkAll hidden, the one item IdKala) with its default amount as ExclusiveMoney,
+    ''' unless that member already has the item; existing rows keep their amount. Example: 3 staff
+    ''' and 4 items give 12 checks and at most 12 inserts.
     ''' Returns False after GetError on failure.
     ''' </summary>
     Private Function Insert_NewParametr_For_Personnel() As Boolean
@@ -497,10 +498,12 @@ Public Class ParameterRGroup_List
                 If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
                 ConectionBank.EnlistTransaction(scope)
                 For I As Integer = 0 To Dt.DefaultView.Count - 1
-                    For W As Integer = 0 To AllSelectKala.Length - 1
+                    For W As Integer = 0 To If(ChkAll.Visible, AllSelectKala.Length - 1, 0)
+                        Dim ParameterId As Long = If(ChkAll.Visible, AllSelectKala(W).IdKala, IdKala)
+                        Dim ExclusiveMoney As Double = If(ChkAll.Visible, AllSelectKala(W).KolCount, DefaultMon)
                         Using Cmd As New SqlClient.SqlCommand("IF ( SELECT count(Id) FROM DefineSalaryPersonnel WHERE PersonnelId = " &
                                                               Dt.DefaultView(I)("PersonnelId") & " and GroupId=" & Dt.DefaultView(I)("GroupId") &
-                                                              " and ParameterId=" & AllSelectKala(W).IdKala & " ) =0 " &
+                                                              " and ParameterId=" & ParameterId & " ) =0 " &
                                                              "BEGIN  INSERT INTO DefineSalaryPersonnel" &
                                                              " (PersonnelId,GroupId,ParameterId,ExclusiveMoney) values  (@PersonnelId,@GroupId,@ParameterId,@ExclusiveMoney) END", ConectionBank)
                             ' The second argument of AddWithValue is taken as the value, and the
@@ -508,8 +511,8 @@ Public Class ParameterRGroup_List
                             ' the assigned value.
                             Cmd.Parameters.AddWithValue("@PersonnelId", SqlDbType.BigInt).Value = Dt.DefaultView(I)("PersonnelId")
                             Cmd.Parameters.AddWithValue("@GroupId", SqlDbType.BigInt).Value = Dt.DefaultView(I)("GroupId")
-                            Cmd.Parameters.AddWithValue("@ParameterId", SqlDbType.BigInt).Value = AllSelectKala(W).IdKala
-                            Cmd.Parameters.AddWithValue("@ExclusiveMoney", SqlDbType.BigInt).Value = AllSelectKala(W).KolCount
+                            Cmd.Parameters.AddWithValue("@ParameterId", SqlDbType.BigInt).Value = ParameterId
+                            Cmd.Parameters.AddWithValue("@ExclusiveMoney", SqlDbType.BigInt).Value = ExclusiveMoney
                             Cmd.ExecuteNonQuery()
                             Cmd.Parameters.Clear()
                         End Using
