@@ -263,13 +263,26 @@ Public Class FrmStoreProducts
     Private Sub BtnMulti_Click(sender As Object, e As EventArgs) Handles BtnMulti.Click
         If CmbMultiValue.Text = "" Then
         ElseIf CmbMultiAction.SelectedIndex = 0 Then
-            ' This branch changes only the bound rows. The value must be one of ClnPublishStat's
-            ' items.
-            For Each dr As DataRowView In DtvProduct
-                If dr("Select") = 1 Then
-                    dr("PublishStat") = CmbMultiValue.Text
-                End If
-            Next
+            ' Each selected row is saved to StoreDefineProduct (1 show, 2 draft) before its bound
+            ' row changes, so a failed save is reported and leaves that row and the ones after it
+            ' as they were. The value must be one of ClnPublishStat's items.
+            Try
+                If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
+                For Each dr As DataRowView In DtvProduct
+                    If dr("Select") = 1 Then
+                        Using Com As New SqlClient.SqlCommand("Update StoreDefineProduct Set PublishStat = @PublishStat Where Id = @Id", ConectionBank)
+                            Com.Parameters.AddWithValue("@PublishStat", GetIndexPublishStat(CmbMultiValue.Text))
+                            Com.Parameters.AddWithValue("@Id", dr("Id"))
+                            Com.ExecuteNonQuery()
+                        End Using
+                        dr("PublishStat") = CmbMultiValue.Text
+                    End If
+                Next
+            Catch ex As Exception
+                GetError(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, "FrmStoreProducts", "BtnMulti_Click")
+            Finally
+                If ConectionBank.State = ConnectionState.Open Then ConectionBank.Close()
+            End Try
         ElseIf CmbMultiAction.SelectedIndex = 1 Then
             Dim StrId As String = ""
 

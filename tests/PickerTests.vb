@@ -231,4 +231,24 @@ Public Class PickerTests
             Assert.Equal({"O'Neil"}, V.Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))))
         End Using
     End Sub
+
+    ' FrmStoreProducts' bulk action: setting the ticked rows to draft saves each of them; with no
+    ' server the save fails, which is said, and the rows keep the status they have in the store
+    ' table instead of showing a draft that was never saved.
+    <Fact>
+    Public Sub StoreProducts_BulkDraftIsSavedOrSaysSo()
+        Dim Seen As New List(Of String), Shown As New List(Of String)
+        OperationTests.OpenFromMenu(Of CYVOVO.FrmStoreProducts)("FrmStoreProducts",
+            Sub(F)
+                Dim V As DataView = Table("Id IdKala PublishStat Select", {4, 11, "نمایش", 1}, {6, 12, "نمایش", 0}).DefaultView
+                Modal.Field(F, "DtvProduct").SetValue(F, V)
+                F.ChkMulti.Checked = True
+                F.CmbMultiAction.SelectedIndex = 0
+                F.CmbMultiValue.SelectedIndex = 1
+                Seen = Modal.Run(Sub() F.BtnMulti.PerformClick())
+                Shown.AddRange(V.Cast(Of DataRowView).Select(Function(R) CStr(R("PublishStat"))))
+            End Sub, "admin")
+        Assert.Equal({"BtnMulti_Click"}, Modal.ErrorMethods(Seen))
+        Assert.Equal({"نمایش", "نمایش"}, Shown)
+    End Sub
 End Class
