@@ -54,8 +54,9 @@ Public Class FrmSetRefrence
                 End Using
                 ' This must run after the update above, because it copies the refrence just
                 ' written to Define_People. Only rows with exactly this flag combination are read.
-                ' Every run inserts new rows and never replaces earlier ones.
-                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active] ,[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_People where Buyer=1 and Seller=0 and Other=0", ConectionBank)
+                ' A party whose refrence already has a Define_Coding row (from an earlier save) is
+                ' skipped, so a second save adds rows only for new parties.
+                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active] ,[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_People where Buyer=1 and Seller=0 and Other=0 and not exists (select 1 from Define_Coding where Define_Coding.refrence = Define_People.refrence)", ConectionBank)
                     comm.Parameters.AddWithValue("@Idgroup", Trim(TxtGroupBuyer.Text))
                     comm.Parameters.AddWithValue("@idKol", Trim(TxtKolBuyer.Text))
                     comm.Parameters.AddWithValue("@Idmoein", Trim(TxtMoeinBuyer.Text))
@@ -85,7 +86,7 @@ Public Class FrmSetRefrence
                     com.Parameters.AddWithValue("@Refrence", Trim(TxtSeller.Text))
                     com.ExecuteNonQuery()
                 End Using
-                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_People where Buyer=0 and Seller=1 and Other=0", ConectionBank)
+                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_People where Buyer=0 and Seller=1 and Other=0 and not exists (select 1 from Define_Coding where Define_Coding.refrence = Define_People.refrence)", ConectionBank)
                     comm.Parameters.AddWithValue("@Idgroup", Trim(TxtGroupSeller.Text))
                     comm.Parameters.AddWithValue("@idKol", Trim(TxtKolSeller.Text))
                     comm.Parameters.AddWithValue("@Idmoein", Trim(TxtMoeinSeller.Text))
@@ -115,7 +116,7 @@ Public Class FrmSetRefrence
                     com.Parameters.AddWithValue("@Refrence", Trim(TxtBoth.Text))
                     com.ExecuteNonQuery()
                 End Using
-                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_People where Buyer=1 and Seller=1 and Other=0", ConectionBank)
+                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_People where Buyer=1 and Seller=1 and Other=0 and not exists (select 1 from Define_Coding where Define_Coding.refrence = Define_People.refrence)", ConectionBank)
                     comm.Parameters.AddWithValue("@Idgroup", Trim(TxtGroupBoth.Text))
                     comm.Parameters.AddWithValue("@idKol", Trim(TxtKolBoth.Text))
                     comm.Parameters.AddWithValue("@Idmoein", Trim(TxtMoeinBoth.Text))
@@ -143,7 +144,7 @@ Public Class FrmSetRefrence
                     com.Parameters.AddWithValue("@Refrence", Trim(TxtOther.Text))
                     com.ExecuteNonQuery()
                 End Using
-                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_People where Buyer=0 and Seller=0 and Other=1", ConectionBank)
+                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_People where Buyer=0 and Seller=0 and Other=1 and not exists (select 1 from Define_Coding where Define_Coding.refrence = Define_People.refrence)", ConectionBank)
                     comm.Parameters.AddWithValue("@Idgroup", Trim(TxtGroupOther.Text))
                     comm.Parameters.AddWithValue("@idKol", Trim(TxtKolOther.Text))
                     comm.Parameters.AddWithValue("@Idmoein", Trim(TxtMoeinOther.Text))
@@ -175,7 +176,7 @@ Public Class FrmSetRefrence
                 End Using
                 ' IdTafsil is copied from the suffix set above, unlike the other categories, which
                 ' insert ''. D_date is inserted empty, so there is no @D_date parameter.
-                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[NamOne] AS Nam  ,[D_date] ='' ,[refrence] ,[Active]=1 ,[IdTafsil] ,[moein]='' ,[tafsil]='' from define_OneGroup", ConectionBank)
+                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[NamOne] AS Nam  ,[D_date] ='' ,[refrence] ,[Active]=1 ,[IdTafsil] ,[moein]='' ,[tafsil]='' from define_OneGroup where not exists (select 1 from Define_Coding where Define_Coding.refrence = define_OneGroup.refrence)", ConectionBank)
                     comm.Parameters.AddWithValue("@Idgroup", Trim(TxtGroupMainGroup.Text))
                     comm.Parameters.AddWithValue("@idKol", Trim(TxtKolMainGroup.Text))
                     comm.Parameters.AddWithValue("@Idmoein", Trim(TxtMoeinMainGroup.Text))
@@ -262,7 +263,7 @@ Public Class FrmSetRefrence
                 End Using
                 ' This must follow the update above, since it copies the new refrence from
                 ' Define_Box.
-                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_Box", ConectionBank)
+                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_Box where not exists (select 1 from Define_Coding where Define_Coding.refrence = Define_Box.refrence)", ConectionBank)
                     comm.Parameters.AddWithValue("@Idgroup", Trim(TxtGroupBox.Text))
                     comm.Parameters.AddWithValue("@idKol", Trim(TxtKolBox.Text))
                     comm.Parameters.AddWithValue("@Idmoein", Trim(TxtMoeinBox.Text))
@@ -292,7 +293,7 @@ Public Class FrmSetRefrence
                     com.Parameters.AddWithValue("@Refrence", Trim(TxtBank.Text))
                     com.ExecuteNonQuery()
                 End Using
-                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date  ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_Bank", ConectionBank)
+                Using comm As New SqlClient.SqlCommand("insert into Define_Coding ([Idgroup] ,[idKol] ,[Idmoein] ,[Nam] ,[D_date] ,[refrence] ,[Active],[IdTafsil] ,[moein] ,[tafsil] ) select [Idgroup]= @Idgroup ,[idKol] = @idKol ,[Idmoein] = @Idmoein ,[Nam] ,[D_date] =@D_date  ,[refrence] ,[Active]=1 ,[IdTafsil]='' ,[moein]='' ,[tafsil]='' from Define_Bank where not exists (select 1 from Define_Coding where Define_Coding.refrence = Define_Bank.refrence)", ConectionBank)
                     comm.Parameters.AddWithValue("@Idgroup", Trim(TxtGroupBank.Text))
                     comm.Parameters.AddWithValue("@idKol", Trim(TxtKolBank.Text))
                     comm.Parameters.AddWithValue("@Idmoein", Trim(TxtMoeinBank.Text))
