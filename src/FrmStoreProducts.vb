@@ -267,11 +267,12 @@ Public Class FrmStoreProducts
             ' row changes, so a failed save is reported and leaves that row and the ones after it
             ' as they were. The value must be one of ClnPublishStat's items.
             Try
+                Dim PublishStat As Integer = GetIndexPublishStat(CmbMultiValue.Text)
                 If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
                 For Each dr As DataRowView In DtvProduct
                     If dr("Select") = 1 Then
                         Using Com As New SqlClient.SqlCommand("Update StoreDefineProduct Set PublishStat = @PublishStat Where Id = @Id", ConectionBank)
-                            Com.Parameters.AddWithValue("@PublishStat", GetIndexPublishStat(CmbMultiValue.Text))
+                            Com.Parameters.AddWithValue("@PublishStat", PublishStat)
                             Com.Parameters.AddWithValue("@Id", dr("Id"))
                             Com.ExecuteNonQuery()
                         End Using

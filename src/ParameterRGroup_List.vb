@@ -497,13 +497,12 @@ Public Class ParameterRGroup_List
             If Dt.Rows.Count > 0 Then
                 If ConectionBank.State <> ConnectionState.Open Then ConectionBank.Open()
                 ConectionBank.EnlistTransaction(scope)
+                Dim Picks As KalaSelect() = If(ChkAll.Visible, AllSelectKala, {New KalaSelect With {.IdKala = IdKala, .KolCount = DefaultMon}})
                 For I As Integer = 0 To Dt.DefaultView.Count - 1
-                    For W As Integer = 0 To If(ChkAll.Visible, AllSelectKala.Length - 1, 0)
-                        Dim ParameterId As Long = If(ChkAll.Visible, AllSelectKala(W).IdKala, IdKala)
-                        Dim ExclusiveMoney As Double = If(ChkAll.Visible, AllSelectKala(W).KolCount, DefaultMon)
+                    For W As Integer = 0 To Picks.Length - 1
                         Using Cmd As New SqlClient.SqlCommand("IF ( SELECT count(Id) FROM DefineSalaryPersonnel WHERE PersonnelId = " &
                                                               Dt.DefaultView(I)("PersonnelId") & " and GroupId=" & Dt.DefaultView(I)("GroupId") &
-                                                              " and ParameterId=" & ParameterId & " ) =0 " &
+                                                              " and ParameterId=" & Picks(W).IdKala & " ) =0 " &
                                                              "BEGIN  INSERT INTO DefineSalaryPersonnel" &
                                                              " (PersonnelId,GroupId,ParameterId,ExclusiveMoney) values  (@PersonnelId,@GroupId,@ParameterId,@ExclusiveMoney) END", ConectionBank)
                             ' The second argument of AddWithValue is taken as the value, and the
@@ -511,8 +510,8 @@ Public Class ParameterRGroup_List
                             ' the assigned value.
                             Cmd.Parameters.AddWithValue("@PersonnelId", SqlDbType.BigInt).Value = Dt.DefaultView(I)("PersonnelId")
                             Cmd.Parameters.AddWithValue("@GroupId", SqlDbType.BigInt).Value = Dt.DefaultView(I)("GroupId")
-                            Cmd.Parameters.AddWithValue("@ParameterId", SqlDbType.BigInt).Value = ParameterId
-                            Cmd.Parameters.AddWithValue("@ExclusiveMoney", SqlDbType.BigInt).Value = ExclusiveMoney
+                            Cmd.Parameters.AddWithValue("@ParameterId", SqlDbType.BigInt).Value = Picks(W).IdKala
+                            Cmd.Parameters.AddWithValue("@ExclusiveMoney", SqlDbType.BigInt).Value = Picks(W).KolCount
                             Cmd.ExecuteNonQuery()
                             Cmd.Parameters.Clear()
                         End Using

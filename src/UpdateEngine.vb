@@ -138,6 +138,7 @@ Public Class UpdateEngine
     End Function
     Public Async Function GetCurrentVersionAsync() As Task(Of Integer)
 
+        ' A failed read is passed on, not taken as version 0, so applied scripts do not run again.
         Try
 
             If ConectionBank.State <> ConnectionState.Open Then Await ConectionBank.OpenAsync()
@@ -146,10 +147,6 @@ Public Class UpdateEngine
                 Return Convert.ToInt32(Await cmd.ExecuteScalarAsync())
             End Using
 
-        Catch
-            ' A failed read is passed on rather than taken as version 0, so the update stops and
-            ' its caller reports it instead of running applied scripts again.
-            Throw
         Finally
             If ConectionBank.State Then ConectionBank.Close()
         End Try
